@@ -1,0 +1,4 @@
+Partial Public Class frmEnquiryHistory
+    Inherits System.Windows.Forms.Form
+
+End Class

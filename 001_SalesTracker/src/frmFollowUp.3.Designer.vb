@@ -1,0 +1,59 @@
+Partial Class frmFollowUp
+    Inherits System.Windows.Forms.Form
+    Implements ITransaction
+
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents contextFollowupMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ChangeEnquiryTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeClosureTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddFollowupDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddAttachmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuFollowupDetail As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmAddFollowupDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEditFollowupDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDeleteFollowupDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuAttachment As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmViewAttachFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddAttachFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDeleteAttachFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuLink As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmViewLinkFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddLinkFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDeleteLinkFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtRegion As System.Windows.Forms.TextBox
+    Friend WithEvents lblRegion As System.Windows.Forms.Label
+    Friend WithEvents txtMobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents tooltipFollowup As System.Windows.Forms.ToolTip
+    Friend WithEvents grdAttachment As System.Windows.Forms.DataGridView
+    Friend WithEvents lblAttDetails As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents lblFTP As System.Windows.Forms.Label
+    Friend WithEvents cmsFTP As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiViewFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAddFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDeleteFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddFTPFile_contextmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblQuotation As System.Windows.Forms.Label
+    Friend WithEvents grdQuotation As System.Windows.Forms.DataGridView
+    Friend WithEvents utcFollowup As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents utpcGeneral As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents utpcTeam As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents btnFollowupAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnFollowUpEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnFollowUpDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnShowSearch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnmnuQuotation As System.Windows.Forms.Button
+    Friend WithEvents cmsQuotation As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmQuoView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmQuoAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmQuoRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnmnuFupDetails As System.Windows.Forms.Button
+    Friend WithEvents btnmnuFupAttachment As System.Windows.Forms.Button
+End Class

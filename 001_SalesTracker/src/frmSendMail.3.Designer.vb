@@ -1,0 +1,4 @@
+Partial Public Class frmSendMail
+    Inherits System.Windows.Forms.Form
+
+End Class

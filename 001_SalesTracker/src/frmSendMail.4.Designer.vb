@@ -1,0 +1,4 @@
+Partial Class frmSendMail
+    Inherits System.Windows.Forms.Form
+
+End Class

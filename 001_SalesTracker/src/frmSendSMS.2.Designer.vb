@@ -1,0 +1,56 @@
+Partial Class frmSendSMS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tabcontrolSms As System.Windows.Forms.TabControl
+    Friend WithEvents tabpageIntro As System.Windows.Forms.TabPage
+    Friend WithEvents tabpageEnqiryDetails As System.Windows.Forms.TabPage
+    Friend WithEvents btnEnquiryClose As System.Windows.Forms.Button
+    Friend WithEvents btnEnquiryNext As System.Windows.Forms.Button
+    Friend WithEvents btnEnquiryPrevious As System.Windows.Forms.Button
+    Friend WithEvents tabpageCustomerDetails As System.Windows.Forms.TabPage
+    Friend WithEvents tabpageProductDetails As System.Windows.Forms.TabPage
+    Friend WithEvents tabpageTypeText As System.Windows.Forms.TabPage
+    Friend WithEvents tabpageSMSCustList As System.Windows.Forms.TabPage
+    Friend WithEvents lstboxSourceTo As System.Windows.Forms.ListBox
+    Friend WithEvents btnRemove_ALL_FromSourceto As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_ALLToSourceto As System.Windows.Forms.Button
+    Friend WithEvents lstboxSourceFrom As System.Windows.Forms.ListBox
+    Friend WithEvents lstboxRegionFrom As System.Windows.Forms.ListBox
+    Friend WithEvents btnRemoveRegionTo As System.Windows.Forms.Button
+    Friend WithEvents btnAddRegionTo As System.Windows.Forms.Button
+    Friend WithEvents btnRemoveCusttypeto As System.Windows.Forms.Button
+    Friend WithEvents lstboxRegionTo As System.Windows.Forms.ListBox
+    Friend WithEvents lstboxCustTypeTo As System.Windows.Forms.ListBox
+    Friend WithEvents lstboxCustTypeFrom As System.Windows.Forms.ListBox
+    Friend WithEvents lstProductTo As System.Windows.Forms.ListBox
+    Friend WithEvents btnRemoveProductTo As System.Windows.Forms.Button
+    Friend WithEvents btnAddProductTo As System.Windows.Forms.Button
+    Friend WithEvents lstProductFrom As System.Windows.Forms.ListBox
+    Friend WithEvents btnCustclose As System.Windows.Forms.Button
+    Friend WithEvents btnCustNext As System.Windows.Forms.Button
+    Friend WithEvents btnCustPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnProdClose As System.Windows.Forms.Button
+    Friend WithEvents btnProdNext As System.Windows.Forms.Button
+    Friend WithEvents btnProdPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnAddCusttypeTo As System.Windows.Forms.Button
+    Friend WithEvents btnTypetxtClose As System.Windows.Forms.Button
+    Friend WithEvents btnTypetxtNext As System.Windows.Forms.Button
+    Friend WithEvents btnTypetxtPrevious As System.Windows.Forms.Button
+    Friend WithEvents txtSMSContain As System.Windows.Forms.TextBox
+    Friend WithEvents btnSMSPrevious As System.Windows.Forms.Button
+    Friend WithEvents btnSMSClose As System.Windows.Forms.Button
+    Friend WithEvents btnSMSFinish As System.Windows.Forms.Button
+    Friend WithEvents btnRemove As System.Windows.Forms.Button
+    Friend WithEvents grdCustomerList As System.Windows.Forms.DataGridView
+    Friend WithEvents tabpageSMS As System.Windows.Forms.TabPage
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnPrevious As System.Windows.Forms.Button
+    Friend WithEvents grdSendSMSCustomer As System.Windows.Forms.DataGridView
+    Friend WithEvents errProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents lblSendMsg As System.Windows.Forms.Label
+    Friend WithEvents btnRemoveFromSourceto As System.Windows.Forms.Button
+    Friend WithEvents btnAddToSourceto As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_ALL_RegionTo As System.Windows.Forms.Button
+    Friend WithEvents btnRemove_ALL_RegionTo As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmTeam
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,8 @@
+Partial Public Class frmWizard
+    Inherits System.Windows.Forms.Form
+    Implements ITransaction
+
+#Region "Controls"
+#End Region
+
+End Class
