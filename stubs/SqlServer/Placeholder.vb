@@ -1,0 +1,5 @@
+' SQL Server stand-in: see README.
+Module Program
+    Sub Main()
+    End Sub
+End Module
