@@ -133,7 +133,7 @@ Module BasCommon
     Public Sub wp_EditionINISettings()
         '22 Aug 2006
         'SQL Edition: if DB Name field exists in the INI File
-        If wf_ReadINI_SQLDBName() <> "<<Not Defined>>" Or lg_Edition = eEditiontype.SQL_Client Or lg_Edition = eEditiontype.Citrix Then
+        If wf_ReadINI_SQLDBName() <> "<<Not Defined>>" Or lg_Edition = enumEdition.Enterprise Or lg_Edition = enumEdition.Premium Then
             ObjFrmAdmin = New frmSQLSettings
         Else
             'Open Microsoft Access Edition Startup Screen() Normal Edition Screen
@@ -172,7 +172,7 @@ Module BasCommon
 
             ' These editions and the Online licence type read the licence from the SQL database,
             ' so they first check that its LicensedTo table exists.
-            If lg_Edition = eEditiontype.SQL_Client Or lg_Edition = eEditiontype.Citrix Or lg_LicenseType = eLicenseType.Online Then
+            If lg_Edition = enumEdition.Enterprise Or lg_Edition = enumEdition.Premium Or lg_LicenseType = eLicenseType.Online Then
                 Dim ls_CheckVer As String
                 Dim ll_CountVar As Long
 

@@ -36,9 +36,9 @@ Module ObjectForm
     Public objfrmLiteCError As frmLiteCError
     Public objfrmEmail As frmEmail
     Public objfrmSMS As frmSMS
-    Public objfrmContact As frmContact
+    Public objfrmContact As frmCustomerContact
     Public go_frmCusContact As frmCustomerContact
-    Public objFrmOrgDashBoard As frmOrgDashboard
+    Public objFrmOrgDashBoard As frmDash_Org
     Public objFrmThinClient As frmThinClient
     Public ObjFrmParameter As frmParameter
     Public ObjFrmEmployee As frmEmployee
@@ -64,9 +64,9 @@ Module ObjectForm
     Public ObjFrmEnquiryStatus_Team As frmEnquiryStatus
     Public ObjFrmEnquiryStatus_Coordinator As frmEnquiryStatus
     Public ObjFrmTax As frmTax
-    Public ObjFrmAssign As frmAssgin
-    Public ObjFrmAssign_Team As frmAssgin
-    Public ObjFrmAssign_Org As frmAssgin
+    Public ObjFrmAssign As frmAssignDetails
+    Public ObjFrmAssign_Team As frmAssignDetails
+    Public ObjFrmAssign_Org As frmAssignDetails
     Public ObjFrmAssignEnquiryMoreDetails As frmAssignEnquiryMoreDetail
     Public ObjFrmEnquiryStatus As frmEnquiryStatus
     Public ObjFrmNewEnquiry_My As frmNewEnquiry
@@ -79,7 +79,7 @@ Module ObjectForm
     Public ObjFrmFollowUp_Coordinator As frmFollowUp
     Public ObjFrmFollowUp_Team As frmFollowUp
     Public ObjFrmFollowUpDetail As frmFollowupDetails
-    Public ObjFrmEnquiryCustomer As frmEnquiryCustomer
+    Public ObjFrmEnquiryCustomer As frmQuotationCustomer
     Public ObjFrmEnquiryHistory As frmEnquiryHistory
     Public ObjFrmEnquiryHistory_My As frmEnquiryHistory
     Public ObjFrmEnquiryHistory_Team As frmEnquiryHistory

@@ -379,27 +379,27 @@ Partial Public Class clsApp
 
                 ' An edition matching none of the cases leaves "?Source=" with nothing after it.
                 Select Case lg_Edition
-                    Case clsApp.ProductType.Lite
+                    Case enumEdition.Lite
 
                         ls_SourceString += ls_CompanyCode & "_" & "Lite"
 
-                    Case clsApp.ProductType.Basic
+                    Case enumEdition.Basic
 
                         ls_SourceString += ls_CompanyCode & "_" & "Bas_EXE"
 
-                    Case clsApp.ProductType.Standard
+                    Case enumEdition.Standard
 
                         ls_SourceString += ls_CompanyCode & "_" & "Std_EXE"
 
-                    Case clsApp.ProductType.Professional
+                    Case enumEdition.Professional
 
                         ls_SourceString += ls_CompanyCode & "_" & "Pro_EXE"
 
-                    Case clsApp.ProductType.Premium
+                    Case enumEdition.Premium
 
                         ls_SourceString += ls_CompanyCode & "_" & "Pre_EXE"
 
-                    Case clsApp.ProductType.Enterprise
+                    Case enumEdition.Enterprise
 
                         ls_SourceString += ls_CompanyCode & "_" & "Ent_EXE"
 
@@ -454,17 +454,17 @@ Partial Public Class clsApp
 
             Try
                 Select Case lg_Edition
-                    Case clsApp.ProductType.Lite
+                    Case enumEdition.Lite
                         Source_String += ls_CompanyCode & "_" & "Lite"
-                    Case clsApp.ProductType.Basic
+                    Case enumEdition.Basic
                         Source_String += ls_CompanyCode & "_" & "Bas_EXE"
-                    Case clsApp.ProductType.Standard
+                    Case enumEdition.Standard
                         Source_String += ls_CompanyCode & "_" & "Std_EXE"
-                    Case clsApp.ProductType.Professional
+                    Case enumEdition.Professional
                         Source_String += ls_CompanyCode & "_" & "Pro_EXE"
-                    Case clsApp.ProductType.Premium
+                    Case enumEdition.Premium
                         Source_String += ls_CompanyCode & "_" & "Pre_EXE"
-                    Case clsApp.ProductType.Enterprise
+                    Case enumEdition.Enterprise
                         Source_String += ls_CompanyCode & "_" & "Ent_EXE"
                 End Select
 
@@ -1065,7 +1065,7 @@ Partial Public Class clsApp
                 If Directory.Exists(ws_BackupPath) Then
                     ' Enterprise and Premium back up through a T-SQL BACKUP statement. Every other
                     ' edition zips the Access database folder.
-                    If lg_Edition = ProductType.Enterprise Or lg_Edition = ProductType.Premium Then
+                    If lg_Edition = enumEdition.Enterprise Or lg_Edition = enumEdition.Premium Then
                         wp_Backup_SQL()
                     Else
                         wp_Backup_Access()
@@ -1268,7 +1268,7 @@ Partial Public Class clsApp
             Try
                 ' Only Enterprise is refused here. Every other edition, Premium included, goes to
                 ' the Access restore.
-                If lg_Edition = ProductType.Enterprise Then
+                If lg_Edition = enumEdition.Enterprise Then
                     MsgBox("Restore option is not available in current edition." & vbCrLf & "Kindly Contact Administrator.", MsgBoxStyle.Critical, "SalesTracker")
                     Exit Sub
                 Else
@@ -1343,7 +1343,7 @@ Partial Public Class clsApp
                 ' Attachments load only when the licence is not Trial and the edition is
                 ' Enterprise. Otherwise the path is empty and IsEnable is False, whatever the
                 ' settings row says.
-                If lg_LicenseType <> LicenseType.Trial And lg_Edition = ProductType.Enterprise Then
+                If lg_LicenseType <> eLicenseType.Free_Trial And lg_Edition = enumEdition.Enterprise Then
                     lo_Table = New DataTable
                     ls_SQLQuery = "SELECT sscText1,sscYesNo1 " & _
                                     "FROM SystemSettingsChild " & _

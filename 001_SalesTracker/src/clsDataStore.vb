@@ -128,6 +128,29 @@ Public Class clsDataStore
             End Try
         End Function
 
+        ''' <summary>
+        ''' FillStatement with Values passed as the parameters @p0, @p1 ... of sqlQuery. A statement
+        ''' that returns no rows runs the same way and gives an empty table.
+        ''' </summary>
+        Public Shared Function FillStatement_Param(ByVal sqlQuery As String, ByVal ParamArray Values() As Object) As DataTable
+            Dim tblTemp As New DataTable
+            Using oConnection As Data.Common.DbConnection = wf_DBProvider.CreateConnection, oDa As Data.Common.DbDataAdapter = wf_DBProvider.CreateDataAdapter, oCmd As Data.Common.DbCommand = wf_DBProvider.CreateCommand
+                oConnection.ConnectionString = wf_connection()
+                oConnection.Open()
+                oCmd.CommandText = sqlQuery
+                oCmd.Connection = oConnection
+                For li_Index As Integer = 0 To Values.Length - 1
+                    Dim oParam As Data.Common.DbParameter = oCmd.CreateParameter
+                    oParam.ParameterName = "@p" & li_Index
+                    oParam.Value = Values(li_Index)
+                    oCmd.Parameters.Add(oParam)
+                Next
+                oDa.SelectCommand = oCmd
+                oDa.Fill(tblTemp)
+            End Using
+            Return tblTemp
+        End Function
+
         Public Shared Sub FillStatement(ByVal sqlQuery As String, ByRef Filltable As DataTable)
             Dim tblTemp As New DataTable
             Dim oConnection As Data.Common.DbConnection = wf_DBProvider.CreateConnection

@@ -101,7 +101,7 @@ Public Class frmAMCExpired
             Dim ws_sql As String
             ' A zero count of UsrChild rows for the Sales module sends the user to the setup
             ' wizard instead of the main window.
-            ws_sql = "SELECT COUNT(usrpID) FROM UsrChild WHERE usrpID = " & mdlGeneral.EnumModules.Sales
+            ws_sql = "SELECT COUNT(usrpID) FROM UsrChild WHERE usrpID = " & eUsrParent.Region
             wl_count = clsDataStore.Access.GetSingleValue(ws_sql)
             If wl_count = 0 Then
                 ' Hide runs before ShowDialog because ShowDialog blocks until the wizard closes.

@@ -66,7 +66,7 @@ Public Class frmActivateEmployee
             Return False
         Else
             ' The licensed-user limit applies only when the licence type is not Tracker.
-            If lg_LicenseType <> LicenseType.Tracker Then
+            If lg_LicenseType <> eLicenseType.Free_Trial Then
                 lsSql = String.Empty
                 lsSql = "SELECT COUNT(empID) FROM Employee WHERE empIsActive = " & (ClsValueParser.BooleanValue(True))
                 lnActiveEmpCount = CType(clsDataStore.Access.GetSingleValue(lsSql), Integer)

@@ -175,7 +175,7 @@ Public Class frmAssignDetails
             wp_Clear()
             ' Professional picks a team first and loads employees only after a team is committed;
             ' other editions have no team row, so they list every assignable employee at once.
-            If lg_Edition = enumEdition.Professional Then
+            If lg_Edition = enumEdition.Enterprise Then
                 wp_Fill_Combo_Team()
                 wp_Get_CP_EmployeeSMS()
                 wp_Get_CP_EmployeeMail()
@@ -222,7 +222,7 @@ Public Class frmAssignDetails
             Select Case lg_Edition
                 ' Only these editions raise the limit to 250. Prospect keeps 100 with the box
                 ' still visible, and Starter and Advantage hide the box.
-                Case enumEdition.SMB, enumEdition.PE, enumEdition.Professional
+                Case enumEdition.Standard, enumEdition.Professional, enumEdition.Enterprise
                     txtReason.MaxLength = 250
             End Select
         Catch ex As Exception
@@ -243,24 +243,9 @@ Public Class frmAssignDetails
         Me.Cursor = Cursors.WaitCursor
         Try
             Select Case lg_Edition
-                Case enumEdition.Prospect
+                Case enumEdition.Premium
                     utcAssignDetails.Tabs("Notify").Visible = False
-                Case enumEdition.Starter
-                    utcAssignDetails.Tabs("Notify").Visible = False
-                    lblTeam.Visible = False
-                    cboTeam.Visible = False
-                    btnAddTeam.Visible = False
-                    btnRefreshTeam.Visible = False
-                    lblAssignTo.Location = New System.Drawing.Point(33, 61)
-                    cboEmployee.Location = New System.Drawing.Point(157, 58)
-                    btnAddEmployee.Location = New System.Drawing.Point(488, 60)
-                    btnRefreshEmployee.Location = New System.Drawing.Point(520, 60)
-                    lblReason.Visible = False
-                    txtReason.Visible = False
-                    Me.Height = 300
-                    utcAssignDetails.Size = New Point(705, 150)
-
-                Case enumEdition.Advantage
+                Case enumEdition.Lite
                     utcAssignDetails.Tabs("Notify").Visible = False
                     lblTeam.Visible = False
                     cboTeam.Visible = False
@@ -275,7 +260,7 @@ Public Class frmAssignDetails
                     Me.Height = 300
                     utcAssignDetails.Size = New Point(705, 150)
 
-                Case enumEdition.SMB
+                Case enumEdition.Basic
                     utcAssignDetails.Tabs("Notify").Visible = False
                     lblTeam.Visible = False
                     cboTeam.Visible = False
@@ -285,21 +270,12 @@ Public Class frmAssignDetails
                     cboEmployee.Location = New System.Drawing.Point(157, 58)
                     btnAddEmployee.Location = New System.Drawing.Point(488, 60)
                     btnRefreshEmployee.Location = New System.Drawing.Point(520, 60)
-                    If pIsReasonEnable = False Then
-                        lblReason.Visible = False
-                        txtReason.Visible = False
-                        Me.Height = 300
-                        utcAssignDetails.Size = New Point(705, 150)
-                    Else
-                        lblReason.Visible = True
-                        txtReason.Visible = True
-                        lblReason.Location = New System.Drawing.Point(33, 98)
-                        txtReason.Location = New System.Drawing.Point(157, 92)
-                        Me.Height = 400
-                        utcAssignDetails.Size = New Point(705, 250)
-                    End If
+                    lblReason.Visible = False
+                    txtReason.Visible = False
+                    Me.Height = 300
+                    utcAssignDetails.Size = New Point(705, 150)
 
-                Case enumEdition.PE
+                Case enumEdition.Standard
                     utcAssignDetails.Tabs("Notify").Visible = False
                     lblTeam.Visible = False
                     cboTeam.Visible = False
@@ -324,6 +300,30 @@ Public Class frmAssignDetails
                     End If
 
                 Case enumEdition.Professional
+                    utcAssignDetails.Tabs("Notify").Visible = False
+                    lblTeam.Visible = False
+                    cboTeam.Visible = False
+                    btnAddTeam.Visible = False
+                    btnRefreshTeam.Visible = False
+                    lblAssignTo.Location = New System.Drawing.Point(33, 61)
+                    cboEmployee.Location = New System.Drawing.Point(157, 58)
+                    btnAddEmployee.Location = New System.Drawing.Point(488, 60)
+                    btnRefreshEmployee.Location = New System.Drawing.Point(520, 60)
+                    If pIsReasonEnable = False Then
+                        lblReason.Visible = False
+                        txtReason.Visible = False
+                        Me.Height = 300
+                        utcAssignDetails.Size = New Point(705, 150)
+                    Else
+                        lblReason.Visible = True
+                        txtReason.Visible = True
+                        lblReason.Location = New System.Drawing.Point(33, 98)
+                        txtReason.Location = New System.Drawing.Point(157, 92)
+                        Me.Height = 400
+                        utcAssignDetails.Size = New Point(705, 250)
+                    End If
+
+                Case enumEdition.Enterprise
                     ' Professional keeps the designer layout. Setting 705 x 319 restores the
                     ' designer size of the tab control.
                     utcAssignDetails.Tabs("Notify").Visible = True
@@ -469,7 +469,7 @@ Public Class frmAssignDetails
         Try
 
             ' The team is required only in Professional, the one edition that shows the team row.
-            If lg_Edition = enumEdition.Professional Then
+            If lg_Edition = enumEdition.Enterprise Then
 
                 If cboTeam.SelectedIndex = -1 And cboTeam.Text = "" Then
                     MsgBox("Select a Team", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -490,7 +490,7 @@ Public Class frmAssignDetails
 
             ' The reason is required only when the caller enabled it, and only in the editions
             ' that can show it.
-            If lg_Edition = enumEdition.Professional Or lg_Edition = enumEdition.PE Or lg_Edition = enumEdition.SMB Then
+            If lg_Edition = enumEdition.Enterprise Or lg_Edition = enumEdition.Professional Or lg_Edition = enumEdition.Standard Then
                 If pIsReasonEnable = True Then
                     If txtReason.Text = "" Then
                         MsgBox("Please enter Reason", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -622,7 +622,7 @@ Public Class frmAssignDetails
             cboEmployee.Focus()
             ' Professional reloads the last committed team. Before any team is chosen that ID is
             ' 0, which gives the no-team list for Organization and My.
-            If lg_Edition = enumEdition.Professional Then
+            If lg_Edition = enumEdition.Enterprise Then
                 wp_Fill_Combo_Employee_By_TeamID(wl_teamID)
             Else
                 wp_Fill_Combo_Employee()

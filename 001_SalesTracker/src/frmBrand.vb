@@ -142,7 +142,7 @@ Public Class frmBrand
     Private Sub wp_CheckViewRights()
         Cursor = Cursors.WaitCursor
         Try
-            wo_ModuleRights = gf_GetModuleRights(modLogin.eModules.Organization_Master_Brand)
+            wo_ModuleRights = gf_GetModuleRights(g_enmModule.BRAND)
             btnNew.Enabled = wo_ModuleRights.CanAdd
             btnSave.Enabled = wo_ModuleRights.CanAdd
             btnDelete.Enabled = wo_ModuleRights.canDelete

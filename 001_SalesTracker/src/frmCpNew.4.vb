@@ -675,7 +675,7 @@ Partial Public Class frmCpNew
     ''' </summary>
     Private Sub btnEmpSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmpSave.Click
         Try
-            If lg_LicenseType = eLicenseType.FreeTrail Then
+            If lg_LicenseType = eLicenseType.Free_Trial Then
                 MsgBox("SMS option is not available in Trial Edition." + vbNewLine + _
                  "SMS option would be enabled on purchase  of license" + vbNewLine + _
                  "Contact Galbetia or mail us at sales@galbetia.example for more details", MsgBoxStyle.Critical, "SalesTracker")

@@ -331,7 +331,7 @@ Partial Public Class frmCustomer
             '------------
             ' Fill Type
             '-----------
-            strSQLQuery = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & enumParentUserChild.Customer_Type & "" & _
+            strSQLQuery = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & eUsrParent.CustomerType & "" & _
                         " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                         " ORDER BY usrcName"
 
@@ -346,7 +346,7 @@ Partial Public Class frmCustomer
             '-------------
             ' Fill Region
             '-------------
-            strSQLQuery = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & enumParentUserChild.Region & "" & _
+            strSQLQuery = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & eUsrParent.Region & "" & _
                          " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                          " ORDER BY usrcName"
 
@@ -490,19 +490,19 @@ Partial Public Class frmCustomer
             _Tbl = _Tbl.DefaultView.ToTable()
 
             Select Case lg_Edition
-                Case enumEdition.Testing, enumEdition.Basic_Expired
+                Case enumEdition.Lite, enumEdition.Basic
                     gp_RemoveRow_SearchCombo(_Tbl, 4)
                     gp_RemoveRow_SearchCombo(_Tbl, 5)
                     gp_RemoveRow_SearchCombo(_Tbl, 7)
                     gp_RemoveRow_SearchCombo(_Tbl, 8)
 
+                Case enumEdition.Enterprise
+                    gp_RemoveRow_SearchCombo(_Tbl, 5)
+
+                Case enumEdition.Standard
+                    gp_RemoveRow_SearchCombo(_Tbl, 5)
+
                 Case enumEdition.Professional
-                    gp_RemoveRow_SearchCombo(_Tbl, 5)
-
-                Case enumEdition.Begin_Users
-                    gp_RemoveRow_SearchCombo(_Tbl, 5)
-
-                Case enumEdition.Leader
                     gp_RemoveRow_SearchCombo(_Tbl, 5)
 
             End Select

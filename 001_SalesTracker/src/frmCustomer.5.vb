@@ -125,7 +125,7 @@ Partial Public Class frmCustomer
                 .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
                 ' These two editions hide Mobile, and the same check below hides Region.
-                If (lg_Edition = e_Editions.PerformaPublic Or lg_Edition = e_Editions.SalesTrackerEssential) Then
+                If (lg_Edition = enumEdition.Lite Or lg_Edition = enumEdition.Basic) Then
                     .Columns(7).Visible = False
                 Else
                     .Columns(7).HeaderText = "Mobile"
@@ -136,7 +136,7 @@ Partial Public Class frmCustomer
                 End If
 
                 .Columns(8).Visible = False
-                If (lg_Edition = e_Editions.PerformaPublic Or lg_Edition = e_Editions.SalesTrackerEssential) Then
+                If (lg_Edition = enumEdition.Lite Or lg_Edition = enumEdition.Basic) Then
                     .Columns(9).Visible = False
                 Else
                     .Columns(9).HeaderText = "Region"
@@ -150,7 +150,7 @@ Partial Public Class frmCustomer
                 .Columns(11).Visible = False
                 .Columns(12).Visible = False
                 ' Only OnlineCRM shows the Team column. Its query is the one that joins Team.
-                If lg_Edition = e_Editions.OnlineCRM Then
+                If lg_Edition = enumEdition.Enterprise Then
                     .Columns(13).HeaderText = "Team"
                     .Columns(13).ReadOnly = True
                     .Columns(13).Resizable = DataGridViewTriState.True
@@ -323,7 +323,7 @@ Partial Public Class frmCustomer
             ' When gl_ProfileID is -1, the New, Save and Delete buttons keep their design-time
             ' state, and the bw_ flags are left at False.
             If ObjectForm.gl_ProfileID <> -1 Then
-                Call wf_CheckModuleRights(e_Modules.CustomerMaster, bw_Add, bw_Modify, bw_Delete)
+                Call wf_CheckModuleRights(g_enmModule.CUSTOMER, bw_Add, bw_Modify, bw_Delete)
                 ' Worked out across both blocks: with Add False, New and Save are disabled even if
                 ' Modify is True. With Add True and Modify False, Save stays enabled from this
                 ' first block. Delete follows bw_Delete alone.
@@ -347,7 +347,7 @@ Partial Public Class frmCustomer
             End If
             ' This lookup runs for every profile, including -1. If the query or CBool throws,
             ' control jumps to the catch, and btnAddTeam keeps its previous state.
-            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & e_ModuleID.Master & " AND profID = " & ObjectForm.gl_ProfileID
+            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.TEAM & " AND profID = " & ObjectForm.gl_ProfileID
             lb_View = CBool(clsDataStore.Access.GetSingleValue(ls_SQL))
             If lb_View Then
                 btnAddCustomerType.Enabled = True
@@ -371,7 +371,7 @@ Partial Public Class frmCustomer
         Dim lo_Builder As New ClsConditionBuilder
         Dim ls_SQL As String
         Try
-            If lg_Edition = e_Editions.OnlineCRM Then
+            If lg_Edition = enumEdition.Enterprise Then
                 ' Team is joined only in this edition. It matches wp_AddTableStyles, which shows
                 ' column 13 only for OnlineCRM.
                 ls_SQL = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, " &

@@ -6,6 +6,8 @@ Public Class frmCustomerContact
     Implements ITransaction
     Private wl_CConStaticID As Long
     Private wodt_CusContact As DataTable
+    ' Column prefix: cCon for customer contacts, lCon for the lead contacts of frmNewEnquiry.
+    Private ws_Pfx As String = "cCon"
 
     ''' <summary>
     ''' Must be set before the form loads, because Load decides whether to fill the fields from this
@@ -30,6 +32,7 @@ Public Class frmCustomerContact
         End Get
         Set(ByVal Value As DataTable)
             wodt_CusContact = Value
+            ws_Pfx = If(Value.Columns.Contains("lConName"), "lCon", "cCon")
         End Set
     End Property
 
@@ -135,12 +138,12 @@ Public Class frmCustomerContact
         Try
             ' Add stores the text exactly as typed. Edit trims it and doubles quotes.
             rowcustomer = wodt_CusContact.NewRow()
-            rowcustomer("cConName") = txtCusConName.Text
-            rowcustomer("cConDesignation") = txtCusConDesig.Text
-            rowcustomer("cConMobile") = txtCusConMobile.Text
-            rowcustomer("cConTelephone") = txtCusConTelephone.Text
-            rowcustomer("cConEmailID") = txtCusConEmailID.Text
-            rowcustomer("cConAddress") = txtCusConAddress.Text
+            rowcustomer(ws_Pfx & "Name") = txtCusConName.Text
+            rowcustomer(ws_Pfx & "Designation") = txtCusConDesig.Text
+            rowcustomer(ws_Pfx & "Mobile") = txtCusConMobile.Text
+            rowcustomer(ws_Pfx & "Telephone") = txtCusConTelephone.Text
+            rowcustomer(ws_Pfx & "EmailID") = txtCusConEmailID.Text
+            rowcustomer(ws_Pfx & "Address") = txtCusConAddress.Text
             wodt_CusContact.Rows.Add(rowcustomer)
             ' The form closes only if the row was added; on an exception it stays open.
             Me.Close()
@@ -170,12 +173,12 @@ Public Class frmCustomerContact
                 With wodt_CusContact
                     ' Single quotes are doubled before storing, so O'Neil is saved in the table as
                     ' O''Neil.
-                    .Rows(lCount)("cConName") = Trim(txtCusConName.Text.Replace("'", "''"))
-                    .Rows(lCount)("cConDesignation") = Trim(txtCusConDesig.Text.Replace("'", "''"))
-                    .Rows(lCount)("cConMobile") = Trim(txtCusConMobile.Text.Replace("'", "''"))
-                    .Rows(lCount)("cConTelephone") = Trim(txtCusConTelephone.Text.Replace("'", "''"))
-                    .Rows(lCount)("cConEmailID") = Trim(txtCusConEmailID.Text.Replace("'", "''"))
-                    .Rows(lCount)("cConAddress") = Trim(txtCusConAddress.Text.Replace("'", "''"))
+                    .Rows(lCount)(ws_Pfx & "Name") = Trim(txtCusConName.Text.Replace("'", "''"))
+                    .Rows(lCount)(ws_Pfx & "Designation") = Trim(txtCusConDesig.Text.Replace("'", "''"))
+                    .Rows(lCount)(ws_Pfx & "Mobile") = Trim(txtCusConMobile.Text.Replace("'", "''"))
+                    .Rows(lCount)(ws_Pfx & "Telephone") = Trim(txtCusConTelephone.Text.Replace("'", "''"))
+                    .Rows(lCount)(ws_Pfx & "EmailID") = Trim(txtCusConEmailID.Text.Replace("'", "''"))
+                    .Rows(lCount)(ws_Pfx & "Address") = Trim(txtCusConAddress.Text.Replace("'", "''"))
                 End With
                 drSelected = Nothing
                 Me.Close()
@@ -197,35 +200,35 @@ Public Class frmCustomerContact
             ' With no matching row, the With block throws on Nothing and the fields stay blank.
             drSelected = wodt_CusContact.Rows.Find(wl_CConStaticID)
             With drSelected
-                If .IsNull("cConName") Then
+                If .IsNull(ws_Pfx & "Name") Then
                     txtCusConName.Text = ""
                 Else
-                    txtCusConName.Text = .Item("cConName")
+                    txtCusConName.Text = .Item(ws_Pfx & "Name")
                 End If
-                If .IsNull("cConDesignation") Then
+                If .IsNull(ws_Pfx & "Designation") Then
                     txtCusConDesig.Text = ""
                 Else
-                    txtCusConDesig.Text = .Item("cConDesignation")
+                    txtCusConDesig.Text = .Item(ws_Pfx & "Designation")
                 End If
-                If .IsNull("cConMobile") Then
+                If .IsNull(ws_Pfx & "Mobile") Then
                     txtCusConMobile.Text = ""
                 Else
-                    txtCusConMobile.Text = .Item("cConMobile")
+                    txtCusConMobile.Text = .Item(ws_Pfx & "Mobile")
                 End If
-                If .IsNull("cConTelephone") Then
+                If .IsNull(ws_Pfx & "Telephone") Then
                     txtCusConTelephone.Text = ""
                 Else
-                    txtCusConTelephone.Text = .Item("cConTelephone")
+                    txtCusConTelephone.Text = .Item(ws_Pfx & "Telephone")
                 End If
-                If .IsNull("cConEmailID") Then
+                If .IsNull(ws_Pfx & "EmailID") Then
                     txtCusConEmailID.Text = ""
                 Else
-                    txtCusConEmailID.Text = .Item("cConEmailID")
+                    txtCusConEmailID.Text = .Item(ws_Pfx & "EmailID")
                 End If
-                If .IsNull("cConAddress") Then
+                If .IsNull(ws_Pfx & "Address") Then
                     txtCusConAddress.Text = ""
                 Else
-                    txtCusConAddress.Text = .Item("cConAddress")
+                    txtCusConAddress.Text = .Item(ws_Pfx & "Address")
                 End If
             End With
             drSelected = Nothing

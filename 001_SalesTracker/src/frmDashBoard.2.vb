@@ -382,7 +382,7 @@ Partial Public Class frmDashBoard
             ' Measured against today's date, not the chosen range, so this counts open enquiries
             ' whose next follow-up date is today or earlier. The second bound is Nothing because
             ' this comparison takes a single value.
-            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LessThanEqual, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LesserThanEquals, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
             query2 = cf.GetQuery()
 
@@ -394,7 +394,7 @@ Partial Public Class frmDashBoard
                      " WHERE(Enquiry.enqStatus_syscID = 0)"
 
             cf.BaseQuery = query3
-            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LessThanEqual, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LesserThanEquals, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
             query3 = cf.GetQuery()
 
@@ -420,7 +420,7 @@ Partial Public Class frmDashBoard
                      " WHERE(Enquiry.enqStatus_syscID = 0)"
 
             cf.BaseQuery = query2
-            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LessThanEqual, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LesserThanEquals, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
             query2 = cf.GetQuery()
 
@@ -432,7 +432,7 @@ Partial Public Class frmDashBoard
                      " WHERE(Enquiry.enqStatus_syscID = 0)"
 
             cf.BaseQuery = query3
-            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LessThanEqual, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            cf.Add("Enquiry.enqNextFupDate", clsConditionBuilder.ComparisionOperator.LesserThanEquals, clsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
             query3 = cf.GetQuery()
 

@@ -1543,4 +1543,55 @@ Partial Class frmDashBoard
         Me.ResumeLayout(False)
 
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents panelDashBoard As System.Windows.Forms.Panel
+    Friend WithEvents tabEnquiryType_Status As System.Windows.Forms.TabControl
+    Friend WithEvents tabStatus As System.Windows.Forms.TabPage
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnkMoreBooklosscancel As System.Windows.Forms.LinkLabel
+    Friend WithEvents tabType As System.Windows.Forms.TabPage
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnklblTypeOfEnquiry As System.Windows.Forms.LinkLabel
+    Friend WithEvents ultraGrpboxTable As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ultralblTable As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents tableLayoutEnquiry As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lnklblMoreNewEnqMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblAttach As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblCount As System.Windows.Forms.Label
+    Friend WithEvents lblAmount As System.Windows.Forms.Label
+    Friend WithEvents lblNewEnquiry As System.Windows.Forms.Label
+    Friend WithEvents lblBooked As System.Windows.Forms.Label
+    Friend WithEvents lblLost As System.Windows.Forms.Label
+    Friend WithEvents lblCancel As System.Windows.Forms.Label
+    Friend WithEvents lblPendingFollowup As System.Windows.Forms.Label
+    Friend WithEvents lblOpenQnq As System.Windows.Forms.Label
+    Friend WithEvents lblFollowupEnq As System.Windows.Forms.Label
+    Friend WithEvents lnklblBookEnquiryMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblLostEnquiryMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblCancelEnquiryMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblPendingFollowupMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblOpenMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblFollowMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnklblAttachMore As System.Windows.Forms.LinkLabel
+    Friend WithEvents txtOpenAmt As System.Windows.Forms.TextBox
+    Friend WithEvents txtFollowupAmt As System.Windows.Forms.TextBox
+    Friend WithEvents txtAttachAmt As System.Windows.Forms.TextBox
+    Friend WithEvents ultraGrpboxHeader As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblDisplay As System.Windows.Forms.Label
+    Friend WithEvents lblTo As System.Windows.Forms.Label
+    Friend WithEvents cboDateRange As System.Windows.Forms.ComboBox
+    Friend WithEvents btnShow As System.Windows.Forms.Button
+    Friend WithEvents ultraGrpboxChart As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ultraLblHeadChart As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraDockManager1 As Infragistics.Win.UltraWinDock.UltraDockManager
+    Friend WithEvents _frmDashBoardUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmDashBoardUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmDashBoardUnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmDashBoardUnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _frmDashBoardAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+    Friend WithEvents DockableWindow1 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents WindowDockingArea1 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents WindowDockingArea2 As Infragistics.Win.UltraWinDock.WindowDockingArea
+    Friend WithEvents DockableWindow2 As Infragistics.Win.UltraWinDock.DockableWindow
 End Class

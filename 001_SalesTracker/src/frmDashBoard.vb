@@ -301,7 +301,7 @@ Partial Public Class frmDashBoard
             ' figure.
             ls_SQl = "SELECT Count(Enquiry.enqID) AS [Count] FROM Enquiry WHERE Enquiry.enqStatus_syscID = 0 "
             lobj_ClsConditionBuilder.BaseQuery = ls_SQl
-            lobj_ClsConditionBuilder.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.SmallerThanOrEqualTo, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            lobj_ClsConditionBuilder.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
             lobj_ClsConditionBuilder.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, wl_EmpID, Nothing, True)
             ls_SQl = lobj_ClsConditionBuilder.GetQuery()
 
@@ -319,7 +319,7 @@ Partial Public Class frmDashBoard
             ' enquiries.
             ls_SQl = "SELECT SUM(Enquiry.enqAmount) AS [Amount] FROM Enquiry WHERE Enquiry.enqStatus_syscID = 0 "
             lobj_ClsConditionBuilder.BaseQuery = ls_SQl
-            lobj_ClsConditionBuilder.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.SmallerThanOrEqualTo, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            lobj_ClsConditionBuilder.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
             lobj_ClsConditionBuilder.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, wl_EmpID, Nothing, True)
             ls_SQl = lobj_ClsConditionBuilder.GetQuery()
 

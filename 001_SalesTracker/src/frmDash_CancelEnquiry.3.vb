@@ -7,8 +7,6 @@ Partial Public Class frmDash_CancelEnquiry
     Inherits System.Windows.Forms.Form
     Implements ITransaction
 
-    Public Property ToDate As Object
-
     Private Sub cboDateRange_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDateRange.SelectionChangeCommitted
 
         Me.Cursor = Cursors.WaitCursor

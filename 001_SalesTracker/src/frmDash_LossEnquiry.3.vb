@@ -16,10 +16,10 @@ Partial Public Class frmDash_LossEnquiry
             ' differs. The Access branch formats as dd-MMM-yyyy, and SQL Server style 111 gives
             ' yyyy/mm/dd.
             Select Case lg_Edition
-                Case enumEdition.Small_Business_Edition, enumEdition.Standard_Edition, enumEdition.Enterprise_Edition, enumEdition.Trial_Edition
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional
                     ls_SQL = "SELECT Count(Enquiry.enqID) AS [Enquiry], format(Enquiry.enqStatusDate,'dd-MMM-yyyy') AS [Date] FROM(Enquiry) WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
 
-                Case enumEdition.SQL, enumEdition.SQL_Trial_Edition
+                Case enumEdition.Enterprise, enumEdition.Premium
                     ls_SQL = "SELECT Count(Enquiry.enqID) AS [Enquiry], convert(varchar,Enquiry.enqStatusDate,111) AS [Date] FROM Enquiry WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
             End Select
 
@@ -61,12 +61,12 @@ Partial Public Class frmDash_LossEnquiry
             lo_CB = New ClsConditionBuilder
 
             Select Case lg_Edition
-                Case enumEdition.Small_Business_Edition, enumEdition.Standard_Edition, enumEdition.Enterprise_Edition, enumEdition.Trial_Edition
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional
                     ' The [%] column is a placeholder filled in after binding. Access gets cdbl(0)
                     ' so the column is typed as Double and can hold fractional percentages.
                     ls_SQL = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Reason],Count(Enquiry.enqID) AS [Enquiry],cdbl(0) AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
 
-                Case enumEdition.SQL, enumEdition.SQL_Trial_Edition
+                Case enumEdition.Enterprise, enumEdition.Premium
                     ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
             End Select
 

@@ -132,7 +132,7 @@ Partial Public Class frmDash_My_Pro
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub chtRevenue_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs)
+    Private Sub chtRevenue_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs) Handles chtRevenue.InvalidDataReceived
         Try
             e.Text = "No Data."
 
@@ -148,7 +148,7 @@ Partial Public Class frmDash_My_Pro
         End Try
     End Sub
 
-    Private Sub utcTeamDashboard_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs)
+    Private Sub utcTeamDashboard_SelectedTabChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles utcTeamDashboard.SelectedTabChanged
         Try
             ' Any other tab key leaves the title as it was.
             Select Case e.Tab.Key
@@ -209,7 +209,7 @@ Partial Public Class frmDash_My_Pro
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ucPcClosure_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs)
+    Private Sub ucPcClosure_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs) Handles ucPcClosure.InvalidDataReceived
         Try
             e.Text = "No Data."
 

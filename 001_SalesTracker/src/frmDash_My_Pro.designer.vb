@@ -1773,4 +1773,51 @@ Partial Class frmDash_My_Pro
         Me.ResumeLayout(False)
 
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblPchartLead As System.Windows.Forms.Label
+    Friend WithEvents ugbSub1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblNewAmount As System.Windows.Forms.Label
+    Friend WithEvents lblNew As System.Windows.Forms.Label
+    Friend WithEvents ugbSub2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblOpenAmount As System.Windows.Forms.Label
+    Friend WithEvents lblOpen As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblPchartFupType As System.Windows.Forms.Label
+    Friend WithEvents ugbSub5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblPending As System.Windows.Forms.Label
+    Friend WithEvents ugbSub6 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblContacted As System.Windows.Forms.Label
+    Friend WithEvents ugbSub7 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblQuotation As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents ugbSub8 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblCancel As System.Windows.Forms.Label
+    Friend WithEvents lblpcClosure As System.Windows.Forms.Label
+    Friend WithEvents ucPcClosure As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents ugbSub4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblLost As System.Windows.Forms.Label
+    Friend WithEvents ugbSub3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblWonAmount As System.Windows.Forms.Label
+    Friend WithEvents lblWon As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lbltitle As System.Windows.Forms.Label
+    Friend WithEvents btnDashExit As System.Windows.Forms.Button
+    Friend WithEvents ttDash_My As System.Windows.Forms.ToolTip
+    Friend WithEvents picMyDash As System.Windows.Forms.PictureBox
+    Friend WithEvents picRefresh As System.Windows.Forms.PictureBox
+    Friend WithEvents tsmiFollowUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFupZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLost As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCancel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiWon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents tsmiLeadZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiClosure As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents utcTeamDashboard As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents tsmiRegion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLeadType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSource As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPriority As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiStage As System.Windows.Forms.ToolStripMenuItem
 End Class

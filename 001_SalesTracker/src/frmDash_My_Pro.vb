@@ -312,7 +312,7 @@ Partial Public Class frmDash_My_Pro
 
 #Region " Left Panel Click "
 
-    Private Sub btnLoginExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLoginExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDashExit.Click
         Try
             wp_Close()
         Catch ex As Exception
@@ -320,7 +320,7 @@ Partial Public Class frmDash_My_Pro
         End Try
     End Sub
 
-    Private Sub picRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picRefresh.Click
         Try
             wp_Fill()
         Catch ex As Exception
@@ -331,7 +331,7 @@ Partial Public Class frmDash_My_Pro
 #End Region
 
 #Region " Piechart "
-    Private Sub ucPieChartLead_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs)
+    Private Sub ucPieChartLead_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs) Handles ucPieChartLead.InvalidDataReceived
         Try
             ' Shown when the chart reports invalid or empty data. Best-fit sizing is switched off
             ' so the fixed 12 pt bold font is used as set.
@@ -345,7 +345,7 @@ Partial Public Class frmDash_My_Pro
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
     End Sub
-    Private Sub ucPieChartFollowUp_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs)
+    Private Sub ucPieChartFollowUp_InvalidDataReceived(ByVal sender As System.Object, ByVal e As Infragistics.UltraChart.Shared.Events.ChartDataInvalidEventArgs) Handles ucPieChartFollowUp.InvalidDataReceived
         Try
             e.Text = "No Data."
             e.LabelStyle.FontColor = Color.DarkGray
@@ -377,7 +377,7 @@ Partial Public Class frmDash_My_Pro
     ''' Opens the zoom window on the table currently bound to the lead chart, under the stored lead
     ''' title. ShowDialog blocks, so the wait cursor stays until the zoom window closes.
     ''' </summary>
-    Private Sub tsmiLeadZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiLeadZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLeadZoom.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt As New DataTable
@@ -395,7 +395,7 @@ Partial Public Class frmDash_My_Pro
     ''' <summary>
     ''' Same as the lead zoom, using the follow-up chart's table and title.
     ''' </summary>
-    Private Sub tsmiFupZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiFupZoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFupZoom.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt As New DataTable
@@ -429,7 +429,7 @@ Partial Public Class frmDash_My_Pro
     ''' Each menu item reloads one breakdown into a pie chart. The wait cursor covers the query, and
     ''' the reset after End Try is reached even when the load fails.
     ''' </summary>
-    Private Sub tsmiLeadType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiLeadType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLeadType.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_LeadType()
@@ -438,7 +438,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiSource.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Soruce()
@@ -447,7 +447,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiPriority_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiPriority_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiPriority.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Priority()
@@ -456,7 +456,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiStage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiStage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiStage.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Stage()
@@ -465,7 +465,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiRegion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiRegion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiRegion.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Region()
@@ -474,7 +474,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiFollowUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiFollowUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFollowUp.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_FUPType()
@@ -483,7 +483,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiClosure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiClosure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiClosure.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Closure()
@@ -492,7 +492,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiWon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiWon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiWon.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Won()
@@ -501,7 +501,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiLost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiLost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiLost.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Lost()
@@ -510,7 +510,7 @@ Partial Public Class frmDash_My_Pro
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub tsmiCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiCancel.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             wp_Fill_Piechart_Cancel()

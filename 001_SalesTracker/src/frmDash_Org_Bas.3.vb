@@ -309,7 +309,7 @@ Partial Public Class frmDash_Org_Bas
             Dim ls_Sql As String
 
             '======================================================================
-            ls_Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & enuEnqSts.Won
+            ls_Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Won
             cls.BaseQuery = ls_Sql
             ' Won, lost and cancelled leads are filtered on enqStatusDate, not enqDate. They count
             ' leads whose status changed this month, even if the enquiry was made earlier.
@@ -322,7 +322,7 @@ Partial Public Class frmDash_Org_Bas
             ' The won amount sums enqBookedAmount. The lost, cancelled, new and open amounts sum
             ' enqAmount.
             ls_Sql = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqBookedAmount)", 0) & " FROM Enquiry" & _
-                     " WHERE enqStatus_syscID =  " & enuEnqSts.Won
+                     " WHERE enqStatus_syscID =  " & eSysChild.Won
             cls.BaseQuery = ls_Sql
             cls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
@@ -350,7 +350,7 @@ Partial Public Class frmDash_Org_Bas
             Dim ls_Sql As String
 
             '======================================================================
-            ls_Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID =  " & enuEnqSts.Lost
+            ls_Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID =  " & eSysChild.Lost
             cls.BaseQuery = ls_Sql
             cls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
@@ -359,7 +359,7 @@ Partial Public Class frmDash_Org_Bas
             cls = Nothing
             cls = New ClsConditionBuilder
             ls_Sql = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry" & _
-                     " WHERE enqStatus_syscID =  " & enuEnqSts.Lost
+                     " WHERE enqStatus_syscID =  " & eSysChild.Lost
             cls.BaseQuery = ls_Sql
             cls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
@@ -387,7 +387,7 @@ Partial Public Class frmDash_Org_Bas
             Dim ls_Sql As String
 
             '======================================================================
-            ls_Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & enuEnqSts.Cancelled
+            ls_Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
             cls.BaseQuery = ls_Sql
             cls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
@@ -396,7 +396,7 @@ Partial Public Class frmDash_Org_Bas
             cls = Nothing
             cls = New ClsConditionBuilder
             ls_Sql = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry" & _
-                     " WHERE enqStatus_syscID =  " & enuEnqSts.Cancelled
+                     " WHERE enqStatus_syscID =  " & eSysChild.Cancel
             cls.BaseQuery = ls_Sql
             cls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery

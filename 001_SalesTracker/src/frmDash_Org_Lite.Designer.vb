@@ -1313,4 +1313,45 @@ Partial Class frmDash_Org_Lite
 
     End Sub
 
+    Friend WithEvents lblNewLeads As System.Windows.Forms.Label
+    Friend WithEvents lblNew As System.Windows.Forms.Label
+    Friend WithEvents lblLost As System.Windows.Forms.Label
+    Friend WithEvents lblNewAmount As System.Windows.Forms.Label
+    Friend WithEvents lblCurrMonth As System.Windows.Forms.Label
+    Friend WithEvents lbltitle As System.Windows.Forms.Label
+    Friend WithEvents ugbSub1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents btnDashExit As System.Windows.Forms.Button
+    Friend WithEvents ugbMain4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents chtRevenue As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents lblRevenue As System.Windows.Forms.Label
+    Friend WithEvents ugbSub2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblOpenAmount As System.Windows.Forms.Label
+    Friend WithEvents lblOpen As System.Windows.Forms.Label
+    Friend WithEvents lblOpenLeads As System.Windows.Forms.Label
+    Friend WithEvents ugbSub4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblLostAmount As System.Windows.Forms.Label
+    Friend WithEvents lblLostLeads As System.Windows.Forms.Label
+    Friend WithEvents lblWonLeads As System.Windows.Forms.Label
+    Friend WithEvents ugbSub3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblWon As System.Windows.Forms.Label
+    Friend WithEvents lblWonAmount As System.Windows.Forms.Label
+    Friend WithEvents pbOrgDashboard As System.Windows.Forms.PictureBox
+    Friend WithEvents ugbMain2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ugbSub6 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblPendingLeads As System.Windows.Forms.Label
+    Friend WithEvents lblPending As System.Windows.Forms.Label
+    Friend WithEvents lblFollowUps As System.Windows.Forms.Label
+    Friend WithEvents ugbSub7 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblContactLeads As System.Windows.Forms.Label
+    Friend WithEvents lblContacted As System.Windows.Forms.Label
+    Friend WithEvents ugbMain1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblpcleadProducts As System.Windows.Forms.Label
+    Friend WithEvents ucPcLeadProducts As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents lblConversions As System.Windows.Forms.Label
+    Friend WithEvents pnlOrgTitle As System.Windows.Forms.Panel
+    Friend WithEvents picRefresh As System.Windows.Forms.PictureBox
+    Friend WithEvents ugbClosure As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblpcClosure As System.Windows.Forms.Label
+    Friend WithEvents ucPcClosure As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents lblclosure As System.Windows.Forms.Label
 End Class

@@ -70,7 +70,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                        ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                        ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                 l_strSQLQuery = cnd.GetQuery()
 
@@ -124,7 +124,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                 l_strSQLQuery = cnd.GetQuery
 
@@ -165,7 +165,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                 l_strSQLQuery = cnd.GetQuery
 
@@ -223,7 +223,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                 l_strSQLQuery = cnd.GetQuery
@@ -253,7 +253,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                 l_strSQLQuery = cnd.GetQuery
 
@@ -299,7 +299,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                 l_strSQLQuery = cnd.GetQuery
@@ -330,7 +330,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                 l_strSQLQuery = cnd.GetQuery
@@ -389,7 +389,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                 l_strSQLQuery = cnd.GetQuery
 
@@ -429,7 +429,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd.BaseQuery = l_strSQLQuery
 
                 cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                 ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                 ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                 l_strSQLQuery = cnd.GetQuery
 
@@ -495,7 +495,7 @@ Partial Public Class frmDash_PendingFollowup
                                          "WHERE Enquiry.enqStatus_syscID = 0 "
                     End Select
                     cnd.BaseQuery = TotalEmployeeEnquiries
-                    cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                    cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalEmployeeEnquiries = cnd.GetQuery
 
@@ -516,7 +516,7 @@ Partial Public Class frmDash_PendingFollowup
                                          "WHERE Enquiry.enqStatus_syscID = 0 "
                     End Select
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
-                    cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                    cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
@@ -566,7 +566,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalEmployeeEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalEmployeeEnquiries = cnd.GetQuery
 
@@ -594,7 +594,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
@@ -634,7 +634,7 @@ Partial Public Class frmDash_PendingFollowup
                     End Select
                     cnd.BaseQuery = TotalEmployeeEnquiries
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                            ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                            ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalEmployeeEnquiries = cnd.GetQuery()
 
@@ -656,7 +656,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                            ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                            ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
@@ -707,7 +707,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalEmployeeEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                     TotalEmployeeEnquiries = cnd.GetQuery
@@ -725,7 +725,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery
@@ -755,7 +755,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalEmployeeEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                     TotalEmployeeEnquiries = cnd.GetQuery
 
                     TotalEmployeeEnquiries = TotalEmployeeEnquiries & " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" &
@@ -769,7 +769,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
 
@@ -820,7 +820,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalEmployeeEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                     TotalEmployeeEnquiries = cnd.GetQuery
@@ -838,7 +838,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery()
@@ -876,7 +876,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalEmployeeEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                     TotalEmployeeEnquiries = cnd.GetQuery & " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" &
@@ -892,7 +892,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                     ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                     ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
@@ -948,7 +948,7 @@ Partial Public Class frmDash_PendingFollowup
                     End Select
                     cnd.BaseQuery = TotalEmployeeEnquiries
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                            ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                            ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalEmployeeEnquiries = cnd.GetQuery
 
@@ -972,7 +972,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                            ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                            ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
@@ -1013,7 +1013,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalEmployeeEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                            ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                            ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalEmployeeEnquiries = cnd.GetQuery
 
@@ -1035,7 +1035,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd.BaseQuery = TotalCreatedTeamEnquiries
 
                     cnd.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Equals,
-                            ClsConditionBuilder.DataType.date_, Now.Date, Nothing, True)
+                            ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 

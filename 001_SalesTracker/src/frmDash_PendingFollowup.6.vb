@@ -266,7 +266,7 @@ Partial Public Class frmDash_PendingFollowup
                 cls.BaseQuery = ls_sql
                 ' Now.Date is today at midnight, so with >= an enquiry due at any time today is
                 ' still listed.
-                cls.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Greater_thanEqual, ClsConditionBuilder.DataType.DateTimeTicks, Now.Date, Nothing, True)
+                cls.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                 ls_sql = cls.GetQuery
                 ' This text is appended after GetQuery, so the date condition stays inside the
                 ' WHERE that the base query opens.
@@ -299,7 +299,7 @@ Partial Public Class frmDash_PendingFollowup
                 End Select
 
                 cls.BaseQuery = ls_del1
-                cls.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Greater_thanEqual, ClsConditionBuilder.DataType.DateTimeTicks, Now.Date, Nothing, True)
+                cls.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                 ls_del1 = cls.GetQuery
                 ' The open "FROM ( " of the outer SELECT is closed by the second ")" at the end of
                 ' ls_del2. This part ends in " UNION ", so ls_del1 must come first when the two
@@ -325,7 +325,7 @@ Partial Public Class frmDash_PendingFollowup
                 End Select
 
                 cls.BaseQuery = ls_del2
-                cls.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Greater_thanEqual, ClsConditionBuilder.DataType.DateTimeTicks, Now.Date, Nothing, True)
+                cls.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                 ls_del2 = cls.GetQuery
                 ' UNION drops duplicate rows, so an enquiry matched through both TeamEmployee and
                 ' Team shows once. ORDER BY uses the inner name EnquiryNo because it sorts the

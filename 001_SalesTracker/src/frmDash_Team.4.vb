@@ -831,7 +831,7 @@ Partial Public Class frmDash_Team
             ' double-click does nothing.
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Lead_New()
 
             End Select
@@ -854,7 +854,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Lead_Open()
 
             End Select
@@ -877,7 +877,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Lead_Won()
 
             End Select
@@ -900,7 +900,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Lead_Lost()
 
             End Select
@@ -923,7 +923,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Lead_UnAssinged()
 
             End Select
@@ -946,7 +946,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Followup_Pending()
 
             End Select
@@ -969,7 +969,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_FollowUp_Contacted()
 
             End Select
@@ -992,7 +992,7 @@ Partial Public Class frmDash_Team
 
             Select Case modLogin.lg_Edition
 
-                Case modLogin.enumEdition.SalesManager
+                Case modLogin.enumEdition.Enterprise
                     wp_Dash_Quotation()
 
             End Select

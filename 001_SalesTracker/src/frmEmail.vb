@@ -1,4 +1,4 @@
-Imports clsApp.Utility.Mail
+Imports SalesTracker.clsApp.Utility.Mail
 ''' <summary>
 ''' One mail window. Before showing it, the caller sets MailID, EmailName, Subject, Message,
 ''' p_CallingFrm and pCanSendMail. Load copies these into the boxes, and sending reads the boxes

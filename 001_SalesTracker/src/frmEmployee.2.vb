@@ -123,7 +123,7 @@ Partial Public Class frmEmployee
             ' The flag column is wrapped with a default of 0, so a NULL setting reads as 0.
             strSQL = "SELECT " & ClsFieldParser.FieldIsNull("sscYesNo1", 0) & _
                " FROM SystemSettingsChild " & _
-               " WHERE sscID = " & eSystemSettingsID.enEmployee_SMS
+               " WHERE sscID = " & eSystemSettingsChild.SMS_Employee
 
             ' Cached in a form field so the alert options can be read later without another query.
             wb_cp_Employee_SMS = clsDataStore.Access.GetSingleValue(strSQL)
@@ -142,7 +142,7 @@ Partial Public Class frmEmployee
 
             strSQL = "SELECT " & ClsFieldParser.FieldIsNull("sscYesNo1", 0) & _
                " FROM SystemSettingsChild " & _
-               " WHERE sscID = " & eSystemSettingsID.enEmployee_Email
+               " WHERE sscID = " & eSystemSettingsChild.Email_Employee
 
             wb_cp_Employee_Email = clsDataStore.Access.GetSingleValue(strSQL)
 

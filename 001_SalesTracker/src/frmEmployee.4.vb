@@ -334,7 +334,7 @@ Partial Public Class frmEmployee
             odt_Table.Rows.Add(odr_Row)
             odr_Row = Nothing
 
-            If lg_Edition = CrmEdition.Web_Complete Then
+            If lg_Edition = enumEdition.Enterprise Then
                 odr_Row = odt_Table.NewRow
                 odr_Row("ID") = 2
                 odr_Row("SearchByCombo") = "Coordinator"
@@ -347,17 +347,17 @@ Partial Public Class frmEmployee
 
             Select Case lg_Edition
 
-                Case CrmEdition.Help_Desk
+                Case enumEdition.Basic
                     'removes "Coordinator" record from table according to edition 
                     gp_RemoveRow_SearchCombo(odt_Table, 2)
 
-                Case CrmEdition.LiteMaster
+                Case enumEdition.Standard
                     gp_RemoveRow_SearchCombo(odt_Table, 2)
 
-                Case CrmEdition.Standard_Lite_Mortgate
+                Case enumEdition.Professional
                     gp_RemoveRow_SearchCombo(odt_Table, 2)
 
-                Case CrmEdition.Mortgage_Standard
+                Case enumEdition.Premium
                     gp_RemoveRow_SearchCombo(odt_Table, 2)
 
             End Select
@@ -383,14 +383,14 @@ Partial Public Class frmEmployee
 
             Select Case lg_Edition
 
-                Case CrmEdition.Cybercare, CrmEdition.Help_Desk, CrmEdition.LiteMaster
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard
                     ws_Sql = "SELECT profID,profName FROM Profile WHERE ProfID NOT IN(14,15) ORDER BY profName ASC "
 
-                Case CrmEdition.Standard_Lite_Mortgate, _
-                 CrmEdition.Mortgage_Standard
+                Case enumEdition.Professional, _
+                 enumEdition.Premium
                     ws_Sql = "SELECT profID,profName FROM Profile  WHERE profID NOT IN(14,16) ORDER BY profName ASC "
 
-                Case CrmEdition.Web_Complete
+                Case enumEdition.Enterprise
 
                     ws_Sql = "SELECT profID,profName FROM Profile ORDER BY profName ASC "
 
@@ -444,13 +444,13 @@ Partial Public Class frmEmployee
 
             Select Case lg_Edition
 
-                Case CrmEdition.Cybercare, CrmEdition.Help_Desk, CrmEdition.LiteMaster
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard
                     ws_UsedinModule = "- Lead"
 
-                Case CrmEdition.Standard_Lite_Mortgate, CrmEdition.Mortgage_Standard
+                Case enumEdition.Professional, enumEdition.Premium
                     ws_UsedinModule = "- Lead" & ControlChars.CrLf & "- Quotation"
 
-                Case CrmEdition.Web_Complete
+                Case enumEdition.Enterprise
 
                     ws_UsedinModule = "- Team" & ControlChars.CrLf & "- Team Employee" & ControlChars.CrLf & _
                     "- Lead" & ControlChars.CrLf & "- Adhoc Team" & ControlChars.CrLf & "- Quotation"

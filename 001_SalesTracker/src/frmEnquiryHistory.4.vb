@@ -25,6 +25,9 @@ Partial Public Class frmEnquiryHistory
             Return ls_callingfrm
         End Get
     End Property
+    ''' <summary>
+    ''' Filled by wp_SetReportTitle for report headers. An empty string stands for a null setting.
+    ''' </summary>
     Private Property pRtName() As String
         Get
             Return ws_rtName

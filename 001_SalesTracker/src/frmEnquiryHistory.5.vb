@@ -5,20 +5,8 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmEnquiryHistory
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Expected values are "My", "Team", "Adhoc" and "Organization". In edition 5, any other value
-    ''' leaves the base query without a scope filter.
-    ''' </summary>
-    Public Property CallingFrm() As String
 
 #Region "Company Information"
-    ''' <summary>
-    ''' Filled by wp_SetReportTitle for report headers. An empty string stands for a null setting.
-    ''' </summary>
-    Private Property pRtName As String
-    Private Property pRtAddress As String
-    Private Property pRtContact As String
-    Private Property pRtTaxNo As String
 
 #End Region
 

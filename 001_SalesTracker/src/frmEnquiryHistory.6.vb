@@ -87,21 +87,21 @@ Partial Public Class frmEnquiryHistory
 
             ' EDITION
             Select Case lg_Edition
-                Case Is = EditionType.STANDARD
+                Case Is = enumEdition.Standard
                     ' The values 4 and 8 equal the IDs given to "Lead Type" and "Closure" above.
                     ' Renumbering those rows changes what these calls refer to.
                     Call gp_RemoveRow_SearchCombo(wobj_DataTable, 4)
                     Call gp_RemoveRow_SearchCombo(wobj_DataTable, 8)
 
-                Case Is = EditionType.PREMIER
+                Case Is = enumEdition.Professional
                     Call gp_RemoveRow_SearchCombo(wobj_DataTable, 4)
                     Call gp_RemoveRow_SearchCombo(wobj_DataTable, 8)
 
                 ' ENTERPRISE and ENTERPRISE_BUS drop only ID 4, so they keep the Closure search.
-                Case Is = EditionType.ENTERPRISE
+                Case Is = enumEdition.Premium
                     Call gp_RemoveRow_SearchCombo(wobj_DataTable, 4)
 
-                Case Is = EditionType.ENTERPRISE_BUS
+                Case Is = enumEdition.Premium
                     Call gp_RemoveRow_SearchCombo(wobj_DataTable, 4)
 
             End Select
@@ -153,7 +153,7 @@ Partial Public Class frmEnquiryHistory
 
             ' Customer Type, Region, Lead Type, Source, Priority and Stage share usrChild and
             ' differ only by the usrpID parent value.
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & EnumParentName.CustType _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.CustomerType _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & " ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -172,7 +172,7 @@ Partial Public Class frmEnquiryHistory
         Try
             Dim ls_sql As String = ""
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & EnumParentName.Region _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Region _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & " ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -191,7 +191,7 @@ Partial Public Class frmEnquiryHistory
         Try
             Dim ls_sql As String = ""
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & EnumParentName.LeadType _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadType _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & " ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -210,7 +210,7 @@ Partial Public Class frmEnquiryHistory
         Try
             Dim ls_sql As String = ""
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & EnumParentName.Source _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Source _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & " ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -229,7 +229,7 @@ Partial Public Class frmEnquiryHistory
         Try
             Dim ls_sql As String = ""
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & EnumParentName.Priority _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Priority _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & " ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -248,7 +248,7 @@ Partial Public Class frmEnquiryHistory
         Try
             Dim ls_sql As String = ""
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & EnumParentName.LeadStage _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadStage _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & " ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -268,7 +268,7 @@ Partial Public Class frmEnquiryHistory
             Dim ls_sql As String = ""
             ' Closure values come from sysChild rather than usrChild, so the key columns here are
             ' syscID and syscName.
-            ls_sql = "SELECT syscID,syscName FROM sysChild WHERE syspID= " & EnumParentName.Closure _
+            ls_sql = "SELECT syscID,syscName FROM sysChild WHERE syspID= " & eUsrParent.LeadClosure _
                        & " AND syscIsActive = " & ClsValueParser.BooleanValue(True)
 
             ' Opening = Row 0
@@ -335,7 +335,7 @@ Partial Public Class frmEnquiryHistory
 
                 ' The Document Type column (index 2) is shown only in PREMIER_BUS. In every other
                 ' edition it is hidden but still present, so later indexes do not shift.
-                If lg_Edition = EditionType.PREMIER_BUS Then
+                If lg_Edition = enumEdition.Enterprise Then
                     .Columns(2).HeaderText = "Document Type"
                     .Columns(2).Width = 250
                     .Columns(2).ReadOnly = True
@@ -379,7 +379,7 @@ Partial Public Class frmEnquiryHistory
                 ' Time (index 2) is hidden for the listed editions and shown for all others,
                 ' including STANDARD and ENTERPRISE_BUS.
                 Select Case lg_Edition
-                    Case Is = EditionType.STARTER, EditionType.GROWTH, EditionType.PREMIER, EditionType.ENTERPRISE, EditionType.PREMIER_BUS
+                    Case Is = enumEdition.Lite, enumEdition.Basic, enumEdition.Professional, enumEdition.Premium, enumEdition.Enterprise
                         .Columns(2).Visible = False
                         Exit Select
 
@@ -408,7 +408,7 @@ Partial Public Class frmEnquiryHistory
                 .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
                 ' Team (index 7) is visible only in PREMIER_BUS.
-                If lg_Edition = EditionType.PREMIER_BUS Then
+                If lg_Edition = enumEdition.Enterprise Then
                     .Columns(7).HeaderText = "Team"
                     .Columns(7).Width = 150
                     .Columns(7).ReadOnly = True

@@ -5,8 +5,6 @@ Imports System.Drawing.Color
 Partial Public Class frmEnquiryHistory
     Inherits System.Windows.Forms.Form
 
-    Public Property CallingFrm() As String
-
     ''' <summary>
     ''' Positions 0 to 6 follow the SELECT order of the product query in wp_GiveHeaderName;
     ''' reordering that query mislabels the columns.

@@ -1456,7 +1456,7 @@ Cm_End:
         Me.Cursor = Cursors.WaitCursor
         Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & enuUserParent.LeadCustomerType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.CustomerType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
@@ -1470,7 +1470,7 @@ Cm_End:
         Me.Cursor = Cursors.WaitCursor
         Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & enuUserParent.Region & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Region & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
@@ -1484,7 +1484,7 @@ Cm_End:
         Me.Cursor = Cursors.WaitCursor
         Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & enuUserParent.LeadSource & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Source & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
@@ -1498,7 +1498,7 @@ Cm_End:
         Me.Cursor = Cursors.WaitCursor
         Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & enuUserParent.LeadPriority & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Priority & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
@@ -1512,7 +1512,7 @@ Cm_End:
         Me.Cursor = Cursors.WaitCursor
         Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & enuUserParent.LeadType & _
+            ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.LeadType & _
                     "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
             cboSearchValue.DisplayMember = "usrcName"
@@ -1528,7 +1528,7 @@ Cm_End:
         Me.Cursor = Cursors.WaitCursor
         Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & enuUserParent.LeadStage & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadStage & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"

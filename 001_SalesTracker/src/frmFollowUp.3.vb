@@ -124,7 +124,7 @@ Partial Public Class frmFollowUp
         Dim lo_datatable As New DataTable
         Dim ls_sql As String
         Try
-            ls_sql = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild WHERE sscID = " & SystemSettings.SettingType.ReportTitle & ""
+            ls_sql = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsChild.Report_Title & ""
             lo_datatable = clsDataStore.Access.FillStatement(ls_sql)
 
             ' Only the first row is read. If the settings query returns no rows, Rows(0) throws,
@@ -291,7 +291,7 @@ Partial Public Class frmFollowUp
             ' In the WorkGroup edition the scope comes from wl_Title_empID and wl_Title_TeamID,
             ' and a zero in either means no filter on that column. Any CallingFrm value other than
             ' the four listed adds no scope filter, so all open enquiries are listed.
-            If lg_Edition = SYSEDITION.WorkGroup Then
+            If lg_Edition = enumEdition.Enterprise Then
                 Select Case CallingFrm
                     Case "My"
                         ls_Sql = ls_Sql & " AND Enquiry.empID =" & wl_Title_empID

@@ -44,7 +44,7 @@ Partial Public Class frmFollowUp
             lc_ConditionBuilder.BaseQuery = ""
             ' Now.Date is today at midnight. A due date stored with a later time on the same day
             ' falls outside this bound.
-            lc_ConditionBuilder.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LessThanOrEqual, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            lc_ConditionBuilder.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
             Dim lc_DateCheck As String = lc_ConditionBuilder.GetQuery()
             ' Closes the group so the status test applies to both dated and undated follow-ups.
             ' Without the parentheses, the OR would let undated leads of any status through.
@@ -264,7 +264,7 @@ Partial Public Class frmFollowUp
                 ' The pending filter applies only in edition 5. In other editions the checkbox has
                 ' no effect.
                 If chkPendingFup.Checked And lg_Edition = 5 Then
-                    lc_ConditionBuilderForFUp.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LessThanOrEqual, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+                    lc_ConditionBuilderForFUp.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                     lc_DateCheck = lc_ConditionBuilderForFUp.GetQuery()
                     ' Wrapped in AND (...) so its OR cannot split the conditions before it. It is
                     ' appended after the builder's output, so it must start with AND.

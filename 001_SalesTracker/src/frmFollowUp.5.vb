@@ -169,7 +169,7 @@ Partial Public Class frmFollowUp
                         ldt_ObjEnquiry.BaseQuery = ""
                         ' Now.Date is midnight today, so a follow-up due earlier today still
                         ' counts as current. Only dates before today are dropped.
-                        ldt_ObjEnquiry.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanOrEqual, ClsConditionBuilder.DataType.DateTime, Now.Date, Nothing, True)
+                        ldt_ObjEnquiry.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                         ls_WhereCondition = ldt_ObjEnquiry.GetQuery()
                         ' The parenthesis opened in the SELECT closes after "Is Null". This keeps
                         ' the OR grouped, so the status and employee conditions apply to undated
@@ -187,7 +187,7 @@ Partial Public Class frmFollowUp
                                  " WHERE ("
 
                         ldt_ObjEnquiry.BaseQuery = ""
-                        ldt_ObjEnquiry.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanOrEqual, ClsConditionBuilder.DataType.DateTime, Now.Date, Nothing, True)
+                        ldt_ObjEnquiry.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
                         ls_WhereCondition = ldt_ObjEnquiry.GetQuery()
                         ' The grouping is the same as in the "My" branch, without the employee
                         ' filter.

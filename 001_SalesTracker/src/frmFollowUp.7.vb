@@ -9,7 +9,6 @@ Partial Public Class frmFollowUp
 #End Region
 
 #Region "Property"
-    Public Property CallingFrm As String
 #End Region
 
     Private Sub wp_FillSearchData(ByVal ls_SQL)

@@ -548,7 +548,7 @@ Public Class frmFollowupAttacment
             Dim ws_SQL As String
             Dim wb_Isvalid As Boolean
 
-            ws_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & eModule.Lead & " AND profID = " & gl_ProfileID
+            ws_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.ORGENQUIRYLEAD_VIEW & " AND profID = " & gl_ProfileID
 
             wb_Isvalid = CBool(clsDataStore.Access.GetSingleValue(ws_SQL))
 

@@ -233,7 +233,7 @@ Public Class frmFollowupLink
             Dim ls_sql As String
             Dim lb_Status As Boolean
 
-            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & eModule.frmParameter & "" & _
+            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER & "" & _
             " AND profID = " & gl_ProfileID
 
             lb_Status = clsDataStore.Access.GetSingleValue(ls_sql)

@@ -145,7 +145,7 @@ Public Class frmLeadStage
         Try
             Dim ls_sql As String
             Dim lb_RetValue As Boolean
-            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & CInt(Modules.LeadStages) & " AND profID = " & gl_ProfileID
+            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & CInt(g_enmModule.PARAMETER) & " AND profID = " & gl_ProfileID
             ' The add button depends only on view rights for the lead stages module.
             lb_RetValue = CBool(clsDataStore.Access.GetSingleValue(ls_sql))
 

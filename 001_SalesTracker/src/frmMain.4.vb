@@ -8,7 +8,7 @@ Imports SalesTracker.clsLookout
 
 Imports System.IO
 
-Imports BasCommon
+Imports SalesTracker.BasCommon
 Imports Infragistics.Win.UltraWinGrid
 
 Imports PririLio
@@ -189,7 +189,7 @@ Partial Public Class frmMain
             wp_DeletesessionID()
             ' NFR licences always open the full exit page. Other licences open the expiry page
             ' only when 30 or fewer days remain, with "_" and ProID appended to its URL.
-            If lg_LicenseType = clsApp.EditionType.NFR Then
+            If lg_LicenseType = eLicenseType.Dealer_Copy Then
                 Call wp_ProcessInfo(clsApp.Application.ExitURLFull)
             Else
                 If BasCommon.og_License.GetExpiryDays() <= 30 Then
@@ -413,7 +413,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         Try
             ' Evaluates as (Not (lg_LicenseType = RentalSpace)) And (lg_Edition = 5).
-            If Not lg_LicenseType = clsApp.EditionType.RentalSpace And lg_Edition = 5 Then
+            If Not lg_LicenseType = eLicenseType.Free_Trial And lg_Edition = 5 Then
                 Dim dt_Attachment As New DataTable
                 Dim strSql As String
 

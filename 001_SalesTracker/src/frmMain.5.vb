@@ -50,9 +50,9 @@ Partial Public Class frmMain
             utmMenu.Tools("mnuWelcome").SharedProps.Enabled = True
             utmMenu.Tools("mnuWelcomeExit").SharedProps.Enabled = True
             Select Case modLogin.lg_Edition
-                Case g_enmEdition.PROFESSIONAL, g_enmEdition.PREMIUM
+                Case enumEdition.Professional, enumEdition.Premium
                     utmMenu.Tools("mnuMyReminder").SharedProps.Enabled = True
-                Case g_enmEdition.GREENFIELD
+                Case enumEdition.Enterprise
                     utmMenu.Tools("mnuMyReminder").SharedProps.Enabled = True
             End Select
             utmMenu.Tools("mnuTeamUtility").SharedProps.Enabled = True

@@ -22,7 +22,7 @@ Partial Public Class frmMain
             ' An edition value with no Case here hides nothing in this block. Only the common
             ' steps below apply to it.
             Select Case modLogin.lg_Edition
-                Case BasCommon.Edition.Lite
+                Case enumEdition.Lite
                     utmMenu.Tools("mnuMyEnquiryHistory").SharedProps.Visible = False
                     utmMenu.Tools("mnuOrgEnquiryHistory").SharedProps.Visible = False
                     utmMenu.Tools("mnuMyChangePassword").SharedProps.Visible = False
@@ -61,7 +61,7 @@ Partial Public Class frmMain
                     utmMenu.Tools("mnuBrand").SharedProps.Visible = False
                     utmMenu.Tools("mnuTerms").SharedProps.Visible = False
                     utmMenu.Tools("mnuRegisteredTo").SharedProps.Visible = False
-                Case BasCommon.Edition.Small
+                Case enumEdition.Basic
                     utmMenu.Tools("mnuHelpFreeSoftware").SharedProps.Visible = False
                     utmMenu.Tools("mnuTeamManager").SharedProps.Visible = False
                     utmMenu.Tools("mnuTeam").SharedProps.Visible = False
@@ -95,7 +95,7 @@ Partial Public Class frmMain
 
                     ' Small edition only: an Audit licence additionally loses the control panel.
                     ' Other editions keep it unless wp_CheckViewRights hides it.
-                    If modLogin.lg_LicenseType = BasCommon.OrgType.Audit Then
+                    If modLogin.lg_LicenseType = eLicenseType.Online Then
                         utmMenu.Tools("mnuControlPanel").SharedProps.Visible = False
                     End If
 
@@ -105,7 +105,7 @@ Partial Public Class frmMain
                     utmMenu.Tools("mnuCoordinator").SharedProps.Visible = False
                     utmMenu.Tools("mnuBrand").SharedProps.Visible = False
                     utmMenu.Tools("mnuTerms").SharedProps.Visible = False
-                Case BasCommon.Edition.Standard
+                Case enumEdition.Standard
                     utmMenu.Tools("mnuHelpFreeSoftware").SharedProps.Visible = False
                     utmMenu.Tools("mnuTeamManager").SharedProps.Visible = False
                     utmMenu.Tools("mnuTeam").SharedProps.Visible = False
@@ -134,7 +134,7 @@ Partial Public Class frmMain
                     utmMenu.Tools("mnuCoordinator").SharedProps.Visible = False
                     utmMenu.Tools("mnuBrand").SharedProps.Visible = False
                     utmMenu.Tools("mnuCustomer").SharedProps.Visible = False
-                Case BasCommon.Edition.Ultra
+                Case enumEdition.Professional
                     ' Ultra and Enterprise hide the same items, except that Enterprise also hides
                     ' mnuDataRestore.
                     utmMenu.Tools("mnuHelpFreeSoftware").SharedProps.Visible = False
@@ -149,7 +149,7 @@ Partial Public Class frmMain
                     utmMenu.Tools("mnuOrgMonthlyReport").SharedProps.Visible = False
                     utmMenu.Tools("mnuTeam").SharedProps.Visible = False
                     utmMenu.Tools("mnuAttachment").SharedProps.Visible = False
-                Case BasCommon.Edition.Enterprise
+                Case enumEdition.Premium
                     utmMenu.Tools("mnuHelpFreeSoftware").SharedProps.Visible = False
                     utmMenu.Tools("mnuMyUtility").SharedProps.Visible = False
                     utmMenu.Tools("mnuMyUpload").SharedProps.Visible = False
@@ -163,7 +163,7 @@ Partial Public Class frmMain
                     utmMenu.Tools("mnuTeam").SharedProps.Visible = False
                     utmMenu.Tools("mnuAttachment").SharedProps.Visible = False
                     utmMenu.Tools("mnuDataRestore").SharedProps.Visible = False
-                Case BasCommon.Edition.Custom_Soldeto
+                Case enumEdition.Enterprise
                     ' Custom_Soldeto hides only the free-software help and the restore menus. The
                     ' attachment menu is still hidden by the common step after the switch.
                     utmMenu.Tools("mnuHelpFreeSoftware").SharedProps.Visible = False
@@ -197,7 +197,7 @@ Partial Public Class frmMain
 
             ' Comes last so that an Audit licence hides the data and attachment menus whatever the
             ' edition branch or the rights check set before.
-            If modLogin.lg_LicenseType = OrgType.Audit Then
+            If modLogin.lg_LicenseType = eLicenseType.Online Then
                 utmMenu.Tools("mnuData").SharedProps.Visible = False
                 utmMenu.Tools("mnuAttachment").SharedProps.Visible = False
             End If
@@ -219,10 +219,10 @@ Partial Public Class frmMain
     Private Sub wp_StartMigration(ByVal Dataversion As Integer)
         Try
             ' VB Or evaluates both operands. Either condition alone selects the SQL upgrade path.
-            If modLogin.lg_LicenseType = OrgType.Audit Or modLogin.lg_Edition = BasCommon.Edition.Custom_Soldeto Then
+            If modLogin.lg_LicenseType = eLicenseType.Online Or modLogin.lg_Edition = enumEdition.Enterprise Then
                 modSQLDataVersion.wf_DataVersion(Dataversion)
             Else
-                modDataVersion.wf_DataVersion(Dataversion)
+                modSQLDataVersion.wf_DataVersion(Dataversion)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

@@ -117,8 +117,8 @@ Partial Public Class frmMain
         Try
             ' My.Forms supplies the default frmRegister instance. No existing-instance check is
             ' made, so a repeat click calls Show on the same default form again.
-            My.Forms.frmRegister.MdiParent = ow_Main
-            My.Forms.frmRegister.Show()
+            My.Forms.frmRegisterTo.MdiParent = ow_Main
+            My.Forms.frmRegisterTo.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

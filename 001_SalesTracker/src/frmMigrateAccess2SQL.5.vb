@@ -1,4 +1,4 @@
-Imports ClsDataStore2
+Imports SalesTracker.ClsDataStore2
 Imports System.Data.SqlClient
 Imports PririLio.Registry
 Imports System.Data.Common

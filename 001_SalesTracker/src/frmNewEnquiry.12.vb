@@ -47,7 +47,7 @@ Partial Public Class frmNewEnquiry
             Try
                 Me.Cursor = Cursors.WaitCursor
                 '--- Build Query 
-                If lg_Edition = Edition.Enterprise Then
+                If lg_Edition = enumEdition.Enterprise Then
                     ' Enterprise joins Team to show the team name next to each enquiry. The LEFT
                     ' JOINs keep enquiries that have no employee or no team.
                     l_Query = " SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", " & _
@@ -67,7 +67,7 @@ Partial Public Class frmNewEnquiry
                 ' base query with every condition added.
                 l_ConBuilder.BaseQuery = l_Query
 
-                If lg_Edition = Edition.Enterprise Then
+                If lg_Edition = enumEdition.Enterprise Then
                     Select Case CallingFrm
                         Case "My"
                             l_ConBuilder.Add("Enquiry.empid", ClsConditionBuilder.ComparisionOperator.Equals, _
@@ -288,7 +288,7 @@ Partial Public Class frmNewEnquiry
 
             l_ConBuilder.BaseQuery = l_Query
 
-            If lg_Edition = Edition.Enterprise Then
+            If lg_Edition = enumEdition.Enterprise Then
                 ' In Enterprise, "My" and "Coordinator" filter only by employee, with no team
                 ' condition. "Organization" and any other value add no condition.
                 Select Case CallingFrm

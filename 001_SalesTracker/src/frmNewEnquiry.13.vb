@@ -10,7 +10,6 @@ Partial Public Class frmNewEnquiry
     Private odt_EnqFTP As New DataTable
 
     Private odt_enquiry As New DataTable
-    Public Property CallingFrm As String
 
     Private wodt_LeadContactDetail As New DataTable
 

@@ -350,12 +350,12 @@ Partial Public Class frmNewEnquiry
     End Sub
     Private Sub wp_AddContactDetails()
         Me.Cursor = Cursors.WaitCursor
-        Dim ObjContact As New frmContact
+        Dim ObjContact As New frmCustomerContact
         Try
             ' A staticID of 0 is passed here. Edit passes the selected row's ID instead. The
             ' dialog gets the form's contact table.
-            ObjContact.staticID = 0
-            ObjContact.Contact = Me.wodt_LeadContactDetail
+            ObjContact.CusContactstaticID = 0
+            ObjContact.CustomerContact = Me.wodt_LeadContactDetail
             ' The dialog is modal, so the recount in edition 5 runs only after it closes.
             ObjContact.ShowDialog()
             If lg_Edition = 5 Then
@@ -372,7 +372,7 @@ Partial Public Class frmNewEnquiry
         Me.Cursor = Cursors.WaitCursor
         Dim wl_StaticID As Int64
         Dim wo_datarow As DataRow
-        Dim ObjContact As New frmContact
+        Dim ObjContact As New frmCustomerContact
         Try
             ' With no rows there is nothing to edit. The grid is marked and the dialog is not
             ' opened.
@@ -384,9 +384,9 @@ Partial Public Class frmNewEnquiry
             ' The ID is read from column 0, so the grid's first column must hold the contact's
             ' static ID.
             wl_StaticID = grdLeadContact.Item(0, Me.grdLeadContact.CurrentRow.Index).Value
-            ObjContact = New frmContact
-            ObjContact.staticID = wl_StaticID
-            ObjContact.Contact = Me.wodt_LeadContactDetail
+            ObjContact = New frmCustomerContact
+            ObjContact.CusContactstaticID = wl_StaticID
+            ObjContact.CustomerContact = Me.wodt_LeadContactDetail
             ObjContact.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

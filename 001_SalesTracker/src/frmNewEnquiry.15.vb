@@ -305,21 +305,21 @@ Partial Public Class frmNewEnquiry
 
             ' Any edition without a Case here, such as Platinum, keeps every search field.
             Select Case lg_Edition
-                Case eEdition.Lite
+                Case enumEdition.Lite
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.AttendedBy)
-                Case eEdition.Growth
+                Case enumEdition.Basic
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.Mobile)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.WebsiteURL)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.RefferedBy)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.AttendedBy)
-                Case eEdition.Silver
+                Case enumEdition.Standard
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.Mobile)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.WebsiteURL)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.RefferedBy)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.AttendedBy)
-                Case eEdition.Gold
+                Case enumEdition.Professional
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.AttendedBy)
-                Case eEdition.Corporate
+                Case enumEdition.Premium
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchFields.AttendedBy)
             End Select
 
@@ -407,7 +407,7 @@ Partial Public Class frmNewEnquiry
 
             ' Any edition without a Case here, such as Lite, keeps every search option.
             Select Case lg_Edition
-                Case eEdition.Growth
+                Case enumEdition.Basic
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.Customer)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.CustomerType)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.CustomerRegion)
@@ -415,7 +415,7 @@ Partial Public Class frmNewEnquiry
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.LeadPriority)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.LeadStage)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.AssignedTo)
-                Case eEdition.Silver
+                Case enumEdition.Standard
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.CustomerType)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.CustomerRegion)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.LeadType)
@@ -423,12 +423,12 @@ Partial Public Class frmNewEnquiry
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.LeadStage)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.AssignedTo)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.Customer)
-                Case eEdition.Gold
+                Case enumEdition.Professional
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.LeadType)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.AssignedTo)
-                Case eEdition.Platinum
+                Case enumEdition.Enterprise
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.AssignedTo)
-                Case eEdition.Corporate
+                Case enumEdition.Premium
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.LeadType)
                     BasCommon.gp_RemoveRow_SearchCombo(dt, eEnqSearchCombo.AssignedTo)
             End Select

@@ -357,7 +357,7 @@ Partial Public Class frmNewEnquiry
             ' other edition assigns no report name.
             Select Case lg_Edition
                 Case EnumEdition.Professional
-                    If lg_LicenseType = EnumErpSystem.SQL Then
+                    If lg_LicenseType = eLicenseType.Online Then
                         frmObj.ReportName = "ST_Pro_Won_Lead_SQL.rpt"
                     Else
                         frmObj.ReportName = "ST_Pro_Won_Lead_Access.rpt"

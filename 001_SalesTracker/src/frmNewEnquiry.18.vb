@@ -2,8 +2,6 @@ Partial Public Class frmNewEnquiry
     Inherits System.Windows.Forms.Form
     Implements ITransaction
 
-    Public Property CallingFrm As String
-
 #Region "Date Filters"
 
 #Region "Date Buttons"

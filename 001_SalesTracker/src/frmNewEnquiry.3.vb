@@ -2,7 +2,6 @@ Partial Public Class frmNewEnquiry
     Inherits System.Windows.Forms.Form
 
 #Region " Enquiry Level variables "
-    Public Property CallingFrm As String
 #End Region
 
 #Region "Form level procedures"
@@ -214,10 +213,10 @@ Partial Public Class frmNewEnquiry
                 ' Only "Team" and "Organization" look up assign rights. For any other CallingFrm,
                 ' bl_ModuleCanAssign stays False, so assigning is denied.
                 Case "Team"
-                    modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_AssignedTo_Team, bl_ModuleCanAssign, bw_ModuleCanPrint, _
+                    modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_ASSIGNENQUIRY, bl_ModuleCanAssign, bw_ModuleCanPrint, _
                                                                                                           bw_ModuleCanSearch)
                 Case "Organization"
-                    modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_AssignedTo_Employee, bl_ModuleCanAssign, bw_ModuleCanPrint, _
+                    modLogin.wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_ASSIGN, bl_ModuleCanAssign, bw_ModuleCanPrint, _
                                                                                          bw_ModuleCanSearch)
             End Select
 
@@ -230,7 +229,7 @@ Partial Public Class frmNewEnquiry
             If Not bl_CanAssign Then
                 ' Only the AllFeatures edition looks at the title IDs. Every other edition clears
                 ' and locks the employee combo.
-                If modLogin.lg_Edition = ow_Edition.AllFeatures Then
+                If modLogin.lg_Edition = enumEdition.Enterprise Then
                     ' Both title IDs at -1 is the only case that fills the employee list and also
                     ' locks cboTeam.
                     If Me.wl_Title_TeamID = -1 And Me.wl_Title_empID = -1 Then 'Organization
@@ -274,7 +273,7 @@ Partial Public Class frmNewEnquiry
         Dim bw_ModuleCanSearch As Boolean
         Dim bw_ModuleCanPrint As Boolean
         Try
-            modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_Team_Assign, bl_ModuleCanAssign, bw_ModuleCanPrint, _
+            modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_ASSIGNENQUIRY, bl_ModuleCanAssign, bw_ModuleCanPrint, _
                                                                                                       bw_ModuleCanSearch)
             If bl_ModuleCanAssign Then
                 bl_CanAssign = True
@@ -306,13 +305,13 @@ Partial Public Class frmNewEnquiry
                     Case "My"
                         ' The rights flags are filled by position. Here the order is Add, Modify,
                         ' Print, Delete, which differs from the assign checks above.
-                        modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_My, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        modLogin.wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_ADD, bw_Add, bw_Modify, bw_Print, bw_Delete)
                     Case "Team"
-                        modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_Team, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_LEADS, bw_Add, bw_Modify, bw_Print, bw_Delete)
                     Case "Coordinator"
-                        modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_Coordinator, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        modLogin.wf_CheckModuleRights(g_enmModule.COORDINATORLEADS, bw_Add, bw_Modify, bw_Print, bw_Delete)
                     Case "Organization"
-                        modLogin.wf_CheckModuleRights(ModuleEnum.Enquiry_Organization, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        modLogin.wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_VIEW, bw_Add, bw_Modify, bw_Print, bw_Delete)
                 End Select
                 '________________________________
                 'Check Rights for New toolbar item
@@ -354,7 +353,7 @@ Partial Public Class frmNewEnquiry
 
                 ' One view right, on the Master_CompanyInformation module, controls all six add
                 ' buttons for the lookup lists.
-                ls_Sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & ModuleEnum.Master_CompanyInformation & " AND profID = " & CStr(ObjectForm.gl_ProfileID)
+                ls_Sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER & " AND profID = " & CStr(ObjectForm.gl_ProfileID)
 
                 bl_CanView = clsDataStore.Access.GetSingleValue(ls_Sql)
                 If bl_CanView = True Then

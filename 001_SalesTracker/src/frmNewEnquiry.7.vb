@@ -363,7 +363,7 @@ Partial Public Class frmNewEnquiry
                 Else
                     ' The check compares the displayed status text, so only an enquiry whose text
                     ' equals the Lead_Open alias can be edited.
-                    If txtStatus.Text <> GetStatusAlias(StatusType.Lead_Open) Then
+                    If txtStatus.Text <> GetStatusAlias(eSysChild.Open) Then
                         Dim ls_Message As String = ""
                         ls_Message = "Cannot modify the lead." & vbCrLf & _
                         "As the status of lead is " & txtStatus.Text & "." & vbCrLf & _

@@ -76,13 +76,6 @@ Partial Public Class frmNewEnquiry
     ''' </summary>
     Private ls_callingfrm As String
 
-    Private wb_Reload_Region As Boolean
-    Private wb_Reload_Type As Boolean
-    Private wb_Reload_Source As Boolean
-    Private wb_Reload_Priority As Boolean
-    Private wb_Reload_Team As Boolean
-    Private wb_Reload_EnquiryType As Boolean
-
     ''' <summary>
     ''' Starts as False until assigned.
     ''' </summary>

@@ -22,7 +22,7 @@ Partial Public Class frmProduct
             ' OEM hides the widest set of fields and narrows the search panel to 350. Other
             ' editions keep only the name and text search.
             Select Case lg_Edition
-                Case eLicenseEdition.OEM
+                Case enumEdition.Lite
                     With Me
                         chkIsActive.Visible = False
                         lblSearchText.Visible = False
@@ -61,7 +61,7 @@ Partial Public Class frmProduct
                     End With
                 ' AIOI, ASI, MSI and ASI_Plus apply identical settings. When a field moves, change
                 ' all four cases together.
-                Case eLicenseEdition.AIOI
+                Case enumEdition.Basic
                     With Me
                         lblProdType.Visible = False
                         cboProductType.Visible = False
@@ -89,7 +89,7 @@ Partial Public Class frmProduct
                         .txtProDescription.Location = New Point(165, 118)
                         .chkIsActive.Location = New Point(42, 219)
                     End With
-                Case eLicenseEdition.ASI
+                Case enumEdition.Standard
                     With Me
                         lblProdType.Visible = False
                         cboProductType.Visible = False
@@ -117,7 +117,7 @@ Partial Public Class frmProduct
                         .txtProDescription.Location = New Point(165, 118)
                         .chkIsActive.Location = New Point(42, 219)
                     End With
-                Case eLicenseEdition.MSI
+                Case enumEdition.Professional
                     With Me
                         lblProdType.Visible = False
                         cboProductType.Visible = False
@@ -145,7 +145,7 @@ Partial Public Class frmProduct
                         .txtProDescription.Location = New Point(165, 118)
                         .chkIsActive.Location = New Point(42, 219)
                     End With
-                Case eLicenseEdition.ASI_Plus
+                Case enumEdition.Premium
                     With Me
                         lblProdType.Visible = False
                         cboProductType.Visible = False
@@ -175,14 +175,14 @@ Partial Public Class frmProduct
                     End With
 
                 ' ESI, ASI_Service and any edition not listed keep the designer layout.
-                Case eLicenseEdition.ESI
+                Case enumEdition.Enterprise
 
 
-                Case eLicenseEdition.ASI_Service
+                Case enumEdition.Enterprise
             End Select
             ' The trial label is only shown on a trial licence, and never for OEM.
-            If lg_LicenseType = eLicenseType.Trial Then
-                If lg_Edition = eLicenseEdition.OEM Then
+            If lg_LicenseType = eLicenseType.Free_Trial Then
+                If lg_Edition = enumEdition.Lite Then
                     lblProTrial.Visible = False
                 Else
                     lblProTrial.Visible = True

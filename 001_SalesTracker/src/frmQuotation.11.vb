@@ -13,7 +13,7 @@ Partial Public Class frmQuotation
         Me.Cursor = Cursors.WaitCursor
         Try
             ' change title by authority
-            If modLogin.lg_Edition = lg_App_Edition.PROFESSIONAL Then 'company
+            If modLogin.lg_Edition = enumEdition.Enterprise Then 'company
                 Select Case CallingMenu
                     Case CallingMenuList.My
                         Dim frm As New frmSetTitleMy
@@ -129,7 +129,7 @@ Partial Public Class frmQuotation
     Private Sub wp_Fill_OnLoad()
         Try
             ' change title by authority
-            If modLogin.lg_Edition = lg_App_Edition.PROFESSIONAL Then 'company
+            If modLogin.lg_Edition = enumEdition.Enterprise Then 'company
                 Select Case CallingMenu
                     Case CallingMenuList.My ' My Menu
                         wp_Fill_My_team()
@@ -168,7 +168,7 @@ Partial Public Class frmQuotation
                         End If
 
                     Case CallingMenuList.Organization ' Organization
-                        If modLogin.lg_Edition = lg_App_Edition.PROFESSIONAL Then
+                        If modLogin.lg_Edition = enumEdition.Enterprise Then
                             ' For Organization, only the team list is filled here. The employee
                             ' list is filled once the user commits a team.
                             wp_Fill_Combo_Team()
@@ -381,7 +381,7 @@ Partial Public Class frmQuotation
     Private Sub cboTeam_SelectionChangeCommitted(sender As Object, e As System.EventArgs) Handles cboTeam.SelectionChangeCommitted
         Me.Cursor = Cursors.Arrow
         Try
-            If lg_Edition = lg_App_Edition.PROFESSIONAL Then
+            If lg_Edition = enumEdition.Enterprise Then
                 Select Case CallingMenu
                     ' My and Coordinator lock the team combo, so a committed change needs no
                     ' reload here.

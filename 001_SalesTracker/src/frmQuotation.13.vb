@@ -25,6 +25,11 @@ Partial Public Class frmQuotation
         Organization = 2
         Coordinator = 3
         Team = 4
+        ' The other menus open with one of these four scopes.
+        MyLead = 1 : mnuQuotations = 1 : MyTransaction = 1 : SalesLeadFunnel_Status = 1 : Quotation = 1
+        Lead_Filter = 2 : mnuCopyExQuotations = 2 : All = 2 : ChartStatus = 2 : SOProformaINV = 2
+        mnuCopyMeQuotations = 3 : Home = 3 : SalesLeadFunnel_Source = 3 : SalesOrders = 3
+        mnuTeamQuotations = 4 : SalesPerformance_ByQty = 4 : WorkOrder = 4
     End Enum
 
 #End Region

@@ -77,7 +77,7 @@ Partial Public Class frmQuotation
             End If
 
             ' A team is required only in the team edition. Other editions skip this check.
-            If lg_Edition = EditionList.Team Then
+            If lg_Edition = enumEdition.Enterprise Then
                 If cboTeam.SelectedIndex = -1 Then
                     errProvider.SetError(cboTeam, "Please select Team")
                     utcQuotation.Tabs("QuotGeneral").Selected = True

@@ -578,7 +578,7 @@ Partial Public Class frmQuotation
             Dim l_StrSql As String
             ' Quotation types are the usrChild rows under the quotation-type parent, and only
             ' active ones.
-            l_StrSql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & ClsAppCode.enum_UserChildParent.eQuotationType & _
+            l_StrSql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.QuotationType & _
                         " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(l_StrSql)
             cboSearchValue.ValueMember = "usrcID"

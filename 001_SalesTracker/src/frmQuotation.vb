@@ -10,7 +10,6 @@ Imports System.Math
 Imports SalesTracker.clsControlPanel
 Imports SalesTracker.Common
 Imports SalesTracker.IDGenerator
-Imports SalesTracker.ITransaction
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmQuotation
     Inherits System.Windows.Forms.Form

@@ -126,7 +126,7 @@ Public Class frmQuotationCustomer
         Me.Cursor = Cursors.WaitCursor
         Try
             Select Case lg_Edition
-                Case Is = eEdition.bestw
+                Case Is = enumEdition.Lite
                     lblByDropdown.Visible = False
                     cboSearchCombo.Visible = False
                     cboSearchValue.Visible = False
@@ -229,7 +229,7 @@ Public Class frmQuotationCustomer
 
             ' This runs after sorting, so gp_RemoveRow_SearchCombo receives the sorted table.
             Select Case lg_Edition
-                Case Is = eEdition.bestw
+                Case Is = enumEdition.Lite
                     gp_RemoveRow_SearchCombo(dt, 4)
                     gp_RemoveRow_SearchCombo(dt, 6)
                     gp_RemoveRow_SearchCombo(dt, 8)
@@ -315,7 +315,7 @@ Public Class frmQuotationCustomer
         Me.Cursor = Cursors.WaitCursor
         Try
             Select Case lg_Edition
-                Case Is = eEdition.standard, eEdition.enterprise
+                Case Is = enumEdition.Standard, enumEdition.Professional
                     ' The column order here is a contract. wp_CustomerTableStyles styles columns 0
                     ' to 7 by position, and wp_Ok reads the "cusID" column by name. Any added,
                     ' removed or reordered column must be changed in every query and in the
@@ -329,7 +329,7 @@ Public Class frmQuotationCustomer
                                      " WHERE cusIsActive = " & ClsValueParser.BooleanValue(True) & _
                                      " Order by cus.cusName "
 
-                Case eEdition.special
+                Case enumEdition.Enterprise
                     Select Case CallingMenu
 
                         Case CallingMenuList.My
@@ -405,7 +405,7 @@ Public Class frmQuotationCustomer
 
                 ' In these editions the Region and Mobile columns are still fetched but are
                 ' hidden, so the column positions stay the same.
-                If lg_Edition = eEdition.professional Or lg_Edition = eEdition.bestw Then
+                If lg_Edition = enumEdition.Basic Or lg_Edition = enumEdition.Lite Then
                     .Columns(3).Visible = False
                 Else
                     .Columns(3).HeaderText = "Region"
@@ -427,7 +427,7 @@ Public Class frmQuotationCustomer
                 .Columns(5).Width = 105
                 .Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-                If lg_Edition = eEdition.professional Or lg_Edition = eEdition.bestw Then
+                If lg_Edition = enumEdition.Basic Or lg_Edition = enumEdition.Lite Then
                     .Columns(6).Visible = False
                 Else
                     .Columns(6).HeaderText = "Mobile"
@@ -557,7 +557,7 @@ Public Class frmQuotationCustomer
 
         Try
             Select Case lg_Edition
-                Case Is = eEdition.standard, eEdition.enterprise
+                Case Is = enumEdition.Standard, enumEdition.Professional
                     ' The base query has no ORDER BY, so the condition builder can add filters to
                     ' it. The sort is appended only after GetQuery.
                     ls_SQL = " SELECT cus.cusID, cus.cusName, cus.cusContactPerson, Region.usrcName as [Region],cus.cusAddress,cus.cusTelNo, " & _
@@ -569,7 +569,7 @@ Public Class frmQuotationCustomer
                          " WHERE cusIsActive = " & ClsValueParser.BooleanValue(True) & _
                          " "
 
-                Case eEdition.special
+                Case enumEdition.Enterprise
                     Select Case CallingMenu
 
                         Case CallingMenuList.My
@@ -757,7 +757,7 @@ Public Class frmQuotationCustomer
         Try
             ' Customer types and regions are both rows of usrChild. They are told apart by usrpID,
             ' and only active entries are listed.
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eCustomerInfo.CustomerType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.CustomerType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
@@ -774,7 +774,7 @@ Public Class frmQuotationCustomer
     Private Sub wp_FillSearch_Region_Combo()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eCustomerInfo.Region & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Region & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"

@@ -1,11 +1,6 @@
 Partial Public Class frmReports
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Picks the filter branch in the lead queries when the edition is 5. Any value other than My,
-    ''' Coordinator, Team, Adhoc or Organization adds no team or employee filter.
-    ''' </summary>
-    Public Property CallingFrm As String
 
 #Region "Reports"
 

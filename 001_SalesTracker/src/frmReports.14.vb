@@ -5,8 +5,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmReports
     Inherits System.Windows.Forms.Form
 
-    Public Property CallingFrm() As String
-
 
     ''' <summary>
     ''' Builds the lead-documents query: each attachment joined to its lead, document type, employee

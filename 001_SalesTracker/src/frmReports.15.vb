@@ -43,7 +43,7 @@ Partial Public Class frmReports
 
             ' The Standard edition narrows results by the calling screen's scope. Other editions
             ' filter only by employee, and only when the employee id is above zero.
-            If lg_Edition = enumEdition.Standard Then
+            If lg_Edition = enumEdition.Enterprise Then
                 Select Case CallingFrm
                     Case "My"
                         lNewWhereClause = " WHERE qh.empID =" & wl_Title_empID
@@ -145,7 +145,7 @@ Partial Public Class frmReports
 
         Try
 
-            If lg_Edition = enumEdition.Standard Then
+            If lg_Edition = enumEdition.Enterprise Then
                 Select Case CallingFrm
                     Case "My"
                         lNewWhereClause = " AND qh.empID =" & wl_Title_empID

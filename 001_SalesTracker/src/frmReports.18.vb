@@ -16,7 +16,7 @@ Partial Public Class frmReports
         Dim wl_Query As Object = String.Empty
         Try
             '**************************** Condition Generation For Mode Edition Wise *******************************
-            If lg_Edition = Edition.Customer Then
+            If lg_Edition = enumEdition.Enterprise Then
                 ' A CallingFrm value not listed here leaves the condition empty, so every won lead
                 ' is returned.
                 Select Case CallingFrm
@@ -149,7 +149,7 @@ Partial Public Class frmReports
         Dim wl_Query As Object = String.Empty
         Try
             '**************************** Condition Generation For Mode Edition Wise *******************************
-            If lg_Edition = Edition.Customer Then
+            If lg_Edition = enumEdition.Enterprise Then
                 Select Case CallingFrm
                     Case "My"
                         wl_condition = " AND Enquiry.empID =" & wl_Title_empID

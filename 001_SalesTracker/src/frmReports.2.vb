@@ -8,6 +8,10 @@ Partial Public Class frmReports
 
 #Region "Variable Declaration"
 
+    ''' <summary>
+    ''' Picks the filter branch in the lead queries when the edition is 5. Any value other than My,
+    ''' Coordinator, Team, Adhoc or Organization adds no team or employee filter.
+    ''' </summary>
     Public Property CallingFrm() As String
         Get
             Return ls_callingfrm

@@ -246,27 +246,27 @@ Partial Public Class frmReports
             ' An edition outside these six hides no columns.
             Select Case lg_Edition
 
-                Case e_Editions.Lite
+                Case enumEdition.Lite
 
                     wp_HideGridColumn_Lite()
 
-                Case e_Editions.Basic
+                Case enumEdition.Basic
 
                     wp_HideGridColumn_Basic()
 
-                Case e_Editions.Standard
+                Case enumEdition.Standard
 
                     wp_HideGridColumn_Standard()
 
-                Case e_Editions.Professional
+                Case enumEdition.Professional
 
                     wp_HideGridColumn_Professional()
 
-                Case e_Editions.Enterprise
+                Case enumEdition.Enterprise
 
                     wp_HideGridColumn_Enterprise()
 
-                Case e_Editions.Premium
+                Case enumEdition.Premium
 
                     wp_HideGridColumn_Premium()
 

@@ -353,7 +353,7 @@ Partial Public Class frmSendMail
     Private Sub btnSMSFinish_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMailFinish.Click
         Try
             ' If in Trial Mode- Send Mail option is disabled
-            If lg_LicenseType = EnumLicenseType.Trial Then
+            If lg_LicenseType = eLicenseType.Free_Trial Then
                 MsgBox("E-Mail option is not avaliable in Trial Edition." & vbCrLf & _
                 "E-Mail option would be enabled on purchase of license" & vbCrLf & _
                 "Contact Galbetia or mail us at sales@galbetia.example for more details", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")

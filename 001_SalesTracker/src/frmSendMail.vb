@@ -4,7 +4,7 @@ Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.Resources
 
-Imports clsApp.Utility.Mail
+Imports SalesTracker.clsApp.Utility.Mail
 
 Partial Public Class frmSendMail
     Inherits System.Windows.Forms.Form

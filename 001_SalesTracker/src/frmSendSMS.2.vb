@@ -23,7 +23,7 @@ Partial Public Class frmSendSMS
             Dim ls_SQL As String
             ' This query has no ORDER BY, so types appear in whatever order the database returns,
             ' unlike the source and customer type lists.
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & EnumChildMain.EnquiryType & "" & _
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & eUsrParent.EnquiryType & "" & _
                     " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_EnquiryTypeMain)
@@ -39,7 +39,7 @@ Partial Public Class frmSendSMS
             Me.lstboxTypeFrom.ValueMember = "usrcID"
 
             'EnquiryTypeTo
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & EnumChildMain.EnquiryType & " AND 1 <> 1"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & eUsrParent.EnquiryType & " AND 1 <> 1"
 
             ' The query's 1 <> 1 matches no rows, so the fill gives an empty table that still has
             ' the usrcID and usrcName columns of the available list.
@@ -61,7 +61,7 @@ Partial Public Class frmSendSMS
     Private Sub wp_FillSourceofEnquiry()
         Try
             Dim ls_SQL As String
-            ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID =" & EnumChildMain.EnquirySource & "" & _
+            ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.Source & "" & _
                     " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_SourceMain)
@@ -78,7 +78,7 @@ Partial Public Class frmSendSMS
 
             ' 1 <> 1 gives an empty table with matching columns, so the ORDER BY has no rows to
             ' act on.
-            ls_SQL = "select usrcID, usrcName from usrChild Where usrpID =" & EnumChildMain.EnquirySource & " AND 1 <> 1 ORDER BY usrcName ASC"
+            ls_SQL = "select usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.Source & " AND 1 <> 1 ORDER BY usrcName ASC"
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_SourceSelect)
             Me.lstboxSourceTo.DataSource = dt_SourceSelect
@@ -98,7 +98,7 @@ Partial Public Class frmSendSMS
     Private Sub wp_FillCustomerType()
         Try
             Dim ls_SQL As String
-            ls_SQL = "select usrcID, usrcName from usrChild Where usrpID =" & EnumChildMain.CustomerType & "" & _
+            ls_SQL = "select usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.CustomerType & "" & _
                     " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_CustomerTypeMain)
@@ -111,7 +111,7 @@ Partial Public Class frmSendSMS
             Me.lstboxCustTypeFrom.DisplayMember = "usrcName"
             Me.lstboxCustTypeFrom.ValueMember = "usrcID"
 
-            ls_SQL = "select usrcID, usrcName from usrChild Where usrpID =" & EnumChildMain.CustomerType & " AND 1 <> 1 ORDER BY usrcName ASC"
+            ls_SQL = "select usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.CustomerType & " AND 1 <> 1 ORDER BY usrcName ASC"
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_CustomerTypeSelect)
             Me.lstboxCustTypeTo.DataSource = dt_CustomerTypeSelect

@@ -1,4 +1,4 @@
-Imports clsApp
+Imports SalesTracker.clsApp
 Partial Public Class frmSendSMS
     Inherits System.Windows.Forms.Form
 

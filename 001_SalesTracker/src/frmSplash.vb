@@ -5,7 +5,7 @@
 Public Class frmSplash
 
     Private Sub btnIagree_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIagree.Click
-
+        btnIAgreeNew_Click(sender, e)
     End Sub
 
     ''' <summary>
@@ -18,7 +18,7 @@ Public Class frmSplash
 
         Try
 
-            If lg_Edition = App_Edition.Lite Then
+            If lg_Edition = enumEdition.Lite Then
 
                 Me.picFreeTrial.BackgroundImage = My.Resources.I_Agree_Free_2024
 
@@ -57,7 +57,7 @@ Public Class frmSplash
     ''' </summary>
     Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        If lg_Edition = App_Edition.Lite Then
+        If lg_Edition = enumEdition.Lite Then
             Me.lblTrialCount.Visible = False
         Else
             wp_GetTrialCount()
@@ -108,8 +108,7 @@ Public Class frmSplash
 
 
     Private Sub picIagree_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picIagree.Click
-
-
+        btnIAgreeNew_Click(sender, e)
     End Sub
 
     Private Sub lblGalbetia_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblGalbetia.LinkClicked
@@ -143,7 +142,7 @@ Public Class frmSplash
 
         ' Registration opens only for users holding that right. Others get a message.
         If wf_GetRightsRegistration() = True Then
-            frmRegister.Show()
+            frmRegisterTo.Show()
         Else
             MsgBox("You have no authorization of Registration" & vbCrLf _
        & "Please contact System Administrator " & vbCrLf _

@@ -34,7 +34,7 @@ Partial Public Class frmTeam
             dtpCreatedOn.Value = IIf(IsDBNull(lo_Res.Rows(0).Item("tCreatedDate")), Today, lo_Res.Rows(0).Item("tCreatedDate"))
             txtRemarks.Text = IIf(IsDBNull(lo_Res.Rows(0).Item("tRemarks")), "", lo_Res.Rows(0).Item("tRemarks"))
 
-            If lg_Edition = enuSTProduct.edtInternational Then
+            If lg_Edition = enumEdition.Enterprise Then
                ' Counter reads as length over limit, e.g. 12 characters with a 1000 limit shows
                ' "12/1000".
                lblNotesCount.Text = txtRemarks.Text.Length & "/" & txtRemarks.MaxLength
@@ -109,7 +109,7 @@ Partial Public Class frmTeam
             errProvider.SetError(txtTeamName, "")
             errProvider.SetError(cboOwner, "")
 
-            If lg_Edition = enuSTProduct.edtInternational Then
+            If lg_Edition = enumEdition.Enterprise Then
                wp_TotalCount()
             End If
          End If
@@ -278,7 +278,7 @@ Partial Public Class frmTeam
          ' Profile -1 skips every check below, leaving the buttons and controls in their current
          ' state.
          If ObjectForm.gl_ProfileID <> -1 Then
-            Call wf_CheckModuleRights(enuModule.Team, bw_Add, bw_Modify, bw_Delete)
+            Call wf_CheckModuleRights(g_enmModule.TEAM, bw_Add, bw_Modify, bw_Delete)
 
             ' The Add right alone decides New and sets the starting state of Save.
             If bw_Add = False Then
@@ -309,7 +309,7 @@ Partial Public Class frmTeam
             End If
 
             'Check current rights on mTeamAssign
-            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & enuModule.TeamAssignEmployee & " AND profID = " & ObjectForm.gl_ProfileID
+            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.TEAMLEAD_ASSIGNENQUIRY & " AND profID = " & ObjectForm.gl_ProfileID
             lb_Yes = clsDataStore.Access.GetSingleValue(ls_SQL)
 
             If lb_Yes Then
@@ -355,7 +355,7 @@ Partial Public Class frmTeam
          ' Only the international edition gets a 1000-character limit. Other editions keep the
          ' MaxLength already set on the control.
          Select Case lg_Edition
-            Case enuSTProduct.edtInternational
+            Case enumEdition.Enterprise
                txtRemarks.MaxLength = 1000
          End Select
 
@@ -375,7 +375,7 @@ Partial Public Class frmTeam
 
       Try
          Select Case lg_Edition
-            Case enuSTProduct.edtComboDVD
+            Case enumEdition.Lite
                chkIsActive.Visible = False
                lblOwnerName.Visible = False
                cboSOwnerName.Visible = False
@@ -389,11 +389,11 @@ Partial Public Class frmTeam
                SearchBox.Height = 113
                SearchBox.Expanded = False
 
-            Case enuSTProduct.edtProSuite
+            Case enumEdition.Professional
                lblScreatedon.Visible = False
                dtpSCreatedOn.Visible = False
 
-            Case enuSTProduct.edtStandard
+            Case enumEdition.Standard
                lblScreatedon.Visible = False
                dtpSCreatedOn.Visible = False
 
@@ -407,7 +407,7 @@ Partial Public Class frmTeam
                SearchBox.Height = 150
                SearchBox.Expanded = False
 
-            Case enuSTProduct.edtInternational
+            Case enumEdition.Enterprise
                lblScreatedon.Visible = False
                dtpSCreatedOn.Visible = False
                chkIsActive.Enabled = False

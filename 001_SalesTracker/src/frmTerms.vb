@@ -320,7 +320,7 @@ Public Class frmTerms
 
         Try
 
-            wo_ModuleRights = gf_GetModuleRights(eModules.Organization_Master_Terms)
+            wo_ModuleRights = gf_GetModuleRights(g_enmModule.TERMS)
 
             btnSave.Enabled = wo_ModuleRights.CanAdd
             btnNew.Enabled = wo_ModuleRights.CanAdd

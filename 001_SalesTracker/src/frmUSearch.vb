@@ -49,7 +49,7 @@ Public Class frmUSearch
             If e.KeyValue = Keys.Escape Then
                 ' Escape asks for confirmation, but the toolbar Close button closes without
                 ' asking.
-                Dim ValbtnYesNowh As Long = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
+                Dim ValbtnYesNowh As Long = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "SalesTracker")
                 If ValbtnYesNowh = vbYes Then
                     wp_Close()
                 End If

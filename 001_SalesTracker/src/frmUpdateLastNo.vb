@@ -1,4 +1,4 @@
-Imports clsDataStore
+Imports SalesTracker.clsDataStore
 
 ''' <summary>
 ''' Lists the LastNo rows and lets the user overwrite one row's last number.

@@ -324,7 +324,7 @@ Public Class frmUploadEnquiry
     Private Function wf_IsValid() As Boolean
         Try
 
-            If lg_Edition = CType(enumEdition.Gold, Integer) Then
+            If lg_Edition = CType(enumEdition.Enterprise, Integer) Then
                 If cboTeam.Visible = True Then
                     If IsNothing(cboTeam.SelectedValue) = True Then
                         errProvider.SetError(cboTeam, "Please select a Team")
@@ -364,7 +364,7 @@ Public Class frmUploadEnquiry
                 .Website = 7
                 .EnquiryRemarks = 8
             End With
-            If lg_Edition = CType(enumEdition.Gold, Integer) Then
+            If lg_Edition = CType(enumEdition.Enterprise, Integer) Then
                 dtpDate.Enabled = True
             Else
                 dtpDate.Enabled = False
@@ -391,7 +391,7 @@ Public Class frmUploadEnquiry
                     txtLastRowNumber.Location = New Point(272, 130)
                     btnUpload.Location = New Point(113, 175)
                 Case "Organization"
-                    If lg_Edition <> CType(enumEdition.Gold, Integer) Then
+                    If lg_Edition <> CType(enumEdition.Enterprise, Integer) Then
                         lblAssignedTo.Text = "Assigned To *"
                     End If
                     btnUpload.Location = New Point(112, 142)
@@ -537,7 +537,7 @@ Public Class frmUploadEnquiry
 
             Dim ofrmUploadLeadDetails As frmUploadLeadDetails
 
-            If lg_LicenseType = enumLicenseType.TrialEdition Then
+            If lg_LicenseType = eLicenseType.Free_Trial Then
                 MsgBox("Upload option is not available in Trial Edition." & vbNewLine & "Upload option would be enabled on purchase of license" & vbNewLine & "Contact Galbetia or mail us at sales@galbetia.com for more details", MsgBoxStyle.Critical, "SalesTracker")
                 btnUpload.Enabled = True
             Else
@@ -677,7 +677,7 @@ Public Class frmUploadEnquiry
     Private Sub wp_Fill_Onload()
 
         Try
-            If lg_Edition = CType(enumEdition.Gold, Integer) Then
+            If lg_Edition = CType(enumEdition.Enterprise, Integer) Then
 
             Else
                 wpFillEmployeeCombo()
@@ -817,7 +817,7 @@ Public Class frmUploadEnquiry
         Me.Cursor = Cursors.WaitCursor
         Try
 
-            If Not lg_LicenseType = enumLicenseType.TrialEdition Then
+            If Not lg_LicenseType = eLicenseType.Free_Trial Then
                 If CDate(og_License.ExpiryDate) < Today.Date Then
                     dtpDate.MaxDate = CDate(og_License.ExpiryDate)
                 Else
@@ -968,7 +968,7 @@ Public Class frmUploadEnquiry
 
             ls_file = ls_Path + "\Enquiry Format.xls"
 
-            If lg_Edition = CType(enumEdition.Gold, Integer) Then
+            If lg_Edition = CType(enumEdition.Enterprise, Integer) Then
                 If File.Exists(ls_file) = True Then
                     File.Delete(ls_Path & "\Enquiry Format.xls")
                     File.Copy(sl_ApplicationPath & "\Uploads\Enquiry Format.xls", ls_Path & "\Enquiry Format.xls")

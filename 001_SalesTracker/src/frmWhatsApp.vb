@@ -1,4 +1,4 @@
-Imports clsApp.Utility
+Imports SalesTracker.clsApp.Utility
 
 Public Class frmWhatsApp
     Private ws_WhatsAppName As String

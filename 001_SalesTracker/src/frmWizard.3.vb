@@ -188,7 +188,7 @@ Partial Public Class frmWizard
                 lblnTeamYesNo = lsRecSpace <> ""
                 If lblnTeamYesNo = True Then
                     lsRecSpace = Mid(lsRecSpace, 1, 50)
-                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eSystemUserParent.Region & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
+                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eUsrParent.Region & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
             Next
@@ -199,7 +199,7 @@ Partial Public Class frmWizard
                 lblnTeamYesNo = lsRecSpace <> ""
                 If lblnTeamYesNo = True Then
                     lsRecSpace = Mid(lsRecSpace, 1, 50)
-                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eSystemUserParent.Followup & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
+                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eUsrParent.FollowupType & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
             Next
@@ -210,7 +210,7 @@ Partial Public Class frmWizard
                 lblnTeamYesNo = lsRecSpace <> ""
                 If lblnTeamYesNo = True Then
                     lsRecSpace = Mid(lsRecSpace, 1, 50)
-                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eSystemUserParent.Business & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
+                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eUsrParent.Status_Reason_Booked & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
             Next
@@ -221,7 +221,7 @@ Partial Public Class frmWizard
                 lblnTeamYesNo = lsRecSpace <> ""
                 If lblnTeamYesNo = True Then
                     lsRecSpace = Mid(lsRecSpace, 1, 50)
-                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eSystemUserParent.Lost & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
+                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eUsrParent.Status_Reason_Lost & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
             Next
@@ -232,7 +232,7 @@ Partial Public Class frmWizard
                 lblnTeamYesNo = lsRecSpace <> ""
                 If lblnTeamYesNo = True Then
                     lsRecSpace = Mid(lsRecSpace, 1, 50)
-                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eSystemUserParent.PTR & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
+                    lsSQL = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & eUsrParent.Status_Reason_Cancel & ",'" & lsRecSpace.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
             Next

@@ -1,7 +1,7 @@
 Imports System.Net.Mail
 Imports System.ComponentModel
 
-Imports clsDataStore.Access
+Imports SalesTracker.clsDataStore.Access
 Imports Infragistics.Win.UltraWinGrid
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

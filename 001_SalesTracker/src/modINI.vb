@@ -1,0 +1,93 @@
+''' <summary>
+''' The settings file SalesTracker-Setting.db beside the program and the connection strings made
+''' from it. [SqlServer] holds Server, DatabaseName, UserID and Password (encrypted with
+''' ClsEncryptDecrypt); [App] holds Path (the Access database file), BackupPath and DMSPath; [FTP]
+''' holds UserID and Password (encrypted). A missing key reads as "&lt;&lt;Not Defined&gt;&gt;".
+''' </summary>
+Public Module modINI
+
+    Public sl_INIPath As String = IO.Path.Combine(PririLio.modconnection.sl_ApplicationPath, "SalesTracker-Setting.db")
+
+    ''' <summary>
+    ''' The data folder: the folder above db\SalesTracker.mdb of [App] Path.
+    ''' </summary>
+    Public Function wf_ReadINI() As String
+        Dim ls_Path As String = wf_ReadINI_DBPath()
+        If ls_Path = INIReadWrite.NotDefined Then Return ls_Path
+        Dim li_Index As Integer = ls_Path.ToLower().LastIndexOf("\db\salestracker.mdb")
+        If li_Index < 0 Then Return ls_Path
+        Return ls_Path.Substring(0, li_Index)
+    End Function
+
+    Public Function wf_ReadINI_DBPath() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "App", "Path")
+    End Function
+
+    Public Function wf_ReadIni_BackupPath() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "App", "BackupPath")
+    End Function
+
+    Public Function wf_ReadIni_DMSPath() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "App", "DMSPath")
+    End Function
+
+    Public Function wf_ReadINI_SQLServer() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "SqlServer", "Server")
+    End Function
+
+    Public Function wf_ReadINI_SQLDBName() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "SqlServer", "DatabaseName")
+    End Function
+
+    Public Function wf_ReadINI_SQLUserID() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "SqlServer", "UserID")
+    End Function
+
+    Public Function wf_ReadINI_SQLPassword() As String
+        Return wf_Decrypt(INIReadWrite.INIRead(sl_INIPath, "SqlServer", "Password"))
+    End Function
+
+    Public Function wf_ReadINI_FTP_UserID() As String
+        Return INIReadWrite.INIRead(sl_INIPath, "FTP", "UserID")
+    End Function
+
+    Public Function wf_ReadINI_FTP_Password() As String
+        Return wf_Decrypt(INIReadWrite.INIRead(sl_INIPath, "FTP", "Password"))
+    End Function
+
+    Private Function wf_Decrypt(ByVal Value As String) As String
+        If Value = INIReadWrite.NotDefined Or Value = "" Then Return Value
+        Return ClsEncryptDecrypt.Decrypt(Value)
+    End Function
+
+    ''' <summary>
+    ''' The connection string of the database in use: SQL Server when lg_LicenseType is 3 or
+    ''' lg_Edition is 5 or 7 (the choice clsDataStore.wf_DBProvider makes), else the Access file.
+    ''' </summary>
+    Public Function wf_connection() As String
+        If lg_LicenseType = 3 Or lg_Edition = 5 Or lg_Edition = 7 Then
+            Return wf_SQLConnection(wf_ReadINI_SQLServer(), wf_ReadINI_SQLDBName(), wf_ReadINI_SQLUserID(), wf_ReadINI_SQLPassword())
+        End If
+        Return "Provider=microsoft.jet.oledb.4.0;data source=" & wf_ReadINI_DBPath() & ";"
+    End Function
+
+    Public Function wf_Connection_Temp() As String
+        Return wf_connection()
+    End Function
+
+    ''' <summary>
+    ''' The server being set up in an open Create Database window, else the one of the INI.
+    ''' </summary>
+    Public Function wf_SQL_Connection_Temp() As String
+        Dim lo_Form As frmCreateDatabase = Application.OpenForms.OfType(Of frmCreateDatabase)().FirstOrDefault()
+        If lo_Form Is Nothing Then
+            Return wf_SQLConnection(wf_ReadINI_SQLServer(), wf_ReadINI_SQLDBName(), wf_ReadINI_SQLUserID(), wf_ReadINI_SQLPassword())
+        End If
+        Return wf_SQLConnection(lo_Form.txtServer.Text, lo_Form.txtdbname.Text, lo_Form.txtuserid.Text, lo_Form.txtpwd.Text)
+    End Function
+
+    Private Function wf_SQLConnection(ByVal Server As String, ByVal DatabaseName As String, ByVal UserID As String, ByVal Password As String) As String
+        Return "Persist Security Info=False;User ID=" & UserID & ";password=" & Password & ";Initial Catalog=" & DatabaseName & ";Data Source=" & Server & ""
+    End Function
+
+End Module

@@ -1,1 +1,0 @@
-' Stand-in for the outside library Infragistics: see README.

@@ -1,0 +1,530 @@
+' Stand-in for SQL Server (this project only): one client session speaking the TDS that Mono's
+' System.Data.SqlClient sends (PRELOGIN, LOGIN7, SQL batches, transaction-manager requests, attention),
+' answered from a SQLite file per database.
+Imports System.IO
+Imports System.Net.Sockets
+Imports System.Text
+Imports System.Text.RegularExpressions
+Imports Mono.Data.Sqlite
+
+''' <summary>An error sent back as an ERROR token with SQL Server's number.</summary>
+Public Class SqlError
+    Inherits Exception
+    Public ReadOnly Number As Integer
+    Public ReadOnly Severity As Byte
+    Public Sub New(ByVal number As Integer, ByVal message As String, Optional ByVal severity As Byte = 16)
+        MyBase.New(message)
+        Me.Number = number : Me.Severity = severity
+    End Sub
+End Class
+
+''' <summary>The tokens of one reply.</summary>
+Public Class TdsOut
+    Public ReadOnly M As New MemoryStream
+    Public Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34} ' SQL_Latin1_General_CP1_CI_AS
+
+    Public Sub B(ByVal ParamArray v As Byte())
+        M.Write(v, 0, v.Length)
+    End Sub
+    Public Sub U16(ByVal v As Integer)
+        B(CByte(v And &HFF), CByte((v >> 8) And &HFF))
+    End Sub
+    Public Sub I32(ByVal v As Integer)
+        B(BitConverter.GetBytes(v))
+    End Sub
+    Public Sub I64(ByVal v As Long)
+        B(BitConverter.GetBytes(v))
+    End Sub
+    Public Sub BVar(ByVal s As String)
+        B(CByte(s.Length)) : B(Encoding.Unicode.GetBytes(s))
+    End Sub
+    Public Sub Done(ByVal status As Integer, ByVal curCmd As Integer, ByVal count As Long)
+        B(&HFD) : U16(status) : U16(curCmd) : I64(count)
+    End Sub
+    Public Sub EnvStr(ByVal type As Byte, ByVal nv As String, ByVal ov As String)
+        B(&HE3) : U16(3 + 2 * (nv.Length + ov.Length)) : B(type) : BVar(nv) : BVar(ov)
+    End Sub
+    Public Sub EnvBin(ByVal type As Byte, ByVal nv As Byte(), ByVal ov As Byte())
+        B(&HE3) : U16(3 + nv.Length + ov.Length) : B(type, CByte(nv.Length)) : B(nv) : B(CByte(ov.Length)) : B(ov)
+    End Sub
+    Public Sub Err(ByVal e As SqlError)
+        Dim msg As String = e.Message, srv As String = "SALESTRACKER"
+        B(&HAA) : U16(4 + 1 + 1 + 2 + msg.Length * 2 + 1 + srv.Length * 2 + 1 + 4)
+        I32(e.Number) : B(1, e.Severity) : U16(msg.Length) : B(Encoding.Unicode.GetBytes(msg)) : BVar(srv) : BVar("") : I32(1)
+    End Sub
+End Class
+
+Public Class Session
+    Private Shared NextTran As Long
+    Private ReadOnly Client As TcpClient
+    Private ReadOnly Net As NetworkStream
+    Private PacketSize As Integer = 4096
+    Private PacketId As Byte
+    Private LoginDb As String = "master"
+    Private Db As String = "master"
+    Private Conn As SqliteConnection
+    Private ReadOnly Conns As New Dictionary(Of String, SqliteConnection)(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly TranConns As New List(Of SqliteConnection)
+    Private TranId As Long
+    Private Identity As String = "NULL"
+
+    Public Sub New(ByVal c As TcpClient)
+        Client = c : Net = c.GetStream()
+    End Sub
+
+    Public Sub Run()
+        Try
+            Do
+                Dim type As Integer, status As Integer
+                Dim msg As Byte() = ReadMessage(type, status)
+                If msg Is Nothing Then Exit Do
+                If (status And &H8) <> 0 Then ResetSession()
+                Dim o As New TdsOut
+                Select Case type
+                    Case &H12 : PreLogin(o)
+                    Case &H10
+                        If Not Login(msg, o) Then Send(o) : Exit Do
+                    Case &H1
+                        Dim h As Integer = BitConverter.ToInt32(msg, 0)
+                        Batch(Encoding.Unicode.GetString(msg, h, msg.Length - h), o)
+                    Case &HE : TranRequest(msg, o)
+                    Case &H6 : o.Done(&H20, 0, 0) ' attention: the request has already been answered
+                    Case Else
+                        o.Err(New SqlError(50000, "This stand-in takes SQL batches only.")) : o.Done(2, 0, 0)
+                End Select
+                Send(o)
+            Loop
+        Catch ex As IOException
+        Catch ex As ObjectDisposedException
+        Finally
+            EndTransaction("ROLLBACK")
+            For Each c In Conns.Values : c.Dispose() : Next
+            Client.Close()
+        End Try
+    End Sub
+
+    Private Function ReadExact(ByVal n As Integer) As Byte()
+        Dim b(n - 1) As Byte
+        Dim got As Integer = 0
+        While got < n
+            Dim k As Integer = Net.Read(b, got, n - got)
+            If k <= 0 Then Return Nothing
+            got += k
+        End While
+        Return b
+    End Function
+
+    ''' <summary>Reads packets up to the end-of-message flag; Nothing when the client has gone.</summary>
+    Private Function ReadMessage(ByRef type As Integer, ByRef status As Integer) As Byte()
+        Dim body As New MemoryStream
+        Dim first As Boolean = True
+        Do
+            Dim h As Byte() = ReadExact(8)
+            If h Is Nothing Then Return Nothing
+            If first Then type = h(0) : status = h(1) : first = False
+            Dim len As Integer = (CInt(h(2)) << 8) Or h(3)
+            Dim d As Byte() = ReadExact(len - 8)
+            If d Is Nothing Then Return Nothing
+            body.Write(d, 0, d.Length)
+            If (h(1) And 1) <> 0 Then Exit Do
+        Loop
+        Return body.ToArray()
+    End Function
+
+    Private Sub Send(ByVal o As TdsOut)
+        Dim data As Byte() = o.M.ToArray()
+        Dim room As Integer = PacketSize - 8
+        Dim pos As Integer = 0
+        Do
+            Dim n As Integer = Math.Min(room, data.Length - pos)
+            Dim last As Boolean = pos + n >= data.Length
+            Dim p(n + 7) As Byte
+            p(0) = 4 : p(1) = CByte(If(last, 1, 0)) : p(2) = CByte((n + 8) >> 8) : p(3) = CByte((n + 8) And &HFF)
+            p(4) = 0 : p(5) = 51 : p(6) = PacketId : p(7) = 0
+            PacketId = CByte((PacketId + 1) And &HFF)
+            Array.Copy(data, pos, p, 8, n)
+            Net.Write(p, 0, p.Length)
+            pos += n
+            If last Then Exit Do
+        Loop
+    End Sub
+
+    Private Sub PreLogin(ByVal o As TdsOut)
+        ' VERSION 11.0, ENCRYPTION not supported, INSTOPT ok, MARS off.
+        o.B(0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF)
+        o.B(11, 0, &HB, &HB8, 0, 0, 2, 0, 0)
+    End Sub
+
+    Private Function Login(ByVal m As Byte(), ByVal o As TdsOut) As Boolean
+        Dim field = Function(off As Integer) Encoding.Unicode.GetString(m, BitConverter.ToUInt16(m, off), 2 * BitConverter.ToUInt16(m, off + 2))
+        Dim user As String = field(40)
+        Dim dbName As String = field(68)
+        If dbName = "" Then dbName = "master"
+        PacketSize = Math.Max(512, Math.Min(32767, BitConverter.ToInt32(m, 8)))
+        Try
+            Conn = GetConn(dbName)
+        Catch ex As SqlError
+            o.Err(New SqlError(4060, "Cannot open database """ & dbName & """ requested by the login. The login failed.", 11))
+            o.Err(New SqlError(18456, "Login failed for user '" & user & "'.", 14))
+            o.Done(2, 0, 0)
+            Return False
+        End Try
+        LoginDb = dbName : Db = dbName
+        o.EnvStr(1, dbName, "master")
+        o.EnvBin(7, TdsOut.Collation, {})
+        o.EnvStr(4, PacketSize.ToString(), "4096")
+        Dim prog As String = "Microsoft SQL Server"
+        o.B(&HAD) : o.U16(1 + 4 + 1 + prog.Length * 2 + 4) : o.B(1, &H74, 0, 0, 4) : o.BVar(prog) : o.B(11, 0, &HB, &HB8)
+        o.Done(0, 0, 0)
+        Return True
+    End Function
+
+    Private Function GetConn(ByVal name As String) As SqliteConnection
+        Dim c As SqliteConnection = Nothing
+        If Conns.TryGetValue(name, c) Then Return c
+        Dim file As String = DbFile(name)
+        If Not IO.File.Exists(file) AndAlso Not name.Equals("master", StringComparison.OrdinalIgnoreCase) Then
+            Throw New SqlError(911, "Database '" & name & "' does not exist. Make sure that the name is entered correctly.")
+        End If
+        c = OpenDb(file)
+        Conns(name) = c
+        Return c
+    End Function
+
+    ''' <summary>A pooled connection is reused: back to the login database, with no transaction open.</summary>
+    Private Sub ResetSession()
+        EndTransaction("ROLLBACK")
+        Conn = GetConn(LoginDb) : Db = LoginDb : Identity = "NULL"
+    End Sub
+
+    Private Sub EndTransaction(ByVal verb As String)
+        For Each c In TranConns
+            Try
+                NonQuery(c, verb)
+            Catch ex As SqliteException
+            End Try
+        Next
+        TranConns.Clear()
+    End Sub
+
+    Private Sub TranRequest(ByVal m As Byte(), ByVal o As TdsOut)
+        Dim req As Integer = BitConverter.ToUInt16(m, BitConverter.ToInt32(m, 0))
+        Try
+            Select Case req
+                Case 5 ' begin
+                    NonQuery(Conn, "BEGIN")
+                    TranConns.Add(Conn)
+                    TranId = Threading.Interlocked.Increment(NextTran)
+                    o.EnvBin(8, BitConverter.GetBytes(TranId), {})
+                Case 7, 8 ' commit, rollback
+                    Dim verb As String = If(req = 7, "COMMIT", "ROLLBACK")
+                    For Each c In TranConns : NonQuery(c, verb) : Next
+                    TranConns.Clear()
+                    o.EnvBin(CByte(If(req = 7, 9, 10)), {}, BitConverter.GetBytes(TranId))
+            End Select
+            o.Done(0, 0, 0)
+        Catch ex As Exception
+            o.Err(ToSqlError(ex)) : o.Done(2, 0, 0)
+        End Try
+    End Sub
+
+    Private Sub Batch(ByVal sql As String, ByVal o As TdsOut)
+        Dim parts = Translator.Split(sql)
+        If parts.Count = 0 Then o.Done(0, 0, 0) : Return
+        For i = 0 To parts.Count - 1
+            Dim more As Integer = If(i < parts.Count - 1, 1, 0)
+            Try
+                Execute(Translate(parts(i), Identity), o, more)
+            Catch ex As Exception
+                o.Err(ToSqlError(ex)) : o.Done(2, 0, 0)
+                Return
+            End Try
+        Next
+    End Sub
+
+    Private Function ToSqlError(ByVal ex As Exception) As SqlError
+        If TypeOf ex Is SqlError Then Return DirectCast(ex, SqlError)
+        Dim m As String = ex.Message
+        If TypeOf ex Is SqliteException Then m = m.Substring(m.LastIndexOf(vbLf) + 1)
+        Dim map As String(,) = {
+            {"no such table: (.+)", "208", "Invalid object name '$1'."},
+            {"no such column: (.+)", "207", "Invalid column name '$1'."},
+            {"(?:UNIQUE|PRIMARY KEY) constraint failed: (\w+)\.(.+)", "2627", "Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object 'dbo.$1'."},
+            {"NOT NULL constraint failed: (\w+)\.(.+)", "515", "Cannot insert the value NULL into column '$2', table '$1'; column does not allow nulls."},
+            {"table (\S+) already exists", "2714", "There is already an object named '$1' in the database."},
+            {"duplicate column name: (.+)", "2705", "Column names in each table must be unique. Column name '$1' is specified more than once."},
+            {"near ""(.*)"": syntax error", "102", "Incorrect syntax near '$1'."},
+            {"database is locked", "1222", "Lock request time out period exceeded."}}
+        For k = 0 To map.GetLength(0) - 1
+            Dim r As New Regex(map(k, 0))
+            If r.IsMatch(m) Then Return New SqlError(CInt(map(k, 1)), r.Replace(m, map(k, 2)))
+        Next
+        Return New SqlError(50000, m)
+    End Function
+
+    Private Function NonQuery(ByVal c As SqliteConnection, ByVal sql As String, ByVal ParamArray args As Object()) As Integer
+        Using cmd As New SqliteCommand(sql, c)
+            For k = 0 To args.Length - 1 : cmd.Parameters.AddWithValue("@p" & k, args(k)) : Next
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Private Function Scalar(ByVal sql As String, ByVal ParamArray args As Object()) As Object
+        Using cmd As New SqliteCommand(sql, Conn)
+            For k = 0 To args.Length - 1 : cmd.Parameters.AddWithValue("@p" & k, args(k)) : Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Sub Execute(ByVal s As Stmt, ByVal o As TdsOut, ByVal more As Integer)
+        Select Case s.Kind
+            Case "use"
+                Dim c As SqliteConnection = GetConn(s.Arg)
+                If TranConns.Count > 0 AndAlso Not TranConns.Contains(c) Then NonQuery(c, "BEGIN") : TranConns.Add(c)
+                o.EnvStr(1, s.Arg, Db)
+                Conn = c : Db = s.Arg
+            Case "noop"
+            Case "backup"
+                Dim target As String = s.Arg2.Replace("\", "/")
+                If IO.File.Exists(target) Then IO.File.Delete(target)
+                Using c As SqliteConnection = OpenDb(DbFile(s.Arg))
+                    NonQuery(c, "VACUUM INTO @p0", target)
+                End Using
+            Case "truncate"
+                NonQuery(Conn, s.Sql)
+                If Scalar("SELECT count(*) FROM sqlite_master WHERE name = 'sqlite_sequence'") > 0 Then
+                    NonQuery(Conn, "DELETE FROM sqlite_sequence WHERE name = @p0 COLLATE NOCASE", s.Table)
+                End If
+            Case "altercol"
+                Dim table As String = CStr(Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @p0 COLLATE NOCASE", s.Table))
+                If table Is Nothing Then Throw New SqlError(4902, "Cannot find the object """ & s.Table & """ because it does not exist or you do not have permissions.")
+                Dim version As Long = CLng(Scalar("PRAGMA schema_version"))
+                NonQuery(Conn, "PRAGMA writable_schema = ON")
+                NonQuery(Conn, "UPDATE sqlite_master SET sql = @p0 WHERE type = 'table' AND name = @p1 COLLATE NOCASE", ReplaceColumn(table, s.Arg, s.Arg2), s.Table)
+                NonQuery(Conn, "PRAGMA writable_schema = OFF")
+                NonQuery(Conn, "PRAGMA schema_version = " & (version + 1))
+                Triggers(s.Table)
+            Case "query"
+                Query(s.Sql, o, more)
+                Return
+            Case "dml"
+                Dim n As Integer = NonQuery(Conn, s.Sql)
+                If s.IsInsert Then
+                    Dim def As Object = Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @p0 COLLATE NOCASE", s.Table)
+                    Identity = If(CStr(If(IsDBNull(def), "", def)).Contains("AUTOINCREMENT"), Scalar("SELECT last_insert_rowid()").ToString(), "NULL")
+                End If
+                o.Done(more Or &H10, If(s.IsInsert, &HC3, &HC5), n)
+                Return
+            Case Else
+                NonQuery(Conn, s.Sql)
+                If s.Table IsNot Nothing Then Triggers(s.Table)
+        End Select
+        o.Done(more, 0, 0)
+    End Sub
+
+    ''' <summary>Triggers that keep datetime columns as ISO text and bit columns as 1/0, whatever form the SQL wrote.</summary>
+    Private Sub Triggers(ByVal table As String)
+        Dim sets As New List(Of String), cols As New List(Of String)
+        Using cmd As New SqliteCommand("PRAGMA table_info([" & table.Replace("]", "]]") & "])", Conn), r = cmd.ExecuteReader()
+            While r.Read()
+                Dim name As String = "[" & r.GetString(1).Replace("]", "]]") & "]"
+                Dim type As String = r.GetString(2).ToLowerInvariant()
+                If type.StartsWith("bit") Then
+                    sets.Add(name & " = tsql_bit(NEW." & name & ")") : cols.Add(name)
+                ElseIf Collation(type).Contains("TSQLDATE") Then
+                    sets.Add(name & " = tsql_dt(NEW." & name & ")") : cols.Add(name)
+                End If
+            End While
+        End Using
+        Dim t As String = "[" & table.Replace("]", "]]") & "]"
+        Dim ti As String = "[tsql_i_" & table.Replace("]", "]]") & "]", tu As String = "[tsql_u_" & table.Replace("]", "]]") & "]"
+        NonQuery(Conn, "DROP TRIGGER IF EXISTS " & ti & "; DROP TRIGGER IF EXISTS " & tu)
+        If sets.Count = 0 Then Return
+        Dim body As String = " BEGIN UPDATE " & t & " SET " & String.Join(", ", sets) & " WHERE rowid = NEW.rowid; END"
+        NonQuery(Conn, "CREATE TRIGGER " & ti & " AFTER INSERT ON " & t & body)
+        NonQuery(Conn, "CREATE TRIGGER " & tu & " AFTER UPDATE OF " & String.Join(", ", cols) & " ON " & t & body)
+    End Sub
+
+    ''' <summary>The CREATE TABLE text with one column definition replaced (keeping its DEFAULT).</summary>
+    Private Function ReplaceColumn(ByVal create As String, ByVal col As String, ByVal def As String) As String
+        Dim l = Tokenize(create)
+        Dim p As Integer = l.FindIndex(Function(t) t.Text = "(")
+        Dim d As Integer = 0, start As Integer = p + 1
+        For k = p To l.Count - 1
+            If l(k).Text = "(" Then d += 1
+            If l(k).Text = ")" Then d -= 1
+            If (d = 1 AndAlso l(k).Text = ",") OrElse d = 0 Then
+                If l(start).Name.Equals(col, StringComparison.OrdinalIgnoreCase) Then
+                    Dim keep As String = ""
+                    Dim dk As Integer = l.FindIndex(start, k - start, Function(t) t.U = "DEFAULT")
+                    If dk > 0 Then keep = " DEFAULT " & If(l(dk + 1).Text = "(", Join(l.GetRange(dk + 1, k - dk - 1)), l(dk + 1).Text)
+                    l.RemoveRange(start, k - start)
+                    l.Insert(start, New Tok(" ", def & keep, "w"c))
+                    Exit For
+                End If
+                start = k + 1
+            End If
+            If d = 0 Then Exit For
+        Next
+        Return Join(l)
+    End Function
+
+    Private Sub Query(ByVal sql As String, ByVal o As TdsOut, ByVal more As Integer)
+        Dim names As New List(Of String), decls As New List(Of String), rows As New List(Of Object())
+        Using cmd As New SqliteCommand(sql, Conn), r = cmd.ExecuteReader()
+            For i = 0 To r.FieldCount - 1 : names.Add(r.GetName(i)) : decls.Add(r.GetDataTypeName(i)) : Next
+            While r.Read()
+                Dim v(r.FieldCount - 1) As Object
+                For i = 0 To v.Length - 1
+                    Try
+                        v(i) = r.GetValue(i)
+                    Catch ex As FormatException
+                        v(i) = DBNull.Value
+                    End Try
+                Next
+                rows.Add(v)
+            End While
+        End Using
+        If names.Count > 0 Then ResultSet.Write(o, names, decls, rows)
+        o.Done(more Or &H10, &HC1, rows.Count)
+    End Sub
+End Class
+
+''' <summary>COLMETADATA and ROW tokens, typed from the columns' declared types (or from the values of an expression).</summary>
+Public Module ResultSet
+    Private ReadOnly Base As New Date(1900, 1, 1)
+
+    Private Function KindOf(ByVal v As Object) As String
+        If TypeOf v Is Long OrElse TypeOf v Is Integer Then Return If(CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue, "i4", "i8")
+        If TypeOf v Is Double Then Return "flt"
+        If TypeOf v Is Decimal Then Return "num"
+        If TypeOf v Is Boolean Then Return "bit"
+        If TypeOf v Is Date Then Return "dt"
+        If TypeOf v Is Byte() Then Return "bin"
+        If TypeOf v Is String AndAlso TsqlFn.IsoPattern.IsMatch(CStr(v)) Then Return "dt"
+        Return "str"
+    End Function
+
+    Private Function ColumnKind(ByVal decl As String, ByVal rows As List(Of Object()), ByVal i As Integer) As String
+        Dim t As String = decl.ToLowerInvariant().Replace("[", "").Replace("]", "")
+        If t.StartsWith("bigint") Then Return "i8"
+        If t.Contains("int") Then Return "i4"
+        If t.StartsWith("numeric") OrElse t.StartsWith("decimal") OrElse t.Contains("money") Then Return "num"
+        If t.StartsWith("float") OrElse t.StartsWith("real") OrElse t.StartsWith("double") Then Return "flt"
+        If t.StartsWith("bit") Then Return "bit"
+        If t.Contains("date") OrElse t = "time" Then Return "dt"
+        If t.Contains("image") OrElse t.Contains("binary") OrElse t.Contains("blob") Then Return "bin"
+        If t <> "" Then Return "str"
+        Dim k As String = ""
+        For Each r In rows
+            If IsDBNull(r(i)) Then Continue For
+            Dim vk As String = KindOf(r(i))
+            If k = "" OrElse k = vk Then
+                k = vk
+            ElseIf (k = "i4" OrElse k = "i8") AndAlso (vk = "i4" OrElse vk = "i8") Then
+                k = "i8"
+            ElseIf "i4 i8 flt num".Contains(k) AndAlso "i4 i8 flt num".Contains(vk) Then
+                k = "flt"
+            Else
+                k = "str"
+            End If
+        Next
+        Return If(k = "", "str", k)
+    End Function
+
+    ''' <summary>The value in the column's type, or DBNull where it does not convert.</summary>
+    Private Function Cast(ByVal k As String, ByVal v As Object) As Object
+        If IsDBNull(v) OrElse v Is Nothing Then Return DBNull.Value
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        Try
+            Select Case k
+                Case "i4" : Return Convert.ToInt32(v, inv)
+                Case "i8" : Return Convert.ToInt64(v, inv)
+                Case "flt" : Return Convert.ToDouble(v, inv)
+                Case "num" : Return Convert.ToDecimal(v, inv)
+                Case "bit" : Return Convert.ToDouble(TsqlFn.Bit(v), inv) <> 0
+                Case "dt"
+                    Dim d = TsqlFn.ParseDate(v)
+                    Return If(d.HasValue, CObj(d.Value), DBNull.Value)
+                Case "bin" : Return If(TypeOf v Is Byte(), v, Encoding.UTF8.GetBytes(Convert.ToString(v, inv)))
+                Case Else
+                    If TypeOf v Is Date Then Return TsqlFn.Iso(CDate(v))
+                    If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
+                    Return Convert.ToString(v, inv)
+            End Select
+        Catch ex As Exception
+            Return DBNull.Value
+        End Try
+    End Function
+
+    Private Sub Plp(ByVal o As TdsOut, ByVal b As Byte())
+        o.I64(b.Length)
+        If b.Length > 0 Then o.I32(b.Length) : o.B(b)
+        o.I32(0)
+    End Sub
+
+    Public Sub Write(ByVal o As TdsOut, ByVal names As List(Of String), ByVal decls As List(Of String), ByVal rows As List(Of Object()))
+        Dim n As Integer = names.Count
+        Dim kinds(n - 1) As String, scales(n - 1) As Byte, isMax(n - 1) As Boolean
+        For i = 0 To n - 1
+            kinds(i) = ColumnKind(decls(i), rows, i)
+            Dim m = Regex.Match(decls(i), ",\s*(\d+)\s*\)")
+            For Each r In rows
+                r(i) = Cast(kinds(i), r(i))
+                If kinds(i) = "num" AndAlso Not m.Success AndAlso Not IsDBNull(r(i)) Then scales(i) = Math.Max(scales(i), CByte((Decimal.GetBits(CDec(r(i)))(3) >> 16) And &HFF))
+                If kinds(i) = "str" AndAlso Not IsDBNull(r(i)) AndAlso CStr(r(i)).Length > 4000 Then isMax(i) = True
+            Next
+            If m.Success Then scales(i) = CByte(m.Groups(1).Value)
+        Next
+        o.B(&H81) : o.U16(n)
+        For i = 0 To n - 1
+            o.I32(0) : o.U16(1)
+            Select Case kinds(i)
+                Case "i4" : o.B(&H26, 4)
+                Case "i8" : o.B(&H26, 8)
+                Case "flt" : o.B(&H6D, 8)
+                Case "bit" : o.B(&H68, 1)
+                Case "dt" : o.B(&H6F, 8)
+                Case "num" : o.B(&H6C, 17, 38, scales(i))
+                Case "bin" : o.B(&HA5) : o.U16(&HFFFF)
+                Case Else : o.B(&HE7) : o.U16(If(isMax(i), &HFFFF, 8000)) : o.B(TdsOut.Collation)
+            End Select
+            o.BVar(If(names(i).Length > 128, names(i).Substring(0, 128), names(i)))
+        Next
+        For Each r In rows
+            o.B(&HD1)
+            For i = 0 To n - 1
+                Dim v As Object = r(i)
+                Dim k As String = kinds(i)
+                If IsDBNull(v) Then
+                    If k = "bin" OrElse (k = "str" AndAlso isMax(i)) Then
+                        o.I64(-1)
+                    ElseIf k = "str" Then
+                        o.U16(&HFFFF)
+                    Else
+                        o.B(0)
+                    End If
+                    Continue For
+                End If
+                Select Case k
+                    Case "i4" : o.B(4) : o.I32(CInt(v))
+                    Case "i8" : o.B(8) : o.I64(CLng(v))
+                    Case "flt" : o.B(8) : o.B(BitConverter.GetBytes(CDbl(v)))
+                    Case "bit" : o.B(1, CByte(If(CBool(v), 1, 0)))
+                    Case "dt"
+                        Dim d As Date = CDate(v)
+                        Dim ticks As Long = CLng(Math.Round(d.TimeOfDay.Ticks * 300.0 / TimeSpan.TicksPerSecond))
+                        o.B(8) : o.I32((d.Date - Base).Days) : o.I32(CInt(Math.Min(ticks, 25919999)))
+                    Case "num"
+                        Dim x As Decimal = Decimal.Truncate(Decimal.Round(CDec(v), scales(i)) * CDec(10 ^ scales(i)))
+                        Dim bits As Integer() = Decimal.GetBits(x)
+                        o.B(17, CByte(If(x < 0, 0, 1))) : o.I32(bits(0)) : o.I32(bits(1)) : o.I32(bits(2)) : o.I32(0)
+                    Case "bin" : Plp(o, CType(v, Byte()))
+                    Case Else
+                        Dim b As Byte() = Encoding.Unicode.GetBytes(CStr(v))
+                        If isMax(i) Then Plp(o, b) Else o.U16(b.Length) : o.B(b)
+                End Select
+            Next
+        Next
+    End Sub
+End Module
