@@ -285,9 +285,14 @@ Partial Public Class frmFollowUp
 #End Region
 
 #Region "Implement Interface Procudures"
-    Sub ITransaction_wp_Fill() Implements ITransaction.wp_Fill
+    ''' <summary>
+    ''' Refills the lead list of the scope and leaves no lead picked.
+    ''' </summary>
+    Private Sub wp_Fill() Implements ITransaction.wp_Fill
         Me.Cursor = Cursors.WaitCursor
         Try
+            wl_enqID = 0
+            wp_Fill_PendingFollowup()
 
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Critical, "SalesTracker")

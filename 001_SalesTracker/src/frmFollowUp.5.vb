@@ -5,7 +5,7 @@ Partial Public Class frmFollowUp
     Inherits System.Windows.Forms.Form
     Implements ITransaction
 
-    Private Sub frmFollowUp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmFollowUp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Cursor = Cursors.WaitCursor
 
         Try
@@ -209,7 +209,7 @@ Partial Public Class frmFollowUp
         End Try
     End Sub
 
-    Private Sub frmFollowUp_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmFollowUp_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             ' Closing releases the shared reference held for this form's mode. Each of the four
             ' modes has its own variable, so only this mode's is cleared.

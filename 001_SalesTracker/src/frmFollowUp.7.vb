@@ -309,7 +309,7 @@ Partial Public Class frmFollowUp
         End Try
     End Sub
 
-    Private Sub btnFupAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFupAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowupAdd.Click
         Try
             wp_AddFollowupDetail()
 
@@ -342,7 +342,7 @@ Partial Public Class frmFollowUp
         End Try
     End Sub
 
-    Private Sub btnFupEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFupEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUpEdit.Click
         Try
             wp_EditFollowupDetail()
             If ObjectForm.gs_nextfupdate > Date.Now And ChkShowAll.CheckState = CheckState.Unchecked Then
@@ -370,7 +370,7 @@ Partial Public Class frmFollowUp
         End Try
     End Sub
 
-    Private Sub btnFupDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFupDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUpDelete.Click
         Try
             wp_DeleteFollowupDetail()
         Catch ex As Exception

@@ -932,7 +932,7 @@ Partial Public Class frmReports
                         " Source.usrcName AS [Source], Priority.usrcName AS [Priority], " & _
                         " Enquiry.enqRefferredBy AS [Refferred By],Enquiry.enqAttendedBy AS [Attended By], Enquiry.enqAmount AS [Amount], " & _
                         " Enquiry.enqNextFupDate AS [Next Follow Up Date]," & _
-                        ClsFieldParser.FormatTimeField("Enquiry.enqNextFupTime", "" & ClsFieldParser.DateInterval.Second, ":") & " AS [Next Follow Up Time], Enquiry.enqNextFupRemarks AS [Next Follow Up Notes], " & _
+                        ClsFieldParser.FormatTimeField("Enquiry.enqNextFupTime", "" & ClsFieldParser.TimeFormat.hhmmss, ":") & " AS [Next Follow Up Time], Enquiry.enqNextFupRemarks AS [Next Follow Up Notes], " & _
                         " Enquiry.enqRemindOn AS [Remind On], Status.syscName AS [Status], Enquiry.enqRemarks AS [Notes], EnquiryType.usrcName AS [Lead Type], " & _
                         " Enquiry.enqClosureDate AS [Tentative Closure], Employee.empName AS [Assigned To], " & _
                         " T1.tName AS [Team],Stage.usrcName AS [Lead Stage] FROM ((((((((((Enquiry LEFT JOIN Employee ON Enquiry.empID = Employee.empID) " & _

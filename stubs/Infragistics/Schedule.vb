@@ -176,7 +176,11 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Friend ReadOnly Property MarkedDays As Date()
             Get
-                Return mDays.Where(Function(d) d.Value.Appearance IsNot Nothing).Select(Function(d) d.Key).ToArray()
+                Dim days As New List(Of Date)
+                For Each d As KeyValuePair(Of Date, DayOfYearLook) In mDays
+                    If d.Value.Appearance IsNot Nothing Then days.Add(d.Key)
+                Next
+                Return days.ToArray()
             End Get
         End Property
 
