@@ -12,6 +12,7 @@ Partial Public Class clsApp
         CustomerMail = 8
         EmployeeMail = 9
         FinancialYear = 10
+        ReportTitle = 11
     End Enum
 
     Public Class Generic

@@ -1,3 +1,5 @@
+Imports SalesTracker.clsDataStore
+
 Partial Public Class frmDashBoard
     Inherits System.Windows.Forms.Form
 

@@ -61,7 +61,7 @@ Public Class frmDash_Attachment
             ls_SQL = String.Empty
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ' These editions use Jet-style functions (iif, one-argument isnull, cdbl); the
                     ' other branch uses SQL Server's two-argument isnull. The [%] column starts at
@@ -70,7 +70,7 @@ Public Class frmDash_Attachment
                             " FROM (EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID)  LEFT JOIN usrChild ON EnquiryAttachment.eaType_usrcID = usrChild.usrcID" & _
                             " WHERE(Enquiry.empID = " & wl_EmpID & " )  "
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_SQL = "SELECT isnull(usrChild.usrcName,'') AS [Name],  Count(EnquiryAttachment.eaID) AS [Count],0 AS [%]" & _
                            " FROM (EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID)  LEFT JOIN usrChild ON EnquiryAttachment.eaType_usrcID = usrChild.usrcID" & _
@@ -255,12 +255,12 @@ Public Class frmDash_Attachment
 
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ls_SQL = "SELECT  iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Name] FROM EnquiryAttachment" & _
                    " LEFT JOIN usrChild ON  EnquiryAttachment.eaType_usrcID = usrChild.usrcID GROUP BY  usrChild.usrcName ORDER BY usrChild.usrcName"
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Name] FROM EnquiryAttachment" & _
                              " LEFT JOIN usrChild ON EnquiryAttachment.eaType_usrcID = usrChild.usrcID GROUP BY  usrChild.usrcName ORDER BY usrChild.usrcName"
@@ -289,7 +289,7 @@ Public Class frmDash_Attachment
 
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ' Jet's Format with 'dd/mm/yyyy' and SQL Server's convert style 103 both give
                     ' dd/mm/yyyy text. That text becomes the Date column and is parsed again for
@@ -298,7 +298,7 @@ Public Class frmDash_Attachment
                         " FROM EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID" & _
                         " WHERE(Enquiry.empID = " & wl_EmpID & " )"
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_SQL = "SELECT convert(varchar,EnquiryAttachment.eaDate,103)" & _
                         " FROM EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID" & _
@@ -404,12 +404,12 @@ Public Class frmDash_Attachment
 
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ls_SQL = "SELECT  iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Name] FROM EnquiryAttachment" & _
                    " LEFT JOIN usrChild ON  EnquiryAttachment.eaType_usrcID = usrChild.usrcID GROUP BY  usrChild.usrcName ORDER BY usrChild.usrcName"
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_SQL = "SELECT isnull(usrChild.usrcName,'') AS [Name] FROM EnquiryAttachment" & _
                                " LEFT JOIN usrChild ON  EnquiryAttachment.eaType_usrcID = usrChild.usrcID GROUP BY  usrChild.usrcName ORDER BY usrChild.usrcName"
@@ -434,14 +434,14 @@ Public Class frmDash_Attachment
 
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ls_Query1 = " SELECT distinct EnquiryDate FROM (" & _
                         " SELECT Format(EnquiryAttachment.eaDate,'dd/mm/yyyy') AS [EnquiryDate]" & _
                         " FROM EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID" & _
                         " WHERE Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_Query1 = " SELECT distinct EnquiryDate FROM (" & _
                      " SELECT convert(varchar,EnquiryAttachment.eaDate,103) AS [EnquiryDate]" & _
@@ -462,13 +462,13 @@ Public Class frmDash_Attachment
 
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ls_Query2 = " SELECT Format(EnquiryAttachment.eaDate,'dd/mm/yyyy') AS [EnquiryDate]" & _
                         " FROM EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID" & _
                         " WHERE Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")"
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_Query2 = " SELECT convert(varchar,EnquiryAttachment.eaDate,103) AS [EnquiryDate]" & _
                            " FROM EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID" & _
@@ -763,7 +763,7 @@ Public Class frmDash_Attachment
             ls_SQL = String.Empty
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
                     ls_Query1 = "SELECT Name,sum(count1)AS [Count],cdbl(0) as [%] FROM (" & _
                     "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Name], " & _
@@ -773,7 +773,7 @@ Public Class frmDash_Attachment
                     " WHERE Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
 
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
                     ls_Query1 = "SELECT Name,sum(count1)AS [Count],0 as [%] FROM (" & _
                     "SELECT isnull(usrChild.usrcName,' ') AS [Name], " & _
                     " Count(EnquiryAttachment.eaID) AS [Count1],0 AS [%]" & _
@@ -799,7 +799,7 @@ Public Class frmDash_Attachment
 
             Select Case lg_Edition
 
-                Case ENU_COMPANY.PelmeRex, ENU_COMPANY.ElviNia, ENU_COMPANY.TalveRen, ENU_COMPANY.Rentarex, ENU_COMPANY.ZalsaNia
+                Case enumEdition.Lite, enumEdition.Basic, enumEdition.Standard, enumEdition.Professional, enumEdition.Professional
 
 
                     ls_Query2 = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Name], " & _
@@ -809,7 +809,7 @@ Public Class frmDash_Attachment
                     " WHERE Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")"
 
 
-                Case ENU_COMPANY.Standard, ENU_COMPANY.Enterprise
+                Case enumEdition.Premium, enumEdition.Enterprise
 
                     ls_Query2 = "SELECT isnull(usrChild.usrcName,' ') AS [Name], " & _
                            " Count(EnquiryAttachment.eaID) AS [Count1],0 AS [%]" & _

@@ -1299,13 +1299,13 @@ Cm_End:
             Select Case lg_Edition
                 ' Editions 2 and 3 drop the Email, Referred By and Mobile choices.
                 Case 2
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Email)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Refferedby)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Mobile)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchFields.EmailID)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchFields.RefferedBy)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchFields.Mobile)
                 Case 3
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Email)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Refferedby)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Mobile)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchFields.EmailID)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchFields.RefferedBy)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchFields.Mobile)
             End Select
 
 
@@ -1397,30 +1397,30 @@ Cm_End:
                 ' Editions 4 and 7 drop Lead Type and Assigned To, and edition 5 drops Assigned
                 ' To.
                 Case 2
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.CustomerName)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.CustomerType)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Region)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.LeadType)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Priority)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Stage)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.AssignedTo)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.Customer)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.CustomerType)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.CustomerRegion)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadType)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadPriority)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadStage)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.AssignedTo)
                 Case 3
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.CustomerType)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Region)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.LeadType)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Priority)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.Stage)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.AssignedTo)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.CustomerName)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.CustomerType)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.CustomerRegion)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadType)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadPriority)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadStage)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.AssignedTo)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.Customer)
                 Case 4
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.LeadType)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.AssignedTo)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadType)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.AssignedTo)
                 Case 5
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.AssignedTo)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.AssignedTo)
                 Case 6
                 Case 7
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.LeadType)
-                    gp_RemoveRow_SearchCombo(ldt_Search, enuCRMSearchString.AssignedTo)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.LeadType)
+                    gp_RemoveRow_SearchCombo(ldt_Search, eEnqSearchCombo.AssignedTo)
             End Select
 
             cboSearchCombo.DataSource = ldt_Search

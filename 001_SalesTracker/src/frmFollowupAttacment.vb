@@ -229,13 +229,13 @@ Public Class frmFollowupAttacment
         Me.Cursor = Cursors.WaitCursor
         Try
             Select Case lg_Edition
-                Case ENTRY
+                Case enumEdition.Standard
                     txtAttachRemarks.MaxLength = 250
-                Case CLASSICX
+                Case enumEdition.Premium
                     txtAttachRemarks.MaxLength = 500
-                Case CLASSIC2017
+                Case enumEdition.Enterprise
                     txtAttachRemarks.MaxLength = 1000
-                Case CLASSIC_ONE
+                Case enumEdition.Lite
                     txtAttachRemarks.MaxLength = 1000
             End Select
             lblNotesCount.Text = CStr(txtAttachRemarks.Text.Length) & "/" & CStr(txtAttachRemarks.MaxLength)
@@ -252,7 +252,7 @@ Public Class frmFollowupAttacment
     Private Sub wp_SetEdition()
         Try
             Select Case lg_Edition
-                Case CLASSIC_ONE
+                Case enumEdition.Lite
                     lblAttcombo.Visible = False
                     cboAttachmentType.Visible = False
                     btnAddLinkType.Visible = False

@@ -64,13 +64,13 @@ Public Class frmLogin
     ''' </summary>
     Private Sub wp_ShowNext()
         Dim lfrm_Next As Form = Nothing
-        If lg_Edition = App_Edition.Lite AndAlso ClsTerminalServices.IsTerminalServices() Then
+        If lg_Edition = enumEdition.Lite AndAlso ClsTerminalServices.IsTerminalServices() Then
             objFrmThinClient = New frmThinClient : lfrm_Next = objFrmThinClient
-        ElseIf lg_Edition = App_Edition.Lite AndAlso Not sl_ApplicationPath.StartsWith("C:", StringComparison.OrdinalIgnoreCase) Then
+        ElseIf lg_Edition = enumEdition.Lite AndAlso Not sl_ApplicationPath.StartsWith("C:", StringComparison.OrdinalIgnoreCase) Then
             objfrmLiteCError = New frmLiteCError : lfrm_Next = objfrmLiteCError
         ElseIf Val(clsDataStore.Access.GetSingleValue("SELECT MAX(davID) FROM DataVersion") & "") > clg_DataVersion Then
             objfrmInvalidDb = New frmInvalidDb : lfrm_Next = objfrmInvalidDb
-        ElseIf lg_LicenseType = eLicenseType.Free_Trial Or lg_Edition = App_Edition.Lite Then
+        ElseIf lg_LicenseType = eLicenseType.Free_Trial Or lg_Edition = enumEdition.Lite Then
             ObjFrmSplash = New frmSplash : lfrm_Next = ObjFrmSplash
         ElseIf og_License.GetExpiryDays() <= 30 Then
             lfrm_Next = New frmAMCExpired

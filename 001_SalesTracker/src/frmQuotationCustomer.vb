@@ -336,7 +336,7 @@ Public Class frmQuotationCustomer
                             ' Only the My menu in the special edition can limit the list to
                             ' quotation customers. The other menus and editions show all active
                             ' customers.
-                            If wl_ShowCustomer = eShowCustomerFilterR3Toolbar.ComplaintCustomer Then
+                            If wl_ShowCustomer = eSysChild.AllCustomer Then
                                 ls_SQLRevision = " SELECT cus.cusID, cus.cusName, cus.cusContactPerson, Region.usrcName as [Region],cus.cusAddress,cus.cusTelNo, " & _
                                                 " cus.cusMobileNo, " & _
                                                 " cus.cusEmail " & _
@@ -345,7 +345,7 @@ Public Class frmQuotationCustomer
                                                 " LEFT JOIN usrChild AS Region ON cus.cusRegion_usrcID = Region.usrcID " & _
                                                 " WHERE cusIsActive = " & ClsValueParser.BooleanValue(True) & _
                                                 " Order by cus.cusName "
-                            ElseIf wl_ShowCustomer = eShowCustomerFilterR3Toolbar.QuotationCustomer Then
+                            ElseIf wl_ShowCustomer = eSysChild.ContactedCustomer Then
                                 ' DISTINCT is needed because the join to QuotationHeader yields
                                 ' one row per quotation. Without it, a customer with three
                                 ' quotations would appear three times in the grid.
@@ -573,7 +573,7 @@ Public Class frmQuotationCustomer
                     Select Case CallingMenu
 
                         Case CallingMenuList.My
-                            If wl_ShowCustomer = eShowCustomerFilterR3Toolbar.ComplaintCustomer Then
+                            If wl_ShowCustomer = eSysChild.AllCustomer Then
                                 ls_SQL = " SELECT cus.cusID, cus.cusName, cus.cusContactPerson, Region.usrcName as [Region],cus.cusAddress,cus.cusTelNo, " & _
                                      " cus.cusMobileNo, " & _
                                      " cus.cusEmail " & _
@@ -583,7 +583,7 @@ Public Class frmQuotationCustomer
                                      " WHERE cusIsActive = " & ClsValueParser.BooleanValue(True) & _
                                      " "
 
-                            ElseIf wl_ShowCustomer = eShowCustomerFilterR3Toolbar.QuotationCustomer Then
+                            ElseIf wl_ShowCustomer = eSysChild.ContactedCustomer Then
                                 ' Must return the same columns as the wp_fillGrdCustomer query, so
                                 ' that the styling by column index and the lookup of "cusID" in
                                 ' wp_Ok still hold after a search. DISTINCT is needed for the same

@@ -699,11 +699,11 @@ Public Class frmTax
             ' Only the Silver edition hides the active flag. Other editions keep the designer
             ' default.
             Select Case lg_Edition
-                Case E_Level.Professional
-                Case E_Level.Silver
+                Case enumEdition.Professional
+                Case enumEdition.Lite
                     chkIsActive.Visible = False
-                Case E_Level.FreeTrial
-                Case E_Level.Gold
+                Case enumEdition.Basic
+                Case enumEdition.Enterprise
             End Select
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

@@ -1,8 +1,8 @@
 ''' <summary>
-''' The settings file SalesTracker-Setting.db beside the program and the connection strings made
-''' from it. [SqlServer] holds Server, DatabaseName, UserID and Password (encrypted with
-''' ClsEncryptDecrypt); [App] holds Path (the Access database file), BackupPath and DMSPath; [FTP]
-''' holds UserID and Password (encrypted). A missing key reads as "&lt;&lt;Not Defined&gt;&gt;".
+''' The settings file SalesTracker-Setting.db beside the program and the SQL Server connection
+''' strings made from it. [SqlServer] holds Server, DatabaseName, UserID and Password (encrypted
+''' with ClsEncryptDecrypt); [App] holds Path (the Access database file), BackupPath and DMSPath;
+''' [FTP] holds UserID and Password (encrypted). A missing key reads as "&lt;&lt;Not Defined&gt;&gt;".
 ''' </summary>
 Public Module modINI
 
@@ -61,14 +61,10 @@ Public Module modINI
     End Function
 
     ''' <summary>
-    ''' The connection string of the database in use: SQL Server when lg_LicenseType is 3 or
-    ''' lg_Edition is 5 or 7 (the choice clsDataStore.wf_DBProvider makes), else the Access file.
+    ''' The SQL Server connection string of the INI's [SqlServer] settings.
     ''' </summary>
     Public Function wf_connection() As String
-        If lg_LicenseType = 3 Or lg_Edition = 5 Or lg_Edition = 7 Then
-            Return wf_SQLConnection(wf_ReadINI_SQLServer(), wf_ReadINI_SQLDBName(), wf_ReadINI_SQLUserID(), wf_ReadINI_SQLPassword())
-        End If
-        Return "Provider=microsoft.jet.oledb.4.0;data source=" & wf_ReadINI_DBPath() & ";"
+        Return wf_SQLConnection(wf_ReadINI_SQLServer(), wf_ReadINI_SQLDBName(), wf_ReadINI_SQLUserID(), wf_ReadINI_SQLPassword())
     End Function
 
     Public Function wf_Connection_Temp() As String
@@ -76,14 +72,17 @@ Public Module modINI
     End Function
 
     ''' <summary>
-    ''' The server being set up in an open Create Database window, else the one of the INI.
+    ''' The server being set up in an open Create Database window (frmCreateDatabase), else the
+    ''' INI's.
     ''' </summary>
     Public Function wf_SQL_Connection_Temp() As String
-        Dim lo_Form As frmCreateDatabase = Application.OpenForms.OfType(Of frmCreateDatabase)().FirstOrDefault()
-        If lo_Form Is Nothing Then
-            Return wf_SQLConnection(wf_ReadINI_SQLServer(), wf_ReadINI_SQLDBName(), wf_ReadINI_SQLUserID(), wf_ReadINI_SQLPassword())
-        End If
-        Return wf_SQLConnection(lo_Form.txtServer.Text, lo_Form.txtdbname.Text, lo_Form.txtuserid.Text, lo_Form.txtpwd.Text)
+        Dim lo_Form As Form = Application.OpenForms("frmCreateDatabase")
+        If lo_Form Is Nothing Then Return wf_connection()
+        Return wf_SQLConnection(wf_Text(lo_Form, "txtServer"), wf_Text(lo_Form, "txtdbname"), wf_Text(lo_Form, "txtuserid"), wf_Text(lo_Form, "txtpwd"))
+    End Function
+
+    Private Function wf_Text(ByVal Owner As Form, ByVal ControlName As String) As String
+        Return Owner.Controls.Find(ControlName, True)(0).Text
     End Function
 
     Private Function wf_SQLConnection(ByVal Server As String, ByVal DatabaseName As String, ByVal UserID As String, ByVal Password As String) As String

@@ -93,13 +93,16 @@ Public Module modLogin
     End Enum
 
     ''' <summary>
-    ''' Enquiry.enqStatus_syscID values; 0 (Open) has no sysChild row.
+    ''' sysChild ids: the lead statuses (Enquiry.enqStatus_syscID; 0, Open, has no row) and the
+    ''' customer lists an employee may see (Employee.empShowCustomer_syscID).
     ''' </summary>
     Public Enum eSysChild As Long
         Open = 0
         Won = 1
         Lost = 2
         Cancel = 3
+        AllCustomer = 9
+        ContactedCustomer = 10
     End Enum
 
     ''' <summary>

@@ -27,22 +27,22 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
             Using w As XmlWriter = XmlWriter.Create(fileName, New XmlWriterSettings With {.Indent = True})
                 w.WriteStartDocument()
                 w.WriteProcessingInstruction("mso-application", "progid=""Excel.Sheet""")
-                w.WriteStartElement("Workbook", Ss)
+                w.WriteStartElement("", "Workbook", Ss)
                 w.WriteAttributeString("xmlns", "ss", Nothing, Ss)
-                w.WriteStartElement("Styles", Ss)
+                w.WriteStartElement("", "Styles", Ss)
                 WriteStyle(w, "h", "Font", "Bold", "1")
                 WriteStyle(w, "d", "NumberFormat", "Format", "General Date")
                 w.WriteEndElement()
-                w.WriteStartElement("Worksheet", Ss)
-                w.WriteAttributeString("Name", Ss, "Sheet1")
-                w.WriteStartElement("Table", Ss)
-                w.WriteStartElement("Row", Ss)
+                w.WriteStartElement("", "Worksheet", Ss)
+                w.WriteAttributeString("ss", "Name", Ss, "Sheet1")
+                w.WriteStartElement("", "Table", Ss)
+                w.WriteStartElement("", "Row", Ss)
                 For Each col As UltraGridColumn In cols
                     WriteCell(w, col.Header.Caption, "h")
                 Next
                 w.WriteEndElement()
                 For i As Integer = 0 To grid.Rows.Count - 1
-                    w.WriteStartElement("Row", Ss)
+                    w.WriteStartElement("", "Row", Ss)
                     For Each col As UltraGridColumn In cols
                         WriteCell(w, grid.Rows(i).Cells(col.Key).Value, Nothing)
                     Next
@@ -53,19 +53,19 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
         End Sub
 
         Private Shared Sub WriteStyle(ByVal w As XmlWriter, ByVal id As String, ByVal element As String, ByVal attribute As String, ByVal value As String)
-            w.WriteStartElement("Style", Ss)
-            w.WriteAttributeString("ID", Ss, id)
-            w.WriteStartElement(element, Ss)
-            w.WriteAttributeString(attribute, Ss, value)
+            w.WriteStartElement("", "Style", Ss)
+            w.WriteAttributeString("ss", "ID", Ss, id)
+            w.WriteStartElement("", element, Ss)
+            w.WriteAttributeString("ss", attribute, Ss, value)
             w.WriteEndElement()
             w.WriteEndElement()
         End Sub
 
         ''' <summary>One cell: numbers as Number, dates as DateTime, booleans as Boolean, the rest as String; empty for null.</summary>
         Private Shared Sub WriteCell(ByVal w As XmlWriter, ByVal value As Object, ByVal style As String)
-            w.WriteStartElement("Cell", Ss)
+            w.WriteStartElement("", "Cell", Ss)
             If TypeOf value Is Date Then style = "d"
-            If style IsNot Nothing Then w.WriteAttributeString("StyleID", Ss, style)
+            If style IsNot Nothing Then w.WriteAttributeString("ss", "StyleID", Ss, style)
             If value IsNot Nothing AndAlso Not TypeOf value Is DBNull Then
                 Dim kind As String = "String"
                 Dim text As String = Convert.ToString(value, CultureInfo.InvariantCulture)
@@ -78,8 +78,8 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                     Case TypeCode.DateTime
                         kind = "DateTime" : text = CDate(value).ToString("yyyy-MM-ddTHH:mm:ss", CultureInfo.InvariantCulture)
                 End Select
-                w.WriteStartElement("Data", Ss)
-                w.WriteAttributeString("Type", Ss, kind)
+                w.WriteStartElement("", "Data", Ss)
+                w.WriteAttributeString("ss", "Type", Ss, kind)
                 w.WriteString(text)
                 w.WriteEndElement()
             End If

@@ -110,7 +110,8 @@ Namespace Infragistics.Win.UltraWinGrid
     End Enum
 
     ''' <summary>A grid over a DataGridView. Setting DataSource builds the band 0 columns from the
-    ''' data (keeping the settings of columns already known by key) and raises InitializeLayout.</summary>
+    ''' data (keeping the settings of columns already known by key) and, when there is data, raises
+    ''' InitializeLayout.</summary>
     Public Class UltraGrid
         Inherits Panel
         Implements ISupportInitialize
@@ -176,7 +177,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             band.Columns.Reload(cols)
             mView.DataSource = Items
-            RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs)
+            If Items IsNot Nothing Then RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -203,7 +204,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property CellHottrackInvalidationStyle As CellHottrackInvalidationStyle
         Public Property MaxColScrollRegions As Integer
         Public Property MaxRowScrollRegions As Integer
-        Public Property ScrollBarLook As Object
+        Public Property ScrollBarLook As Infragistics.Win.UltraWinScrollBar.ScrollBarLook
         Public Property ScrollBounds As ScrollBounds
         Public Property ScrollStyle As ScrollStyle
         Public Property ViewStyleBand As ViewStyleBand

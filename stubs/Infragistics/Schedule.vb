@@ -193,7 +193,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property MonthHeaderAppearance As New Appearance
         Public Property SelectedDayAppearance As New Appearance
         Public Property WeekAppearance As New Appearance
-        Public Property ScrollBarLook As Object
+        Public Property ScrollBarLook As Infragistics.Win.UltraWinScrollBar.ScrollBarLook
         Public Property ViewStyle As ViewStyle
 
         Public Sub New()

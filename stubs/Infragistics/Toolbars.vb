@@ -237,6 +237,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public UseFlatMode As DefaultableBoolean
 
         Public Event ToolClick As ToolClickEventHandler
+        Private ReadOnly mRenderer As New MenuRenderer(Me)
 
         Public Sub New()
         End Sub
@@ -258,6 +259,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 Dim strip As ToolStrip = If(tb.IsMainMenuBar, New MenuStrip, New ToolStrip)
                 strip.Text = tb.Text
                 strip.GripStyle = ToolStripGripStyle.Hidden
+                strip.Renderer = mRenderer
                 strip.Padding = New Padding(2, ToolbarSettings.PaddingTop, 2, ToolbarSettings.PaddingBottom)
                 If Appearance IsNot Nothing Then Appearance.ApplyTo(strip)
                 Dim right As Boolean = False
@@ -296,6 +298,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                         mi.DropDownItems.Add(MakeItem(child, True, depth + 1))
                     Next
                     If MenuSettings.Appearance IsNot Nothing AndAlso Not MenuSettings.Appearance.BackColor.IsEmpty Then mi.DropDown.BackColor = MenuSettings.Appearance.BackColor
+                    mi.DropDown.Renderer = mRenderer
                 Else
                     AddHandler mi.Click, Sub(sender As Object, e As EventArgs) RaiseEvent ToolClick(Me, New ToolClickEventArgs(root))
                 End If
@@ -311,6 +314,39 @@ Namespace Infragistics.Win.UltraWinToolbars
             root.SharedProps.Attach(item, onMenu)
             Return item
         End Function
+
+        ''' <summary>Paints the bar in its own back colour, hot-tracked items in the HotTrackAppearance
+        ''' colour and disabled items' text grey.</summary>
+        Private Class MenuRenderer
+            Inherits ToolStripProfessionalRenderer
+            Private ReadOnly mOwner As UltraToolbarsManager
+            Public Sub New(ByVal owner As UltraToolbarsManager)
+                mOwner = owner
+            End Sub
+            Protected Overrides Sub OnRenderToolStripBackground(ByVal e As ToolStripRenderEventArgs)
+                Using b As New SolidBrush(e.ToolStrip.BackColor)
+                    e.Graphics.FillRectangle(b, e.AffectedBounds)
+                End Using
+            End Sub
+            Protected Overrides Sub OnRenderMenuItemBackground(ByVal e As ToolStripItemRenderEventArgs)
+                Dim hot As Appearance = If(e.Item.IsOnDropDown, mOwner.MenuSettings.HotTrackAppearance, mOwner.ToolbarSettings.HotTrackAppearance)
+                If (e.Item.Selected OrElse e.Item.Pressed) AndAlso e.Item.Enabled AndAlso hot IsNot Nothing AndAlso Not hot.BackColor.IsEmpty Then
+                    Using b As New SolidBrush(hot.BackColor)
+                        e.Graphics.FillRectangle(b, New Rectangle(Point.Empty, e.Item.Size))
+                    End Using
+                ElseIf e.Item.Selected OrElse e.Item.Pressed Then
+                    MyBase.OnRenderMenuItemBackground(e)
+                Else
+                    Using b As New SolidBrush(e.Item.BackColor)
+                        e.Graphics.FillRectangle(b, New Rectangle(Point.Empty, e.Item.Size))
+                    End Using
+                End If
+            End Sub
+            Protected Overrides Sub OnRenderItemText(ByVal e As ToolStripItemTextRenderEventArgs)
+                If Not e.Item.Enabled Then e.TextColor = SystemColors.GrayText
+                MyBase.OnRenderItemText(e)
+            End Sub
+        End Class
     End Class
 
 End Namespace

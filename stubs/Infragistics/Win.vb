@@ -258,6 +258,14 @@ Namespace Infragistics.Win
         ''' <summary>Sets the colours and font that are set here on a control.</summary>
         Public Sub ApplyTo(ByVal ctl As Control)
             If ctl Is Nothing Then Return
+            Dim ts As ToolStrip = TryCast(ctl, ToolStrip)
+            If ts IsNot Nothing Then ' Mono's ToolStrip hides the Control colour and font properties with its own
+                If Not mBackColor.IsEmpty Then ts.BackColor = mBackColor
+                If Not mForeColor.IsEmpty Then ts.ForeColor = mForeColor
+                Dim tf As Font = FontData.ToFont(ts.Font)
+                If tf IsNot Nothing Then ts.Font = tf
+                Return
+            End If
             If Not mBackColor.IsEmpty Then
                 Try
                     ctl.BackColor = mBackColor

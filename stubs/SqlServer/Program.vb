@@ -40,9 +40,10 @@ Module Program
     End Function
 
     Public Function OpenDb(ByVal file As String) As SqliteConnection
-        Dim c As New SqliteConnection("Data Source=" & file)
+        ' Mono.Data.Sqlite sets the journal mode on every open (Delete unless told), so WAL is named here.
+        Dim c As New SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
         c.Open()
-        Using cmd As New SqliteCommand("PRAGMA journal_mode = WAL; PRAGMA busy_timeout = 10000", c)
+        Using cmd As New SqliteCommand("PRAGMA busy_timeout = 10000", c)
             cmd.ExecuteNonQuery()
         End Using
         Return c

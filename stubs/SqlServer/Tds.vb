@@ -96,6 +96,8 @@ Public Class Session
             Loop
         Catch ex As IOException
         Catch ex As ObjectDisposedException
+        Catch ex As Exception
+            Console.Error.WriteLine(ex)
         Finally
             EndTransaction("ROLLBACK")
             For Each c In Conns.Values : c.Dispose() : Next
@@ -163,7 +165,8 @@ Public Class Session
         PacketSize = Math.Max(512, Math.Min(32767, BitConverter.ToInt32(m, 8)))
         Try
             Conn = GetConn(dbName)
-        Catch ex As SqlError
+        Catch ex As Exception
+            If Not TypeOf ex Is SqlError Then Console.Error.WriteLine(ex)
             o.Err(New SqlError(4060, "Cannot open database """ & dbName & """ requested by the login. The login failed.", 11))
             o.Err(New SqlError(18456, "Login failed for user '" & user & "'.", 14))
             o.Done(2, 0, 0)
@@ -287,9 +290,7 @@ Public Class Session
             Case "backup"
                 Dim target As String = s.Arg2.Replace("\", "/")
                 If IO.File.Exists(target) Then IO.File.Delete(target)
-                Using c As SqliteConnection = OpenDb(DbFile(s.Arg))
-                    NonQuery(c, "VACUUM INTO @p0", target)
-                End Using
+                NonQuery(GetConn(s.Arg), "VACUUM INTO @p0", target)
             Case "truncate"
                 NonQuery(Conn, s.Sql)
                 If Scalar("SELECT count(*) FROM sqlite_master WHERE name = 'sqlite_sequence'") > 0 Then
@@ -372,7 +373,12 @@ Public Class Session
     Private Sub Query(ByVal sql As String, ByVal o As TdsOut, ByVal more As Integer)
         Dim names As New List(Of String), decls As New List(Of String), rows As New List(Of Object())
         Using cmd As New SqliteCommand(sql, Conn), r = cmd.ExecuteReader()
-            For i = 0 To r.FieldCount - 1 : names.Add(r.GetName(i)) : decls.Add(r.GetDataTypeName(i)) : Next
+            For i = 0 To r.FieldCount - 1
+                Dim name As String = r.GetName(i), decl As String = r.GetDataTypeName(i)
+                ' SQL Server leaves an expression without an alias unnamed.
+                If decl = "" AndAlso (name.Contains("(") OrElse name.Contains("||") OrElse name.StartsWith("'") OrElse IsNumeric(name)) Then name = ""
+                names.Add(name) : decls.Add(decl)
+            Next
             While r.Read()
                 Dim v(r.FieldCount - 1) As Object
                 For i = 0 To v.Length - 1

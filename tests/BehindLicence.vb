@@ -1,0 +1,69 @@
+Imports System.Runtime.Serialization
+
+''' <summary>
+''' Starts the program behind the licence check: the SQL Server stand-in, the database made by the
+''' program's own Create Database screen, and og_License in the state a loaded licence leaves (made
+''' without its constructor, its Db* settings from the INI and LoadValues run, so an empty
+''' LicensedTo reads as a free trial). Message boxes are closed as they open and their texts kept
+''' in Messages. Used as a class fixture; each test then logs in through frmLogin.
+''' </summary>
+Public Class BehindLicence
+    Implements IDisposable
+
+    Public ReadOnly Host As New SqlServerHost()
+    Public Shared ReadOnly Messages As New List(Of String)
+    Private ReadOnly wo_Timer As New Timer With {.Interval = 100}
+
+    Public Sub New()
+        AddHandler wo_Timer.Tick, AddressOf wp_CloseMessages
+        wo_Timer.Start()
+        SalesTracker.lg_Edition = SalesTracker.enumEdition.Enterprise
+        Dim lo_Create As New SalesTracker.frmCreateDatabase
+        lo_Create.Show()
+        lo_Create.txtServer.Text = Host.Server
+        lo_Create.txtdbname.Text = Host.Database
+        lo_Create.txtuserid.Text = "sa"
+        lo_Create.txtpwd.Text = "sa"
+        lo_Create.btnVerify.PerformClick()
+        lo_Create.btnCreateDatabase.PerformClick()
+        lo_Create.Dispose()
+        Dim lo_License As PririLio.License = CType(FormatterServices.GetUninitializedObject(GetType(PririLio.License)), PririLio.License)
+        lo_License.Dbtype = PririLio.License.edbtype.Sql
+        lo_License.DbServer = SalesTracker.wf_ReadINI_SQLServer()
+        lo_License.Dbname = SalesTracker.wf_ReadINI_SQLDBName()
+        lo_License.Dblogin = SalesTracker.wf_ReadINI_SQLUserID()
+        lo_License.Dbpassword = SalesTracker.wf_ReadINI_SQLPassword()
+        lo_License.LoadValues()
+        SalesTracker.og_License = lo_License
+        If lo_License.LicenseType = "" Then SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
+    End Sub
+
+    ''' <summary>frmLogin filled and its Ok clicked, as the user would.</summary>
+    Public Function Login(ByVal LoginID As String, ByVal Password As String) As SalesTracker.frmLogin
+        Messages.Clear()
+        Dim lo_Login As New SalesTracker.frmLogin
+        lo_Login.Show()
+        lo_Login.txtLoginID.Text = LoginID
+        lo_Login.txtPassword.Text = Password
+        lo_Login.btnOk.PerformClick()
+        Return lo_Login
+    End Function
+
+    Private Sub wp_CloseMessages(ByVal sender As Object, ByVal e As EventArgs)
+        For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If lo_Form.GetType().Name = "MessageBoxForm" Then
+                Dim lo_Field = lo_Form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(If(lo_Field Is Nothing, lo_Form.Text, CStr(lo_Field.GetValue(lo_Form))))
+                lo_Form.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        wo_Timer.Dispose()
+        For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            lo_Form.Dispose()
+        Next
+        Host.Dispose()
+    End Sub
+End Class
