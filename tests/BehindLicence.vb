@@ -5,7 +5,7 @@ Imports System.Runtime.Serialization
 ''' program's own Create Database screen, and og_License in the state a loaded licence leaves (made
 ''' without its constructor, its Db* settings from the INI and LoadValues run, so an empty
 ''' LicensedTo reads as a free trial). Message boxes are closed as they open and their texts kept
-''' in Messages. Used as a class fixture; each test then logs in through frmLogin.
+''' in Messages. Shared by the "Program" test collection; each test then logs in through frmLogin.
 ''' </summary>
 Public Class BehindLicence
     Implements IDisposable
@@ -27,19 +27,30 @@ Public Class BehindLicence
         lo_Create.btnVerify.PerformClick()
         lo_Create.btnCreateDatabase.PerformClick()
         lo_Create.Dispose()
+        ' Create Database ends with Application.Exit, whose quit messages would end the next modal
+        ' loops at once: empty message boxes take them until one is really shown.
+        For li_Try As Integer = 1 To 10
+            Dim li_Count As Integer = Messages.Count
+            MessageBox.Show("")
+            If Messages.Count > li_Count Then Exit For
+        Next
         Dim lo_License As PririLio.License = CType(FormatterServices.GetUninitializedObject(GetType(PririLio.License)), PririLio.License)
         lo_License.Dbtype = PririLio.License.edbtype.Sql
         lo_License.DbServer = SalesTracker.wf_ReadINI_SQLServer()
         lo_License.Dbname = SalesTracker.wf_ReadINI_SQLDBName()
         lo_License.Dblogin = SalesTracker.wf_ReadINI_SQLUserID()
         lo_License.Dbpassword = SalesTracker.wf_ReadINI_SQLPassword()
-        lo_License.LoadValues()
+        Try
+            lo_License.LoadValues()
+        Catch ex As Exception
+            Throw New InvalidOperationException(String.Join("|", Messages), ex)
+        End Try
         SalesTracker.og_License = lo_License
         If lo_License.LicenseType = "" Then SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
     End Sub
 
     ''' <summary>frmLogin filled and its Ok clicked, as the user would.</summary>
-    Public Function Login(ByVal LoginID As String, ByVal Password As String) As SalesTracker.frmLogin
+    Friend Function Login(ByVal LoginID As String, ByVal Password As String) As SalesTracker.frmLogin
         Messages.Clear()
         Dim lo_Login As New SalesTracker.frmLogin
         lo_Login.Show()
@@ -49,12 +60,18 @@ Public Class BehindLicence
         Return lo_Login
     End Function
 
+    ''' <summary>I Agree on the terms screen, on a database that has had its first-run wizard.</summary>
+    Friend Sub AgreeToTerms()
+        SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = " & SalesTracker.eSystemSettingsChild.Show_Wizard)
+        SalesTracker.ObjFrmSplash.btnIAgreeNew.PerformClick()
+    End Sub
+
     Private Sub wp_CloseMessages(ByVal sender As Object, ByVal e As EventArgs)
         For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If lo_Form.GetType().Name = "MessageBoxForm" Then
                 Dim lo_Field = lo_Form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(If(lo_Field Is Nothing, lo_Form.Text, CStr(lo_Field.GetValue(lo_Form))))
-                lo_Form.Close()
+                lo_Form.DialogResult = DialogResult.OK
             End If
         Next
     End Sub
@@ -66,4 +83,10 @@ Public Class BehindLicence
         Next
         Host.Dispose()
     End Sub
+End Class
+
+''' <summary>One program, one database, for every test that runs behind the licence check.</summary>
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of BehindLicence)
 End Class

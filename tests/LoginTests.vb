@@ -1,6 +1,6 @@
 ''' <summary>The start chain behind the licence check: frmLogin and what it hands on to.</summary>
+<Collection("Program")>
 Public Class LoginTests
-    Implements IClassFixture(Of BehindLicence)
 
     Private ReadOnly wo_App As BehindLicence
 
@@ -14,7 +14,7 @@ Public Class LoginTests
         Assert.Equal(1L, SalesTracker.gl_EmpID)
         Assert.Equal(SalesTracker.gs_SessionID, CStr(SalesTracker.clsDataStore.Access.GetSingleValue("SELECT usrSessionID FROM Employee WHERE empID = 1")))
         Assert.True(SalesTracker.ObjFrmSplash.Visible)
-        SalesTracker.ObjFrmSplash.btnIAgreeNew.PerformClick()
+        wo_App.AgreeToTerms()
         Assert.True(SalesTracker.ow_Main.Visible)
     End Sub
 

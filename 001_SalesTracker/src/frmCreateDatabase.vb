@@ -33,7 +33,9 @@ Partial Public Class frmCreateDatabase
 
     Private Sub frmCreateDatabase_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
-            ' Closing this window always ends the whole application.
+            ' Closing this window always ends the whole application. Application.Exit closes
+            ' this window again, so the handler is let go first.
+            RemoveHandler Me.Closing, AddressOf frmCreateDatabase_closing
             Application.Exit()
             ObjectForm.ObjFrmCreateDatabase = Nothing
         Catch ex As Exception

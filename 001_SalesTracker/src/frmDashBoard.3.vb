@@ -1,5 +1,3 @@
-Imports SalesTracker.clsDataStore
-
 Partial Public Class frmDashBoard
     Inherits System.Windows.Forms.Form
 

@@ -274,7 +274,7 @@ Partial Public Class frmEnquiryHistory
             Else
                 Select Case lg_Edition
                     Case EnumEdition.Professional
-                        frmObj.ReportName = If(lg_LicenseType = EnumErpSystem.SQL, "ST_Pro_Won_Lead_SQL.rpt", "ST_Pro_Won_Lead_Access.rpt")
+                        frmObj.ReportName = If(lg_LicenseType = eLicenseType.Online, "ST_Pro_Won_Lead_SQL.rpt", "ST_Pro_Won_Lead_Access.rpt")
                     Case EnumEdition.Premium
                         frmObj.ReportName = "ST_Pre_Won_Lead_SQL.rpt"
                     Case EnumEdition.Enterprise

@@ -295,13 +295,14 @@ Partial Public Class frmMain
     Private Sub tsmReAssignEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
 
-            If IsNothing(ObjFrmReAssignEnquiry) Then
-                ObjFrmReAssignEnquiry = New frmReAssignEnquiry
-                ObjFrmReAssignEnquiry.MdiParent = Me
-                ObjFrmReAssignEnquiry.Show()
+            If IsNothing(go_frmReAssign_My) Then
+                go_frmReAssign_My = New frmReAssignEnquiry
+                go_frmReAssign_My.CallingFrm = "My"
+                go_frmReAssign_My.MdiParent = Me
+                go_frmReAssign_My.Show()
             Else
-                ObjFrmReAssignEnquiry.Focus()
-                ObjFrmReAssignEnquiry.WindowState = FormWindowState.Maximized
+                go_frmReAssign_My.Focus()
+                go_frmReAssign_My.WindowState = FormWindowState.Maximized
 
             End If
 

@@ -241,6 +241,7 @@ Partial Public Class frmMain
                 ' still holds the form, and the next click takes the maximise branch instead of
                 ' creating a new one.
                 ObjectForm.ObjFrmNewEnquiry_My = New frmNewEnquiry
+                ObjectForm.ObjFrmNewEnquiry_My.CallingFrm = "My"
                 ObjectForm.ObjFrmNewEnquiry_My.MdiParent = Me
                 ObjectForm.ObjFrmNewEnquiry_My.Show()
             Else
@@ -255,7 +256,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tsmOrg_Followup_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+        wp_ShowChild(ObjFrmFollowUp_Org, Sub(f) f.CallingFrm = "Organization")
     End Sub
 
     ''' <summary>

@@ -37,7 +37,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub tsmOrg_ControlPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+        wp_ShowChild(ObjFrmCpNew)
     End Sub
     Private Sub tsmOrg_CreateDatabase_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -173,13 +173,14 @@ Partial Public Class frmMain
     End Sub
     Private Sub tsmOrg_Upload_Enquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjectForm.ObjFrmUploadEnquiry) Then
-                ObjectForm.ObjFrmUploadEnquiry = New frmUploadEnquiry
-                ObjectForm.ObjFrmUploadEnquiry.MdiParent() = Me
-                ObjectForm.ObjFrmUploadEnquiry.Show()
+            If IsNothing(ObjectForm.ObjFrmUploadEnquiry_Org) Then
+                ObjectForm.ObjFrmUploadEnquiry_Org = New frmUploadEnquiry
+                ObjectForm.ObjFrmUploadEnquiry_Org.CallingFrm = "Organization"
+                ObjectForm.ObjFrmUploadEnquiry_Org.MdiParent() = Me
+                ObjectForm.ObjFrmUploadEnquiry_Org.Show()
             Else
-                ObjectForm.ObjFrmUploadEnquiry.Focus()
-                ObjectForm.ObjFrmUploadEnquiry.WindowState = FormWindowState.Maximized
+                ObjectForm.ObjFrmUploadEnquiry_Org.Focus()
+                ObjectForm.ObjFrmUploadEnquiry_Org.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -228,10 +229,10 @@ Partial Public Class frmMain
 
 #Region "My Personal"
     Private Sub tsmMy_Followup_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+        wp_ShowChild(ObjFrmFollowUp_My, Sub(f) f.CallingFrm = "My")
     End Sub
     Private Sub tsmMy_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+        wp_ShowChild(objfrmMyMIS_My, Sub(f) f.CallingFrm = "My")
     End Sub
     Private Sub tsmMy_Dashboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
@@ -266,13 +267,12 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
-                ' The same form is opened with 35 from the organization SMS menu. Only the handler
-                ' that creates the instance sets LoadSMS, and the reuse branch leaves it as it
-                ' was. So whichever menu opens the form first fixes the value until the field is
-                ' Nothing again.
+                ' The same form is opened with 35 from the organization SMS menu. Each click sets
+                ' the mode of the menu used, on reuse too.
                 ObjectForm.ObjFrmSendSms.LoadSMS = 43
                 ObjectForm.ObjFrmSendSms.Show()
             Else
+                ObjectForm.ObjFrmSendSms.LoadSMS = 43
                 ObjectForm.ObjFrmSendSms.Focus()
                 ' The SMS and e-mail screens are restored to Normal on reuse, where most other
                 ' screens are maximized.
@@ -287,12 +287,12 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' The organization e-mail menu opens this same form with 36. LoadMail is set only
-                ' when the instance is created, so a later click from the other menu keeps the
-                ' first value.
+                ' The organization e-mail menu opens this same form with 36. Each click sets the
+                ' mode of the menu used, on reuse too.
                 ObjectForm.ObjFrmSendMail.LoadMail = 44
                 ObjectForm.ObjFrmSendMail.Show()
             Else
+                ObjectForm.ObjFrmSendMail.LoadMail = 44
                 ObjectForm.ObjFrmSendMail.Focus()
                 ObjectForm.ObjFrmSendMail.WindowState = FormWindowState.Normal
             End If
@@ -315,6 +315,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub tsmTM_TeamMIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        wp_ShowChild(objfrmMyMIS_Team, Sub(f) f.CallingFrm = "Team")
     End Sub
     Private Sub tsmOrg_CurrentDatabaseVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
@@ -329,6 +330,7 @@ Partial Public Class frmMain
         Try
             If IsNothing(ObjectForm.ObjFrmReports) Then
                 ObjectForm.ObjFrmReports = New frmReports
+                ObjectForm.ObjFrmReports.CallingFrm = "Organization"
                 ObjectForm.ObjFrmReports.MdiParent = Me
                 ObjectForm.ObjFrmReports.Show()
             Else
@@ -340,6 +342,7 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub tsmOrg_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        wp_ShowChild(objfrmMyMIS_Org, Sub(f) f.CallingFrm = "Organization")
     End Sub
     ''' <summary>
     ''' Migrations run one step at a time. Only data version 4 may move to 5, and versions 1 to 3
@@ -380,12 +383,11 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
-                ' This shares ObjFrmSendSms with the personal SMS menu, which passes 43. If that
-                ' menu already created the form, this click only focuses it and 35 is never
-                ' applied.
+                ' This shares ObjFrmSendSms with the personal SMS menu, which passes 43.
                 ObjectForm.ObjFrmSendSms.LoadSMS = 35
                 ObjectForm.ObjFrmSendSms.Show()
             Else
+                ObjectForm.ObjFrmSendSms.LoadSMS = 35
                 ObjectForm.ObjFrmSendSms.Focus()
                 ObjectForm.ObjFrmSendSms.WindowState = FormWindowState.Normal
             End If
@@ -398,11 +400,11 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' This shares ObjFrmSendMail with the personal e-mail menu, which passes 44. The
-                ' value is applied only on creation.
+                ' This shares ObjFrmSendMail with the personal e-mail menu, which passes 44.
                 ObjectForm.ObjFrmSendMail.LoadMail = 36
                 ObjectForm.ObjFrmSendMail.Show()
             Else
+                ObjectForm.ObjFrmSendMail.LoadMail = 36
                 ObjectForm.ObjFrmSendMail.Focus()
                 ObjectForm.ObjFrmSendMail.WindowState = FormWindowState.Normal
             End If
@@ -411,10 +413,13 @@ Partial Public Class frmMain
         End Try
     End Sub
     Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        wp_ShowChild(objfrmMonthlyReport_My, Sub(f) f.CallingFrm = "My")
     End Sub
     Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        wp_ShowChild(objfrmMonthlyReport_Team, Sub(f) f.CallingFrm = "Team")
     End Sub
     Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        wp_ShowChild(objfrmMonthlyReport_Org, Sub(f) f.CallingFrm = "Organization")
     End Sub
 #End Region
 

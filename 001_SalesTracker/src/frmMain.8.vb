@@ -61,12 +61,14 @@ Partial Public Class frmMain
 
     Private Sub tsmMyReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
+            wp_ShowChild(ObjFrmReport_My, Sub(f) f.CallingFrm = "My")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
 
     Private Sub tsmiQuotation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        wp_ShowChild(ObjfrmMy_Quotation, Sub(f) f.CallingMenu = frmQuotation.CallingMenuList.My)
     End Sub
 
 

@@ -36,12 +36,7 @@ Partial Public Class frmReports
     Private Sub wp_CheckRightsOnLoad()
         Try
             If gl_ProfileID = -1 Then Exit Sub
-            Dim lb_Export As Boolean
-            If CallingFrm = "My" Then
-                Call wf_CheckModuleRights(26, lb_Export)
-            Else
-                Call wf_CheckModuleRights(25, lb_Export)
-            End If
+            Dim lb_Export As Boolean = gf_GetModuleRights(If(CallingFrm = "My", 26, 25)).canExportExcel
             tsbExportToExcel.Enabled = lb_Export
             btnExportToExcel.Enabled = lb_Export
         Catch ex As Exception

@@ -130,7 +130,7 @@ Partial Public Class frmWizard
             ' Evaluation licences skip the user-limit check, so any number of employees can be
             ' entered.
             Select Case lg_LicenseType
-                Case TLicenseType.Evaluation
+                Case eLicenseType.Free_Trial
                 Case Else
                     ' Every line of the box counts as one new employee, including blank lines, so
                     ' the total is the active employees already stored plus the line count.
@@ -236,17 +236,17 @@ Partial Public Class frmWizard
         Try
             'Proceed to the Previous page
             Select Case lg_Edition
-                Case TEdition.Lite
+                Case enumEdition.Lite
                     wp_Previous_Lite()
-                Case TEdition.Basic
+                Case enumEdition.Basic
                     wp_Previous_Basic()
-                Case TEdition.Standard
+                Case enumEdition.Standard
                     wp_Previous_Standard()
-                Case TEdition.Professional
+                Case enumEdition.Professional
                     wp_Previous_Professional()
-                Case TEdition.Enterprise
+                Case enumEdition.Enterprise
                     wp_Previous_Enterprise()
-                Case TEdition.Premium
+                Case enumEdition.Premium
                     wp_Previous_Premium()
             End Select
         Catch ex As Exception
@@ -331,17 +331,17 @@ Partial Public Class frmWizard
             ' Each edition has its own page sequence. Editions not listed here leave the current
             ' page unchanged.
             Select Case lg_Edition
-                Case TEdition.Lite
+                Case enumEdition.Lite
                     wp_Next_Lite()
-                Case TEdition.Basic
+                Case enumEdition.Basic
                     wp_Next_Basic()
-                Case TEdition.Standard
+                Case enumEdition.Standard
                     wp_Next_Standard()
-                Case TEdition.Professional
+                Case enumEdition.Professional
                     wp_Next_Professional()
-                Case TEdition.Enterprise
+                Case enumEdition.Enterprise
                     wp_Next_Enterprise()
-                Case TEdition.Premium
+                Case enumEdition.Premium
                     wp_Next_Premium()
             End Select
         Catch ex As Exception
@@ -442,7 +442,7 @@ Partial Public Class frmWizard
         Me.Cursor = Cursors.WaitCursor
         Try
             Select Case lg_Edition
-                Case TEdition.Lite
+                Case enumEdition.Lite
                     'All controls set
             End Select
         Catch ex As Exception

@@ -273,6 +273,8 @@ Namespace Infragistics.Win.UltraWinDock
             For Each a As UnpinnedTabArea In New UnpinnedTabArea() {Find(Of UnpinnedTabArea)(DockStyle.Left), Find(Of UnpinnedTabArea)(DockStyle.Right)}
                 If a IsNot Nothing Then a.Width = If(a.Controls.Count > 0, 22, 0)
             Next
+            Dim fill As WindowDockingArea = Find(Of WindowDockingArea)(DockStyle.Fill)
+            If fill IsNot Nothing Then fill.BringToFront() ' docked last, so it fills what the edge areas leave
             HostControl.ResumeLayout()
         End Sub
 

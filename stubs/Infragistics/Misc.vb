@@ -273,6 +273,9 @@ Namespace Infragistics.Win.Misc
             MyBase.OnPaint(e)
             Dim img As Image = If(mExpanded, ExpansionIndicatorExpanded, ExpansionIndicatorCollapsed)
             Dim sz As Integer = Font.Height
+            Using b As New SolidBrush(BackColor)
+                e.Graphics.FillRectangle(b, Width - sz - 8, 0, sz + 4, sz + 2)
+            End Using
             If img IsNot Nothing Then
                 e.Graphics.DrawImage(img, New Rectangle(Width - sz - 6, 1, sz, sz))
             Else

@@ -274,7 +274,7 @@ Namespace Infragistics.Win.UltraWinToolbars
                 If area IsNot Nothing Then
                     strip.Dock = DockStyle.Top
                     area.Controls.Add(strip)
-                    area.Height = strip.GetPreferredSize(Size.Empty).Height
+                    area.AutoSize = True : area.AutoSizeMode = AutoSizeMode.GrowAndShrink
                     area.SendToBack()
                 Else
                     DockWithinContainer.Controls.Add(strip)
@@ -341,6 +341,9 @@ Namespace Infragistics.Win.UltraWinToolbars
                         e.Graphics.FillRectangle(b, New Rectangle(Point.Empty, e.Item.Size))
                     End Using
                 End If
+            End Sub
+            Protected Overrides Sub OnRenderToolStripBorder(ByVal e As ToolStripRenderEventArgs)
+                If TypeOf e.ToolStrip Is ToolStripDropDown Then e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, e.ToolStrip.Width - 1, e.ToolStrip.Height - 1)
             End Sub
             Protected Overrides Sub OnRenderItemText(ByVal e As ToolStripItemTextRenderEventArgs)
                 If Not e.Item.Enabled Then e.TextColor = SystemColors.GrayText

@@ -2,6 +2,7 @@
 ' System.Data.SqlClient sends (PRELOGIN, LOGIN7, SQL batches, transaction-manager requests, attention),
 ' answered from a SQLite file per database.
 Imports System.IO
+Imports System.Linq
 Imports System.Net.Sockets
 Imports System.Text
 Imports System.Text.RegularExpressions
@@ -21,6 +22,7 @@ End Class
 ''' <summary>The tokens of one reply.</summary>
 Public Class TdsOut
     Public ReadOnly M As New MemoryStream
+    Public DoneToken As Byte = &HFD ' DONE; DONEINPROC (&HFF) for the statements of an RPC, DONEPROC (&HFE) to end it
     Public Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34} ' SQL_Latin1_General_CP1_CI_AS
 
     Public Sub B(ByVal ParamArray v As Byte())
@@ -39,7 +41,7 @@ Public Class TdsOut
         B(CByte(s.Length)) : B(Encoding.Unicode.GetBytes(s))
     End Sub
     Public Sub Done(ByVal status As Integer, ByVal curCmd As Integer, ByVal count As Long)
-        B(&HFD) : U16(status) : U16(curCmd) : I64(count)
+        B(DoneToken) : U16(status) : U16(curCmd) : I64(count)
     End Sub
     Public Sub EnvStr(ByVal type As Byte, ByVal nv As String, ByVal ov As String)
         B(&HE3) : U16(3 + 2 * (nv.Length + ov.Length)) : B(type) : BVar(nv) : BVar(ov)
@@ -67,6 +69,7 @@ Public Class Session
     Private ReadOnly TranConns As New List(Of SqliteConnection)
     Private TranId As Long
     Private Identity As String = "NULL"
+    Private Args As List(Of KeyValuePair(Of String, Object))
 
     Public Sub New(ByVal c As TcpClient)
         Client = c : Net = c.GetStream()
@@ -87,10 +90,11 @@ Public Class Session
                     Case &H1
                         Dim h As Integer = BitConverter.ToInt32(msg, 0)
                         Batch(Encoding.Unicode.GetString(msg, h, msg.Length - h), o)
+                    Case &H3 : Rpc(msg, o)
                     Case &HE : TranRequest(msg, o)
                     Case &H6 : o.Done(&H20, 0, 0) ' attention: the request has already been answered
                     Case Else
-                        o.Err(New SqlError(50000, "This stand-in takes SQL batches only.")) : o.Done(2, 0, 0)
+                        o.Err(New SqlError(50000, "This stand-in takes SQL batches and sp_executesql only.")) : o.Done(2, 0, 0)
                 End Select
                 Send(o)
             Loop
@@ -231,19 +235,63 @@ Public Class Session
         End Try
     End Sub
 
-    Private Sub Batch(ByVal sql As String, ByVal o As TdsOut)
+    ''' <summary>Runs each statement of the text; False after an error, which ends the batch as in SQL Server's compile errors.</summary>
+    Private Function Batch(ByVal sql As String, ByVal o As TdsOut, Optional ByVal inProc As Boolean = False) As Boolean
         Dim parts = Translator.Split(sql)
-        If parts.Count = 0 Then o.Done(0, 0, 0) : Return
+        If parts.Count = 0 AndAlso Not inProc Then o.Done(0, 0, 0)
         For i = 0 To parts.Count - 1
-            Dim more As Integer = If(i < parts.Count - 1, 1, 0)
+            Dim more As Integer = If(inProc OrElse i < parts.Count - 1, 1, 0)
             Try
                 Execute(Translate(parts(i), Identity), o, more)
             Catch ex As Exception
-                o.Err(ToSqlError(ex)) : o.Done(2, 0, 0)
-                Return
+                o.Err(ToSqlError(ex)) : o.Done(2 Or If(inProc, 1, 0), 0, 0)
+                Return False
             End Try
         Next
+        Return True
+    End Function
+
+    ''' <summary>sp_executesql, which SqlClient sends for a command with parameters: the statement runs with the values bound by name.</summary>
+    Private Sub Rpc(ByVal m As Byte(), ByVal o As TdsOut)
+        Dim r As New TdsIn(m, BitConverter.ToInt32(m, 0))
+        Dim nameLen As Integer = r.U16()
+        Dim name As String = If(nameLen = &HFFFF, "#" & r.U16(), r.Str(nameLen))
+        r.U16()
+        Dim vals As New List(Of KeyValuePair(Of String, Object))
+        While r.Pos < m.Length AndAlso m(r.Pos) <> &H80 AndAlso m(r.Pos) <> &HFF
+            Dim pname As String = r.Str(r.B())
+            r.B()
+            vals.Add(New KeyValuePair(Of String, Object)(pname, r.Value()))
+        End While
+        If (name <> "#10" AndAlso Not name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase)) OrElse vals.Count = 0 Then
+            o.Err(New SqlError(2812, "Could not find stored procedure '" & name & "'.")) : o.Done(2, 0, 0)
+            Return
+        End If
+        Args = vals.Skip(2).ToList()
+        o.DoneToken = &HFF
+        Dim ok As Boolean = Batch(CStr(vals(0).Value), o, True)
+        o.DoneToken = &HFE
+        Args = Nothing
+        o.B(&H79) : o.I32(0)
+        o.Done(If(ok, 0, 2), 0, 0)
     End Sub
+
+    ''' <summary>A command for the program's own statement, with the sp_executesql values it names.</summary>
+    Private Function UserCmd(ByVal sql As String) As SqliteCommand
+        Dim cmd As New SqliteCommand(sql, Conn)
+        If Args IsNot Nothing Then
+            For Each a In Args
+                If Not Regex.IsMatch(sql, Regex.Escape(a.Key) & "\b", RegexOptions.IgnoreCase) Then Continue For
+                Dim v As Object = a.Value
+                If TypeOf v Is Date Then v = TsqlFn.Iso(CDate(v))
+                If TypeOf v Is Boolean Then v = If(CBool(v), 1L, 0L)
+                If TypeOf v Is Decimal Then v = CDbl(v)
+                If TypeOf v Is Guid Then v = v.ToString()
+                cmd.Parameters.AddWithValue(a.Key, v)
+            Next
+        End If
+        Return cmd
+    End Function
 
     Private Function ToSqlError(ByVal ex As Exception) As SqlError
         If TypeOf ex Is SqlError Then Return DirectCast(ex, SqlError)
@@ -309,7 +357,10 @@ Public Class Session
                 Query(s.Sql, o, more)
                 Return
             Case "dml"
-                Dim n As Integer = NonQuery(Conn, s.Sql)
+                Dim n As Integer
+                Using cmd As SqliteCommand = UserCmd(s.Sql)
+                    n = cmd.ExecuteNonQuery()
+                End Using
                 If s.IsInsert Then
                     Dim def As Object = Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @p0 COLLATE NOCASE", s.Table)
                     Identity = If(CStr(If(IsDBNull(def), "", def)).Contains("AUTOINCREMENT"), Scalar("SELECT last_insert_rowid()").ToString(), "NULL")
@@ -317,8 +368,15 @@ Public Class Session
                 o.Done(more Or &H10, If(s.IsInsert, &HC3, &HC5), n)
                 Return
             Case Else
-                NonQuery(Conn, s.Sql)
-                If s.Table IsNot Nothing Then Triggers(s.Table)
+                ' The table's own triggers go while its definition changes (SQLite checks them on DROP COLUMN).
+                If s.Table IsNot Nothing Then DropTriggers(s.Table)
+                Try
+                    Using cmd As SqliteCommand = UserCmd(s.Sql)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Finally
+                    If s.Table IsNot Nothing Then Triggers(s.Table)
+                End Try
         End Select
         o.Done(more, 0, 0)
     End Sub
@@ -338,12 +396,16 @@ Public Class Session
             End While
         End Using
         Dim t As String = "[" & table.Replace("]", "]]") & "]"
-        Dim ti As String = "[tsql_i_" & table.Replace("]", "]]") & "]", tu As String = "[tsql_u_" & table.Replace("]", "]]") & "]"
-        NonQuery(Conn, "DROP TRIGGER IF EXISTS " & ti & "; DROP TRIGGER IF EXISTS " & tu)
+        DropTriggers(table)
         If sets.Count = 0 Then Return
         Dim body As String = " BEGIN UPDATE " & t & " SET " & String.Join(", ", sets) & " WHERE rowid = NEW.rowid; END"
-        NonQuery(Conn, "CREATE TRIGGER " & ti & " AFTER INSERT ON " & t & body)
-        NonQuery(Conn, "CREATE TRIGGER " & tu & " AFTER UPDATE OF " & String.Join(", ", cols) & " ON " & t & body)
+        NonQuery(Conn, "CREATE TRIGGER [tsql_i_" & t.Substring(1) & " AFTER INSERT ON " & t & body)
+        NonQuery(Conn, "CREATE TRIGGER [tsql_u_" & t.Substring(1) & " AFTER UPDATE OF " & String.Join(", ", cols) & " ON " & t & body)
+    End Sub
+
+    Private Sub DropTriggers(ByVal table As String)
+        Dim t As String = table.Replace("]", "]]") & "]"
+        NonQuery(Conn, "DROP TRIGGER IF EXISTS [tsql_i_" & t & "; DROP TRIGGER IF EXISTS [tsql_u_" & t)
     End Sub
 
     ''' <summary>The CREATE TABLE text with one column definition replaced (keeping its DEFAULT).</summary>
@@ -372,7 +434,7 @@ Public Class Session
 
     Private Sub Query(ByVal sql As String, ByVal o As TdsOut, ByVal more As Integer)
         Dim names As New List(Of String), decls As New List(Of String), rows As New List(Of Object())
-        Using cmd As New SqliteCommand(sql, Conn), r = cmd.ExecuteReader()
+        Using cmd As SqliteCommand = UserCmd(sql), r = cmd.ExecuteReader()
             For i = 0 To r.FieldCount - 1
                 Dim name As String = r.GetName(i), decl As String = r.GetDataTypeName(i)
                 ' SQL Server leaves an expression without an alias unnamed.
@@ -384,8 +446,8 @@ Public Class Session
                 For i = 0 To v.Length - 1
                     Try
                         v(i) = r.GetValue(i)
-                    Catch ex As FormatException
-                        v(i) = DBNull.Value
+                    Catch ex As Exception
+                        v(i) = DBNull.Value ' a value SQL Server would not have stored in this column type
                     End Try
                 Next
                 rows.Add(v)
@@ -534,3 +596,101 @@ Public Module ResultSet
         Next
     End Sub
 End Module
+
+''' <summary>Reads an RPC request: parameter names, types and values as SqlClient writes them.</summary>
+Public Class TdsIn
+    Private ReadOnly D As Byte()
+    Public Pos As Integer
+    Public Sub New(ByVal data As Byte(), ByVal start As Integer)
+        D = data : Pos = start
+    End Sub
+    Public Function B() As Integer
+        Pos += 1
+        Return D(Pos - 1)
+    End Function
+    Public Function U16() As Integer
+        Pos += 2
+        Return BitConverter.ToUInt16(D, Pos - 2)
+    End Function
+    Public Function I32() As Integer
+        Pos += 4
+        Return BitConverter.ToInt32(D, Pos - 4)
+    End Function
+    Public Function Bytes(ByVal n As Integer) As Byte()
+        Dim r(n - 1) As Byte
+        Array.Copy(D, Pos, r, 0, n)
+        Pos += n
+        Return r
+    End Function
+    Public Function Str(ByVal chars As Integer) As String
+        Return Encoding.Unicode.GetString(Bytes(2 * chars))
+    End Function
+    ''' <summary>A PLP value (the MAX types): Nothing for NULL.</summary>
+    Private Function Plp() As Byte()
+        Dim total As Long = BitConverter.ToInt64(D, Pos)
+        Pos += 8
+        If total = -1 Then Return Nothing
+        Dim ms As New MemoryStream
+        Do
+            Dim n As Integer = I32()
+            If n = 0 Then Exit Do
+            ms.Write(Bytes(n), 0, n)
+        Loop
+        Return ms.ToArray()
+    End Function
+
+    ''' <summary>TYPE_INFO and value of one parameter, as a .NET value or DBNull.</summary>
+    Public Function Value() As Object
+        Dim t As Integer = B()
+        Select Case t
+            Case &H26, &H68, &H6D, &H6F, &H6E, &H24 ' INTN, BITN, FLTN, DATETIMN, MONEYN, GUID
+                B()
+                Dim n As Integer = B()
+                If n = 0 Then Return DBNull.Value
+                Dim v As Byte() = Bytes(n)
+                Select Case t
+                    Case &H26 : Return If(n = 1, CLng(v(0)), If(n = 2, CLng(BitConverter.ToInt16(v, 0)), If(n = 4, CLng(BitConverter.ToInt32(v, 0)), BitConverter.ToInt64(v, 0))))
+                    Case &H68 : Return v(0) <> 0
+                    Case &H6D : Return If(n = 4, CDbl(BitConverter.ToSingle(v, 0)), BitConverter.ToDouble(v, 0))
+                    Case &H6F
+                        If n = 4 Then Return New Date(1900, 1, 1).AddDays(BitConverter.ToUInt16(v, 0)).AddMinutes(BitConverter.ToUInt16(v, 2))
+                        Return New Date(1900, 1, 1).AddDays(BitConverter.ToInt32(v, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(v, 4) / 0.3))
+                    Case &H6E
+                        If n = 4 Then Return BitConverter.ToInt32(v, 0) / 10000D
+                        Return ((CLng(BitConverter.ToInt32(v, 0)) << 32) Or BitConverter.ToUInt32(v, 4)) / 10000D
+                    Case Else : Return New Guid(v)
+                End Select
+            Case &H6A, &H6C ' DECIMALN, NUMERICN
+                B() : B()
+                Dim scale As Byte = CByte(B())
+                Dim n As Integer = B()
+                If n = 0 Then Return DBNull.Value
+                Dim sign As Integer = B()
+                Dim m(15) As Byte
+                Array.Copy(Bytes(n - 1), m, n - 1)
+                Return New Decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), sign = 0, scale)
+            Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD ' (N)VARCHAR, (N)CHAR, VARBINARY, BINARY
+                Dim max As Integer = U16()
+                Dim text As Boolean = t <> &HA5 AndAlso t <> &HAD
+                If text Then Pos += 5
+                Dim v As Byte()
+                If max = &HFFFF Then
+                    v = Plp()
+                Else
+                    Dim n As Integer = U16()
+                    v = If(n = &HFFFF, Nothing, Bytes(n))
+                End If
+                If v Is Nothing Then Return DBNull.Value
+                If Not text Then Return v
+                Return If(t = &HE7 OrElse t = &HEF, Encoding.Unicode.GetString(v), Encoding.GetEncoding(1252).GetString(v))
+            Case &H63, &H23, &H22 ' NTEXT, TEXT, IMAGE
+                I32()
+                If t <> &H22 Then Pos += 5
+                Dim n As Integer = I32()
+                If n = -1 Then Return DBNull.Value
+                Dim v As Byte() = Bytes(n)
+                Return If(t = &H63, Encoding.Unicode.GetString(v), If(t = &H23, CObj(Encoding.GetEncoding(1252).GetString(v)), v))
+        End Select
+        Throw New SqlError(8016, "The incoming tabular data stream (TDS) remote procedure call (RPC) protocol stream is incorrect: type 0x" & t.ToString("X2") & " is not taken by this stand-in.")
+    End Function
+End Class

@@ -244,9 +244,17 @@ Public Module Translator
                             If d = 0 Then Exit While
                             d -= 1
                         End If
+                        If d = 0 AndAlso l(k).U = "UNION" Then Exit While
                         k += 1
                     End While
-                    l.Insert(k, New Tok(" ", "LIMIT " & lim, "w"c))
+                    If W(l, k) = "UNION" OrElse W(l, i - 1) = "UNION" OrElse W(l, i - 1) = "ALL" Then
+                        ' TOP in one branch of a UNION: SQLite takes LIMIT there only inside a subquery.
+                        l.Insert(k, New Tok(" ", "LIMIT " & lim & ")", "w"c))
+                        l.Insert(i, New Tok(" ", "SELECT * FROM (", "w"c))
+                        i += 1
+                    Else
+                        l.Insert(k, New Tok(" ", "LIMIT " & lim, "w"c))
+                    End If
                 End If
             End If
             i += 1
@@ -338,7 +346,8 @@ Public Module Translator
         Dim type As String = If(d.Count > 1, d(1).Name, "")
         If W(d, 2) = "(" Then
             k = Match(d, 2) + 1
-            type &= Join(d.GetRange(2, k - 2)).Replace(" ", "")
+            Dim args As String = Join(d.GetRange(2, k - 2)).Replace(" ", "")
+            If Not args.ToUpperInvariant().Contains("MAX") Then type &= args ' SQLite takes only numbers there
         End If
         If d.Exists(Function(t) t.U = "IDENTITY") Then Return d(0).Text & " INTEGER PRIMARY KEY AUTOINCREMENT"
         Dim rest As New List(Of Tok)
@@ -409,7 +418,7 @@ Public Module TsqlFn
     Private ReadOnly GB As CultureInfo = New CultureInfo("en-GB")
     Private ReadOnly Base As New Date(1900, 1, 1)
     Private ReadOnly Formats As String() = {"yyyy-MM-dd HH:mm:ss.fff", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd", "yyyy/MM/dd", "yyyy/MM/dd HH:mm:ss",
-        "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-dd HH:mm", "dd/MM/yyyy", "dd/MM/yyyy HH:mm:ss", "d/M/yyyy", "d/M/yyyy H:mm:ss", "dd-MM-yyyy", "dd-MMM-yyyy"}
+        "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-dd HH:mm", "dd/MM/yyyy", "dd/MM/yyyy HH:mm:ss", "dd-MMM-yyyy"}
     Private ReadOnly TimeFormats As String() = {"hh:mm tt", "h:mm tt", "hh:mm:ss tt", "HH:mm:ss", "HH:mm", "H:mm"}
     Public ReadOnly IsoPattern As New Regex("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d(\.\d+)?$")
 
@@ -425,7 +434,7 @@ Public Module TsqlFn
         Return d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv)
     End Function
 
-    ''' <summary>Reads a date in the forms the program writes (day-first when ambiguous); a time alone falls on 1900-01-01 as in SQL Server.</summary>
+    ''' <summary>Reads a date in the forms the program writes; a time alone, or '', falls on 1900-01-01 as in SQL Server.</summary>
     Public Function ParseDate(ByVal o As Object) As Date?
         If TypeOf o Is Date Then Return CDate(o)
         If Not TypeOf o Is String Then Return Nothing
@@ -434,7 +443,10 @@ Public Module TsqlFn
         If s = "" Then Return Base
         If Date.TryParseExact(s, Formats, Inv, DateTimeStyles.None, d) Then Return d
         If Date.TryParseExact(s, TimeFormats, Inv, DateTimeStyles.NoCurrentDateDefault, d) Then Return Base.Add(d.TimeOfDay)
-        If Date.TryParse(s, GB, DateTimeStyles.NoCurrentDateDefault, d) Then Return If(d.Date = Date.MinValue, Base.Add(d.TimeOfDay), d)
+        ' Dates concatenated raw come in the culture of the machine (day-first for this program).
+        For Each ci In {CultureInfo.CurrentCulture, GB}
+            If Date.TryParse(s, ci, DateTimeStyles.NoCurrentDateDefault, d) Then Return If(d.Date = Date.MinValue, Base.Add(d.TimeOfDay), d)
+        Next
         Return Nothing
     End Function
 
