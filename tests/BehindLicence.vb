@@ -12,6 +12,11 @@ Public Class BehindLicence
 
     Public ReadOnly Host As New SqlServerHost()
     Public Shared ReadOnly Messages As New List(Of String)
+    ''' <summary>The answer each message box gets: Yes, which an Ok-only box takes as Ok.</summary>
+    Public Shared Answer As DialogResult = DialogResult.Yes
+    ''' <summary>Called once for each other modal dialog that opens, to answer it as the user would.</summary>
+    Public Shared OnDialog As Action(Of Form)
+    Private Shared ReadOnly wo_Dialogs As New HashSet(Of Form)
     Private ReadOnly wo_Timer As New Timer With {.Interval = 100}
 
     Public Sub New()
@@ -71,7 +76,9 @@ Public Class BehindLicence
             If lo_Form.GetType().Name = "MessageBoxForm" Then
                 Dim lo_Field = lo_Form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(If(lo_Field Is Nothing, lo_Form.Text, CStr(lo_Field.GetValue(lo_Form))))
-                lo_Form.DialogResult = DialogResult.OK
+                lo_Form.DialogResult = Answer
+            ElseIf lo_Form.Modal AndAlso OnDialog IsNot Nothing AndAlso wo_Dialogs.Add(lo_Form) Then
+                OnDialog(lo_Form)
             End If
         Next
     End Sub
