@@ -57,6 +57,11 @@ Public Class BehindLicence
     ''' <summary>frmLogin filled and its Ok clicked, as the user would.</summary>
     Friend Function Login(ByVal LoginID As String, ByVal Password As String) As SalesTracker.frmLogin
         Messages.Clear()
+        ' A new start: screens an earlier test's main window took with it are gone.
+        For Each lo_Field As Reflection.FieldInfo In GetType(SalesTracker.ObjectForm).GetFields()
+            Dim lo_Screen As Form = TryCast(lo_Field.GetValue(Nothing), Form)
+            If lo_Screen IsNot Nothing AndAlso lo_Screen.IsDisposed Then lo_Field.SetValue(Nothing, Nothing)
+        Next
         Dim lo_Login As New SalesTracker.frmLogin
         lo_Login.Show()
         lo_Login.txtLoginID.Text = LoginID

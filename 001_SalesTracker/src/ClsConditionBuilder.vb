@@ -60,7 +60,7 @@ Public Class ClsConditionBuilder
             If TypeOf value Is String Then
                 ws_Value = Trim(CStr(value))
             Else
-                ws_Value = Convert.ToString(value, CultureInfo.InvariantCulture)
+                ws_Value = Convert.ToString(If(TypeOf value Is [Enum], Convert.ToInt64(value), value), CultureInfo.InvariantCulture)
             End If
         End If
 

@@ -143,6 +143,9 @@ Partial Public Class frmSendSMS
             ' Shifts the tab control up and left past the form's edge, which hides the tab
             ' headers. Users can then change pages only with the Next and Previous buttons.
             tabcontrolSms.Location = New Point(-5, -40)
+            ' Each step inserts the next page and removes the shown one. Mono's TabControl then
+            ' selects the inserted page without showing it, so it is shown here.
+            AddHandler tabcontrolSms.ControlRemoved, Sub() If tabcontrolSms.SelectedTab IsNot Nothing Then tabcontrolSms.SelectedTab.Show()
 
             ' For license types other than 4 and 1, both date pickers are limited to one year past
             ' the license expiry date. For example, an expiry of 30 June gives a latest date of 30

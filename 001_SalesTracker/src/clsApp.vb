@@ -635,7 +635,8 @@ Partial Public Class clsApp
                         ' caught below and shown.
                         CP_SmtpMail.Port = wl_Port
                         CP_SmtpMail.Credentials = New System.Net.NetworkCredential(ws_cpEmail, ws_cpPassword)
-                        CP_SmtpMail.EnableSsl = True
+                        ' The SSL box of the mail settings (sscYesNo2) says whether the server takes TLS.
+                        CP_SmtpMail.EnableSsl = wb_SSL
                         Dim FromAdd As New MailAddress(ws_cpEmail)
                         Dim SenderAdd As New MailAddress(ws_cpEmail)
                         CP_Mail.To.Add(EmailId)
@@ -734,7 +735,8 @@ Partial Public Class clsApp
                         CP_SmtpMail.Host = ws_cpHostName
                         CP_SmtpMail.Port = wl_Port
                         CP_SmtpMail.Credentials = New System.Net.NetworkCredential(ws_cpEmail, ws_cpPassword)
-                        CP_SmtpMail.EnableSsl = True
+                        ' The SSL box of the mail settings (sscYesNo2) says whether the server takes TLS.
+                        CP_SmtpMail.EnableSsl = wb_SSL
                         FromAdd = New MailAddress(ws_cpEmail)
                         SenderAdd = New MailAddress(ws_cpEmail)
                         CP_Mail.To.Add(EmailId)
@@ -780,12 +782,13 @@ Partial Public Class clsApp
                     Dim s As String
                     SMS_Url = URL
                     ' The template URL marks where each value goes with @un@, @pwd@, @sID@, @mno@
-                    ' and @msg@. A tag the template lacks leaves that value unsent.
+                    ' and @msg@. A tag the template lacks leaves that value unsent. The number and
+                    ' the message are escaped, so a "&" or "#" in them stays in the value.
                     SMS_Url = SMS_Url.Replace(UserName_tag, UserName)
                     SMS_Url = SMS_Url.Replace(Pwd_tag, Password)
                     SMS_Url = SMS_Url.Replace(SenderID_tag, SenderName)
-                    SMS_Url = SMS_Url.Replace(MobileNo_tag, ToMobileNo)
-                    SMS_Url = SMS_Url.Replace(Message_tag, ToSMSMessage)
+                    SMS_Url = SMS_Url.Replace(MobileNo_tag, Uri.EscapeDataString(ToMobileNo))
+                    SMS_Url = SMS_Url.Replace(Message_tag, Uri.EscapeDataString(ToSMSMessage))
                     'Final URL to Send SMS
 
                     Dim CP_URL As String
@@ -821,8 +824,8 @@ Partial Public Class clsApp
                         SMS_Url = ws_CP_url
                         ' Replace returns a new string, so ws_CP_url keeps its tags for the next
                         ' message.
-                        SMS_Url = SMS_Url.Replace(MobileNo_tag, MobileNo)
-                        SMS_Url = SMS_Url.Replace(Message_tag, SMSMessage)
+                        SMS_Url = SMS_Url.Replace(MobileNo_tag, Uri.EscapeDataString(MobileNo))
+                        SMS_Url = SMS_Url.Replace(Message_tag, Uri.EscapeDataString(SMSMessage))
                         'Final URL to Send SMS
 
                         Dim CP_URL As String
@@ -917,8 +920,8 @@ Partial Public Class clsApp
                         Dim CP_Webclient As New WebClient
                         Dim s As String
                         SMS_Url = ws_CP_url
-                        SMS_Url = SMS_Url.Replace(MobileNo_tag, MobileNo)
-                        SMS_Url = SMS_Url.Replace(Message_tag, SMSMessage)
+                        SMS_Url = SMS_Url.Replace(MobileNo_tag, Uri.EscapeDataString(MobileNo))
+                        SMS_Url = SMS_Url.Replace(Message_tag, Uri.EscapeDataString(SMSMessage))
                         'Final URL to Send SMS
 
                         Dim CP_URL As String
@@ -1005,7 +1008,13 @@ Partial Public Class clsApp
                     ProcessStartInfo.WindowStyle = ProcessWindowStyle.Maximized
 
                     ProcessObj.StartInfo = ProcessStartInfo
-                    System.Diagnostics.Process.Start(ProcessStartInfo)
+                    Try
+                        System.Diagnostics.Process.Start(ProcessStartInfo)
+                    Catch ex As System.ComponentModel.Win32Exception When Environment.OSVersion.Platform = PlatformID.Unix
+                        ' Mono's shell execute fails even where the desktop's opener is installed, so the URL
+                        ' goes to xdg-open itself.
+                        System.Diagnostics.Process.Start("xdg-open", """" & ProcessName & """")
+                    End Try
                     ProcessObj.Dispose()
                     ProcessStartInfo = Nothing
                 Catch ex As Exception
@@ -1026,7 +1035,7 @@ Partial Public Class clsApp
                     ' in digits only.
                     ls_WhatsApp_Url = "https://wa.me/"
                     ls_WhatsApp_Url += ToMobileNo
-                    ls_WhatsApp_Url += "/" & "?text=" & ToMessage
+                    ls_WhatsApp_Url += "/" & "?text=" & Uri.EscapeDataString(ToMessage)
 
                     wp_ProcessInfo(ls_WhatsApp_Url)
 

@@ -865,11 +865,11 @@ Public Class clsControlPanel
             Try
                 ls_UserID = ws_UserID
                 ls_Password = ws_Password
-                Dim ftp As System.Net.FtpWebRequest = CType(System.Net.FtpWebRequest.Create(DirPath), System.Net.FtpWebRequest)
+                Dim ftp As System.Net.FtpWebRequest = CType(System.Net.FtpWebRequest.Create(DirPath & "/"), System.Net.FtpWebRequest)
                 ftp.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Password)
-                ' PWD on the directory URL serves only as an existence probe, and the reply is
-                ' discarded.
-                ftp.Method = "PWD"
+                ' Listing the directory URL (with its closing slash) changes into the directory first,
+                ' which fails when it is missing; PWD alone is sent without it. The reply is discarded.
+                ftp.Method = System.Net.WebRequestMethods.Ftp.ListDirectory
                 response = CType(ftp.GetResponse(), System.Net.FtpWebResponse)
             Catch e As System.Exception
                 wf_CheckDirectoryOnFTP = False
@@ -1089,9 +1089,7 @@ Public Class clsControlPanel
                 If (ls_UserID <> "Not Defined") And (ls_Password <> "Not Defined") And (ls_URL <> "Not Defined") Then
 
                     'Verify Directory
-                    If Not System.IO.Directory.Exists("C:\Temp\ST_DMS") Then
-                        System.IO.Directory.CreateDirectory("C:\Temp\ST_DMS")
-                    End If
+                    wp_CreateDirectory_FTP("C:\Temp\ST_DMS")
 
                     'Add file to ftp address
                     Dim request As System.Net.FtpWebRequest = CType(System.Net.FtpWebRequest.Create(ls_URL & "/ST_DMS/DMSTemp/" & ls_ViewFileName), System.Net.FtpWebRequest)

@@ -210,12 +210,12 @@ Public Class frmChangeEnquiryType
                     ObjectForm.ObjFrmParameter.Show()
                     ' Preselecting the lead-type parameter list means a name typed next is added
                     ' as a lead type.
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.EnquiryType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.EnquiryType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ' The existing parameter form is reused, not opened a second time.
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.EnquiryType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.EnquiryType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If

@@ -260,8 +260,10 @@ Partial Public Class frmCpNew
 
     Private Sub btnYearSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnYearSave.Click
         Try
+            ' The day and month are kept (0 when none is picked) whether the year is on or off:
+            ' clsApp.DatePeriod.FinancialYear reads them whenever the on/off flag is set.
             wp_SaveSetting(clsApp.eSettings.FinancialYear, "Financial Year saved!", "sscNumber1=@p0, sscNumber2=@p1, sscYesNo1=@p2", _
-                           If(chkFinYear.Checked, cboDate.SelectedValue, DBNull.Value), If(chkFinYear.Checked, cboMonth.SelectedValue, DBNull.Value), chkFinYear.Checked)
+                           Val(cboDate.SelectedValue & ""), Val(cboMonth.SelectedValue & ""), chkFinYear.Checked)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

@@ -592,13 +592,13 @@ Partial Public Class frmCustomer
 
         ' The type is set after Show, so the window has already run its Load before the value is
         ' assigned.
-        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
       Else
         ObjectForm.ObjFrmParameter.Focus()
         ' The window is reused, so the type is switched to Customer Type each time this button is
         ' used.
-        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
       End If
     Catch ex As Exception
@@ -624,12 +624,12 @@ Partial Public Class frmCustomer
         ObjectForm.ObjFrmParameter.MdiParent = ow_Main
         ObjectForm.ObjFrmParameter.Show()
 
-        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
       Else
         ObjectForm.ObjFrmParameter.Focus()
         ' The window is reused, so the type is switched to Region each time this button is used.
-        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
       End If
     Catch ex As Exception

@@ -127,7 +127,7 @@ Partial Public Class frmCustomer
             Else
                 ' The combo holds only active entries, so a stored ID outside that set selects
                 ' nothing and leaves SelectedIndex at -1.
-                cboCustomerType.SelectedValue = TypeId
+                cboCustomerType.SelectedValue = CInt(TypeId)
                 If cboCustomerType.SelectedIndex = -1 Then
                     ' The missing entry is added to the bound table under its stored name so the
                     ' saved value still shows. The table column names must match the ValueMember
@@ -140,7 +140,7 @@ Partial Public Class frmCustomer
                     loRow("usrcID") = TypeId
                     loRow("usrcName") = wsTypeName
                     loTable.Rows.Add(loRow)
-                    cboCustomerType.SelectedValue = TypeId
+                    cboCustomerType.SelectedValue = CInt(TypeId)
                     ' Marks the type list as holding an extra entry that is not among the active
                     ' ones loaded.
                     wb_Reload_Type = True
@@ -236,7 +236,7 @@ Partial Public Class frmCustomer
             If RegionID = 0 Then
                 Me.cboRegion.SelectedValue = -1
             Else
-                cboRegion.SelectedValue = RegionID
+                cboRegion.SelectedValue = CInt(RegionID)
                 ' Same steps as wp_SetCboType: a region that is not among the loaded active rows
                 ' is appended by name and then selected.
                 If cboRegion.SelectedIndex = -1 Then
@@ -247,7 +247,7 @@ Partial Public Class frmCustomer
                     loRow("usrcID") = RegionID
                     loRow("usrcName") = wsRegionName
                     loTable.Rows.Add(loRow)
-                    cboRegion.SelectedValue = RegionID
+                    cboRegion.SelectedValue = CInt(RegionID)
                     wb_Reload_Region = True
                 End If
             End If
@@ -267,7 +267,7 @@ Partial Public Class frmCustomer
             If TeamID = 0 Then
                 Me.cboTeam.SelectedValue = -1
             Else
-                cboTeam.SelectedValue = TeamID
+                cboTeam.SelectedValue = CInt(TeamID)
                 ' Same steps as wp_SetCboType, but against the Team table and its tID and tName
                 ' columns.
                 If cboTeam.SelectedIndex = -1 Then
@@ -278,7 +278,7 @@ Partial Public Class frmCustomer
                     loRow("tID") = TeamID
                     loRow("tName") = wsTeamName
                     loTable.Rows.Add(loRow)
-                    cboTeam.SelectedValue = TeamID
+                    cboTeam.SelectedValue = CInt(TeamID)
                     wb_Reload_Team = True
                 End If
             End If

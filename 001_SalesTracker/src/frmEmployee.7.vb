@@ -155,7 +155,7 @@ Partial Public Class frmEmployee
                 ObjFrmParameter.Show()
                 ' The parameter type is set to Designation after Show, so the form opens on that
                 ' type.
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Designation
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Designation)
                 ObjFrmParameter.TxtParameterName.Focus()
 
             Else

@@ -122,7 +122,7 @@ Partial Public Class frmEmployee
         Try
             Dim lo_Row As DataRow = clsDataStore.Access.FillStatement_Param("SELECT * FROM Employee WHERE empID = @p0", wl_EmpID).Rows(0)
             Dim V As Func(Of String, String) = Function(c As String) If(IsDBNull(lo_Row(c)), "", CStr(lo_Row(c)))
-            Dim N As Func(Of String, Long) = Function(c As String) If(IsDBNull(lo_Row(c)), 0, CLng(lo_Row(c)))
+            Dim N As Func(Of String, Integer) = Function(c As String) If(IsDBNull(lo_Row(c)), 0, CInt(lo_Row(c)))
             Dim B As Func(Of String, CheckState) = Function(c As String) If(V(c) = "True", CheckState.Checked, CheckState.Unchecked)
             txtName.Text = V("empName")
             txtAddress.Text = V("empAddress")

@@ -148,10 +148,6 @@ Partial Public Class frmEnquiryHistory
             ' Keeps the search panel above other controls so it is not hidden when shown.
             Me.ultraSearchGrpBox.BringToFront()
             wp_CP_Settings()
-            ' The grids are bound before the fill so later changes to these tables appear without
-            ' rebinding.
-            grdProductDetails.DataSource = dt_ProductDetail
-            grdOrderProduct.DataSource = dt_OrderProductDetail
             txtAmount.Text = 0
             wp_SetCurrentMonth()
             wp_FillDateFilter_Combo()

@@ -250,6 +250,7 @@ Partial Public Class frmEnquiryHistory
                         "FROM (Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID) INNER JOIN Brand ON Brand.bndID = EnquiryProduct.bndID " & _
                         "WHERE 1 <> 1"
             clsDataStore.Access.FillStatement(ls_str, dt_ProductDetail)
+            grdProductDetails.DataSource = dt_ProductDetail
             wp_AddTableStylesToProduct()
             '-----------order product ----------
             ls_str = "SELECT Product.prodName AS [Product Name], Brand.bndName As [Brand], OrderProduct.opModel As [Model], " & _

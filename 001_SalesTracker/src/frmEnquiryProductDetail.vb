@@ -327,7 +327,7 @@ Public Class frmEnquiryProductDetail
 
     End Sub
 
-    Private Sub wp_SetCboProduct(ByVal ProductID As Long)
+    Private Sub wp_SetCboProduct(ByVal ProductID As Integer)
 
         Dim ldt_Product As DataTable
         Dim ldr_Row As DataRow
@@ -367,7 +367,7 @@ Public Class frmEnquiryProductDetail
 
     End Sub
 
-    Private Sub wp_SetCboBrand(ByVal BrandID As Long)
+    Private Sub wp_SetCboBrand(ByVal BrandID As Integer)
 
         Dim ldt_Brand As DataTable
         Dim ldr_Row As DataRow

@@ -126,27 +126,28 @@ Partial Public Class frmFollowUp
         Dim ls_WhereCondition As String
         Try
             ' Checked lists every status 0 lead whatever its next follow-up date. Unchecked keeps
-            ' only leads due today or later, or with no date set.
+            ' only leads due today or later, or with no date set. The columns are named as in
+            ' wp_Search, as the grid click and the follow-up dialog read them by those names.
             If ChkShowAll.Checked = True Then
                 ' Only "My" and "Organization" build a query here. "My" limits rows to gl_EmpID.
                 Select Case CallingFrm
                     Case "My"
-                        ls_sql = " SELECT Enquiry.enqID as [Enquiry No], Enquiry.enqDate as [Enquiry Date], Enquiry.enqName as [Customer], Enquiry.enqContactPerson, Enquiry.enqAmount," _
-                               & "Employee.empName AS [Employee], Enquiry.enqAddress as [Address], " _
+                        ls_sql = " SELECT Enquiry.enqID as [Lead No], Enquiry.enqDate as [Lead Date], Enquiry.enqName as [Name], Enquiry.enqContactPerson, Enquiry.enqAmount," _
+                               & "Employee.empName AS [Assigned To], Enquiry.enqAddress as [Address], " _
                                & " Enquiry.enqTelephone as [Telephone], " _
-                               & " Enquiry.enqNextFupDate as [Next Followup Date], " _
+                               & " Enquiry.enqNextFupDate as [Followup Due Date], " _
                                & ClsFieldParser.FormatTimeField("Enquiry.enqNextFupTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as [Next Followup Time], " _
-                               & "Enquiry.enqNextFupRemarks as [Next Followup Notes], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
+                               & "Enquiry.enqNextFupRemarks as [Followup Details], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                                & " WHERE ((Enquiry.enqStatus_syscID)=0) " _
                                & " AND Enquiry.Empid = " & gl_EmpID _
                                & " ORDER BY Enquiry.EnqId DESC"
                     Case "Organization"
-                        ls_sql = " SELECT Enquiry.enqID as [Enquiry No], Enquiry.enqDate as [Enquiry Date], Enquiry.enqName as [Customer],Enquiry.enqContactPerson, Enquiry.enqAmount, Employee.empName AS [Employee], " _
+                        ls_sql = " SELECT Enquiry.enqID as [Lead No], Enquiry.enqDate as [Lead Date], Enquiry.enqName as [Name],Enquiry.enqContactPerson, Enquiry.enqAmount, Employee.empName AS [Assigned To], " _
                                & "Enquiry.enqAddress as [Address], " _
                                & " Enquiry.enqTelephone as [Telephone], " _
-                               & " Enquiry.enqNextFupDate as [Next Followup Date], " _
+                               & " Enquiry.enqNextFupDate as [Followup Due Date], " _
                                & ClsFieldParser.FormatTimeField("Enquiry.enqNextFupTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as [Next Followup Time], " _
-                               & "Enquiry.enqNextFupRemarks as [Next Followup Notes], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry " _
+                               & "Enquiry.enqNextFupRemarks as [Followup Details], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry " _
                                & " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                                & " WHERE ((Enquiry.enqStatus_syscID)=0) " _
                                & " ORDER BY Enquiry.EnqId DESC"
@@ -157,11 +158,11 @@ Partial Public Class frmFollowUp
             Else
                 Select Case CallingFrm
                     Case "My"
-                        ls_sql = " SELECT Enquiry.enqID as [Enquiry No], Enquiry.enqDate as [Enquiry Date], Enquiry.enqName as [Customer],Enquiry.enqContactPerson, Enquiry.enqAmount, Employee.empName AS [Employee], Enquiry.enqAddress as [Address], " & _
+                        ls_sql = " SELECT Enquiry.enqID as [Lead No], Enquiry.enqDate as [Lead Date], Enquiry.enqName as [Name],Enquiry.enqContactPerson, Enquiry.enqAmount, Employee.empName AS [Assigned To], Enquiry.enqAddress as [Address], " & _
                                  " Enquiry.enqTelephone as [Telephone], " & _
-                                  " Enquiry.enqNextFupDate as [Next Followup Date], " & _
+                                  " Enquiry.enqNextFupDate as [Followup Due Date], " & _
                                    ClsFieldParser.FormatTimeField("Enquiry.enqNextFupTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as [Next Followup Time], " & _
-                                 "Enquiry.enqNextFupRemarks as [Next Followup Notes], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
+                                 "Enquiry.enqNextFupRemarks as [Followup Details], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
                                  " WHERE ("
 
                         ' BaseQuery is cleared so the GetQuery result is only the date condition,
@@ -179,11 +180,11 @@ Partial Public Class frmFollowUp
                                  & "AND Enquiry.enqStatus_syscID=0  AND Enquiry.Empid = " & gl_EmpID _
                                  & " ORDER BY Enquiry.EnqId DESC"
                     Case "Organization"
-                        ls_sql = " SELECT Enquiry.enqID as [Enquiry No], Enquiry.enqDate as [Enquiry Date], Enquiry.enqName as [Customer],Enquiry.enqContactPerson, Enquiry.enqAmount, Employee.empName AS [Employee], Enquiry.enqAddress as [Address], " & _
+                        ls_sql = " SELECT Enquiry.enqID as [Lead No], Enquiry.enqDate as [Lead Date], Enquiry.enqName as [Name],Enquiry.enqContactPerson, Enquiry.enqAmount, Employee.empName AS [Assigned To], Enquiry.enqAddress as [Address], " & _
                                 " Enquiry.enqTelephone as [Telephone], " & _
-                                 " Enquiry.enqNextFupDate as [Next Followup Date], " & _
+                                 " Enquiry.enqNextFupDate as [Followup Due Date], " & _
                                   ClsFieldParser.FormatTimeField("Enquiry.enqNextFupTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as [Next Followup Time], " & _
-                                 "Enquiry.enqNextFupRemarks as [Next Followup Notes], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
+                                 "Enquiry.enqNextFupRemarks as [Followup Details], Enquiry.enqType_usrcID,Enquiry.enqClosureDate FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
                                  " WHERE ("
 
                         ldt_ObjEnquiry.BaseQuery = ""

@@ -346,9 +346,9 @@ Partial Public Class frmFollowUp
         Try
             wp_EditFollowupDetail()
             If ObjectForm.gs_nextfupdate > Date.Now And ChkShowAll.CheckState = CheckState.Unchecked Then
-                ' Rows.Find searches on this key, so the lead id must match the "Enquiry No"
+                ' Rows.Find searches on this key, so the lead id must match the "Lead No"
                 ' column.
-                ObjectForm.dt_followup.PrimaryKey = New DataColumn() {ObjectForm.dt_followup.Columns("Enquiry No")}
+                ObjectForm.dt_followup.PrimaryKey = New DataColumn() {ObjectForm.dt_followup.Columns("Lead No")}
                 Dim dr As DataRow = ObjectForm.dt_followup.Rows.Find(wl_enqID)
 
                 Dim index As Long = ObjectForm.dt_followup.Rows.IndexOf(dr)
@@ -462,8 +462,10 @@ Partial Public Class frmFollowUp
             End If
             wf_EditFollowup.dt_FollowUpDeatil = dt_FollowUpDetail
 
-            ' Edit works on the shared detail table. The dialog picks the follow-up from it, so
-            ' only the lead name is passed here.
+            ' Edit works on the shared detail table. The dialog finds the follow-up in it by the
+            ' id of the grid's current row, and loads it only when it has the lead's id.
+            wf_EditFollowup.SetFollowupID = grdFollowUp.CurrentRow.Cells("fupID").Value
+            wf_EditFollowup.pEnquiryID = wl_enqID
             wf_EditFollowup.Text = "Followup Details: " & grdEnquiry.Item("Name", grdEnquiry.CurrentRow.Index).Value
 
             wf_EditFollowup.SetEditMode = True
@@ -481,9 +483,8 @@ Partial Public Class frmFollowUp
         Try
             Dim dr As DataRow
             Dim ll_rowsIndex As Long
-            ' fupStaticID is the local key of dt_FollowUpDetail. fupID is the database key used in
-            ' the DELETE.
-            ll_rowsIndex = grdFollowUp.CurrentRow.Cells("fupStaticID").Value
+            ' fupID is both the key of dt_FollowUpDetail and the database key used in the DELETE.
+            ll_rowsIndex = grdFollowUp.CurrentRow.Cells("fupID").Value
 
             dr = dt_FollowUpDetail.Rows.Find(ll_rowsIndex)
             clsDataStore.Access.DeleteStatement("DELETE FROM Followup WHERE fupID = " & dr("fupID"))

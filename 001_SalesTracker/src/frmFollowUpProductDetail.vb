@@ -419,7 +419,7 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
         End Try
     End Sub
 
-    Private Sub wp_SetCboProduct(ByVal ProductID As Long)
+    Private Sub wp_SetCboProduct(ByVal ProductID As Integer)
         Me.Cursor = Cursors.WaitCursor
         Dim lo_DtTb As DataTable
         Dim lo_RowVw As DataRow
@@ -447,7 +447,7 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub wp_SetCboBrand(ByVal BrandID As Long)
+    Private Sub wp_SetCboBrand(ByVal BrandID As Integer)
         Me.Cursor = Cursors.WaitCursor
         Dim lo_DtTb As DataTable
         Dim lo_RowVw As DataRow

@@ -192,17 +192,20 @@ Public Class frmFollowupDetails : Implements ITransaction
                 End If
             End If
 
-            ' Datatable for enquiry 
-            ObjectForm.dt_followup.PrimaryKey = New DataColumn() {ObjectForm.dt_followup.Columns("Lead No")}
-            Dim datarowFollowup As DataRow = ObjectForm.dt_followup.Rows.Find(wl_EnquiryID)
-            Dim RowIndex As Int64 = ObjectForm.dt_followup.Rows.IndexOf(datarowFollowup)
-            If RowIndex <> -1 Then
-                With ObjectForm.dt_followup
-                    .Rows(CInt(RowIndex)).Item("Lead No") = wl_EnquiryID
-                    .Rows(CInt(RowIndex)).Item("Followup Due Date") = dtpNextFupDate.Value.Date
-                    .Rows(CInt(RowIndex)).Item("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString()
-                    .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
-                End With
+            ' Datatable for enquiry: the Follow Up screen's list, which is empty until that screen
+            ' has loaded it (the lead detail view can add a follow-up before).
+            If ObjectForm.dt_followup.Columns.Contains("Lead No") Then
+                ObjectForm.dt_followup.PrimaryKey = New DataColumn() {ObjectForm.dt_followup.Columns("Lead No")}
+                Dim datarowFollowup As DataRow = ObjectForm.dt_followup.Rows.Find(wl_EnquiryID)
+                Dim RowIndex As Int64 = ObjectForm.dt_followup.Rows.IndexOf(datarowFollowup)
+                If RowIndex <> -1 Then
+                    With ObjectForm.dt_followup
+                        .Rows(CInt(RowIndex)).Item("Lead No") = wl_EnquiryID
+                        .Rows(CInt(RowIndex)).Item("Followup Due Date") = dtpNextFupDate.Value.Date
+                        .Rows(CInt(RowIndex)).Item("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString()
+                        .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                    End With
+                End If
             End If
 
             Close()
@@ -304,8 +307,9 @@ Public Class frmFollowupDetails : Implements ITransaction
                             ldr_Followup("fupRemarks") & "'" & " WHERE enqID=" & ldr_Followup("enqid"))
                 End If
 
-                'Update the Datatable For a Leads When TO-Do Action From Home Bar is Edited.
-                If tl_LatestFollowupid = ldr_Followup("fupID") Then
+                'Update the Datatable For a Leads When TO-Do Action From Home Bar is Edited (once the
+                'Follow Up screen has loaded it).
+                If tl_LatestFollowupid = ldr_Followup("fupID") AndAlso ObjectForm.dt_followup.Columns.Contains("Lead No") Then
                     ' datatable for enquiry 
                     ObjectForm.dt_followup.PrimaryKey = New DataColumn() {ObjectForm.dt_followup.Columns("Lead No")}
                     wl_EnquiryID = tl_Enquiryid
@@ -314,7 +318,7 @@ Public Class frmFollowupDetails : Implements ITransaction
                     If RowIndex <> -1 Then
                         With ObjectForm.dt_followup
                             .Rows(CInt(RowIndex)).Item("Lead No") = wl_EnquiryID
-                            .Rows(CInt(RowIndex)).Item("Followup Due Date") = Format(dtpNextFupDate.Value.Date, "dd/MM/yyyy")
+                            .Rows(CInt(RowIndex)).Item("Followup Due Date") = dtpNextFupDate.Value.Date
                             .Rows(CInt(RowIndex)).Item("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString()
                             .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
                         End With
@@ -359,11 +363,12 @@ Public Class frmFollowupDetails : Implements ITransaction
             ldr_Followup = dt_FollowUpDeatil.Rows.Find(wl_FollowupID)
             'Retrive the Values Saved in Datatable for Edit.
             dtpFupDate.Text = ldr_Followup("fupDate")
-            dtpFupTime.Text = ldr_Followup("fupTime")
+            ' The times are set as values: Mono parses a picker's Text only in its own format.
+            dtpFupTime.Value = Today.Add(CDate(ldr_Followup("fupTime")).TimeOfDay)
             wp_SetCboType(CLng(ldr_Followup("fupType_usrcID")))
             txtFupRemarks.Text = ldr_Followup("fupRemarks")
             dtpNextFupDate.Value = CType(ldr_Followup("fupNextDate"), Date)
-            dtpNextFupTime.Text = ldr_Followup("fupNextTime")
+            dtpNextFupTime.Value = Today.Add(CDate(ldr_Followup("fupNextTime")).TimeOfDay)
             txtNextFupRemarks.Text = ldr_Followup("fupNextRemarks")
             chkRemindme.Checked = CBool(ldr_Followup("enqIsReminderNeeded"))
             cboRemindBefore.SelectedValue = ldr_Followup("enqRemindBefore_syscID")
@@ -404,8 +409,9 @@ Public Class frmFollowupDetails : Implements ITransaction
         Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub wp_SetCboType(ByVal TypeId As Long)
+    Private Sub wp_SetCboType(ByVal TypeId As Integer)
         'Setting FollowupType in Loading Retrieve Method In Edit Mode.
+        'The id is an Integer, as the list's usrcID is: on Mono a Long SelectedValue matches no row.
         Cursor = Cursors.WaitCursor
         Try
             Dim ldr_Row As DataRow
@@ -717,11 +723,11 @@ Public Class frmFollowupDetails : Implements ITransaction
                     ObjectForm.ObjFrmParameter = New frmParameter()
                     ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                     ObjectForm.ObjFrmParameter.Show()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.FollowupType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.FollowupType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.FollowupType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.FollowupType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If
@@ -813,8 +819,8 @@ Public Class frmFollowupDetails : Implements ITransaction
                 wp_Add()
                 If pCallingFrm = "My" Then
                     tm_Remindme = frmMain.tmrReminder
-                    tm_Remindme.Enabled = False 'stop the main remindme timer which checks after every min that wheteher today's lead need to be reminded..
                     If bl_ResetTimer = True Then 'Used in Window/My Followup during adding new fup the timer of lead in the lately added fup is reset.
+                        tm_Remindme.Enabled = False 'stop the main remindme timer which checks after every min that wheteher today's lead need to be reminded..
                         ts_query = "SELECT " & ClsFieldParser.FormatTimeField("Enquiry.enqRemindOn", ClsFieldParser.TimeFormat.hhmm, ":") & " as RemindMeOn " & _
                                     " FROM Enquiry"
                         tobj_ConditionBuilder.BaseQuery = ts_query

@@ -209,12 +209,12 @@ Public Class frmLeadStage
                     ObjFrmParameter.Show()
                     ' The parameter type is preset to lead stages so the new entry is added as a
                     ' stage.
-                    ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.LeadStage
+                    ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.LeadStage)
                     ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ' An open setup screen is reused rather than opened a second time.
                     ObjFrmParameter.Focus()
-                    ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.LeadStage
+                    ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.LeadStage)
                     ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If

@@ -55,6 +55,10 @@ Public Class frmLogin
         clsDataStore.Access.FillStatement_Param("UPDATE Employee SET usrSessionID = @p0 WHERE empID = @p1", gs_SessionID, gl_EmpID)
         If lg_LicenseType = eLicenseType.Free_Trial Then log_DataLock = 50
         wp_SetMDIEdition()
+        ' frmMain's caption and the mails read these; frmWelcome read the version.
+        Product_Name = "SalesTracker"
+        Product_Edition = CType(lg_Edition, enumEdition).ToString()
+        Product_Version = gs_MajorVer & "." & gs_MinorVer & "." & gs_BuildVer
         Return True
     End Function
 

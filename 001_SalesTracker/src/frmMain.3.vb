@@ -331,8 +331,8 @@ Partial Public Class frmMain
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' Unlike FormClosed, this path calls wp_Exit without Application.Exit afterwards.
-            wp_Exit()
+            ' FormClosed runs wp_Exit once and ends the application.
+            Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

@@ -109,7 +109,7 @@ Partial Public Class frmMyMIS
                 If (dtpFromDate.Checked = True And dtpToDate.Checked = True) Then
                     ' Both dates are passed with the time truncated. For example, 14:30 on the To
                     ' day is sent as midnight of that day.
-                    lc_ClsCondition.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, _
+                    lc_ClsCondition.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                      dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
                 If dtpFromDate.Checked = False And dtpToDate.Checked = True Then
@@ -206,7 +206,7 @@ Partial Public Class frmMyMIS
                 End If
 
                 If (dtpFromDate.Checked = True And dtpToDate.Checked = True) Then
-                    lc_ClsCondition.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, _
+                    lc_ClsCondition.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                      dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
                 If dtpFromDate.Checked = False And dtpToDate.Checked = True Then
@@ -302,7 +302,7 @@ Partial Public Class frmMyMIS
                 End If
 
                 If (dtpFromDate.Checked = True And dtpToDate.Checked = True) Then
-                    lc_ClsCondition.Add("fupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, _
+                    lc_ClsCondition.Add("fupDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                      dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
                 If dtpFromDate.Checked = False And dtpToDate.Checked = True Then
@@ -396,7 +396,7 @@ Partial Public Class frmMyMIS
                 End If
 
                 If (dtpFromDate.Checked = True And dtpToDate.Checked = True) Then
-                    lc_ClsCondition.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, _
+                    lc_ClsCondition.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                      dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
                 If dtpFromDate.Checked = False And dtpToDate.Checked = True Then
@@ -486,7 +486,7 @@ Partial Public Class frmMyMIS
                 End If
 
                 If (dtpFromDate.Checked = True And dtpToDate.Checked = True) Then
-                    lc_ClsCondition.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, _
+                    lc_ClsCondition.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                      dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
                 If dtpFromDate.Checked = False And dtpToDate.Checked = True Then

@@ -42,8 +42,9 @@ Partial Public Class frmNewEnquiry
                         Call Me.wp_Fill_My_team()
                         Call Me.wp_Fill_Combo_Employee()
                         ' Set only after wp_Fill_Combo_Employee has bound the list. A
-                        ' SelectedValue given before binding has nothing to match and is lost.
-                        Me.cboEmpAssignedTo.SelectedValue = Me.wl_Title_empID
+                        ' SelectedValue given before binding has nothing to match and is lost,
+                        ' and so has a Long one on Mono: the list's int column holds Integers.
+                        Me.cboEmpAssignedTo.SelectedValue = CInt(Me.wl_Title_empID)
                         Me.cboEmpAssignedTo.Enabled = False
                     Case "Coordinator"
                         Call Me.wp_Fill_Combo_Team()
@@ -54,9 +55,9 @@ Partial Public Class frmNewEnquiry
                             Me.cboTeam.Enabled = False
                         End If
                         Call Me.wp_Fill_Combo_Employee()
-                        Me.cboEmpAssignedTo.SelectedValue = Me.wl_Title_empID
+                        Me.cboEmpAssignedTo.SelectedValue = CInt(Me.wl_Title_empID)
                         Me.cboEmpAssignedTo.Enabled = False
-                        Me.cboTeam.SelectedValue = Me.wl_Title_TeamID
+                        Me.cboTeam.SelectedValue = CInt(Me.wl_Title_TeamID)
                         Me.cboTeam.Enabled = False
                     Case "Team"
 
@@ -65,7 +66,7 @@ Partial Public Class frmNewEnquiry
                             ' The title team is picked before its staff are loaded, but the staff
                             ' query takes wl_Title_TeamID, not the combo's value. The two agree
                             ' only when that ID is in the list.
-                            Me.cboTeam.SelectedValue = Me.wl_Title_TeamID
+                            Me.cboTeam.SelectedValue = CInt(Me.wl_Title_TeamID)
                             Call Me.wp_Fill_Combo_Employee_By_TeamID_Team(Me.wl_Title_TeamID)
                             Me.cboTeam.Enabled = False
                         Else
@@ -90,7 +91,7 @@ Partial Public Class frmNewEnquiry
                 Select Case Me.CallingFrm
                     Case "My"
                         Call Me.wp_Fill_Combo_Employee()
-                        Me.cboEmpAssignedTo.SelectedValue = Me.wl_Title_empID
+                        Me.cboEmpAssignedTo.SelectedValue = CInt(Me.wl_Title_empID)
                         Me.cboEmpAssignedTo.Enabled = False
                     Case "Organization"
 

@@ -375,11 +375,11 @@ Partial Public Class frmNewEnquiry
                 ' The parameter type is set after Show, so the form's Load has already run when
                 ' SelectedValue changes.
                 ObjFrmParameter.Show()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
                 ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjFrmParameter.Focus()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
                 ObjFrmParameter.TxtParameterName.Focus()
             End If
 
@@ -410,11 +410,11 @@ Partial Public Class frmNewEnquiry
                 ObjFrmParameter = New frmParameter
                 ObjFrmParameter.MdiParent = ow_Main
                 ObjFrmParameter.Show()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
                 ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjFrmParameter.Focus()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
                 ObjFrmParameter.TxtParameterName.Focus()
             End If
 
@@ -440,11 +440,11 @@ Partial Public Class frmNewEnquiry
                 ObjFrmParameter = New frmParameter
                 ObjFrmParameter.MdiParent = ow_Main
                 ObjFrmParameter.Show()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Source
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Source)
                 ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjFrmParameter.Focus()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Source
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Source)
                 ObjFrmParameter.TxtParameterName.Focus()
             End If
 
@@ -470,11 +470,11 @@ Partial Public Class frmNewEnquiry
                 ObjFrmParameter = New frmParameter
                 ObjFrmParameter.MdiParent = ow_Main
                 ObjFrmParameter.Show()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Priority
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Priority)
                 ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjFrmParameter.Focus()
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Priority
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Priority)
                 ObjFrmParameter.TxtParameterName.Focus()
             End If
 

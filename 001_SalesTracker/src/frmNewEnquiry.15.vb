@@ -205,11 +205,11 @@ Partial Public Class frmNewEnquiry
                 objfrmParameter.Show()
                 ' The lead-stage type is set after Show in both branches, so an already-open
                 ' parameter form is switched to LeadStage as well.
-                objfrmParameter.cboParaType.SelectedValue = eUsrParent.LeadStage
+                objfrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.LeadStage)
                 objfrmParameter.TxtParameterName.Focus()
             Else
                 objfrmParameter.Focus()
-                objfrmParameter.cboParaType.SelectedValue = eUsrParent.LeadStage
+                objfrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.LeadStage)
                 objfrmParameter.TxtParameterName.Focus()
             End If
         Catch ex As Exception
@@ -239,10 +239,9 @@ Partial Public Class frmNewEnquiry
 
         Try
 
-            ' These columns are added without a type, so they are String columns. IDs are stored
-            ' as text, and the Select Case handlers compare SelectedValue against numbers through
-            ' implicit conversion.
-            dt.Columns.Add.ColumnName = "ID"
+            ' The ID column is an Integer column, so the enum rows keep their numbers for the
+            ' Select Case handlers and gp_RemoveRow_SearchCombo.
+            dt.Columns.Add("ID", GetType(Integer))
             dt.Columns.Add.ColumnName = "SearchByText"
 
             ' The "(none)" row has ID 0. Choosing it disables and clears the search value in
@@ -346,7 +345,7 @@ Partial Public Class frmNewEnquiry
 
         Try
 
-            dt.Columns.Add.ColumnName = "ID"
+            dt.Columns.Add("ID", GetType(Integer))
             dt.Columns.Add.ColumnName = "SearchByCombo"
 
             ' The "(none)" row has ID 0. Choosing it disables cboSearchValue and leaves its

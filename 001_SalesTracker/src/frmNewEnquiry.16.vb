@@ -102,12 +102,12 @@ Partial Public Class frmNewEnquiry
                 ' Show runs the form's Load before the type is preselected, so any list Load binds
                 ' is already in place.
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.EnquiryType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.EnquiryType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ' The existing form gets the same preselection and focus as a new one.
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.EnquiryType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.EnquiryType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
         Catch ex As Exception
@@ -263,7 +263,7 @@ Partial Public Class frmNewEnquiry
                             ' -1 means no specific team. Only a real team ID selects and locks
                             ' cboTeam; with -1 the combo's state is left as it was.
                             If wl_Title_TeamID <> -1 Then
-                                cboTeam.SelectedValue = wl_Title_TeamID
+                                cboTeam.SelectedValue = CInt(wl_Title_TeamID)
                                 cboTeam.Enabled = False
                             End If
                         End If

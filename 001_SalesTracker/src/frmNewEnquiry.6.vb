@@ -4,9 +4,10 @@ Partial Public Class frmNewEnquiry
 
     ''' <summary>
     ''' Selects the given employee. If the list lacks that ID, the name is read from Employee and a
-    ''' row is added, so an employee outside the fill query still shows.
+    ''' row is added, so an employee outside the fill query still shows. The ids of these setters
+    ''' are Integer, as the lists' int columns are: on Mono a Long SelectedValue matches no row.
     ''' </summary>
-    Private Sub wp_SetCboAssignedTo(ByVal EmployeeID As Long)
+    Private Sub wp_SetCboAssignedTo(ByVal EmployeeID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -56,7 +57,7 @@ Partial Public Class frmNewEnquiry
     ''' Uses the same select-or-append pattern as the employee combo, looking up the name in
     ''' usrChild. This applies to every usrChild-backed combo below.
     ''' </summary>
-    Private Sub wp_SetCboType(ByVal TypeId As Long)
+    Private Sub wp_SetCboType(ByVal TypeId As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -103,7 +104,7 @@ Partial Public Class frmNewEnquiry
     ''' <summary>
     ''' Selects the team, adding it from the Team table when the list lacks it.
     ''' </summary>
-    Private Sub wp_SetCbo_Team(ByVal TeamID As Long)
+    Private Sub wp_SetCbo_Team(ByVal TeamID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -210,7 +211,7 @@ Partial Public Class frmNewEnquiry
     ''' <summary>
     ''' Selects the source, adding it from usrChild when absent.
     ''' </summary>
-    Private Sub wp_SetCboSource(ByVal SourceID As Long)
+    Private Sub wp_SetCboSource(ByVal SourceID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -253,7 +254,7 @@ Partial Public Class frmNewEnquiry
     ''' <summary>
     ''' Selects the priority, adding it from usrChild when absent.
     ''' </summary>
-    Private Sub wp_SetCboPriority(ByVal PriorityID As Long)
+    Private Sub wp_SetCboPriority(ByVal PriorityID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -297,7 +298,7 @@ Partial Public Class frmNewEnquiry
     ''' <summary>
     ''' Selects the region, adding it from usrChild when absent.
     ''' </summary>
-    Private Sub wp_SetCboRegion(ByVal RegionID As Long)
+    Private Sub wp_SetCboRegion(ByVal RegionID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -341,7 +342,7 @@ Partial Public Class frmNewEnquiry
     ''' <summary>
     ''' Selects the enquiry stage, adding it from usrChild when absent.
     ''' </summary>
-    Private Sub wp_SetCboEnqStage(ByVal LeadStageID As Long)
+    Private Sub wp_SetCboEnqStage(ByVal LeadStageID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String
@@ -384,7 +385,7 @@ Partial Public Class frmNewEnquiry
     ''' <summary>
     ''' Selects the enquiry type, adding it from usrChild when absent.
     ''' </summary>
-    Private Sub wp_SetCboEnqType(ByVal LeadTypeID As Long)
+    Private Sub wp_SetCboEnqType(ByVal LeadTypeID As Integer)
         Dim wobjRow As DataRow
         Dim wobjTable As DataTable
         Dim ws_NewText As String

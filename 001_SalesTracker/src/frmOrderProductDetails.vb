@@ -362,7 +362,7 @@ Public Class frmOrderProductDetails
     ''' has its name fetched and is appended to the bound table, so an edited line can still show a
     ''' product that is no longer active.
     ''' </summary>
-    Private Sub wp_SetCboProduct(ByVal ProductID As Long)
+    Private Sub wp_SetCboProduct(ByVal ProductID As Integer)
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim lr_Row As DataRow
@@ -398,7 +398,7 @@ Public Class frmOrderProductDetails
     ''' Same as wp_SetCboProduct but for brands. No reload flag is set, so an appended brand stays
     ''' in the list until wp_Fill_Combo_Brand runs again.
     ''' </summary>
-    Private Sub wp_SetCboBrand(ByVal BrandID As Long)
+    Private Sub wp_SetCboBrand(ByVal BrandID As Integer)
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim lr_Row As DataRow

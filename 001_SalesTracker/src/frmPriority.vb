@@ -242,11 +242,11 @@ Public Class frmPriority
                     ObjectForm.ObjFrmParameter.Show()
                     ' This preselects the Priority parameter type and puts the cursor in the name
                     ' box.
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.Priority
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.Priority)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.Priority
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.Priority)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If

@@ -79,7 +79,7 @@ Partial Public Class frmProduct
             If TypeID = 0 Then
                 cboProductType.SelectedValue = -1
             Else
-                cboProductType.SelectedValue = TypeID
+                cboProductType.SelectedValue = CInt(TypeID)
                 Dim DT As DataTable
                 Dim DR As DataRow
                 Dim TypeName As String
@@ -96,7 +96,7 @@ Partial Public Class frmProduct
                     DR("usrcName") = TypeName
                     DT.Rows.Add(DR)
                     ' Selected again because the first assignment found no matching row.
-                    cboProductType.SelectedValue = TypeID
+                    cboProductType.SelectedValue = CInt(TypeID)
                     ' Records that the type list now holds a row added here.
                     wb_Reload_Type = True
                 End If

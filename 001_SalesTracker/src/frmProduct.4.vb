@@ -450,7 +450,7 @@ Partial Public Class frmProduct
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.ProductType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.ProductType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ' An existing parameter screen only gets focus. Its selected type is not set

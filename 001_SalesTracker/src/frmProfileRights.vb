@@ -83,6 +83,10 @@ Public Class frmProfileRights
 
             Dim ls_sqlrights As String
             For Each row As DataGridViewRow In grdProfileDetails.Rows
+                ' A right left unticked on a new row is still empty (DBNull): it is saved as not granted.
+                For li_Cell As Integer = 2 To 8
+                    If IsDBNull(row.Cells(li_Cell).Value) Then row.Cells(li_Cell).Value = False
+                Next
                 ls_sqlrights = "INSERT INTO ProfileRights (profID,modID,prCanView,prCanAdd,prCanEdit, prCanDelete,prCanPrint,prCanCancel,prCanExport) values(" & lw_profID & "," & ("") & row.Cells(0).Value & "," & _
                 BooleanValue(row.Cells(2).Value) & "," & _
                 ("") & BooleanValue(row.Cells(3).Value) & "," & _
@@ -222,6 +226,10 @@ Public Class frmProfileRights
             Dim ls_InsertsqlProfrights As String
             Dim ls_sqlrights As String
             For Each row As DataGridViewRow In grdProfileDetails.Rows
+                ' A right left unticked on a new row is still empty (DBNull): it is saved as not granted.
+                For li_Cell As Integer = 2 To 8
+                    If IsDBNull(row.Cells(li_Cell).Value) Then row.Cells(li_Cell).Value = False
+                Next
                 ' A NULL prID means the LEFT JOIN found no rights row for this module, so one is
                 ' inserted. Otherwise the existing row is updated by its prID.
                 If IsDBNull(row.Cells(9).Value) = True Then

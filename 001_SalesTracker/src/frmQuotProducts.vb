@@ -582,7 +582,7 @@ Public Class frmQuotProducts
             If ProductID = 0 Then
                 cboProduct.SelectedValue = -1
             Else
-                cboProduct.SelectedValue = ProductID
+                cboProduct.SelectedValue = CInt(ProductID)
                 If cboProduct.SelectedIndex = -1 Then
                     ldt_dbData = cboProduct.DataSource
                     ldr_Row = ldt_dbData.NewRow
@@ -591,7 +591,7 @@ Public Class frmQuotProducts
                     ldr_Row("prodID") = ProductID
                     ldr_Row("prodName") = ls_cboProduct
                     ldt_dbData.Rows.Add(ldr_Row)
-                    cboProduct.SelectedValue = ProductID
+                    cboProduct.SelectedValue = CInt(ProductID)
                 End If
             End If
         Catch ex As Exception
@@ -613,7 +613,7 @@ Public Class frmQuotProducts
             If BrandID = 0 Then
                 cboBrand.SelectedValue = -1
             Else
-                cboBrand.SelectedValue = BrandID
+                cboBrand.SelectedValue = CInt(BrandID)
                 If cboBrand.SelectedIndex = -1 Then
                     ldt_dbData = cboBrand.DataSource
                     ldr_Row = ldt_dbData.NewRow
@@ -622,7 +622,7 @@ Public Class frmQuotProducts
                     ldr_Row("bndID") = BrandID
                     ldr_Row("bndName") = ls_cboBrand
                     ldt_dbData.Rows.Add(ldr_Row)
-                    cboBrand.SelectedValue = BrandID
+                    cboBrand.SelectedValue = CInt(BrandID)
                 End If
             End If
         Catch ex As Exception

@@ -515,7 +515,7 @@ Public Class frmQuotTax
             If TaxID = 0 Then
                 Me.cboTax.SelectedValue = -1
             Else
-                Me.cboTax.SelectedValue = TaxID
+                Me.cboTax.SelectedValue = CInt(TaxID)
 
                 If Me.cboTax.SelectedIndex = -1 Then
                     dt_table = Me.cboTax.DataSource
@@ -530,7 +530,7 @@ Public Class frmQuotTax
 
                     dt_table.Rows.Add(ldr_NewRow)
 
-                    Me.cboTax.SelectedValue = TaxID
+                    Me.cboTax.SelectedValue = CInt(TaxID)
                 End If
             End If
 
@@ -755,7 +755,7 @@ Public Class frmQuotTax
             Me.txtTDPercentage.Text = Me.grdtax.CurrentRow.Cells("qtaxPercentage").Value
             Me.txtTDTaxAmount.Text = Me.grdtax.CurrentRow.Cells("qtaxTaxableAmount").Value
             Me.txtTDAmount.Text = Me.grdtax.CurrentRow.Cells("qtaxAmount").Value
-            Me.cboTax.SelectedValue = Me.grdtax.CurrentRow.Cells("TaxID").Value
+            Me.cboTax.SelectedValue = CInt(Me.grdtax.CurrentRow.Cells("TaxID").Value)
             Me.txtTDItems.Text = Me.grdtax.CurrentRow.Cells("qtaxTaxableItem").Value
 
         Catch ex As Exception

@@ -31,7 +31,7 @@ Partial Public Class frmQuotation
                             ' A chosen team is shown and locked, while -1 leaves the user free to
                             ' pick one.
                             If Not wl_Title_TeamID = -1 Then
-                                cboTeam.SelectedValue = wl_Title_TeamID ' select current team
+                                cboTeam.SelectedValue = CInt(wl_Title_TeamID) ' select current team
                                 cboTeam.Enabled = False
                             End If
                         End If
@@ -134,7 +134,7 @@ Partial Public Class frmQuotation
                     Case CallingMenuList.My ' My Menu
                         wp_Fill_My_team()
                         wp_fill_CboEmployee()
-                        cboCreatedBy.SelectedValue = wl_Title_empID
+                        cboCreatedBy.SelectedValue = CInt(wl_Title_empID)
                         cboCreatedBy.Enabled = False
 
                     Case CallingMenuList.Coordinator 'Coordintors
@@ -145,16 +145,16 @@ Partial Public Class frmQuotation
                             cboTeam.Enabled = False
                         End If
                         wp_fill_CboEmployee()
-                        cboCreatedBy.SelectedValue = wl_Title_empID
+                        cboCreatedBy.SelectedValue = CInt(wl_Title_empID)
                         cboCreatedBy.Enabled = False
-                        cboTeam.SelectedValue = wl_Title_TeamID
+                        cboTeam.SelectedValue = CInt(wl_Title_TeamID)
                         cboTeam.Enabled = False
 
                     Case CallingMenuList.Team ' Team
                         ' For Team, the list holds only teams the logged-in employee owns.
                         wp_Fill_Combo_Team_By_Employee()
                         If cboTeam.Items.Count > 0 Then
-                            cboTeam.SelectedValue = wl_Title_TeamID
+                            cboTeam.SelectedValue = CInt(wl_Title_TeamID)
                             ' Setting SelectedValue in code does not raise
                             ' SelectionChangeCommitted, so the employee list has to be filled here
                             ' directly.
@@ -180,7 +180,7 @@ Partial Public Class frmQuotation
                 Select Case CallingMenu
                     Case CallingMenuList.My
                         wp_fill_CboEmployee()
-                        cboCreatedBy.SelectedValue = wl_Title_empID
+                        cboCreatedBy.SelectedValue = CInt(wl_Title_empID)
                         cboCreatedBy.Enabled = False
 
                     Case CallingMenuList.Organization

@@ -138,8 +138,8 @@ Partial Public Class frmQuotation
             txtLead.Text = If(wl_LeadID = 0, "", CStr(wl_LeadID))
             btnContract.Visible = wl_LeadID <> 0
             btnContract.Tag = txtLead.Text
-            If lg_Edition = 5 Then cboTeam.SelectedValue = N("tID")
-            cboCreatedBy.SelectedValue = N("empID")
+            If lg_Edition = 5 Then cboTeam.SelectedValue = CInt(N("tID"))
+            cboCreatedBy.SelectedValue = CInt(N("empID"))
 
             clsDataStore.Access.FillTable_Param("SELECT qd.*, p.prodName, b.bndName FROM (QuotationDetails qd LEFT JOIN Product p ON p.prodID=qd.prodID) " & _
                                                  "LEFT JOIN Brand b ON b.bndID=qd.bndID WHERE qd.qhID = @p0 ORDER BY qd.qdID", wodt_Qproducts, QuotationID)

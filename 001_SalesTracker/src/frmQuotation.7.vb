@@ -325,7 +325,7 @@ Partial Public Class frmQuotation
             If EnquiryNo = 0 Then
                 cboCustomer.SelectedValue = -1
             Else
-                cboCustomer.SelectedValue = EnquiryNo
+                cboCustomer.SelectedValue = CInt(EnquiryNo)
             End If
 
         Catch ex As Exception
@@ -543,7 +543,7 @@ Partial Public Class frmQuotation
             If TypeID = 0 Then
                 cboQuotType.SelectedValue = -1
             Else
-                cboQuotType.SelectedValue = TypeID
+                cboQuotType.SelectedValue = CInt(TypeID)
                 'Add the type to the list if it is not present
                 If cboQuotType.SelectedIndex = -1 Then
                     ' The combo's DataSource must be a DataTable with usrcID and usrcName columns,
@@ -555,7 +555,7 @@ Partial Public Class frmQuotation
                     lrw_Type("usrcID") = TypeID
                     lrw_Type("usrcName") = ls_TypeName
                     ldt_Type.Rows.Add(lrw_Type)
-                    cboQuotType.SelectedValue = TypeID
+                    cboQuotType.SelectedValue = CInt(TypeID)
                     ' This records that the type list now holds a row added here.
                     wb_Reload_Type = True
                 End If
@@ -579,7 +579,7 @@ Partial Public Class frmQuotation
             If TcID = 0 Then
                 cboTermsName.SelectedValue = -1
             Else
-                cboTermsName.SelectedValue = TcID
+                cboTermsName.SelectedValue = CInt(TcID)
                 'Add the terms to the list if they are not present
                 If cboTermsName.SelectedIndex = -1 Then
                     ' The DataSource must be a DataTable with tcID and tcName columns.
@@ -590,7 +590,7 @@ Partial Public Class frmQuotation
                     lrw_Terms("tcID") = TcID
                     lrw_Terms("tcName") = ls_TermsName
                     ldt_Terms.Rows.Add(lrw_Terms)
-                    cboTermsName.SelectedValue = TcID
+                    cboTermsName.SelectedValue = CInt(TcID)
                     ' This records that the terms list now holds a row added here.
                     wb_Reload_QuotationTerms = True
                 End If

@@ -347,7 +347,7 @@ Partial Public Class frmQuotation
                 ObjFrmParameter.Show()
                 ' The parameter type is selected after Show, so the form is already loaded when
                 ' the selection is applied.
-                ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.QuotationType
+                ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.QuotationType)
             Else
                 ObjFrmParameter.Focus()
             End If

@@ -45,6 +45,9 @@ Partial Public Class frmSendMail
 
             'For Setting Tabcontrol Location 
             tabcontrolMail.Location = New Point(-5, -40)
+            ' Each step inserts the next page and removes the shown one. Mono's TabControl then
+            ' selects the inserted page without showing it, so it is shown here.
+            AddHandler tabcontrolMail.ControlRemoved, Sub() If tabcontrolMail.SelectedTab IsNot Nothing Then tabcontrolMail.SelectedTab.Show()
 
             ' For license types 1 and 4 the date pickers keep no upper limit. For any other type,
             ' both pickers are capped one year after the license expiry.

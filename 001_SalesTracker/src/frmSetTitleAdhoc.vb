@@ -102,14 +102,14 @@ Public Class frmSetTitleAdhoc
                 wp_Fillcbo_Team()
                 ' Must follow the fill, which clears the selection. The member list below reads
                 ' this SelectedValue, so it must come before it.
-                cboByTeam.SelectedValue = pTeamID
+                cboByTeam.SelectedValue = CInt(pTeamID)
                 wp_Fillcbo_Employee_byTeamID()
-                cboByTeamEmployee.SelectedValue = pEmpID
+                cboByTeamEmployee.SelectedValue = CInt(pEmpID)
             Else
                 ' This raises the radio CheckedChanged handlers, which fill cboByEmployee before
                 ' its value is set below.
                 rbByEmployee.Checked = True
-                cboByEmployee.SelectedValue = pEmpID
+                cboByEmployee.SelectedValue = CInt(pEmpID)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

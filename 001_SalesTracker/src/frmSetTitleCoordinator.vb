@@ -127,10 +127,10 @@ Public Class frmSetTitleCoordinator
             If Me.pEmpID > 0 Then
                 ' Setting the value in code does not raise SelectionChangeCommitted, so teams are
                 ' filled explicitly. The employee must be set first because the fill reads it.
-                cboTeamCoordinator.SelectedValue = Me.pEmpID
+                cboTeamCoordinator.SelectedValue = CInt(Me.pEmpID)
                 wp_Fill_Team_ByEmployeeID()
                 ' Set after the fill, because the fill clears the team selection.
-                cboTeam.SelectedValue = Me.pTeamID
+                cboTeam.SelectedValue = CInt(Me.pTeamID)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

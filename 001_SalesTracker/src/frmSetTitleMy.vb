@@ -85,7 +85,7 @@ Public Class frmSetTitleMy
             Call wp_Fill_My_Team()
             ' This runs after the fill clears the selection. An id with no matching row leaves
             ' nothing selected, so the user has to pick one.
-            cboMyTeam.SelectedValue = pTeamID
+            cboMyTeam.SelectedValue = CInt(pTeamID)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

@@ -183,9 +183,9 @@ Public Class frmSetTitleOrganization
                 cboTeam.SelectedValue = -1
                 cboOrganizationEmployee.Enabled = False
             ElseIf pTeamID >= 0 Then
-                cboTeam.SelectedValue = pTeamID
+                cboTeam.SelectedValue = CInt(pTeamID)
                 wp_Fill_TeamEmployee()
-                cboOrganizationEmployee.SelectedValue = pEmpID
+                cboOrganizationEmployee.SelectedValue = CInt(pEmpID)
             End If
 
             wp_ShowEmployee()

@@ -79,7 +79,7 @@ Public Class frmSetTitleOrganization_Others
             If pEmpID = -1 Then
                 cboEmployee.SelectedValue = 0
             Else
-                cboEmployee.SelectedValue = pEmpID
+                cboEmployee.SelectedValue = CInt(pEmpID)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

@@ -137,11 +137,11 @@ Public Class frmSetTitleTeam
             ' The team must be selected before wp_Fill_Employee runs, because its query reads
             ' cboTeam.SelectedValue.
             If pTeamID > 0 Then
-                cboTeam.SelectedValue = pTeamID
+                cboTeam.SelectedValue = CInt(pTeamID)
                 ' Setting SelectedValue in code does not raise SelectionChangeCommitted, so the
                 ' employee list is filled here.
                 wp_Fill_Employee()
-                cboEmployee.SelectedValue = pEmpID
+                cboEmployee.SelectedValue = CInt(pEmpID)
             End If
             wp_ShowEmployee()
         Catch ex As Exception

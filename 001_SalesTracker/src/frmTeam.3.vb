@@ -482,7 +482,7 @@ Partial Public Class frmTeam
             ' A type of 0 clears the selection.
             cboType.SelectedValue = -1
          Else
-            cboType.SelectedValue = TypeID
+            cboType.SelectedValue = CInt(TypeID)
 
             ' The stored type is not in the list, so its name is read from usrChild and appended
             ' to the combo's own table before selecting it again.
@@ -495,7 +495,7 @@ Partial Public Class frmTeam
                ldr_Row("usrcID") = TypeID
                ldr_Row("usrcName") = ls_TypeType
                lo_Table.Rows.Add(ldr_Row)
-               cboType.SelectedValue = TypeID
+               cboType.SelectedValue = CInt(TypeID)
                ' Records that the type list now holds a row added here.
                wb_Reload_Type = True
             End If
@@ -521,7 +521,7 @@ Partial Public Class frmTeam
             ' leaves nothing selected.
             cboOwner.SelectedValue = 0
          Else
-            cboOwner.SelectedValue = EmployeeID
+            cboOwner.SelectedValue = CInt(EmployeeID)
 
             ' The stored owner is not in the list, so the name is read from Employee and appended
             ' as an extra row before selecting it again.
@@ -534,7 +534,7 @@ Partial Public Class frmTeam
                ldr_Row("empID") = EmployeeID
                ldr_Row("empName") = ls_EmployeeType
                lo_Table.Rows.Add(ldr_Row)
-               cboOwner.SelectedValue = EmployeeID
+               cboOwner.SelectedValue = CInt(EmployeeID)
                ' Records that the owner list now holds a row added here.
                wb_Reload_AssignEmp = True
             End If

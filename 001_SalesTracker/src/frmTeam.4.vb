@@ -243,6 +243,7 @@ Partial Public Class frmTeam
                 lo_Rows = odt_TeamMembers.Select("TMStaticId =" & ll_ID)
                 For Each lo_Row In lo_Rows
                     lo_Row.Item("ISDeleted") = True
+                    lo_Row.Item("IsDirty") = True
                 Next
             End If
         Catch ex As Exception

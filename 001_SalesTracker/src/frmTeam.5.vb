@@ -126,11 +126,11 @@ Partial Public Class frmTeam
     End Sub
 
     Private Sub tsmAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmAdd.Click
-        btnAdd.PerformClick()
+        btnAdd_Click(sender, e)
     End Sub
 
     Private Sub tsmDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmDelete.Click
-        btnDel.PerformClick()
+        btnDel_Click(sender, e)
     End Sub
 
     ''' <summary>
@@ -146,6 +146,7 @@ Partial Public Class frmTeam
             Dim ll_Static As Long = If(sender Is tsmiTeamProductAdd, 0, CLng(grdProducts.CurrentRow.Cells("TeamProductStaticID").Value))
             If sender Is tsmiTeamProductDelete Then
                 wo_TeamProducts.Rows.Find(ll_Static)("IsDeleted") = True
+                wo_TeamProducts.Rows.Find(ll_Static)("IsDirty") = True
             Else
                 Dim lo_Form As New frmTeamProducts
                 lo_Form.pTeamProductStaticID = ll_Static
@@ -169,6 +170,7 @@ Partial Public Class frmTeam
             Dim lo_Row As DataRow = If(sender Is tsmiTeamBrandAdd, wo_TeamBrands.NewRow, wo_TeamBrands.Rows.Find(grdBrands.CurrentRow.Cells("TeamBrandStaticID").Value))
             If sender Is tsmiTeamBrandDelete Then
                 lo_Row("IsDeleted") = True
+                lo_Row("IsDirty") = True
                 Exit Sub
             End If
             Dim lo_Combo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Top}

@@ -216,7 +216,7 @@ Public Class frmTeamProducts
             If ProductID = 0 Then
                 cboProducts.SelectedValue = -1
             Else
-                cboProducts.SelectedValue = ProductID
+                cboProducts.SelectedValue = CInt(ProductID)
 
                 ' The ID is not in the list of active products, so the selection stays at -1. The
                 ' product's name is loaded and the row is appended to the bound table, so the
@@ -231,7 +231,7 @@ Public Class frmTeamProducts
                     lo_Datarow("prodName") = ls_Product
                     lo_Datatable.Rows.Add(lo_Datarow)
                     ' Set the selection
-                    cboProducts.SelectedValue = ProductID
+                    cboProducts.SelectedValue = CInt(ProductID)
                 End If
             End If
 

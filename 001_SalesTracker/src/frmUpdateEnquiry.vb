@@ -819,15 +819,15 @@ Public Class frmUpdateEnquiry
                     ObjectForm.ObjFrmParameter.Show()
 
                     If cboStatus.SelectedValue = 1 Then
-                        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Status_Reason_Booked
+                        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Status_Reason_Booked)
                         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                     End If
                     If cboStatus.SelectedValue = 2 Then
-                        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Status_Reason_Lost
+                        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Status_Reason_Lost)
                         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                     End If
                     If cboStatus.SelectedValue = 3 Then
-                        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Status_Reason_Cancel
+                        ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Status_Reason_Cancel)
                         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                     End If
                 Else
@@ -893,12 +893,12 @@ Public Class frmUpdateEnquiry
 
                     ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                     ObjectForm.ObjFrmParameter.Show()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.PaymentType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.PaymentType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
 
                 Else
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.PaymentType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.PaymentType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
 
                 End If

@@ -98,6 +98,7 @@ Partial Public Class frmWizard
                         lsSQL = "INSERT INTO Employee(empName,empPassword,empLoginID,empAssignLeads,empShowNoTeam,empIsActive) VALUES('" & lsTMname.Replace("'", "''") & "'," & "'" & lsShortName.Replace("'", "''") & "','" & lsShortName.Replace("'", "''") & "'," _
                                                 & ClsValueParser.BooleanValue(True) & "," & ClsValueParser.BooleanValue(True) & "," & ClsValueParser.BooleanValue(True) & ")"
                         llEmpID = OTrans.InsertStatement(lsSQL)
+                        odt_Employee.Rows.Add(llEmpID)
 
                         lsSQL = "UPDATE Employee SET ProfID = 13 WHERE empID = " & llEmpID
                         OTrans.UpdateStatement(lsSQL)

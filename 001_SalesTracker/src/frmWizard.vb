@@ -114,10 +114,9 @@ Partial Public Class frmWizard
     Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
 
     ''' <summary>
-    ''' This field is Private and stays Nothing until something assigns it. A call through it before
-    ''' assignment throws a NullReferenceException.
+    ''' The transaction Finish (wp_Add) saves every page in.
     ''' </summary>
-    Private OTrans As Transaction
+    Private OTrans As New Transaction
     ''' <summary>
     ''' This field stays Nothing until something assigns it. A DataTable with zero rows is a
     ''' different state from Nothing, and any code that reads it must handle both.

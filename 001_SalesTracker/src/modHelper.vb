@@ -12,13 +12,15 @@ Public Module modHelper
     End Sub
 
     ''' <summary>
-    ''' The local work folder of the FTP check.
+    ''' The local work folder of the FTP check. Its callers write files there by a path with
+    ''' backslashes, which Mono maps for files but not for folders, so the folder is made as mapped.
     ''' </summary>
     Public Sub wp_CreateDirectory_FTP(ByVal DirectoryPath As String)
-        IO.Directory.CreateDirectory(DirectoryPath)
+        IO.Directory.CreateDirectory(DirectoryPath.Replace("\"c, IO.Path.DirectorySeparatorChar))
     End Sub
 
     Public Sub wp_DeleteDirectory_FTP(ByVal DirectoryPath As String)
+        DirectoryPath = DirectoryPath.Replace("\"c, IO.Path.DirectorySeparatorChar)
         If IO.Directory.Exists(DirectoryPath) Then IO.Directory.Delete(DirectoryPath, True)
     End Sub
 

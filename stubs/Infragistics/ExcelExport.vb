@@ -24,6 +24,9 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
             For Each col As UltraGridColumn In grid.DisplayLayout.Bands(0).Columns
                 If Not col.Hidden Then cols.Add(col)
             Next
+            ' Mono with MONO_IOMAP opens C:\Temp\X\f.xls as C:/Temp/X/f.xls but makes the caller's
+            ' Directory.CreateDirectory("C:\Temp\X") as one folder of that name: make the folder the file goes to.
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(fileName.Replace("\"c, "/"c))))
             Using w As XmlWriter = XmlWriter.Create(fileName, New XmlWriterSettings With {.Indent = True})
                 w.WriteStartDocument()
                 w.WriteProcessingInstruction("mso-application", "progid=""Excel.Sheet""")

@@ -78,9 +78,26 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Left, Top, Right, Bottom As Integer
     End Class
 
-    ''' <summary>The page an UltraTab shows.</summary>
+    ''' <summary>The page an UltraTab shows. A hidden tab's page is out of the TabControl but stays the
+    ''' tab control's page, as in Infragistics: its controls still bind through that control's BindingContext.</summary>
     Public Class UltraTabPageControl
         Inherits TabPage
+        Private mHost As Control
+
+        Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
+            If Parent IsNot Nothing Then mHost = Parent
+            MyBase.OnParentChanged(e)
+        End Sub
+
+        Public Overrides Property BindingContext As BindingContext
+            Get
+                If Parent Is Nothing AndAlso mHost IsNot Nothing Then Return mHost.BindingContext
+                Return MyBase.BindingContext
+            End Get
+            Set(ByVal value As BindingContext)
+                MyBase.BindingContext = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>The page of controls shared by all tabs (the designers put none on it).</summary>

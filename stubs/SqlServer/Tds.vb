@@ -58,6 +58,8 @@ End Class
 
 Public Class Session
     Private Shared NextTran As Long
+    ''' <summary>The connection of each database's open transaction (SQLite locks the whole file, SQL Server only rows).</summary>
+    Private Shared ReadOnly OpenTrans As New Dictionary(Of String, SqliteConnection)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly Client As TcpClient
     Private ReadOnly Net As NetworkStream
     Private PacketSize As Integer = 4096
@@ -205,6 +207,7 @@ Public Class Session
     End Sub
 
     Private Sub EndTransaction(ByVal verb As String)
+        EndOpenTrans()
         For Each c In TranConns
             Try
                 NonQuery(c, verb)
@@ -214,6 +217,14 @@ Public Class Session
         TranConns.Clear()
     End Sub
 
+    Private Sub EndOpenTrans()
+        SyncLock OpenTrans
+            For Each k In OpenTrans.Where(Function(p) TranConns.Contains(p.Value)).Select(Function(p) p.Key).ToList()
+                OpenTrans.Remove(k)
+            Next
+        End SyncLock
+    End Sub
+
     Private Sub TranRequest(ByVal m As Byte(), ByVal o As TdsOut)
         Dim req As Integer = BitConverter.ToUInt16(m, BitConverter.ToInt32(m, 0))
         Try
@@ -221,10 +232,12 @@ Public Class Session
                 Case 5 ' begin
                     NonQuery(Conn, "BEGIN")
                     TranConns.Add(Conn)
+                    SyncLock OpenTrans : OpenTrans(Db) = Conn : End SyncLock
                     TranId = Threading.Interlocked.Increment(NextTran)
                     o.EnvBin(8, BitConverter.GetBytes(TranId), {})
                 Case 7, 8 ' commit, rollback
                     Dim verb As String = If(req = 7, "COMMIT", "ROLLBACK")
+                    EndOpenTrans()
                     For Each c In TranConns : NonQuery(c, verb) : Next
                     TranConns.Clear()
                     o.EnvBin(CByte(If(req = 7, 9, 10)), {}, BitConverter.GetBytes(TranId))
@@ -358,13 +371,23 @@ Public Class Session
                 Return
             Case "dml"
                 Dim n As Integer
-                Using cmd As SqliteCommand = UserCmd(s.Sql)
-                    n = cmd.ExecuteNonQuery()
-                End Using
-                If s.IsInsert Then
-                    Dim def As Object = Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @p0 COLLATE NOCASE", s.Table)
-                    Identity = If(CStr(If(IsDBNull(def), "", def)).Contains("AUTOINCREMENT"), Scalar("SELECT last_insert_rowid()").ToString(), "NULL")
-                End If
+                ' A write outside a transaction while another session's transaction is open runs in that
+                ' transaction rather than wait for the file lock (the program writes through a second
+                ' connection inside its own transactions, which SQL Server's row locks allow).
+                Dim own As SqliteConnection = Conn
+                If TranConns.Count = 0 Then SyncLock OpenTrans : OpenTrans.TryGetValue(Db, Conn) : End SyncLock
+                If Conn Is Nothing Then Conn = own
+                Try
+                    Using cmd As SqliteCommand = UserCmd(s.Sql)
+                        n = cmd.ExecuteNonQuery()
+                    End Using
+                    If s.IsInsert Then
+                        Dim def As Object = Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @p0 COLLATE NOCASE", s.Table)
+                        Identity = If(CStr(If(IsDBNull(def), "", def)).Contains("AUTOINCREMENT"), Scalar("SELECT last_insert_rowid()").ToString(), "NULL")
+                    End If
+                Finally
+                    Conn = own
+                End Try
                 o.Done(more Or &H10, If(s.IsInsert, &HC3, &HC5), n)
                 Return
             Case Else

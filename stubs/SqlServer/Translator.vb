@@ -85,11 +85,22 @@ Public Module Translator
                 If c = """"c Then t = "[" & t.Substring(1, t.Length - 2).Replace("""""", """").Replace("]", "]]") & "]"
                 l.Add(New Tok(pre, t, "b"c))
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso Char.IsDigit(nx)) Then
-                While i < n AndAlso (Char.IsLetterOrDigit(sql(i)) OrElse sql(i) = "."c) : i += 1 : End While
+                ' A number ends where its digits end, as in SQL Server: "17AND" is 17 AND (0x… and 1e5 stay whole).
+                If c = "0"c AndAlso (nx = "x"c OrElse nx = "X"c) Then
+                    i += 2
+                    While i < n AndAlso Uri.IsHexDigit(sql(i)) : i += 1 : End While
+                Else
+                    While i < n AndAlso (Char.IsDigit(sql(i)) OrElse sql(i) = "."c) : i += 1 : End While
+                    If i + 1 < n AndAlso (sql(i) = "e"c OrElse sql(i) = "E"c) AndAlso (Char.IsDigit(sql(i + 1)) OrElse (i + 2 < n AndAlso "+-".IndexOf(sql(i + 1)) >= 0 AndAlso Char.IsDigit(sql(i + 2)))) Then
+                        i += 2
+                        While i < n AndAlso Char.IsDigit(sql(i)) : i += 1 : End While
+                    End If
+                End If
                 l.Add(New Tok(pre, sql.Substring(st, i - st), "n"c))
             ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "@"c OrElse c = "#"c Then
                 While i < n AndAlso (Char.IsLetterOrDigit(sql(i)) OrElse "_@#$".IndexOf(sql(i)) >= 0) : i += 1 : End While
                 Dim t As String = sql.Substring(st, i - st)
+                If pre = "" AndAlso l.Count > 0 AndAlso l(l.Count - 1).Kind = "n"c Then pre = " "
                 l.Add(New Tok(pre, t, If(t.StartsWith("@@"), "v"c, "w"c)))
             Else
                 Dim two As String = If(i + 1 < n, sql.Substring(i, 2), "")
@@ -332,10 +343,10 @@ Public Module Translator
         Return e + 1 < l.Count AndAlso l(e + 1).Text = "||"
     End Function
 
-    ''' <summary>The collation a column of this declared type gets: SQL Server compares text without case, and dates as dates.</summary>
+    ''' <summary>The collation a column of this declared type gets: SQL Server compares text without case or trailing spaces, and dates as dates.</summary>
     Public Function Collation(ByVal type As String) As String
         Dim u As String = type.ToUpperInvariant()
-        If u.Contains("CHAR") OrElse u.Contains("TEXT") Then Return " COLLATE NOCASE"
+        If u.Contains("CHAR") OrElse u.Contains("TEXT") Then Return " COLLATE TSQLTEXT"
         If u.Contains("DATE") Then Return " COLLATE TSQLDATE"
         Return ""
     End Function
@@ -425,7 +436,7 @@ Public Module TsqlFn
     Public Sub Register()
         For Each t In {GetType(FnGetDate), GetType(FnYear), GetType(FnMonth), GetType(FnDay), GetType(FnDateName), GetType(FnDatePart),
                        GetType(FnDateDiff), GetType(FnDateAdd), GetType(FnConvert), GetType(FnLeft), GetType(FnRight), GetType(FnLen),
-                       GetType(FnDt), GetType(FnBit), GetType(CollDate)}
+                       GetType(FnDt), GetType(FnBit), GetType(CollDate), GetType(CollText)}
             SqliteFunction.RegisterFunction(t)
         Next
     End Sub
@@ -699,6 +710,14 @@ End Class
 Public Class FnBit : Inherits SqliteFunction
     Public Overrides Function Invoke(ByVal a() As Object) As Object
         Return Bit(a(0))
+    End Function
+End Class
+
+''' <summary>Text columns compare as SQL Server's default collation does: without case, and 'ab ' equals 'ab'.</summary>
+<SqliteFunction(Name:="TSQLTEXT", FuncType:=FunctionType.Collation)>
+Public Class CollText : Inherits SqliteFunction
+    Public Overrides Function Compare(ByVal x As String, ByVal y As String) As Integer
+        Return String.Compare(x.TrimEnd(" "c), y.TrimEnd(" "c), StringComparison.OrdinalIgnoreCase)
     End Function
 End Class
 

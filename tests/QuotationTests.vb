@@ -1,0 +1,258 @@
+Imports SalesTracker
+
+''' <summary>Quotation, Re-Assign, Re-Open and Reminder behind the licence check, opened from the main menu.</summary>
+<Collection("Program")>
+Public Class QuotationTests
+    Private ReadOnly wo_App As BehindLicence
+    Private ReadOnly ws_Tag As String = "rb" & DateTime.Now.Ticks
+
+    Public Sub New(ByVal App As BehindLicence)
+        wo_App = App
+        wo_App.Login("admin", "admin")
+        wo_App.AgreeToTerms()
+        BehindLicence.Messages.Clear()
+    End Sub
+
+    ''' <summary>Clicks the main menu tool at Path (captions without "&amp;").</summary>
+    Private Sub wp_Click(ByVal ParamArray Path() As String)
+        Dim lo_Items As ToolStripItemCollection = ow_Main.MainMenuStrip.Items
+        Dim lo_Item As ToolStripMenuItem = Nothing
+        For Each ls_Caption As String In Path
+            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
+            lo_Items = lo_Item.DropDownItems
+        Next
+        lo_Item.PerformClick()
+    End Sub
+
+    ''' <summary>Runs SQL with @p0… values and returns the new row's id (MAX of IdColumn in Table).</summary>
+    Private Shared Function wf_Insert(ByVal Table As String, ByVal IdColumn As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
+        clsDataStore.Access.FillStatement_Param(Sql, Values)
+        Return clsDataStore.Access.GetSingleValue("SELECT MAX(" & IdColumn & ") FROM " & Table)
+    End Function
+
+    ''' <summary>A lead of employee EmpID with the columns frmNewEnquiry writes (Status 0 = open; a closed one has a booked amount).</summary>
+    Private Function wf_Lead(ByVal Name As String, ByVal EmpID As Long, Optional ByVal Status As Long = 0) As Long
+        Return wf_Insert("Enquiry", "enqID", "INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,enqContactPerson,enqAddress,enqAmount,enqBookedAmount,empID,tID,enqStatus_syscID) VALUES(@p0,@p1,0,@p2,'Ravi','Pune',100,@p4,@p3,0,@p4)", Today, Today, Name, EmpID, Status)
+    End Function
+
+    ''' <summary>An active product at 12.50 named "&lt;tag&gt; Widget", as frmProduct writes it.</summary>
+    Private Function wf_Product() As Long
+        Return wf_Insert("Product", "prodID", "INSERT INTO Product(prodName,prodCode,prodPrice,prodUnit,prodIsActive) VALUES(@p0,@p0,12.5,'Nos',1)", ws_Tag & " Widget")
+    End Function
+
+    ''' <summary>An active employee who takes leads and shows under "no team".</summary>
+    Private Function wf_Employee(ByVal Name As String) As Long
+        Return wf_Insert("Employee", "empID", "INSERT INTO Employee(empName,empLoginID,empPassword,profID,empIsActive,empAssignLeads,empShowNoTeam) VALUES(@p0,@p0,'x',1,1,1,1)", Name)
+    End Function
+
+    ''' <summary>The grid row whose Column shows Value.</summary>
+    Private Shared Function wf_Row(ByVal Grid As DataGridView, ByVal Column As Object, ByVal Value As Object) As DataGridViewRow
+        Return Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(Column).Value) = CStr(Value))
+    End Function
+
+    ''' <summary>The row made current and clicked, as the user clicks a cell.</summary>
+    Private Shared Sub wp_ClickRow(ByVal Grid As DataGridView, ByVal Row As DataGridViewRow)
+        Grid.CurrentCell = Row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, Row.Index)})
+    End Sub
+
+    ''' <summary>The item shown as Text picked in the combo, as the user picks it.</summary>
+    Private Shared Sub wp_Pick(ByVal Combo As ComboBox, ByVal Text As String)
+        Combo.SelectedIndex = Combo.FindStringExact(Text)
+        Assert.NotEqual(-1, Combo.SelectedIndex)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Combo, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Click, answering the modal dialog it opens with Answer (closed if Answer leaves it open).</summary>
+    Private Shared Sub wp_Dialog(Of T As Form)(ByVal Click As Action, ByVal Answer As Action(Of T))
+        Dim lo_Error As Exception = Nothing
+        BehindLicence.OnDialog = Sub(f)
+            Try
+                Answer(CType(f, T))
+            Catch ex As Exception
+                lo_Error = ex
+            End Try
+            If f.Visible Then f.Close()
+        End Sub
+        Click()
+        BehindLicence.OnDialog = Nothing
+        If lo_Error IsNot Nothing Then Throw lo_Error
+    End Sub
+
+    ''' <summary>A product line through frmQuotProducts: the product picked, Qty typed, Ok.</summary>
+    Private Sub wp_AddProduct(ByVal Quot As frmQuotation, ByVal Qty As String)
+        wp_Dialog(Of frmQuotProducts)(AddressOf Quot.tsmProductsAdd.PerformClick, Sub(p)
+            wp_Pick(p.cboProduct, ws_Tag & " Widget")
+            p.txtQty.Text = Qty
+            p.btnOk.PerformClick()
+        End Sub)
+    End Sub
+
+    ''' <summary>My › Quotation, New, the lead picked in frmQuotationShowLead, one product line of Qty.</summary>
+    Private Function wf_NewForLead(ByVal Lead As Long, ByVal Qty As String) As frmQuotation
+        wp_Click("My", "Quotation")
+        Dim lo_Quot As frmQuotation = ObjfrmMy_Quotation
+        lo_Quot.btnNew.PerformClick()
+        Assert.Equal(gl_EmpID, CLng(lo_Quot.cboCreatedBy.SelectedValue))
+        wp_Dialog(Of frmQuotationShowLead)(AddressOf lo_Quot.btnLeadOpen.PerformClick, Sub(l)
+            l.grdLead.CurrentCell = wf_Row(l.grdLead, "Lead No", Lead).Cells(0)
+            l.btnOk.PerformClick()
+        End Sub)
+        wp_AddProduct(lo_Quot, Qty)
+        Return lo_Quot
+    End Function
+
+    <Fact>
+    Public Sub QuotationForALeadWithTaxIsSavedAndListed()
+        Dim ll_ProdID As Long = wf_Product()
+        wf_Insert("Tax", "taxID", "INSERT INTO Tax(taxName,taxPercentage,taxIsActive) VALUES(@p0,18,1)", ws_Tag & " GST")
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Quote Lead", gl_EmpID)
+        Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "2")
+        Assert.Equal(ws_Tag & " Quote Lead", lo_Quot.txtCusName.Text)
+        wp_Dialog(Of frmQuotTax)(AddressOf lo_Quot.tsmiTaxAdd.PerformClick, Sub(t)
+            wp_Pick(t.cboTax, ws_Tag & " GST")
+            t.btnOk.PerformClick()
+        End Sub)
+        lo_Quot.utcQuotation.Tabs("Tax").Selected = True
+        lo_Quot.btnRound.PerformClick()
+        lo_Quot.btnSave.PerformClick()
+        Assert.Equal(New String() {}, BehindLicence.Messages.Where(Function(m) Not m.StartsWith("New Quotation no.")).ToArray())
+        Dim lo_Head As DataRow = clsDataStore.Access.FillStatement_Param("SELECT qhID, qhNo, qhGrossAmount, qhTaxAmount, qhRounding, qhNetAmount, empID FROM QuotationHeader WHERE enqID=@p0", ll_Lead).Rows(0)
+        Assert.Equal({25.0, 4.5, -0.5, 29.0}, {CDbl(lo_Head("qhGrossAmount")), CDbl(lo_Head("qhTaxAmount")), CDbl(lo_Head("qhRounding")), CDbl(lo_Head("qhNetAmount"))})
+        Assert.Equal(gl_EmpID, CLng(lo_Head("empID")))
+        Assert.Equal(CLng(lo_Head("qhNo")), CLng(clsDataStore.Access.GetSingleValue("SELECT lnoLastNumber FROM LastNo WHERE lnoType_lstID=1")))
+        Assert.Equal(ll_ProdID, CLng(clsDataStore.Access.GetSingleValue("SELECT prodID FROM QuotationDetails WHERE qhID=" & lo_Head("qhID"))))
+        Assert.Equal(4.5, CDbl(clsDataStore.Access.GetSingleValue("SELECT qtaxAmount FROM QuotationTax WHERE qhID=" & lo_Head("qhID"))))
+        wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID"))
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuotationIsEditedCopiedAndDeleted()
+        wf_Product()
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Copy Lead", gl_EmpID)
+        Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "1")
+        lo_Quot.btnSave.PerformClick()
+        Dim ll_qhID As Long = clsDataStore.Access.GetSingleValue("SELECT qhID FROM QuotationHeader WHERE enqID=" & ll_Lead)
+        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
+        Assert.Equal({"0", CStr(gl_EmpID)}, {CStr(lo_Quot.cboTeam.SelectedValue), CStr(lo_Quot.cboCreatedBy.SelectedValue)})
+        lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
+            p.txtQty.Text = "3"
+            p.btnOk.PerformClick()
+        End Sub)
+        lo_Quot.btnSave.PerformClick()
+        Assert.Equal(3.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT qdQty FROM QuotationDetails WHERE qhID=" & ll_qhID)))
+        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
+        lo_Quot.tsmiCreateCopy.PerformClick()
+        lo_Quot.btnSave.PerformClick()
+        Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(DISTINCT qhNo) FROM QuotationHeader WHERE enqID=" & ll_Lead)))
+        Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qd.qdQty=3 AND qh.enqID=" & ll_Lead)))
+        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
+        lo_Quot.btnMainDelete.PerformClick()
+        Assert.Equal(0L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationDetails WHERE qhID=" & ll_qhID)))
+        Assert.Equal(1L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationHeader WHERE enqID=" & ll_Lead)))
+        Assert.Equal({"Quotation Saved.", "Do you wish to delete selected Quotation ?", "Quotation Deleted."}, BehindLicence.Messages.Where(Function(m) Not m.StartsWith("New Quotation no.")).ToArray())
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationQuotationForACustomerIsPrintedAndFound()
+        wf_Product()
+        Dim ll_Cus As Long = wf_Insert("Customer", "cusID", "INSERT INTO Customer(cusName,cusAddress,cusContactPerson,cusIsActive) VALUES(@p0,'Mumbai','Asha',1)", ws_Tag & " Cust")
+        Dim ll_Seller As Long = wf_Employee(ws_Tag & " Seller")
+        wp_Click("Organization", "Quotation")
+        Dim lo_Quot As frmQuotation = ObjfrmOrg_Quotation
+        lo_Quot.btnNew.PerformClick()
+        wp_Dialog(Of frmQuotationCustomer)(AddressOf lo_Quot.btnAddCustomer.PerformClick, Sub(c)
+            c.grdCustomer.CurrentCell = wf_Row(c.grdCustomer, "cusID", ll_Cus).Cells("cusName")
+            c.btnOk.PerformClick()
+        End Sub)
+        Assert.Equal({ws_Tag & " Cust", "Mumbai"}, {lo_Quot.txtCusName.Text, lo_Quot.txtAddress.Text})
+        wp_Pick(lo_Quot.cboTeam, " - NO TEAM - ")
+        wp_Pick(lo_Quot.cboCreatedBy, ws_Tag & " Seller")
+        wp_AddProduct(lo_Quot, "4")
+        lo_Quot.btnSave.PerformClick()
+        Dim lo_Head As DataRow = clsDataStore.Access.FillStatement_Param("SELECT qhID, empID, qhNetAmount FROM QuotationHeader WHERE cusID=@p0", ll_Cus).Rows(0)
+        Assert.Equal({ll_Seller, 50L}, {CLng(lo_Head("empID")), CLng(lo_Head("qhNetAmount"))})
+        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID")))
+        Dim lo_Report As frmReport = Nothing
+        wp_Dialog(Of frmReport)(AddressOf lo_Quot.tsmiPlainPaper.PerformClick, Sub(r)
+            lo_Report = r
+            r.Close()
+        End Sub)
+        Assert.Equal({"ST_Ent_Quote_SQL.rpt", "{QuotationHeader.qhID}=" & lo_Head("qhID")}, {lo_Report.ReportName, lo_Report.SelectionFormula})
+        lo_Quot.btnShowSearch.PerformClick()
+        lo_Quot.txtSCustomerName.Text = ws_Tag
+        lo_Quot.btnSerach.PerformClick()
+        Assert.Equal({CStr(lo_Head("qhID"))}, lo_Quot.grdQuotation.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("qhID").Value)).ToArray())
+        lo_Quot.tsmiNextMonth.PerformClick()
+        Assert.Equal(0, lo_Quot.grdQuotation.Rows.Count)
+        lo_Quot.tsmiCurMonth.PerformClick()
+        wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID"))
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReAssignMovesTheLeadAndWritesItsHistory()
+        Dim ll_To As Long = wf_Employee(ws_Tag & " To")
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Moving Lead", gl_EmpID)
+        wp_Click("My", "Utility", "Re-Assign")
+        Dim lo_Form As frmReAssignEnquiry = go_frmReAssign_My
+        wf_Row(lo_Form.grdEnquiry, "EnqID", ll_Lead).Cells("Select").Value = True
+        wp_Dialog(Of frmAssignDetails)(AddressOf lo_Form.btnSave.PerformClick, Sub(a)
+            wp_Pick(a.cboTeam, " - NO TEAM - ")
+            wp_Pick(a.cboEmployee, ws_Tag & " To")
+            a.txtReason.Text = "On leave"
+            a.btnSave.PerformClick()
+        End Sub)
+        Assert.Equal({"Lead has been Reassigned To  " & ws_Tag & " To"}, BehindLicence.Messages.ToArray())
+        Assert.Equal(ll_To, CLng(clsDataStore.Access.GetSingleValue("SELECT empID FROM Enquiry WHERE enqID=" & ll_Lead)))
+        Dim lo_History As DataRow = clsDataStore.Access.FillStatement_Param("SELECT empID_From, empID_To, erhReason FROM EnquiryReassignHistory WHERE enqID=@p0", ll_Lead).Rows(0)
+        Assert.Equal({gl_EmpID, ll_To}, {CLng(lo_History("empID_From")), CLng(lo_History("empID_To"))})
+        Assert.Equal("On leave", lo_History("erhReason"))
+        Assert.DoesNotContain(lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("EnqID").Value) = CStr(ll_Lead))
+        lo_Form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReOpenOpensAClosedLead()
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Closed Lead", gl_EmpID, 1)
+        wp_Click("My", "Utility", "Re-Open")
+        Dim lo_Form As frmReOpenEnquiry = go_frmReOpen_My
+        lo_Form.btnSave.PerformClick()
+        Assert.Equal({"Please select lead to be re-open."}, BehindLicence.Messages.ToArray())
+        wp_ClickRow(lo_Form.grdEnquiry, wf_Row(lo_Form.grdEnquiry, 0, ll_Lead))
+        lo_Form.btnSave.PerformClick()
+        Assert.Equal("Lead re-opened.", BehindLicence.Messages.Last())
+        Dim lo_Lead As DataRow = clsDataStore.Access.FillStatement_Param("SELECT enqStatus_syscID, enqBookedAmount, empID FROM Enquiry WHERE enqID=@p0", ll_Lead).Rows(0)
+        Assert.Equal({0L, 0L, gl_EmpID}, {CLng(lo_Lead(0)), CLng(lo_Lead(1)), CLng(lo_Lead(2))})
+        Assert.DoesNotContain(lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells(0).Value) = CStr(ll_Lead))
+        lo_Form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReminderListsTheDueFollowUpsAndSnoozesOrDismissesThem()
+        Dim ll_Due As Long = wf_Lead(ws_Tag & " Due", gl_EmpID)
+        Dim ll_Late As Long = wf_Lead(ws_Tag & " Late", gl_EmpID)
+        Dim ll_Later As Long = wf_Lead(ws_Tag & " Later", gl_EmpID)
+        For Each lo_Remind In {Tuple.Create(ll_Due, Now.AddMinutes(-1)), Tuple.Create(ll_Late, Now.AddDays(-2)), Tuple.Create(ll_Later, Now.AddDays(1))}
+            clsDataStore.Access.FillStatement_Param("UPDATE Enquiry SET enqIsReminderNeeded=1, enqRemindOn=@p0, enqNextFupDate=@p0, enqNextFupRemarks='Call back' WHERE enqID=@p1", Format(lo_Remind.Item2, "yyyy-MM-dd HH:mm"), lo_Remind.Item1)
+        Next
+        wp_Click("My", "Reminder")
+        Dim lo_Form As frmReminder = ObjFrmReminder
+        Assert.True(lo_Form.Visible)
+        Dim lo_Shown = lo_Form.grdReminder.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(r.Cells("enqID").Value)).ToList()
+        Assert.Contains(ll_Due, lo_Shown)
+        Assert.Contains(ll_Late, lo_Shown)
+        Assert.DoesNotContain(ll_Later, lo_Shown)
+        wp_ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Due))
+        lo_Form.tsmDonotRemind.PerformClick()
+        Assert.Equal(0L, CLng(clsDataStore.Access.GetSingleValue("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID=" & ll_Due)))
+        wp_ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Late))
+        lo_Form.tsmTomorrow.PerformClick()
+        Assert.Equal(Today.AddDays(1).AddHours(8), CDate(clsDataStore.Access.GetSingleValue("SELECT enqRemindOn FROM Enquiry WHERE enqID=" & ll_Late)))
+        Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())
+        lo_Form.Close()
+    End Sub
+End Class

@@ -1,0 +1,221 @@
+Imports System.Reflection
+Imports CrystalDecisions.CrystalReports.Engine
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Reports, MIS, lead history, monthly report, dashboards and the Excel export of their grids,
+''' behind the licence check, opened from the main menu. The rows they read: a team the
+''' administrator owns, its customer, an open lead with a quotation and a won lead, all of today.
+''' </summary>
+<Collection("Program")>
+Public Class ReportTests
+
+    Private ReadOnly wo_App As BehindLicence
+    Private Shared wl_TeamID, wl_OpenID, wl_WonID, wl_QuotationID As Long
+
+    Public Sub New(ByVal App As BehindLicence)
+        wo_App = App
+        wo_App.Login("admin", "admin")
+        wo_App.AgreeToTerms()
+        If wl_TeamID <> 0 Then Exit Sub
+        Dim ls_Today As String = "'" & Format(Today, "yyyy/MM/dd") & "'"
+        wl_TeamID = wf_Insert("INSERT INTO Team(tName,empID,tCreatedDate,tIsActive) VALUES('00 RC Team',1," & ls_Today & ",1)")
+        wf_Insert("INSERT INTO TeamEmployee(tID,empID) VALUES(" & wl_TeamID & ",1)")
+        Dim ll_CusID As Long = wf_Insert("INSERT INTO Customer(cusName,cusIsActive,tID) VALUES('RC Customer',1," & wl_TeamID & ")")
+        Dim ls_Lead As String = "INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,enqAmount,empID,tID,enqStatus_syscID,enqStatusDate,enqBookedAmount) VALUES(" & ls_Today & ",'10:00 AM'," & ll_CusID & ","
+        wl_OpenID = wf_Insert(ls_Lead & "'RC Open Lead',1000,1," & wl_TeamID & ",0,NULL,0)")
+        wl_WonID = wf_Insert(ls_Lead & "'RC Won Lead',700,1," & wl_TeamID & ",1," & ls_Today & ",500)")
+        wl_QuotationID = wf_Insert("INSERT INTO QuotationHeader(qhNo,qhDate,cusID,qhNetAmount,qhName,enqID,empID,tID) VALUES(1," & ls_Today & "," & ll_CusID & ",1180,'RC Customer'," & wl_OpenID & ",1," & wl_TeamID & ")")
+    End Sub
+
+    Private Shared Function wf_Insert(ByVal Sql As String) As Long
+        Return SalesTracker.clsDataStore.Access.InsertStatement(Sql)
+    End Function
+
+    ''' <summary>This month's leads (by Field) that match Where, as the screens count them.</summary>
+    Private Shared Function wf_Count(ByVal Field As String, Optional ByVal Where As String = "1=1") As Long
+        Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COUNT(*) FROM Enquiry WHERE YEAR(" & Field & ")=@p0 AND MONTH(" & Field & ")=@p1 AND " & Where, Today.Year, Today.Month).Rows(0)(0))
+    End Function
+
+    ''' <summary>Opens a screen from the menu at Path (captions), anew if it is open, as the user would.</summary>
+    Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
+        If Screen() IsNot Nothing Then Screen().Close()
+        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
+        Dim lo_Item As ToolStripMenuItem = Nothing
+        For Each ls_Caption As String In Path
+            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
+            lo_Items = lo_Item.DropDownItems
+        Next
+        lo_Item.PerformClick()
+        Assert.True(Screen() IsNot Nothing AndAlso Screen().Visible, String.Join(" > ", Path))
+        Return Screen()
+    End Function
+
+    ''' <summary>Raises a protected event method (a click on a picture, a grid cell) as the user's click does.</summary>
+    Private Shared Sub wp_Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
+        Target.GetType().GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
+    End Sub
+
+    Private Shared Function wf_Column(ByVal Grid As UltraGrid, ByVal Key As String) As List(Of String)
+        Return Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) CStr(Grid.Rows(i).Cells(Key).Value)).ToList()
+    End Function
+
+    ''' <summary>The file the last "Data exported to Excel" message names, read back.</summary>
+    Private Shared Function wf_Exported() As String
+        Dim ls_Message As String = BehindLicence.Messages.Last(Function(m) m.StartsWith("Data exported to Excel"))
+        Return IO.File.ReadAllText(ls_Message.Substring(ls_Message.IndexOf("Filename: ") + 10).Replace("\", "/"))
+    End Function
+
+    <Fact>
+    Public Sub SmartReportListsTheSavedLeadsInEachScope()
+        Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmReports, "Organization", "Reports", "Smart Report")
+        Dim lo_My = wf_Open(Function() SalesTracker.ObjFrmReport_My, "My", "Reports", "Smart Report")
+        Dim lo_Team = wf_Open(Function() SalesTracker.ObjFrmReport_Team, "Team Manager", "Reports", "Smart Report")
+        For Each lo_Report In {lo_Org, lo_My, lo_Team}
+            lo_Report.tvReports.SelectedNode = lo_Report.tvReports.Nodes.Find("1101", True)(0)
+            Assert.Contains(CStr(wl_OpenID), wf_Column(lo_Report.ultragrdReports, "Lead No"))
+            lo_Report.tvReports.SelectedNode = lo_Report.tvReports.Nodes.Find("150301", True)(0)
+            Assert.Equal({CStr(wl_WonID)}, wf_Column(lo_Report.ultragrdReports, "Lead No").Intersect({CStr(wl_OpenID), CStr(wl_WonID)}))
+        Next
+        ' The title narrows the organisation's report to one team; opened again, it shows that team.
+        Dim lo_Shown As New List(Of Object)
+        BehindLicence.OnDialog = Sub(f)
+                                     Dim lo_Title = CType(f, SalesTracker.frmSetTitleOrganization)
+                                     lo_Shown.Add(lo_Title.cboTeam.SelectedValue)
+                                     lo_Title.cboTeam.SelectedValue = CInt(wl_TeamID)
+                                     lo_Title.btnOk.PerformClick()
+                                     If lo_Title.Visible Then lo_Title.Close()
+                                 End Sub
+        Try
+            lo_Org.tsptitle.PerformClick()
+            lo_Org.tsptitle.PerformClick()
+            Assert.Equal(New Object() {-1, CInt(wl_TeamID)}, lo_Shown.ToArray())
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        Assert.EndsWith("00 RC Team (All Employees)", lo_Org.tsptitle.Text)
+        Assert.Equal(wf_Count("enqStatusDate", "enqStatus_syscID=1 AND tID=" & wl_TeamID), CLng(lo_Org.ultragrdReports.Rows.Count))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub EachGridExportsToExcel()
+        Dim lo_Report = wf_Open(Function() SalesTracker.ObjFrmReports, "Organization", "Reports", "Smart Report")
+        lo_Report.tvReports.SelectedNode = lo_Report.tvReports.Nodes.Find("1101", True)(0)
+        Dim ld_Start As Date = Now.AddSeconds(-1)
+        lo_Report.tsmiOpen.PerformClick()
+        Dim lo_File = New IO.DirectoryInfo("C:/Temp/SalesTracker").GetFiles("ST_List_*.xls").OrderBy(Function(f) f.LastWriteTime).Last()
+        Assert.True(lo_File.LastWriteTime >= ld_Start)
+        Assert.Contains("RC Open Lead", IO.File.ReadAllText(lo_File.FullName))
+        ' Zoom shows the report's rows in their own grid, which exports them too.
+        lo_Report.tsbZoom.PerformClick()
+        Assert.Contains(CStr(wl_OpenID), wf_Column(SalesTracker.go_frmZoomDetails.ultragrdZoomDetails, "Lead No"))
+        SalesTracker.go_frmZoomDetails.tsbExportToExcel.PerformClick()
+        Assert.Contains("RC Open Lead", wf_Exported())
+        Dim lo_Monthly = wf_Open(Function() SalesTracker.objfrmMonthlyReport_Org, "Organization", "Reports", "Monthly Report")
+        lo_Monthly.tsbExportToExcel.PerformClick()
+        Assert.Contains(">" & Format(Today, "MMM yy") & "<", wf_Exported())
+        Dim lo_MIS = wf_Open(Function() SalesTracker.objfrmMyMIS_Org, "Organization", "Reports", "MIS")
+        lo_MIS.tvMIS.SelectedNode = lo_MIS.tvMIS.Nodes.Find("1201", True)(0)
+        lo_MIS.tsbExportToExcel.PerformClick()
+        Assert.Contains(">Won<", wf_Exported())
+    End Sub
+
+    <Fact>
+    Public Sub MisTreeFillsAndCountsTheWonLeads()
+        For Each lo_Scope In {New With {.Form = wf_Open(Function() SalesTracker.objfrmMyMIS_Org, "Organization", "Reports", "MIS"), .Where = "1=1"},
+                              New With {.Form = wf_Open(Function() SalesTracker.objfrmMyMIS_Team, "Team Manager", "Reports", "MIS"), .Where = "tID=" & wl_TeamID}}
+            Dim lo_MIS = lo_Scope.Form
+            Assert.Equal({"Lead", "Follow Up", "Status"}, lo_MIS.tvMIS.Nodes(0).Nodes.Cast(Of TreeNode)().Take(3).Select(Function(n) n.Text))
+            lo_MIS.tvMIS.SelectedNode = lo_MIS.tvMIS.Nodes.Find("1201", True)(0)
+            Dim lo_Won As DataGridViewRow = lo_MIS.grdMIS.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "Won")
+            Assert.Equal(wf_Count("enqStatusDate", "enqStatus_syscID=1 AND " & lo_Scope.Where), CLng(lo_Won.Cells(1).Value))
+            Assert.Equal(lo_MIS.grdMIS.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) CLng(r.Cells(1).Value)), CLng(lo_MIS.txtCount.Text))
+            ' Zoom shows the same table in its own window.
+            Dim lo_Zoomed As DataTable = Nothing
+            BehindLicence.OnDialog = Sub(f)
+                                         lo_Zoomed = CType(f, SalesTracker.frmMISZoom).pDataTable
+                                         f.Close()
+                                     End Sub
+            Try
+                lo_MIS.tsbZoom.PerformClick()
+            Finally
+                BehindLicence.OnDialog = Nothing
+            End Try
+            Assert.Same(lo_MIS.grdMIS.DataSource, lo_Zoomed)
+        Next
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub LeadHistoryShowsTheLeadAndViewsItsQuotation()
+        Dim lo_History = wf_Open(Function() SalesTracker.ObjFrmEnquiryHistory_Org, "Organization", "Reports", "Lead History")
+        lo_History.btnShowSearch.PerformClick()
+        lo_History.txtSName.Text = "RC Open Lead"
+        lo_History.btnSearch.PerformClick()
+        Assert.Equal(wl_OpenID, CLng(lo_History.grdEnquiry.Rows(0).Cells(0).Value))
+        lo_History.grdEnquiry.CurrentCell = lo_History.grdEnquiry.Rows(0).Cells(0)
+        wp_Raise(lo_History.grdEnquiry, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal("RC Open Lead", lo_History.txtName.Text)
+        ' The quotation's View opens it in the report viewer, limited to that quotation.
+        lo_History.grdQuotation.CurrentCell = lo_History.grdQuotation.Rows(0).Cells(0)
+        wp_Raise(lo_History.grdQuotation, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
+        Dim lo_Document As ReportDocument = Nothing
+        BehindLicence.OnDialog = Sub(f)
+                                     lo_Document = CType(f, SalesTracker.frmReport).crvReport.ReportSource
+                                     f.Close()
+                                 End Sub
+        Try
+            lo_History.tsmQuoView.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        Assert.Equal("{QuotationHeader.qhId}=" & wl_QuotationID, lo_Document.RecordSelectionFormula)
+        Assert.EndsWith("ST_Ent_Quote_SQL.rpt", lo_Document.FileName)
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyReportCountsTheMonthsNewAndWonLeads()
+        Dim lo_Monthly = wf_Open(Function() SalesTracker.objfrmMonthlyReport_Team, "Team Manager", "Reports", "Monthly Report")
+        lo_Monthly.btnShow.PerformClick()
+        Dim li_Row As Integer = wf_Column(lo_Monthly.ugMonthlyReport, "Month").IndexOf(Format(Today, "MMM yy"))
+        Assert.Equal(wf_Count("enqDate", "tID=" & wl_TeamID), CLng(lo_Monthly.ugMonthlyReport.Rows(li_Row).Cells("New Count").Value))
+        Assert.Equal(wf_Count("enqStatusDate", "enqStatus_syscID=1 AND tID=" & wl_TeamID), CLng(lo_Monthly.ugMonthlyReport.Rows(li_Row).Cells("Won Count").Value))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub EachEditionsDashboardOpensWithTheMonthsNewLeads()
+        Dim ls_New As String = CStr(wf_Count("enqDate"))
+        ' Edition 5: the organisation's, the user's and the team's, recounted by Refresh.
+        Dim lo_Org = wf_Open(Function() SalesTracker.objfrmDash_Org, "Organization", "Reports", "Dashboard")
+        wp_Raise(lo_Org.picRefresh, "OnClick", EventArgs.Empty)
+        Assert.Equal(ls_New, lo_Org.lblNewLeads.Text)
+        wp_Raise(lo_Org.lblNewLeads, "OnDoubleClick", EventArgs.Empty)
+        Assert.Equal(ls_New, CStr(SalesTracker.go_frmZoomDetails.ultragrdZoomDetails.Rows.Count))
+        Assert.Equal(CStr(wf_Count("enqDate", "empID=1")), wf_Open(Function() SalesTracker.objfrmDash_My, "My", "Reports", "Dashboard").lblNewLeads.Text)
+        Assert.Equal(CStr(wf_Count("enqDate", "tID=" & wl_TeamID)), wf_Open(Function() SalesTracker.go_frmDash_Team, "Team Manager", "Reports", "Dashboard").lblNewLeads.Text)
+        Try
+            ' The others run on SQL Server as licence type 3 (PLAN.md), each from the menu as at login.
+            SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Online
+            For Each lo_Edition In {New With {.Edition = 4, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Pro, Func(Of Form))},
+                                    New With {.Edition = 7, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Pro, Func(Of Form))},
+                                    New With {.Edition = 3, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Std, Func(Of Form))},
+                                    New With {.Edition = 2, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Bas, Func(Of Form))},
+                                    New With {.Edition = 1, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Lite, Func(Of Form))}}
+                SalesTracker.lg_Edition = lo_Edition.Edition
+                Dim lo_Dash As Form = wf_Open(lo_Edition.Screen, "Organization", "Reports", "Dashboard")
+                Assert.Equal(ls_New, lo_Dash.Controls.Find("lblNewLeads", True)(0).Text)
+                lo_Dash.Close()
+            Next
+            Assert.Equal(CStr(wf_Count("enqDate", "empID=1")), wf_Open(Function() SalesTracker.go_frmDash_My_Pro, "My", "Reports", "Dashboard").lblNewLeads.Text)
+            SalesTracker.go_frmDash_My_Pro.Close()
+        Finally
+            SalesTracker.lg_Edition = SalesTracker.enumEdition.Enterprise
+            SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
+        End Try
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+End Class
