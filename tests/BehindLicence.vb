@@ -14,7 +14,10 @@ Public Class BehindLicence
     Public Shared ReadOnly Messages As New List(Of String)
     ''' <summary>The answer each message box gets: Yes, which an Ok-only box takes as Ok.</summary>
     Public Shared Answer As DialogResult = DialogResult.Yes
-    ''' <summary>Called once for each other modal dialog that opens, to answer it as the user would.</summary>
+    ''' <summary>
+    ''' Called once for each other modal dialog that opens, to answer it as the user would. It runs
+    ''' in the timer's tick: an answer that raises a message box posts itself with BeginInvoke.
+    ''' </summary>
     Public Shared OnDialog As Action(Of Form)
     Private Shared ReadOnly wo_Dialogs As New HashSet(Of Form)
     Private ReadOnly wo_Timer As New Timer With {.Interval = 100}

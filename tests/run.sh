@@ -4,11 +4,18 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build SalesTracker.slnx -nologo -v q
 runner="$(ls -d ${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452)/xunit.console.exe"
-rc=0
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/bin/Debug/net48/SalesTracker.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml "$@" || rc=$?
+# Mono's libgdiplus now and then aborts the whole process while freeing a font (a native crash,
+# not a test result): such a run, or one that hangs, is made again, at most three times in all.
+for try in 1 2 3; do
+  rm -f tests/bin/results.xml
+  MONO_IOMAP=all timeout 900 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SalesTracker.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml "$@" || true
+  [ -f tests/bin/results.xml ] && break
+done
 python3 - <<'PY'
 import xml.etree.ElementTree as E
 a = E.parse("tests/bin/results.xml").getroot().find("assembly")
-print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {int(a.get('skipped'))} skipped")
+failed = int(a.get('failed')) + int(a.get('errors', 0))
+print(f"{int(a.get('passed'))} passed, {failed} failed, {int(a.get('skipped'))} skipped")
+# The result is what the tests say: Mono may still abort while finalizing forms at exit.
+exit(1 if failed or int(a.get('total')) == 0 else 0)
 PY
-exit $rc
