@@ -35,13 +35,7 @@ Public Class BehindLicence
         lo_Create.btnVerify.PerformClick()
         lo_Create.btnCreateDatabase.PerformClick()
         lo_Create.Dispose()
-        ' Create Database ends with Application.Exit, whose quit messages would end the next modal
-        ' loops at once: empty message boxes take them until one is really shown.
-        For li_Try As Integer = 1 To 10
-            Dim li_Count As Integer = Messages.Count
-            MessageBox.Show("")
-            If Messages.Count > li_Count Then Exit For
-        Next
+        AfterExit()
         Dim lo_License As PririLio.License = CType(FormatterServices.GetUninitializedObject(GetType(PririLio.License)), PririLio.License)
         lo_License.Dbtype = PririLio.License.edbtype.Sql
         lo_License.DbServer = SalesTracker.wf_ReadINI_SQLServer()
@@ -72,6 +66,18 @@ Public Class BehindLicence
         lo_Login.btnOk.PerformClick()
         Return lo_Login
     End Function
+
+    ''' <summary>
+    ''' After Application.Exit (Create Database ends with it): its quit messages would end the next
+    ''' modal loops at once, so empty message boxes take them until one is really shown.
+    ''' </summary>
+    Friend Shared Sub AfterExit()
+        For li_Try As Integer = 1 To 10
+            Dim li_Count As Integer = Messages.Count
+            MessageBox.Show("")
+            If Messages.Count > li_Count Then Exit For
+        Next
+    End Sub
 
     ''' <summary>I Agree on the terms screen, on a database that has had its first-run wizard.</summary>
     Friend Sub AgreeToTerms()

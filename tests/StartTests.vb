@@ -26,14 +26,6 @@ Public Class StartTests
         Return lo_Item
     End Function
 
-    ''' <summary>After Application.Exit: empty message boxes take its quit messages, as the fixture does.</summary>
-    Private Sub wp_AfterExit()
-        For li_Try As Integer = 1 To 10
-            Dim li_Count As Integer = BehindLicence.Messages.Count
-            MessageBox.Show("")
-            If BehindLicence.Messages.Count > li_Count Then Exit For
-        Next
-    End Sub
 
     <Fact>
     Public Sub NewerDatabaseStopsAtInvalidDb()
@@ -76,7 +68,7 @@ Public Class StartTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(SalesTracker.ObjFrmSplash.picREgister, {EventArgs.Empty})
         Application.OpenForms.OfType(Of SalesTracker.frmRegisterTo)().Single(Function(f) f.Visible).Close()
         SalesTracker.ObjFrmSplash.btnDontAgree.PerformClick()
-        wp_AfterExit()
+        BehindLicence.AfterExit()
         Assert.Equal("", wf_Session())
         Assert.False(SalesTracker.ObjFrmSplash.Visible)
     End Sub
@@ -92,7 +84,7 @@ Public Class StartTests
         Do While Not lo_Main.IsDisposed AndAlso Now < ld_Until
             Application.DoEvents()
         Loop
-        wp_AfterExit()
+        BehindLicence.AfterExit()
         Assert.Contains(BehindLicence.Messages, Function(m) m.StartsWith("You login has been terminated"))
         Assert.True(lo_Main.IsDisposed)
         Assert.Equal("StartTests", wf_Session())
@@ -104,7 +96,7 @@ Public Class StartTests
         wo_App.AgreeToTerms()
         Dim lo_Main = SalesTracker.ow_Main
         wf_Menu("User", "Exit").PerformClick()
-        wp_AfterExit()
+        BehindLicence.AfterExit()
         Assert.Equal("", wf_Session())
         Assert.True(lo_Main.IsDisposed)
         wo_App.Login("admin", "admin")
