@@ -85,7 +85,7 @@ Public Class BehindLicence
         SalesTracker.ObjFrmSplash.btnIAgreeNew.PerformClick()
     End Sub
 
-    Private Sub wp_CloseMessages(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Shared Sub wp_CloseMessages(ByVal sender As Object, ByVal e As EventArgs)
         For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If lo_Form.GetType().Name = "MessageBoxForm" Then
                 Dim lo_Field = lo_Form.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

@@ -27,6 +27,40 @@ Public Class StartTests
     End Function
 
 
+    ''' <summary>
+    ''' S-01: frmWelcome's own start, in a domain of its own where the program, not the test runner,
+    ''' gives Application.ProductVersion: the licence's message, then frmLogin.
+    ''' </summary>
+    <Fact>
+    Public Sub WelcomeReadsTheVersionAndOpensTheLogin()
+        Dim lo_Domain As AppDomain = AppDomain.CreateDomain("Start", Nothing, New AppDomainSetup With {.ApplicationBase = IO.Path.GetDirectoryName(GetType(StartTests).Assembly.Location)})
+        Try
+            lo_Domain.DoCallBack(AddressOf wp_StartWelcome)
+            Assert.Equal("Object cannot be loaded,Registration failed", Assert.Single(CType(lo_Domain.GetData("Messages"), String())))
+            Assert.True(CBool(lo_Domain.GetData("Login")))
+        Finally
+            AppDomain.Unload(lo_Domain)
+        End Try
+    End Sub
+
+    Private Shared Sub wp_StartWelcome()
+        Dim lo_Timer As New Timer With {.Interval = 100}
+        AddHandler lo_Timer.Tick, AddressOf BehindLicence.wp_CloseMessages
+        lo_Timer.Start()
+        Dim lo_Welcome As New SalesTracker.frmWelcome
+        lo_Welcome.Show()
+        Dim ld_Until As Date = Now.AddSeconds(20)
+        Do Until Application.OpenForms.OfType(Of SalesTracker.frmLogin)().Any(Function(f) f.Visible) OrElse Now > ld_Until
+            Application.DoEvents()
+        Loop
+        AppDomain.CurrentDomain.SetData("Login", Application.OpenForms.OfType(Of SalesTracker.frmLogin)().Any(Function(f) f.Visible))
+        AppDomain.CurrentDomain.SetData("Messages", BehindLicence.Messages.ToArray())
+        lo_Timer.Dispose()
+        For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            lo_Form.Dispose()
+        Next
+    End Sub
+
     <Fact>
     Public Sub NewerDatabaseStopsAtInvalidDb()
         SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO DataVersion (davID, davDescription) VALUES (@p0, @p1)", 11, "StartTests")
