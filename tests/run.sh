@@ -8,7 +8,7 @@ runner="$(ls -d ${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.
 # not a test result): such a run, or one that hangs, is made again, at most three times in all.
 for try in 1 2 3; do
   rm -f tests/bin/results.xml
-  MONO_IOMAP=all timeout 900 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SalesTracker.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml "$@" || true
+  MONO_IOMAP=all timeout 300 xvfb-run -a mono "$runner" tests/bin/Debug/net48/SalesTracker.Tests.dll -noappdomain -parallel none -xml tests/bin/results.xml "$@" || true
   [ -f tests/bin/results.xml ] && break
 done
 python3 - <<'PY'
