@@ -315,7 +315,7 @@ Public Class AdminTests
                 Assert.Equal("secret", SalesTracker.ClsEncryptDecrypt.Decrypt(CStr(wf_Value("SELECT sscText4 FROM SystemSettingsChild WHERE sscID = 9"))))
                 .utControlPanel.Tabs("Year").Selected = True
                 .chkFinYear.Checked = True
-                .cboDate.SelectedValue = "1" : .cboMonth.SelectedValue = "4"
+                .cboDate.SelectedValue = 1L : .cboMonth.SelectedValue = 4L
                 .btnVerifyYear.PerformClick()
                 .btnYearSave.PerformClick()
                 Assert.Equal(4L, CLng(wf_Value("SELECT sscNumber2 FROM SystemSettingsChild WHERE sscID = 10")))
@@ -365,6 +365,28 @@ Public Class AdminTests
         Finally
             Directory.Delete(ls_Folder, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ControlPanelShowsTheSavedFinancialYearWhenReopened()
+        wf_Admin()
+        wp_Click("Admin", "Settings", "Control Panel")
+        With SalesTracker.ObjFrmCpNew
+            .utControlPanel.Tabs("Year").Selected = True
+            .chkFinYear.Checked = True
+            .cboDate.SelectedIndex = .cboDate.FindStringExact("15")
+            .cboMonth.SelectedIndex = .cboMonth.FindStringExact(MonthName(10))
+            .btnVerifyYear.PerformClick()
+            .btnYearSave.PerformClick()
+            .Close()
+        End With
+        wp_Click("Admin", "Settings", "Control Panel")
+        With SalesTracker.ObjFrmCpNew
+            Assert.Equal({"15", MonthName(10)}, {.cboDate.Text, .cboMonth.Text})
+            .chkFinYear.Checked = False
+            .btnYearSave.PerformClick()
+            .Close()
+        End With
     End Sub
 
     <Fact>

@@ -281,6 +281,34 @@ Public Class MasterTests
         Assert.Equal({"Employee Saved.", "Employee Saved.", "Do you wish to delete selected Employee ?", "Employee Deleted."}, BehindLicence.Messages)
     End Sub
 
+    ''' <summary>A bought licence whose users are all taken: an active employee is still edited, a new one is refused.</summary>
+    <Fact>
+    Public Sub EmployeeEditedAndAddRefusedAtTheUserCap()
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Employee (empName, empLoginID, empPassword, profID, empIsActive) VALUES (@p0, @p0, @p0, 1, 1)", "rd Licensed")
+        wp_Menu("Master", "Employee (Users)")
+        Dim lo_Form As SalesTracker.frmEmployee = SalesTracker.ObjFrmEmployee
+        Dim ll_Users As Long = SalesTracker.og_License.NoOfUsers
+        Dim ll_Type As Long = SalesTracker.lg_LicenseType
+        SalesTracker.og_License.NoOfUsers = CLng(wf_Value("SELECT COUNT(*) FROM Employee WHERE empIsActive = 1"))
+        SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
+        Try
+            wp_Search(lo_Form, lo_Form.btnShowAll)
+            wp_ClickRow(lo_Form.grdEmployee, "rd Licensed")
+            lo_Form.txtTelNo.Text = "555 0104"
+            lo_Form.btnSave.PerformClick()
+            Assert.Equal("555 0104", wf_Value("SELECT empTelNo FROM Employee WHERE empLoginID = @p0", "rd Licensed") & "")
+            lo_Form.btnNew.PerformClick()
+            lo_Form.txtName.Text = "rd Past Cap" : lo_Form.txtLogin.Text = "rd Past Cap" : lo_Form.txtPassword.Text = "x"
+            lo_Form.cboProfile.SelectedValue = 1
+            lo_Form.btnSave.PerformClick()
+            Assert.Null(wf_Value("SELECT empID FROM Employee WHERE empLoginID = @p0", "rd Past Cap"))
+            Assert.Equal({"Employee Saved.", "You have exceeded the maximum user limit." & vbCrLf & " Kindly deactivate current employee."}, BehindLicence.Messages)
+        Finally
+            SalesTracker.og_License.NoOfUsers = ll_Users
+            SalesTracker.lg_LicenseType = ll_Type
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TeamWithMemberAddEditDelete()
         SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Employee (empName, empLoginID, empPassword, profID, empIsActive) VALUES (@p0, @p0, @p0, 1, 1)", "rd Member")

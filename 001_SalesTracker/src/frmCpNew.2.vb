@@ -229,7 +229,7 @@ Partial Public Class frmCpNew
         Dim dr As DataRow
         Dim drDate As DataRow
         Try
-            dtb.Columns.Add().ColumnName = "ID"
+            dtb.Columns.Add("ID", GetType(Long))
             dtb.Columns.Add().ColumnName = "Month Name"
             For l_long_i = 1 To 12 Step 1
                 dr = dtb.NewRow
@@ -245,7 +245,7 @@ Partial Public Class frmCpNew
             cboMonth.DisplayMember = "Month Name"
             cboMonth.SelectedIndex = -1
 
-            dtbDate.Columns.Add().ColumnName = "ID"
+            dtbDate.Columns.Add("ID", GetType(Long))
             dtbDate.Columns.Add().ColumnName = "Date"
             ' Every month offers days 1 to 31, so a pair such as day 31 with February can be
             ' picked.

@@ -457,8 +457,8 @@ StandardPart:
         Try
             If wf_Isvalid() Then
 
-                ' An ID of 0 marks a new employee. Only adds are checked against the licence, so
-                ' editing an existing employee never hits the limit.
+                ' An ID of 0 marks a new employee. Only adds are counted against the licence, so
+                ' editing an employee that was active when loaded (bw_flag) never hits the limit.
                 If wl_EmpID = 0 Then
                     If wf_CanAddEmployee() = True Then
                         wp_Add()

@@ -137,6 +137,7 @@ Partial Public Class frmEmployee
             dtpLeavingDate.Checked = Not IsDBNull(lo_Row("empLeaveDate"))
             If dtpLeavingDate.Checked Then dtpLeavingDate.Value = CDate(lo_Row("empLeaveDate"))
             chkIsActive.CheckState = B("empIsActive")
+            bw_flag = (chkIsActive.CheckState = CheckState.Checked)
             chkEmpSMS.CheckState = B("empSMSLead")
             chkEmpEmail.CheckState = B("empEmailLead")
             chkAssignLeads.CheckState = B("empAssignLeads")

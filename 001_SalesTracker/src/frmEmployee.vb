@@ -81,7 +81,8 @@ Partial Public Class frmEmployee
     Private odt_Employee As DataTable
 
     ''' <summary>
-    ''' Starts as False.
+    ''' True while the employee loaded by wp_Retrieve is active, so already holds a licence and wp_Edit
+    ''' may save it under the user cap. Starts as False.
     ''' </summary>
     Private bw_flag As Boolean
 
