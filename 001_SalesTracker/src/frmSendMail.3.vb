@@ -226,7 +226,7 @@ Partial Public Class frmSendMail
                 ' With only the start date checked, the range runs from that date up to today.
                 If (dtpFromDt.Checked = True And dtpToDate.Checked = False) Then
                     objConditionBuilder.BaseQuery = ""
-                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(dtpFromDt.Value, "dd/MM/yyyy"), Format(Now.Date, "dd/MM/yyyy"), True)
+                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDt.Value, Now.Date, True)
                     Dim ws_condition As String = objConditionBuilder.GetQuery
                     ws_qry = ws_qry & " AND " & ws_condition & ""
                 End If
@@ -236,7 +236,7 @@ Partial Public Class frmSendMail
                     ' the whole Enquiry table, so every enquiry up to the end date qualifies.
                     Dim ws_date As Date = CDate(clsDataStore.Access.GetSingleValue("SELECT min(enqDate) from enquiry"))
                     objConditionBuilder.BaseQuery = ""
-                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(ws_date, "dd/MM/yyyy"), Format(dtpToDate.Value, "dd/MM/yyyy"), True)
+                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ws_date, dtpToDate.Value, True)
                     Dim ws_condition As String = objConditionBuilder.GetQuery
                     ws_qry = ws_qry & " AND " & ws_condition & ""
                 End If
@@ -285,7 +285,7 @@ Partial Public Class frmSendMail
 
                     objConditionBuilder = New ClsConditionBuilder
                     objConditionBuilder.BaseQuery = ""
-                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(dtpFromDt.Value, "dd/MM/yyyy"), Format(Now.Date, "dd/MM/yyyy"), True)
+                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDt.Value, Now.Date, True)
                     Dim ws_condition As String = objConditionBuilder.GetQuery
                     ws_qry = ws_qry & " AND " & ws_condition & ""
                     clsDataStore.Access.FillStatement(ws_qry, dt_CustomerGrid)
@@ -310,7 +310,7 @@ Partial Public Class frmSendMail
 
                     objConditionBuilder = New ClsConditionBuilder
                     objConditionBuilder.BaseQuery = ""
-                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(ws_date, "dd/MM/yyyy"), Format(dtpToDate.Value, "dd/MM/yyyy"), True)
+                    objConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ws_date, dtpToDate.Value, True)
                     Dim ws_condition As String = objConditionBuilder.GetQuery
                     ws_qry = ws_qry & " AND " & ws_condition & ""
                     clsDataStore.Access.FillStatement(ws_qry, dt_CustomerGrid)
@@ -407,9 +407,10 @@ Partial Public Class frmSendMail
             dt_CustomerGrid.Columns("IsDeleted").DefaultValue = False
 
             dt_CustomerGrid.Columns.Add().ColumnName = "Status"
-            ' Status has no default, so it stays empty until a send attempt stores the success or
-            ' failure image.
+            ' Status starts as an empty image until a send attempt stores the success or failure
+            ' image.
             dt_CustomerGrid.Columns("Status").DataType = GetType(System.Drawing.Bitmap)
+            dt_CustomerGrid.Columns("Status").DefaultValue = New System.Drawing.Bitmap(1, 1)
 
             dt_CustomerGrid.Columns.Add().ColumnName = "Message"
             dt_CustomerGrid.Columns("Message").DataType = GetType(String)
@@ -501,13 +502,13 @@ Partial Public Class frmSendMail
             .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
             'E-mail column
-            .Columns(2).HeaderText = "E-Mail ID"
-            .Columns(2).Width = 140
-            .Columns(2).Resizable = DataGridViewTriState.True
-            .Columns(2).ReadOnly = True
-            .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(3).HeaderText = "E-Mail ID"
+            .Columns(3).Width = 140
+            .Columns(3).Resizable = DataGridViewTriState.True
+            .Columns(3).ReadOnly = True
+            .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-            .Columns(3).Visible = False
+            .Columns(2).Visible = False
 
             .Columns(4).HeaderText = "Status"
             .Columns(4).Width = 70

@@ -152,8 +152,7 @@ Partial Public Class frmSendSMS
 
                     ClsSeached.BaseQuery = ""
 
-                    ' Here the dates go to the builder as dd/MM/yyyy text, not as DateTime values.
-                    ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(dtpFromDt.Value, "dd/MM/yyyy"), Format(Now.Date, "dd/MM/yyyy"), True)
+                    ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDt.Value, Now.Date, True)
                     Dim ls_String As String = ClsSeached.GetQuery
                     ls_sql = ls_sql + " AND " + ls_String
                 ElseIf dtpToDate.Checked = True And dtpFromDt.Checked = False Then
@@ -163,7 +162,7 @@ Partial Public Class frmSendSMS
 
                     ClsSeached.BaseQuery = ""
 
-                    ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(dte_min, "dd/MM/yyyy"), Format(dtpToDate.Value, "dd/MM/yyyy"), True)
+                    ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dte_min, dtpToDate.Value, True)
                     Dim ls_String As String = ClsSeached.GetQuery
                     ls_sql = ls_sql + " AND " + ls_String
                 End If
@@ -216,7 +215,7 @@ Partial Public Class frmSendSMS
 
                 ClsSeached.BaseQuery = ""
 
-                ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(dtpFromDt.Value, "dd/MM/yyyy"), Format(Now.Date, "dd/MM/yyyy"), True)
+                ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDt.Value, Now.Date, True)
                 Dim ls_String As String = ClsSeached.GetQuery
                 ls_sql = ls_sql + " AND " + ls_String
 
@@ -244,7 +243,7 @@ Partial Public Class frmSendSMS
 
                 ClsSeached.BaseQuery = ""
 
-                ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(dte_min, "dd/MM/yyyy"), Format(dtpToDate.Value, "dd/MM/yyyy"), True)
+                ClsSeached.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dte_min, dtpToDate.Value, True)
                 Dim ls_String As String = ClsSeached.GetQuery
                 ls_sql = ls_sql + " AND " + ls_String
 
@@ -327,9 +326,9 @@ Partial Public Class frmSendSMS
             dt_CustomerGrid.Columns("IsDeleted").DefaultValue = False
 
             dt_CustomerGrid.Columns.Add().ColumnName = "Status"
-            ' Status has no default, so it holds DBNull until a send sets the success or failure
-            ' image.
+            ' Status starts as an empty image until a send sets the success or failure image.
             dt_CustomerGrid.Columns("Status").DataType = GetType(Bitmap)
+            dt_CustomerGrid.Columns("Status").DefaultValue = New Bitmap(1, 1)
 
             dt_CustomerGrid.Columns.Add().ColumnName = "Message"
             dt_CustomerGrid.Columns("Message").DataType = GetType(String)
@@ -420,13 +419,13 @@ Partial Public Class frmSendSMS
                 .Columns(1).ReadOnly = True
                 .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-                .Columns(2).HeaderText = "Mobile No."
-                .Columns(2).Width = 120
-                .Columns(2).Resizable = DataGridViewTriState.True
-                .Columns(2).ReadOnly = True
-                .Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                .Columns(3).HeaderText = "Mobile No."
+                .Columns(3).Width = 120
+                .Columns(3).Resizable = DataGridViewTriState.True
+                .Columns(3).ReadOnly = True
+                .Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-                .Columns(3).Visible = False
+                .Columns(2).Visible = False
 
                 .Columns(4).HeaderText = "Status"
                 .Columns(4).Width = 70
