@@ -60,10 +60,10 @@ Public Class MessagingTests
         wp_Setting(ID, "sscText1=@p0, sscText2=@p1, sscText3=@p2, sscText4=@p3, sscNumber1=@p4, sscYesNo1=1, sscYesNo2=0", "Rf Sales", "sales@rf.example", "127.0.0.1", "", Server.Port)
     End Sub
 
-    ''' <summary>An open lead of the logged-in user with the given mobile and e-mail.</summary>
-    Private Shared Function wf_Lead(ByVal Name As String, ByVal Mobile As String, ByVal Email As String) As Long
+    ''' <summary>An open lead of the logged-in user with the given mobile and e-mail, of today or the given day.</summary>
+    Private Shared Function wf_Lead(ByVal Name As String, ByVal Mobile As String, ByVal Email As String, Optional ByVal Day As Date = Nothing) As Long
         SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Enquiry (enqDate, enqName, enqContactPerson, enqMoblie, enqEmail, empID, enqStatus_syscID) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 0)", _
-                                                            Date.Today, Name, Name & " Contact", Mobile, Email, SalesTracker.gl_EmpID)
+                                                            If(Day = Nothing, Date.Today, Day), Name, Name & " Contact", Mobile, Email, SalesTracker.gl_EmpID)
         Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT MAX(enqID) FROM Enquiry WHERE enqName = @p0", Name).Rows(0)(0))
     End Function
 
@@ -83,10 +83,14 @@ Public Class MessagingTests
         Using lo_Gateway As New GatewayStandIn
             wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Gateway)
             wf_Lead("RfSmsLead", "9100000001,9100000002", "")
+            wf_Lead("RfSmsOldLead", "9100000009", "", New Date(Date.Today.Year - 1, 12, 10))
             Dim lo_Form As SalesTracker.frmSendSMS = wf_Menu(Function() SalesTracker.ObjFrmSendSms, "My", "Utility", "SMS")
             Try
                 Assert.Equal(43L, lo_Form.LoadSMS)
                 lo_Form.btnSMSNext.PerformClick()
+                ' From a day whose number can't be a month: the leads since then, not the older one.
+                lo_Form.dtpFromDt.Checked = True
+                lo_Form.dtpFromDt.Value = New Date(Date.Today.Year - 1, 12, 20)
                 lo_Form.btnEnquiryNext.PerformClick()
                 lo_Form.btnCustNext.PerformClick()
                 lo_Form.btnProdNext.PerformClick()
@@ -95,6 +99,7 @@ Public Class MessagingTests
                 Dim ls_Mobiles() As String = wf_Rows(lo_Form.grdCustomerList, "Mobile No")
                 Assert.Contains("9100000001", ls_Mobiles)
                 Assert.Contains("9100000002", ls_Mobiles)
+                Assert.DoesNotContain("9100000009", ls_Mobiles)
                 ' A free trial sends nothing; a bought licence sends.
                 BehindLicence.Messages.Clear()
                 lo_Form.btnSMSFinish.PerformClick()
@@ -102,6 +107,10 @@ Public Class MessagingTests
                 Assert.Empty(lo_Gateway.Requests)
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
                 lo_Form.btnSMSFinish.PerformClick()
+                ' The result page paints (its status cells empty before the send) and shows the numbers under their header.
+                Assert.False(SalesTracker.ow_Main.IsDisposed)
+                Dim lo_Mobile As DataGridViewColumn = lo_Form.grdSendSMSCustomer.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.HeaderText = "Mobile No.")
+                Assert.True(lo_Mobile.Visible AndAlso lo_Mobile.DataPropertyName = "Mobile No")
             Finally
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
                 lo_Form.Close()
@@ -118,10 +127,13 @@ Public Class MessagingTests
         Using lo_Server As New SmtpStandIn
             wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Server)
             wf_Lead("RfMailLead", "", "a@rf.example;b@rf.example")
+            wf_Lead("RfMailOldLead", "", "old@rf.example", New Date(Date.Today.Year - 1, 12, 10))
             Dim lo_Form As SalesTracker.frmSendMail = wf_Menu(Function() SalesTracker.ObjFrmSendMail, "My", "Utility", "Email")
             Try
                 Assert.Equal(44L, lo_Form.LoadMail)
                 lo_Form.btnEmailNext.PerformClick()
+                lo_Form.dtpFromDt.Checked = True
+                lo_Form.dtpFromDt.Value = New Date(Date.Today.Year - 1, 12, 20)
                 lo_Form.btnEnquiryNext.PerformClick()
                 lo_Form.btnCustNext.PerformClick()
                 lo_Form.btnProdNext.PerformClick()
@@ -133,12 +145,16 @@ Public Class MessagingTests
                 Dim ls_Mails() As String = wf_Rows(lo_Form.grdCustomerList, "E-MailID")
                 Assert.Contains("a@rf.example", ls_Mails)
                 Assert.Contains("b@rf.example", ls_Mails)
+                Assert.DoesNotContain("old@rf.example", ls_Mails)
                 lo_Form.btnMailFinish.PerformClick()
                 Assert.Equal(1, BehindLicence.Messages.Count)
                 Assert.Contains("not avaliable in Trial", BehindLicence.Messages(0))
                 Assert.Empty(lo_Server.Mails)
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
                 lo_Form.btnMailFinish.PerformClick()
+                Assert.False(SalesTracker.ow_Main.IsDisposed)
+                Dim lo_Mail As DataGridViewColumn = lo_Form.grdSendMailCustomer.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.HeaderText = "E-Mail ID")
+                Assert.True(lo_Mail.Visible AndAlso lo_Mail.DataPropertyName = "E-MailID")
             Finally
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
                 lo_Form.Close()
