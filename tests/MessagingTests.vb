@@ -167,6 +167,21 @@ Public Class MessagingTests
     End Sub
 
     <Fact>
+    Public Sub UploadFormatOfLeadsWritesTheSheetWithTheHeaderRowTheUploadChecks()
+        ' Mono makes "C:\Temp\SalesTracker" as one name (folder calls are not mapped), so the folder the copy needs is made here.
+        Dim ls_File As String = Directory.CreateDirectory("C:/Temp/SalesTracker").FullName & "/ST-Lead.xls"
+        If File.Exists(ls_File) Then File.Delete(ls_File)
+        Dim lo_Form As SalesTracker.frmUploadEnquiry = wf_Menu(Function() SalesTracker.ObjFrmUploadEnquiry_Org, "Organization", "Upload", "Leads")
+        Try
+            lo_Form.btnuploadformat.PerformClick()
+        Finally
+            lo_Form.Close()
+        End Try
+        Dim ls_Text As String = Encoding.ASCII.GetString(File.ReadAllBytes(ls_File))
+        Assert.All({"Sheet1", "Name", "ContactPerson", "Address", "TelephoneNo", "MobileNo", "Email", "Website", "Notes"}, Sub(h) Assert.Contains(h, ls_Text))
+    End Sub
+
+    <Fact>
     Public Sub LeadSmsAndMailToTheExecutiveReachTheGatewayAndTheMailServer()
         Using lo_Gateway As New GatewayStandIn, lo_Server As New SmtpStandIn
             wp_Sms(SalesTracker.clsApp.eSettings.EmployeeSms, lo_Gateway)
