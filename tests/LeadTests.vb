@@ -71,6 +71,55 @@ Public Class LeadTests
         Return CLng(wf_Value("SELECT enqID FROM Enquiry WHERE enqName = '" & Name & "'"))
     End Function
 
+    ''' <summary>Control Panel › Attachment set to a new folder holding ST_DMS, with a disk quota; returns the folder.</summary>
+    Private Function wf_Attachment() As String
+        Dim ls_Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "LeadTests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(ls_Folder, "ST_DMS"))
+        Dim lo_Cp = wf_Open(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
+        lo_Cp.utControlPanel.Tabs("DMS").Selected = True
+        lo_Cp.chkAttachment.Checked = True
+        lo_Cp.txtDMSpath.Text = ls_Folder
+        lo_Cp.txtDiskQuotaDms.Text = "1000"
+        lo_Cp.btnDMSVerify.PerformClick()
+        lo_Cp.btnDMSSave.PerformClick()
+        lo_Cp.Close()
+        Return ls_Folder
+    End Function
+
+    ''' <summary>Right-click on Box: its context menu opens, and the item shown as Item is clicked.</summary>
+    Private Shared Sub wp_Case(ByVal Box As TextBox, ByVal Item As String)
+        Box.ContextMenuStrip.Show(Box, Drawing.Point.Empty)
+        Box.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Available AndAlso i.Text = Item).PerformClick()
+        Box.ContextMenuStrip.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The messaging stand-in (stubs/Messaging) on free ports (SMTP, SMS, FTP) over a new folder,
+    ''' as the README's start command runs it; Dispose stops it.
+    ''' </summary>
+    Private NotInheritable Class MessagingHost
+        Implements IDisposable
+        Public ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "LeadTests-" & Guid.NewGuid().ToString("N"))
+        Public ReadOnly Ports() As Integer
+        Private ReadOnly wo_Process As Process
+
+        Public Sub New()
+            Dim lo_Listeners = Enumerable.Range(0, 3).Select(Function(i) New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)).ToArray()
+            Array.ForEach(lo_Listeners, Sub(l) l.Start())
+            Ports = lo_Listeners.Select(Function(l) CType(l.LocalEndpoint, Net.IPEndPoint).Port).ToArray()
+            Array.ForEach(lo_Listeners, Sub(l) l.Stop())
+            Dim ls_Exe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LeadTests).Assembly.Location), "..", "..", "..", "..", "stubs", "Messaging", "bin", "Debug", "net48", "Messaging.exe")
+            wo_Process = Process.Start(New ProcessStartInfo("mono", """" & ls_Exe & """ """ & Folder & """ " & String.Join(" ", Ports)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            wo_Process.StandardOutput.ReadLine()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            wo_Process.Kill()
+            wo_Process.WaitForExit()
+            wo_Process.Dispose()
+        End Sub
+    End Class
+
     <Fact>
     Public Sub MyLeadIsAddedEditedAndDeleted()
         Dim ll_Type = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(1, 'LeadTestsType', 1)")
@@ -245,6 +294,111 @@ Public Class LeadTests
         BehindLicence.OnDialog = Nothing
         Assert.Equal("Seen in detail", wf_Value("SELECT fupRemarks FROM Followup WHERE enqID = " & ll_ID))
         Assert.Equal(1, lo_Detail.grdFollowUp.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationLeadSavedWithEmployeeSmsTickedTextsTheEmployee()
+        Using lo_Messaging As New MessagingHost
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0, sscText2 = 'lt', sscText3 = @p1, sscText4 = 'LTSEND', sscYesNo1 = 1 WHERE sscID = 7", _
+                "http://127.0.0.1:" & lo_Messaging.Ports(1) & "/send?user=@un@&password=@pwd@&sender=@sID@&to=@mno@&text=@msg@", SalesTracker.ClsEncryptDecrypt.Encrypt("lt"))
+            Dim lo_Mobile As Object = SalesTracker.clsDataStore.Access.GetSingleValue("SELECT empMobileNo FROM Employee WHERE empID = " & SalesTracker.gl_EmpID)
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE Employee SET empMobileNo = @p0 WHERE empID = @p1", "919100000012", SalesTracker.gl_EmpID)
+            Try
+                Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
+                lo_Org.btnNew.PerformClick()
+                lo_Org.txtName.Text = "LeadTestsNotified"
+                wp_Pick(lo_Org.cboTeam, "- NO TEAM -")
+                wp_Pick(lo_Org.cboEmpAssignedTo, "Administrator")
+                lo_Org.chkEmpSMS.Checked = True
+                lo_Org.btnSave.PerformClick()
+            Finally
+                SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE Employee SET empMobileNo = @p0 WHERE empID = @p1", lo_Mobile, SalesTracker.gl_EmpID)
+                SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = 7")
+            End Try
+            Dim ls_ID = wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsNotified'")
+            Assert.Equal({"New Lead no. " & ls_ID & " is generated."}, BehindLicence.Messages.ToArray())
+            Assert.Contains("to=919100000012&text=New Lead for you. / Lead No.: " & ls_ID & " / Name: LeadTestsNotified", IO.File.ReadAllText(IO.Path.Combine(lo_Messaging.Folder, "sms.log")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeadAttachmentIsCopiedIntoTheLeadsFolderOnSave()
+        Dim ls_Folder = wf_Attachment()
+        Dim ls_File = IO.Path.Combine(ls_Folder, "quote.txt")
+        IO.File.WriteAllText(ls_File, "LeadTests quote")
+        Dim ll_ID = wf_NewLead("LeadTestsAttached")
+        Dim lo_Leads = SalesTracker.ObjFrmNewEnquiry_My
+        wf_Click(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
+        wp_OnDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
+        lo_Leads.tsmiAttachmentAdd.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        lo_Leads.btnSave.PerformClick()
+        Assert.Equal("LeadTests quote", IO.File.ReadAllText(IO.Path.Combine(ls_Folder, "ST_DMS", "Enquiry", CStr(ll_ID), "quote.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub FollowUpAttachmentIsCopiedAndStoredUnderItsFileName()
+        Dim ls_Folder = wf_Attachment()
+        Dim ls_File = IO.Path.Combine(ls_Folder, "visit.txt")
+        IO.File.WriteAllText(ls_File, "LeadTests visit")
+        Dim ll_ID = wf_NewLead("LeadTestsFollowUpAttached")
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        wf_Click(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True)
+        lo_FollowUp.tsmiMoreDetails.PerformClick()
+        wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+        SalesTracker.go_frmLeadDetails.tsmAddAttachFile.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal("visit.txt", wf_Value("SELECT eaFileName FROM EnquiryAttachment WHERE enqID = " & ll_ID))
+        Assert.Equal("LeadTests visit", IO.File.ReadAllText(IO.Path.Combine(ls_Folder, "ST_DMS", "Enquiry", CStr(ll_ID), "visit.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub LeadNameAndContactPersonCaseMenusChangeTheirBoxes()
+        Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+        lo_Leads.btnNew.PerformClick()
+        lo_Leads.txtName.Text = "lead tests NAME"
+        lo_Leads.txtContactPerson.Text = "lead tests CONTACT"
+        wp_Case(lo_Leads.txtName, "Upper Case")
+        wp_Case(lo_Leads.txtContactPerson, "Proper Case")
+        Assert.Equal({"LEAD TESTS NAME", "Lead Tests Contact"}, {lo_Leads.txtName.Text, lo_Leads.txtContactPerson.Text})
+    End Sub
+
+    <Fact>
+    Public Sub CustomerNameAndContactPersonCaseMenusChangeTheirBoxes()
+        Dim lo_Customer = wf_Open(Function() SalesTracker.ObjFrmCustomer, "Master", "Customer")
+        lo_Customer.txtCusName.Text = "lead tests CUSTOMER"
+        lo_Customer.txtContactPerson.Text = "LEAD TESTS contact"
+        wp_Case(lo_Customer.txtCusName, "Proper Case")
+        wp_Case(lo_Customer.txtContactPerson, "Lower Case")
+        Assert.Equal({"Lead Tests Customer", "lead tests contact"}, {lo_Customer.txtCusName.Text, lo_Customer.txtContactPerson.Text})
+    End Sub
+
+    <Fact>
+    Public Sub FtpQuotaSetInTheControlPanelLetsALeadAttachToTheServer()
+        Using lo_Messaging As New MessagingHost
+            Dim ls_File = IO.Path.Combine(lo_Messaging.Folder, "offer.txt")
+            IO.File.WriteAllText(ls_File, "LeadTests offer")
+            Dim lo_Cp = wf_Open(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
+            lo_Cp.utControlPanel.Tabs("FTP").Selected = True
+            lo_Cp.chkAttachS.Checked = True
+            lo_Cp.txtFTPUrl.Text = "ftp://127.0.0.1:" & lo_Messaging.Ports(2)
+            lo_Cp.txtFTPUserID.Text = "lt"
+            lo_Cp.txtFTPPass.Text = "lt"
+            lo_Cp.txtDiskQuotaFTP.Text = "250"
+            lo_Cp.btnFTPVerify.PerformClick()
+            lo_Cp.btnFTPSave.PerformClick()
+            lo_Cp.Close()
+            Assert.Equal(250L, CLng(wf_Value("SELECT sscNumber2 FROM SystemSettingsChild WHERE sscID = 3")))
+            Dim ll_ID = wf_NewLead("LeadTestsOnTheServer")
+            Dim lo_Leads = SalesTracker.ObjFrmNewEnquiry_My
+            wf_Click(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
+            wp_OnDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
+            lo_Leads.tsmiAddFile.PerformClick()
+            BehindLicence.OnDialog = Nothing
+            lo_Leads.btnSave.PerformClick()
+            SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = 3")
+            Assert.Equal("LeadTests offer", IO.File.ReadAllText(IO.Path.Combine(lo_Messaging.Folder, "ftp", "ST_DMS", "Enquiry", CStr(ll_ID), "offer.txt")))
+        End Using
     End Sub
 
 End Class

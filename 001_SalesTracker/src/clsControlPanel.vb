@@ -198,14 +198,8 @@ Public Class clsControlPanel
             Dim ls_SourceFile_FullName As String
             Dim ls_SourceFilePath As String
             Dim ls_DestinationDirectory As String = ""
-            Dim arr_SourceFilePath As String()
-            Dim FileNameIndex As Integer
 
-            ' Everything after the last backslash is the file name, and a value with no backslash
-            ' is used whole.
-            arr_SourceFilePath = Split(SourceFile_FullName, "\")
-            FileNameIndex = arr_SourceFilePath.GetUpperBound(0)
-            ls_SourceFile_FullName = arr_SourceFilePath(FileNameIndex)
+            ls_SourceFile_FullName = System.IO.Path.GetFileName(SourceFile_FullName)
 
             Try
 

@@ -91,6 +91,7 @@ Partial Public Class frmCpNew
     ''' </summary>
     Private Sub wp_Edit_FTP()
         Dim ln_MaxFileSize As Long = 0
+        Dim ln_DQuota As Long = 0
         Dim ls_SQLUpd As String
         Dim lb_Attach As Boolean
         Dim ls_Pass, ls_UserID, ls_Url As String
@@ -119,8 +120,14 @@ Partial Public Class frmCpNew
                 ln_MaxFileSize = CLng(txtMaxFileSize_FTP.Text)
             End If
 
-            ' The transaction opens only after the size has been parsed, so the UPDATE and commit
-            ' are the only statements inside it.
+            If txtDiskQuotaFTP.Text = "" Then
+                ln_DQuota = 0
+            Else
+                ln_DQuota = CLng(txtDiskQuotaFTP.Text)
+            End If
+
+            ' The transaction opens only after the sizes have been parsed, so the UPDATE and commit
+            ' are the only statements inside it; the quota is stored after the commit.
             oConn.BeginTransaction()
 
             ls_SQLUpd = "UPDATE SystemSettingsChild " & _
@@ -134,6 +141,7 @@ Partial Public Class frmCpNew
             oConn.UpdateStatement(ls_SQLUpd)
 
             oConn.CommitTransaction()
+            clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscNumber2 = @p0 WHERE sscID = @p1", ln_DQuota, CLng(eSystemSettingsChild.AttachmentS))
 
             If ln_MaxFileSize = 0 Then
                 txtMaxFileSize_FTP.Text = ""

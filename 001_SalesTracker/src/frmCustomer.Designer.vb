@@ -265,6 +265,7 @@ Partial Class frmCustomer
         'txtCusName
         '
         Me.txtCusName.BackColor = System.Drawing.Color.White
+        Me.txtCusName.ContextMenuStrip = Me.contextmenuNameCase
         Me.txtCusName.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCusName.ForeColor = System.Drawing.Color.Black
         Me.txtCusName.Location = New System.Drawing.Point(141, 37)
@@ -288,6 +289,7 @@ Partial Class frmCustomer
         'txtContactPerson
         '
         Me.txtContactPerson.BackColor = System.Drawing.Color.White
+        Me.txtContactPerson.ContextMenuStrip = Me.contxtMenuCPCase
         Me.txtContactPerson.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtContactPerson.ForeColor = System.Drawing.Color.Black
         Me.txtContactPerson.Location = New System.Drawing.Point(141, 65)

@@ -407,10 +407,6 @@ Public Class frmFollowupAttacment
     Private Sub wp_Save()
         Dim ldr() As DataRow = Nothing
         Dim dr_UpdateWriter As DataRow = dt_FollowUpAttachment.NewRow
-        ' The last segment after splitting on "\" is the bare file name. It is used for the
-        ' duplicate check and the INSERT, and matches Path.GetFileName for local paths.
-        Dim ls_FileName() As String = Split(txtFileName.Text, "\")
-        Dim lg_UpperBoundFile As Integer = ls_FileName.GetUpperBound(0)
         Dim trans As New clsDataStore.Access.Transaction
         Me.Cursor = Cursors.WaitCursor
         Try
@@ -423,9 +419,9 @@ Public Class frmFollowupAttacment
                 ' quoted strings.
                 If dt_FollowUpAttachment.Rows.Count > 0 Then
                     If wb_IsFTP = False Then
-                        ldr = dt_FollowUpAttachment.Select("eafilename = '" & ls_FileName(lg_UpperBoundFile).Replace("'", "''") & "' And IsDeleted=False")
+                        ldr = dt_FollowUpAttachment.Select("eafilename = '" & ls_FileNameOnly.Replace("'", "''") & "' And IsDeleted=False")
                     Else
-                        ldr = dt_FollowUpAttachment.Select("effilename = '" & ls_FileName(lg_UpperBoundFile).Replace("'", "''") & "' And IsDeleted=False")
+                        ldr = dt_FollowUpAttachment.Select("effilename = '" & ls_FileNameOnly.Replace("'", "''") & "' And IsDeleted=False")
                     End If
 
                     If ldr.Length > 0 Then
@@ -476,7 +472,7 @@ Public Class frmFollowupAttacment
                         wl_WriterID = trans.InsertStatement("INSERT INTO EnquiryAttachment(enqID,eaFileName,eaDate,eaType_usrcID,eaRemarks, eaFileSize)" & _
                                       " VALUES (" & _
                                       wl_enqId & ",'" & _
-                                      ls_FileName(lg_UpperBoundFile).Replace("'", "''") & "','" & _
+                                      ls_FileNameOnly.Replace("'", "''") & "','" & _
                                       Format(dr_UpdateWriter!eadate, "yyyy-MM-dd") & "'," & _
                                       dr_UpdateWriter!eatype_usrcid & ",'" & _
                                       dr_UpdateWriter!eaRemarks & "'," & _
@@ -495,7 +491,7 @@ Public Class frmFollowupAttacment
                         trans.BeginTransaction()
                         wl_WriterID = trans.InsertStatement("INSERT INTO EnquiryFTP(enqID,efFileName,efDate,efType_usrcID,efRemarks,efFilesize) VALUES (" & _
                                     wl_enqId & ",'" & _
-                                    ls_FileName(lg_UpperBoundFile).Replace("'", "''") & "','" & _
+                                    ls_FileNameOnly.Replace("'", "''") & "','" & _
                                     Format(dr_UpdateWriter!efdate, "yyyy-MM-dd") & "'," & _
                                     dr_UpdateWriter!eftype_usrcid & ",'" & _
                                     dr_UpdateWriter!efRemarks & "'," & _

@@ -115,10 +115,7 @@ Partial Public Class frmNewEnquiry
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This handler has no Handles clause, so it runs only if attached with AddHandler.
-    ''' </summary>
-    Private Sub toolstripUpperCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toolstripUpperCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolstripUpperCase.Click
         'Convert the Text box To uppercase
         Try
             If txtName.Text <> "" Then
@@ -129,10 +126,7 @@ Partial Public Class frmNewEnquiry
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This handler has no Handles clause, so it runs only if attached with AddHandler.
-    ''' </summary>
-    Private Sub toolstripLowerCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toolstripLowerCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolstripLowerCase.Click
         'Convert the Text box To lowercase
         Try
             If txtName.Text <> "" Then
@@ -143,10 +137,7 @@ Partial Public Class frmNewEnquiry
         End Try
     End Sub
 
-    ''' <summary>
-    ''' This handler has no Handles clause, so it runs only if attached with AddHandler.
-    ''' </summary>
-    Private Sub toolstripProperCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toolstripProperCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolstripProperCase.Click
         'Convert the Text box To Proper case
         Try
             If txtName.Text <> "" Then

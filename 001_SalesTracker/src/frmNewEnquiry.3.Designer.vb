@@ -69,6 +69,7 @@ Partial Class frmNewEnquiry
         Me.tooltipNewEnq.SetToolTip(Me.btnAddSource, "Add Source")
         Me.btnAddSource.UseVisualStyleBackColor = True
         Me.txtContactPerson.BackColor = System.Drawing.Color.White
+        Me.txtContactPerson.ContextMenuStrip = Me.contxtMenuCPCase
         Me.txtContactPerson.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtContactPerson.ForeColor = System.Drawing.Color.Black
         Me.txtContactPerson.Location = New System.Drawing.Point(130, 97)
@@ -129,6 +130,7 @@ Partial Class frmNewEnquiry
         Me.txtAmount.TabIndex = 19
         Me.tooltipNewEnq.SetToolTip(Me.txtAmount, "Sum of Product Amount(Product Details tab)")
         Me.txtName.BackColor = System.Drawing.Color.White
+        Me.txtName.ContextMenuStrip = Me.contextmenuNameCase
         Me.txtName.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtName.ForeColor = System.Drawing.Color.Black
         Me.txtName.Location = New System.Drawing.Point(130, 67)

@@ -111,8 +111,7 @@ Partial Public Class frmNewEnquiry
                                             vbCrLf & vbCrLf & "SalesTracker" & vbCrLf & vbCrLf & ws_CP_SMSSignature_Employee
 
 
-                ' wo_SMSEmployee must be created before this is called. The Catch reports a
-                ' Nothing reference like any other error.
+                wo_SMSEmployee = New clsApp.Utility.SMS.Employee
                 wo_SMSEmployee.SendSMS(ws_MobileNumber, ws_SMS)
 
             End If
