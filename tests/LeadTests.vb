@@ -117,6 +117,7 @@ Public Class LeadTests
             wo_Process.Kill()
             wo_Process.WaitForExit()
             wo_Process.Dispose()
+            IO.Directory.Delete(Folder, True)
         End Sub
     End Class
 
@@ -333,6 +334,7 @@ Public Class LeadTests
         lo_Leads.tsmiAttachmentAdd.PerformClick()
         BehindLicence.OnDialog = Nothing
         lo_Leads.btnSave.PerformClick()
+        SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = 2")
         Assert.Equal("LeadTests quote", IO.File.ReadAllText(IO.Path.Combine(ls_Folder, "ST_DMS", "Enquiry", CStr(ll_ID), "quote.txt")))
     End Sub
 
@@ -348,6 +350,7 @@ Public Class LeadTests
         wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
         SalesTracker.go_frmLeadDetails.tsmAddAttachFile.PerformClick()
         BehindLicence.OnDialog = Nothing
+        SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = 2")
         Assert.Equal("visit.txt", wf_Value("SELECT eaFileName FROM EnquiryAttachment WHERE enqID = " & ll_ID))
         Assert.Equal("LeadTests visit", IO.File.ReadAllText(IO.Path.Combine(ls_Folder, "ST_DMS", "Enquiry", CStr(ll_ID), "visit.txt")))
     End Sub
