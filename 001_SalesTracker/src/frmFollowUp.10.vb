@@ -135,6 +135,24 @@ Partial Public Class frmFollowUp
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Reads the Control Panel's attachment settings (as frmLeadDetails.wp_CP_Settings does):
+    ''' wp_SetControlEdition shows the attachment tabs by them and wp_AddAttachFile passes them on.
+    ''' </summary>
+    Private Sub wp_CP_Settings()
+        Try
+            If lg_Edition = 5 Or lg_Edition = 7 Or lg_Edition = 4 Then
+                wo_cpAttachment = New clsControlPanel.Attachment
+                wb_EnableAttachment = wo_cpAttachment.pIsAttachment
+                ws_AttachmentPath = wo_cpAttachment.pAttachmentFilePath
+                wo_cpAttachmentS = New clsControlPanel.AttachmentS
+                wb_EnableAttachment_S = wo_cpAttachmentS.pIsAttachmentS
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        End Try
+    End Sub
+
     Private Sub wp_set_Title_onLoad()
         clsApp.TitleScope.OnLoad(CallingFrm, wl_Title_TeamID, ws_Title_TeamName, wl_Title_empID, ws_Title_empName, wb_Title_Employee_ShowNoTeam)
     End Sub

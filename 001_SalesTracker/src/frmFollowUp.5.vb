@@ -59,6 +59,7 @@ Partial Public Class frmFollowUp
             ' and they exist only once the empty query has been bound.
             wp_AddContactTableStyle()
             wp_SetCurrentMonth()
+            wp_CP_Settings()
             wp_SetControlEdition()
             wp_SetRemarkLength()
 
@@ -273,19 +274,20 @@ Partial Public Class frmFollowUp
         Try
             If chkShowNextDetail.Checked = True Then
                 With grdFollowUp
-                    ' These indexes are fixed positions in the follow-up grid's columns. A change
-                    ' in that column order must be made both here and in the Else branch.
-                    .Columns(9).Visible = True  'Next Followup Date
-                    .Columns(10).Visible = True 'Time
-                    .Columns(11).Visible = True 'Remark
-                    .Columns(15).Visible = True 'Completion Date
+                    ' These indexes are fixed positions in the follow-up grid's columns, in the
+                    ' order wp_TableFormat builds them. A change in that column order must be made
+                    ' both here and in the Else branch.
+                    .Columns(8).Visible = True  'Next Followup Date
+                    .Columns(9).Visible = True 'Time
+                    .Columns(10).Visible = True 'Remark
+                    .Columns(14).Visible = True 'Assigned To
                 End With
             Else
                 With grdFollowUp
-                    .Columns(9).Visible = False  'Next Followup Date
-                    .Columns(10).Visible = False 'Time
-                    .Columns(11).Visible = False 'Remark
-                    .Columns(15).Visible = False 'Completion Date
+                    .Columns(8).Visible = False  'Next Followup Date
+                    .Columns(9).Visible = False 'Time
+                    .Columns(10).Visible = False 'Remark
+                    .Columns(14).Visible = False 'Assigned To
                 End With
             End If
         Catch ex As Exception

@@ -202,8 +202,9 @@ Partial Public Class frmFollowUp
             End With
             'attachment
             With grdAttachment
-                ' Indexes follow dt_FollowUpAttachment's eight columns: 3 eaDate, 4 eaFileName and
-                ' 6 eaRemarks show. The keys, enqID, eaType_usrcID and IsDeleted stay hidden.
+                ' Indexes follow dt_FollowUpAttachment's ten columns: 3 eaDate, 4 eaFileName and
+                ' 6 eaRemarks show. The keys, enqID, eaType_usrcID, IsDeleted, Document Type and
+                ' eaFileSize stay hidden.
                 .Columns(0).Visible = False
                 .Columns(1).Visible = False
                 .Columns(2).Visible = False
@@ -227,6 +228,8 @@ Partial Public Class frmFollowUp
                 .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
                 .Columns(7).Visible = False
+                .Columns(8).Visible = False
+                .Columns(9).Visible = False
 
             End With
 
@@ -482,6 +485,10 @@ Partial Public Class frmFollowUp
             dt_FollowUpAttachment.Columns("IsDeleted").DataType = System.Type.GetType("System.Boolean")
             ' Defaults to False so new attachment rows pass the grid filter and show at once.
             dt_FollowUpAttachment.Columns("IsDeleted").DefaultValue = False
+
+            ' The attachment dialog fills these two as well (as in frmLeadDetails' table).
+            dt_FollowUpAttachment.Columns.Add("Document Type", GetType(System.String)).DefaultValue = ""
+            dt_FollowUpAttachment.Columns.Add("eaFileSize", GetType(System.Double)).DefaultValue = 0
             'calling procedure to fill here will consume more memory and slow down various other processes above..
             'so call this procedure after defining the editing datacolumns
             wp_FillFollowUpAttachment()

@@ -155,11 +155,13 @@ Partial Public Class frmFollowUp
                 If wb_EnableAttachment_S = True Then
                     add.Text = "Followup Attachment(S)"
                     add.dt_FollowUpEnqAttachment = dt_FollowupFTP
+                    add.pCpAttachmentS = wo_cpAttachmentS
                 End If
             Else
                 If wb_IsFTP = False Then
                     If wb_EnableAttachment = True Then
                         add.dt_FollowUpEnqAttachment = dt_FollowUpAttachment
+                        add.pCpAttachment = wo_cpAttachment
                     End If
                 End If
             End If
@@ -416,31 +418,26 @@ Partial Public Class frmFollowUp
 
     Private Sub wp_AddFollowupDetail()
         Try
-
-            If grdEnquiry.RowCount = 0 Then
-                wl_enqID = 0
-            Else
-                ' The lead id is read fresh from the current enquiry row, so adding always targets
-                ' the selected lead, not a previous one.
-                wl_enqID = CType(grdEnquiry.Item("Lead No", grdEnquiry.CurrentRow.Index).Value, Integer)
-            End If
-
+            ' The follow-up goes to the picked lead (wl_enqID, the one the panes show), not to the
+            ' list's current row, which moves on when a lead leaves the list.
             If IsNothing(wl_enqID) = True Or wl_enqID = 0 Then
                 MsgBox(" Please select an Lead ! ", MsgBoxStyle.Exclamation, "SalesTracker")
                 ErrFollowUp.SetError(grdEnquiry, "Please select an Lead !")
                 Exit Sub
             End If
+            Dim lo_Lead As DataRow = clsDataStore.Access.FillStatement_Param("SELECT enqName, enqDate FROM Enquiry WHERE enqID = @p0", wl_enqID).Rows(0)
             Dim add As New frmFollowupDetails
             add.dt_FollowUpDeatil = dt_FollowUpDetail
 
             add.pCallingFrm = CallingFrm
             add.pEnquiryID = wl_enqID
-            add.pName = grdEnquiry.Item("Name", grdEnquiry.CurrentRow.Index).Value
-            add.pLeadDate = CType(grdEnquiry.Item("Lead Date", grdEnquiry.CurrentRow.Index).Value, Date)
+            add.pName = lo_Lead("enqName")
+            add.pLeadDate = CType(lo_Lead("enqDate"), Date)
             add.SetEditMode = False
             add.ShowDialog()
-            ' The dialog decides whether the lead should leave the list.
-            If add.RemoveRow = True Then
+            ' The dialog decides whether the lead should leave the list of due leads; with "Show
+            ' All" ticked every lead stays.
+            If add.RemoveRow = True And ChkShowAll.Checked = False Then
                 wp_RemoveRow(wl_enqID)
             End If
 

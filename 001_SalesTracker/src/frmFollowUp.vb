@@ -102,6 +102,9 @@ Partial Public Class frmFollowUp
     ''' setting one does not change the other.
     ''' </summary>
     Dim wb_EnableAttachment_S As Boolean
+    ''The Control Panel's attachment settings, read in wp_CP_Settings and passed to the attachment dialog
+    Dim wo_cpAttachment As clsControlPanel.Attachment
+    Dim wo_cpAttachmentS As clsControlPanel.AttachmentS
     'Code to get the registered name of the company
     Dim ws_rtName As String
     ''' <summary>

@@ -870,8 +870,8 @@ Public Class frmFollowupDetails : Implements ITransaction
             tl_Diff = 0L
             tdr_Row = Nothing
             tdt_Table = Nothing
-            'Used In Edit Mode To Close Form.
-            lb_RemoveRow = True
+            'The lead leaves a list of due leads only when its next follow-up is after today.
+            lb_RemoveRow = dtpNextFupDate.Value.Date > Today
 
 
         Catch ex As Exception

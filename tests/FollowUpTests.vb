@@ -1,0 +1,115 @@
+Imports System.IO
+
+''' <summary>My › Follow Up: follow-ups, attachments and the next follow-up columns.</summary>
+<Collection("Program")>
+Public Class FollowUpTests
+
+    Private ReadOnly wo_App As BehindLicence
+
+    Public Sub New(ByVal App As BehindLicence)
+        wo_App = App
+    End Sub
+
+    ''' <summary>The screen opened afresh with the menu tool at Path (logged in first if need be).</summary>
+    Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
+        If SalesTracker.ow_Main Is Nothing OrElse Not SalesTracker.ow_Main.Visible Then
+            wo_App.Login("admin", "admin")
+            wo_App.AgreeToTerms()
+        End If
+        If Screen() IsNot Nothing Then Screen().Close()
+        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
+        Dim lo_Item As ToolStripMenuItem = Nothing
+        For Each ls_Caption As String In Path
+            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
+            lo_Items = lo_Item.DropDownItems
+        Next
+        lo_Item.PerformClick()
+        Return Screen()
+    End Function
+
+    ''' <summary>A lead of the user's own, made on the My › Leads screen; returns its number.</summary>
+    Private Function wf_NewLead(ByVal Name As String) As Long
+        Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+        lo_Leads.btnNew.PerformClick()
+        lo_Leads.txtName.Text = Name
+        lo_Leads.cboTeam.SelectedIndex = Enumerable.Range(0, lo_Leads.cboTeam.Items.Count).First(Function(i) lo_Leads.cboTeam.GetItemText(lo_Leads.cboTeam.Items(i)).Trim() = "- NO TEAM -")
+        lo_Leads.btnSave.PerformClick()
+        Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT MAX(enqID) FROM Enquiry WHERE enqName = @p0", Name).Rows(0)(0))
+    End Function
+
+    ''' <summary>Clicks the lead's row in the Follow Up list (which shows it in the panes); False if it is not listed.</summary>
+    Private Shared Function wf_Pick(ByVal Screen As SalesTracker.frmFollowUp, ByVal ID As Long) As Boolean
+        Dim lo_Grid As DataGridView = Screen.grdEnquiry
+        Dim lo_Row = lo_Grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CLng(r.Cells("Lead No").Value) = ID)
+        If lo_Row Is Nothing Then Return False
+        lo_Grid.CurrentCell = lo_Row.Cells(lo_Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Grid, {New DataGridViewCellEventArgs(lo_Grid.CurrentCell.ColumnIndex, lo_Row.Index)})
+        Return True
+    End Function
+
+    ''' <summary>Answers the next modal dialog of type T with Fill, then clicks its Save.</summary>
+    Private Shared Sub wp_OnDialog(Of T As Form)(ByVal Fill As Action(Of T), ByVal Save As Func(Of T, ToolStripButton))
+        BehindLicence.OnDialog = Sub(d) d.BeginInvoke(Sub()
+                                                          Fill(CType(d, T))
+                                                          Save(CType(d, T)).PerformClick()
+                                                          If d.Visible Then d.Close()
+                                                      End Sub)
+    End Sub
+
+    Private Shared Function wf_Count(ByVal Sql As String, ByVal ID As Long) As Long
+        Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param(Sql, ID).Rows(0)(0))
+    End Function
+
+    <Fact>
+    Public Sub FollowUpsLandOnTheLeadThePanesShow()
+        Dim ll_ID = wf_NewLead("FuTestsAlpha")
+        wf_NewLead("FuTestsBravo")
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        lo_FollowUp.ChkShowAll.Checked = True
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Try
+            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today, Function(d) d.btnSave)
+            lo_FollowUp.btnFollowupAdd.PerformClick()
+            ' Due today, and with Show All ticked, the lead stays listed and shown.
+            Assert.Contains(lo_FollowUp.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CLng(r.Cells("Lead No").Value) = ll_ID)
+            Assert.Equal(CStr(ll_ID), lo_FollowUp.txtEnquiryNo.Text)
+            lo_FollowUp.tsmAddFollowupDetail.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        Assert.Equal(2L, wf_Count("SELECT COUNT(*) FROM Followup WHERE enqID = @p0", ll_ID))
+    End Sub
+
+    <Fact>
+    Public Sub AttachmentIsAddedWhenTheControlPanelHasItOn()
+        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "fu-dms-" & Guid.NewGuid().ToString("N"))
+        Dim ls_File As String = Path.Combine(ls_Root, "fu-offer.txt")
+        Directory.CreateDirectory(Path.Combine(ls_Root, "ST_DMS"))
+        File.WriteAllText(ls_File, "offer")
+        Dim ll_ID = wf_NewLead("FuTestsAttach")
+        SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0, sscYesNo1 = 1, sscNumber1 = 10, sscNumber2 = 100, sscNumber3 = 0 WHERE sscID = 2", ls_Root)
+        Try
+            Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+            Assert.True(lo_FollowUp.utcFollowup.Tabs("FUAttachment").Visible)
+            Assert.True(lo_FollowUp.AddAttachmentToolStripMenuItem.Available)
+            Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+            wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+            lo_FollowUp.AddAttachmentToolStripMenuItem.PerformClick()
+            Assert.Equal(1L, wf_Count("SELECT COUNT(*) FROM EnquiryAttachment WHERE eaFileName = 'fu-offer.txt' AND enqID = @p0", ll_ID))
+            Assert.Equal("offer", File.ReadAllText(Path.Combine(ls_Root, "ST_DMS", "Enquiry", CStr(ll_ID), "fu-offer.txt")))
+        Finally
+            BehindLicence.OnDialog = Nothing
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = '', sscYesNo1 = 0 WHERE sscID = 2")
+            Directory.Delete(ls_Root, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ShowMoreDetailsShowsTheNextFollowUpColumns()
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        lo_FollowUp.chkShowNextDetail.Checked = True
+        Dim lo_Columns = lo_FollowUp.grdFollowUp.Columns
+        Assert.Equal({True, True, True, True, False}, {lo_Columns("fupNextDate").Visible, lo_Columns("fupNextTime").Visible, lo_Columns("fupNextRemarks").Visible, lo_Columns("empName").Visible, lo_Columns("IsDeleted").Visible})
+    End Sub
+
+End Class
