@@ -70,14 +70,20 @@ Public Class FollowUpTests
         Try
             wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today, Function(d) d.btnSave)
             lo_FollowUp.btnFollowupAdd.PerformClick()
-            ' Due today, and with Show All ticked, the lead stays listed and shown.
+            ' Due today, and with Show All ticked, the lead stays listed.
             Assert.Contains(lo_FollowUp.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CLng(r.Cells("Lead No").Value) = ll_ID)
-            Assert.Equal(CStr(ll_ID), lo_FollowUp.txtEnquiryNo.Text)
+            ' Due only next week, the lead leaves the due list; a further follow-up still goes to the lead shown.
+            lo_FollowUp.ChkShowAll.Checked = False
+            Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today.AddDays(7), Function(d) d.btnSave)
+            lo_FollowUp.tsmAddFollowupDetail.PerformClick()
+            Assert.DoesNotContain(lo_FollowUp.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CLng(r.Cells("Lead No").Value) = ll_ID)
             lo_FollowUp.tsmAddFollowupDetail.PerformClick()
         Finally
             BehindLicence.OnDialog = Nothing
         End Try
-        Assert.Equal(2L, wf_Count("SELECT COUNT(*) FROM Followup WHERE enqID = @p0", ll_ID))
+        Assert.Equal(CStr(ll_ID), lo_FollowUp.txtEnquiryNo.Text)
+        Assert.Equal(3L, wf_Count("SELECT COUNT(*) FROM Followup WHERE enqID = @p0", ll_ID))
     End Sub
 
     <Fact>
