@@ -37,16 +37,21 @@ Public Class ReportTests
         Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COUNT(*) FROM Enquiry WHERE YEAR(" & Field & ")=@p0 AND MONTH(" & Field & ")=@p1 AND " & Where, Today.Year, Today.Month).Rows(0)(0))
     End Function
 
-    ''' <summary>Opens a screen from the menu at Path (captions), anew if it is open, as the user would.</summary>
-    Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
-        If Screen() IsNot Nothing Then Screen().Close()
+    ''' <summary>The main menu's tool at Path (captions).</summary>
+    Private Shared Function wf_Menu(ByVal ParamArray Path() As String) As ToolStripMenuItem
         Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
         Dim lo_Item As ToolStripMenuItem = Nothing
         For Each ls_Caption As String In Path
             lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
             lo_Items = lo_Item.DropDownItems
         Next
-        lo_Item.PerformClick()
+        Return lo_Item
+    End Function
+
+    ''' <summary>Opens a screen from the menu at Path (captions), anew if it is open, as the user would.</summary>
+    Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
+        If Screen() IsNot Nothing Then Screen().Close()
+        wf_Menu(Path).PerformClick()
         Assert.True(Screen() IsNot Nothing AndAlso Screen().Visible, String.Join(" > ", Path))
         Return Screen()
     End Function
@@ -194,7 +199,6 @@ Public Class ReportTests
         Assert.Equal(ls_New, lo_Org.lblNewLeads.Text)
         wp_Raise(lo_Org.lblNewLeads, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal(ls_New, CStr(SalesTracker.go_frmZoomDetails.ultragrdZoomDetails.Rows.Count))
-        Assert.Equal(CStr(wf_Count("enqDate", "empID=1")), wf_Open(Function() SalesTracker.objfrmDash_My, "My", "Reports", "Dashboard").lblNewLeads.Text)
         Assert.Equal(CStr(wf_Count("enqDate", "tID=" & wl_TeamID)), wf_Open(Function() SalesTracker.go_frmDash_Team, "Team Manager", "Reports", "Dashboard").lblNewLeads.Text)
         Try
             ' The others run on SQL Server as licence type 3 (PLAN.md), each from the menu as at login.
@@ -209,12 +213,77 @@ Public Class ReportTests
                 Assert.Equal(ls_New, lo_Dash.Controls.Find("lblNewLeads", True)(0).Text)
                 lo_Dash.Close()
             Next
-            Assert.Equal(CStr(wf_Count("enqDate", "empID=1")), wf_Open(Function() SalesTracker.go_frmDash_My_Pro, "My", "Reports", "Dashboard").lblNewLeads.Text)
-            SalesTracker.go_frmDash_My_Pro.Close()
+            Assert.Empty(BehindLicence.Messages)
+            ' Without the organisation's dashboard right, a fresh login (a trial's, through its terms)
+            ' opens the user's own (wp_ShowDashboard); edition 7 runs on SQL Server too.
+            SalesTracker.lg_Edition = SalesTracker.enumEdition.Enterprise
+            SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
+            wp_OrgDashboardRight(False)
+            For Each lo_Edition In {New With {.Edition = 5, .Screen = CType(Function() SalesTracker.objfrmDash_My, Func(Of Form))},
+                                    New With {.Edition = 7, .Screen = CType(Function() SalesTracker.go_frmDash_My_Pro, Func(Of Form))}}
+                SalesTracker.lg_Edition = lo_Edition.Edition
+                wp_Relogin()
+                Assert.Equal(CStr(wf_Count("enqDate", "empID=1")), lo_Edition.Screen.Invoke().Controls.Find("lblNewLeads", True)(0).Text)
+                Assert.Empty(BehindLicence.Messages)
+            Next
         Finally
             SalesTracker.lg_Edition = SalesTracker.enumEdition.Enterprise
             SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
+            wp_OrgDashboardRight(True)
+            wp_Relogin()
         End Try
+    End Sub
+
+    Private Shared Sub wp_OrgDashboardRight(ByVal CanView As Boolean)
+        SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE ProfileRights SET prCanView = @p0 WHERE profID = 1 AND modID = @p1", If(CanView, 1, 0), CInt(SalesTracker.g_enmModule.ORGENQUIRYLEAD_REPORTDASHBOARD))
+    End Sub
+
+    ''' <summary>User › Exit and a fresh login: a new main window, whose load opens the dashboard.</summary>
+    Private Sub wp_Relogin()
+        wf_Menu("User", "Exit").PerformClick()
+        BehindLicence.AfterExit()
+        wo_App.Login("admin", "admin")
+        wo_App.AgreeToTerms()
+    End Sub
+
+    <Fact>
+    Public Sub MisCustomDatesAreAppliedByGoAndTheQuickDates()
+        Dim lo_MIS = wf_Open(Function() SalesTracker.objfrmMyMIS_Org, "Organization", "Reports", "MIS")
+        lo_MIS.tvMIS.SelectedNode = lo_MIS.tvMIS.Nodes.Find("1201", True)(0)
+        lo_MIS.tsddbFilter.ShowDropDown()
+        lo_MIS.tsmiAdvanceFilter.PerformClick()
+        Assert.True(lo_MIS.btnDates.Visible AndAlso lo_MIS.btnShow.Visible)
+        ' Q opens the quick dates; the one picked fills From and To, and Go runs the report on them.
+        lo_MIS.btnDates.PerformClick()
+        Assert.True(lo_MIS.cmsQuickDateQ.Visible)
+        lo_MIS.tsmiQPreviousYear.PerformClick()
+        lo_MIS.btnShow.PerformClick()
+        Assert.Equal(0L, lo_MIS.grdMIS.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) CLng(r.Cells(1).Value)))
+        lo_MIS.btnDates.PerformClick()
+        lo_MIS.tsmiQCurrentMonth.PerformClick()
+        lo_MIS.btnShow.PerformClick()
+        Dim lo_Won As DataGridViewRow = lo_MIS.grdMIS.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "Won")
+        Assert.Equal(wf_Count("enqStatusDate", "enqStatus_syscID=1"), CLng(lo_Won.Cells(1).Value))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub FollowupCalendarOpensTheDaysFollowupAndStepsAMonth()
+        ' A lead of next month whose follow-up is due today.
+        Dim ld_Next As Date = New Date(Today.Year, Today.Month, 1).AddMonths(1)
+        Dim ll_Lead As Long = wf_Insert("INSERT INTO Enquiry(enqDate,enqTime,enqName,enqAmount,empID,tID,enqStatus_syscID,enqNextFupDate,enqNextFupTime) VALUES('" & Format(ld_Next, "yyyy/MM/dd") & "','10:00 AM','RC Due Lead',100,1," & wl_TeamID & ",0,'" & Format(Today, "yyyy/MM/dd") & "','11:30 AM')")
+        Dim lo_Calendar = wf_Open(Function() SalesTracker.ObjFrmMyDashboard, "My", "Reports", "Dashboard")
+        ' The day view lists today's follow-ups; Followup on the one picked opens it.
+        Dim lo_Day As ListBox = lo_Calendar.udvDay.Controls.OfType(Of ListBox)().Single()
+        lo_Day.SelectedItem = lo_Day.Items.Cast(Of Object)().Single(Function(a) a.ToString().EndsWith("RC Due Lead"))
+        wp_Raise(lo_Calendar.udvDay, "OnClick", EventArgs.Empty)
+        lo_Calendar.tsmiFollowup.PerformClick()
+        Assert.True(SalesTracker.ObjFrmFollowUp_My IsNot Nothing AndAlso SalesTracker.ObjFrmFollowUp_My.Visible)
+        Assert.Equal(CStr(ll_Lead), SalesTracker.ObjFrmFollowUp_My.txtEnquiryNo.Text)
+        ' Next month shows the next month, and the new leads counted are that month's.
+        lo_Calendar.btnNextMonth.PerformClick()
+        Assert.Equal(ld_Next, lo_Calendar.umvmMonth.Controls.OfType(Of MonthCalendar)().Single().GetDisplayRange(True).Start)
+        Assert.StartsWith(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COUNT(*) FROM Enquiry WHERE empID=1 AND YEAR(enqDate)=@p0 AND MONTH(enqDate)=@p1", ld_Next.Year, ld_Next.Month).Rows(0)(0) & "/", lo_Calendar.txtNew.Text)
         Assert.Empty(BehindLicence.Messages)
     End Sub
 

@@ -25,9 +25,9 @@ Partial Public Class frmMain
             Case "mnuMyReport" : tsmMyReports_Click(sender, e)
             Case "mnuMyMIS" : tsmMy_MIS_Click(sender, e)
             Case "mnuMyEnquiryHistory" : wp_ShowChild(ObjFrmEnquiryHistory_My, Sub(f) f.CallingFrm = "My")
-            ' The edition's own dashboard, as wp_ShowDashboard opens it at start (the tool is
-            ' hidden in Lite, Basic and Standard).
-            Case "mnuMyDashboard" : If lg_Edition = enumEdition.Enterprise Then wp_ShowChild(objfrmDash_My) Else wp_ShowChild(go_frmDash_My_Pro)
+            ' The follow-up calendar (the tool is hidden in Lite, Basic and Standard); the My
+            ' dashboards open from wp_ShowDashboard at start.
+            Case "mnuMyDashboard" : tsmMy_Dashboard_Click(sender, e)
             Case "mnuMyMonthlyReport" : tsmiMyMonthlyReport_Click(sender, e)
             Case "mnuMyChangePassword" : tsmChangePassword_Click(sender, e)
             ' Coordinator

@@ -227,18 +227,17 @@ Partial Class frmMyMIS
         Me.PictureBox1.Size = New System.Drawing.Size(25, 25)
         Me.PictureBox1.Visible = False
         '
-        'btnDates / btnShow: quick dates and Go of the custom filter, hidden like on frmReports
+        'btnDates / btnShow: quick dates beside From and Go below the dates, in the custom filter
+        'box, as frmReports places its Filter
         '
-        Me.btnDates.Location = New System.Drawing.Point(707, 214)
+        Me.btnDates.Location = New System.Drawing.Point(225, 38)
         Me.btnDates.Name = "btnDates"
         Me.btnDates.Size = New System.Drawing.Size(22, 22)
         Me.btnDates.Text = "Q"
-        Me.btnDates.Visible = False
-        Me.btnShow.Location = New System.Drawing.Point(745, 213)
+        Me.btnShow.Location = New System.Drawing.Point(88, 104)
         Me.btnShow.Name = "btnShow"
-        Me.btnShow.Size = New System.Drawing.Size(37, 23)
+        Me.btnShow.Size = New System.Drawing.Size(131, 30)
         Me.btnShow.Text = "Go"
-        Me.btnShow.Visible = False
         '
         'uegbCustomSearch: the custom date filter box, shown on demand
         '
@@ -255,6 +254,8 @@ Partial Class frmMyMIS
         Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.dtpFromDate)
         Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.lblToDate)
         Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.dtpToDate)
+        Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.btnDates)
+        Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.btnShow)
         Me.UltraExpandableGroupBoxPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.UltraExpandableGroupBoxPanel1.Name = "UltraExpandableGroupBoxPanel1"
         Me.btncusClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
@@ -391,8 +392,6 @@ Partial Class frmMyMIS
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1028, 667)
         Me.Controls.Add(Me.uegbCustomSearch)
-        Me.Controls.Add(Me.btnDates)
-        Me.Controls.Add(Me.btnShow)
         Me.Controls.Add(Me.uegbExport)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.tvMIS)

@@ -543,20 +543,41 @@ Public Class frmMy_Dashboard
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
+    ''' <summary>
+    ''' Opens the follow-up screen on the lead of the appointment picked in udvDay (wl_EnqID), as
+    ''' frmReminder does; the calendar stays open.
+    ''' </summary>
     Private Sub wp_ShowFollowupDetails()
+        Try
+            If IsNothing(ObjectForm.ObjFrmFollowUp_My) Then
+                ObjectForm.ObjFrmFollowUp_My = New frmFollowUp()
+                ObjectForm.ObjFrmFollowUp_My.MdiParent = BasCommon.ow_Main
+                ObjectForm.ObjFrmFollowUp_My.Remind_EnquiryNo = wl_EnqID
+                ObjectForm.ObjFrmFollowUp_My.CallingFrm = "My"
+                ObjectForm.ObjFrmFollowUp_My.Show()
+                ObjectForm.ObjFrmFollowUp_My.wp_FillByRemind()
+            Else
+                ObjectForm.ObjFrmFollowUp_My.Remind_EnquiryNo = wl_EnqID
+                ObjectForm.ObjFrmFollowUp_My.Focus()
+                ObjectForm.ObjFrmFollowUp_My.wp_FillByRemind()
+                ObjectForm.ObjFrmFollowUp_My.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        End Try
     End Sub
     Private Sub btnPrevMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevMonth.Click
         Try
-            ' Steps the month view back one year, not one month.
-            Me.umvmMonth.PerformAction(Infragistics.Win.UltraWinSchedule.MonthViewMulti.MonthViewMultiAction.NavigateBackYear)
+            ' Steps the month view back one month.
+            Me.umvmMonth.PerformAction(Infragistics.Win.UltraWinSchedule.MonthViewMulti.MonthViewMultiAction.NavigatePreviousMonth)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
     Private Sub btnNextMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextMonth.Click
         Try
-            ' Steps the month view forward one year.
-            Me.umvmMonth.PerformAction(Infragistics.Win.UltraWinSchedule.MonthViewMulti.MonthViewMultiAction.NavigateForwardYear)
+            ' Steps the month view forward one month.
+            Me.umvmMonth.PerformAction(Infragistics.Win.UltraWinSchedule.MonthViewMulti.MonthViewMultiAction.NavigateNextMonth)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

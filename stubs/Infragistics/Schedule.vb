@@ -221,7 +221,9 @@ Namespace Infragistics.Win.UltraWinSchedule
         Inherits Panel
         Implements ISupportInitialize
 
-        Private ReadOnly mCal As New MonthCalendar With {.Dock = DockStyle.Fill, .MaxSelectionCount = 1}
+        ' Mono's MonthCalendar draws a day's number only where it fits the day's cell, which it
+        ' does at 8 points; at the forms' sizes (8.25 and up) it shows the month with no days.
+        Private ReadOnly mCal As New MonthCalendar With {.Dock = DockStyle.Fill, .MaxSelectionCount = 1, .Font = New Font(Control.DefaultFont.FontFamily, 8)}
         Private mFirstMonth As Date = New Date(Today.Year, Today.Month, 1)
         Private mNavigating As Boolean
 
