@@ -252,7 +252,9 @@ Public Class ReportTests
         lo_MIS.tvMIS.SelectedNode = lo_MIS.tvMIS.Nodes.Find("1201", True)(0)
         lo_MIS.tsddbFilter.ShowDropDown()
         lo_MIS.tsmiAdvanceFilter.PerformClick()
-        Assert.True(lo_MIS.btnDates.Visible AndAlso lo_MIS.btnShow.Visible)
+        For Each lo_Button In {lo_MIS.btnDates, lo_MIS.btnShow}
+            Assert.True(lo_Button.Visible AndAlso lo_Button.Parent.ClientRectangle.Contains(lo_Button.Bounds), lo_Button.Name)
+        Next
         ' Q opens the quick dates; the one picked fills From and To, and Go runs the report on them.
         lo_MIS.btnDates.PerformClick()
         Assert.True(lo_MIS.cmsQuickDateQ.Visible)

@@ -257,7 +257,9 @@ Partial Class frmMyMIS
         Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.btnDates)
         Me.UltraExpandableGroupBoxPanel1.Controls.Add(Me.btnShow)
         Me.UltraExpandableGroupBoxPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UltraExpandableGroupBoxPanel1.Location = New System.Drawing.Point(3, 26)
         Me.UltraExpandableGroupBoxPanel1.Name = "UltraExpandableGroupBoxPanel1"
+        Me.UltraExpandableGroupBoxPanel1.Size = New System.Drawing.Size(284, 151)
         Me.btncusClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btncusClose.Font = New System.Drawing.Font("Webdings", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(2, Byte))
         Me.btncusClose.ForeColor = System.Drawing.Color.Firebrick
