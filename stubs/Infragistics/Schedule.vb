@@ -221,8 +221,8 @@ Namespace Infragistics.Win.UltraWinSchedule
         Inherits Panel
         Implements ISupportInitialize
 
-        ' Mono's MonthCalendar draws a day's number only where it fits the day's cell, which it
-        ' does at 8 points; at the forms' sizes (8.25 and up) it shows the month with no days.
+        ' Mono's MonthCalendar, at the forms' font sizes (8.25 points and up), shows the month's
+        ' title with no days under it; at 8 points it draws the days.
         Private ReadOnly mCal As New MonthCalendar With {.Dock = DockStyle.Fill, .MaxSelectionCount = 1, .Font = New Font(Control.DefaultFont.FontFamily, 8)}
         Private mFirstMonth As Date = New Date(Today.Year, Today.Month, 1)
         Private mNavigating As Boolean
