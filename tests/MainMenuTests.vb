@@ -51,6 +51,9 @@ Public Class MainMenuTests
         wf_Opens(Function() SalesTracker.go_objfrmBrand, "Master", "Brand")
         wf_Opens(Function() SalesTracker.go_frmMasterTerms, "Master", "Terms")
         wf_Opens(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
+        For Each lo_Form As Form In SalesTracker.ow_Main.MdiChildren
+            lo_Form.Close()
+        Next
     End Sub
 
 End Class
