@@ -87,6 +87,7 @@ Partial Public Class frmEmployee
             ls_SQL = ls_SQL & " Order by empName"
 
             grdEmployee.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+            wp_AddtableStyles()
             grdEmployee.ClearSelection()
 
             Cursor = Cursors.Arrow
@@ -112,6 +113,7 @@ Partial Public Class frmEmployee
                      " FROM Employee LEFT JOIN Profile ON Employee.profID=Profile.profID ORDER BY empName"
 
             grdEmployee.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+            wp_AddtableStyles()
             grdEmployee.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

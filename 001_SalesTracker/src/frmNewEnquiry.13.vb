@@ -395,6 +395,7 @@ Partial Public Class frmNewEnquiry
             odt_enquiry = clsDataStore.Access.FillStatement(ls_sql)
 
             grdNewEnquiry.DataSource = odt_enquiry
+            wp_AddTableStyles()
             ls_sql = Nothing
 
             ' A MaxDate already in the past is moved to the licence expiry date so that valid

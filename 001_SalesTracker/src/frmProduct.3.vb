@@ -189,6 +189,7 @@ Partial Public Class frmProduct
             ' ID, name, code, description, price.
             LSQL = " SELECT prodID,prodName, prodCode, prodDescription, prodPrice FROM Product ORDER BY prodName "
             grdProduct.DataSource = clsDataStore.Access.FillStatement(LSQL)
+            wp_Addtablestyles()
             grdProduct.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception

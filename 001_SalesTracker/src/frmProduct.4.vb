@@ -202,6 +202,7 @@ Partial Public Class frmProduct
             Dim lo_Data As DataTable
             lo_Data = clsDataStore.Access.FillStatement(ls_SQL)
             grdProduct.DataSource = lo_Data
+            wp_Addtablestyles()
             ' Rebinding the grid can leave a row selected. Clearing the selection keeps a fresh
             ' result set from looking like a chosen product.
             grdProduct.ClearSelection()

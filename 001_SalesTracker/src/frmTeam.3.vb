@@ -260,6 +260,7 @@ Partial Public Class frmTeam
          lo_Table = clsDataStore.Access.FillStatement(ls_SQL)
 
          grdTeam.DataSource = lo_Table
+         wp_AddTableStyles()
          ' Clears the selection so no team appears chosen after a new search.
          grdTeam.ClearSelection()
 

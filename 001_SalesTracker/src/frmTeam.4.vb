@@ -458,6 +458,7 @@ Partial Public Class frmTeam
             ' This is the same query wp_Search starts from, run with no conditions.
             Dim ls_Sql As String = " SELECT Team.tID,Team.tName, Team.empID, Team.tCreatedDate,Employee.empName, Team.tIsActive FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID order by team.tname "
             grdTeam.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
+            wp_AddTableStyles()
             ' No row looks selected until the user clicks one, because the click is what loads a
             ' team.
             grdTeam.ClearSelection()
