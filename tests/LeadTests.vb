@@ -93,34 +93,6 @@ Public Class LeadTests
         Box.ContextMenuStrip.Close()
     End Sub
 
-    ''' <summary>
-    ''' The messaging stand-in (stubs/Messaging) on free ports (SMTP, SMS, FTP) over a new folder,
-    ''' as the README's start command runs it; Dispose stops it.
-    ''' </summary>
-    Private NotInheritable Class MessagingHost
-        Implements IDisposable
-        Public ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "LeadTests-" & Guid.NewGuid().ToString("N"))
-        Public ReadOnly Ports() As Integer
-        Private ReadOnly wo_Process As Process
-
-        Public Sub New()
-            Dim lo_Listeners = Enumerable.Range(0, 3).Select(Function(i) New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)).ToArray()
-            Array.ForEach(lo_Listeners, Sub(l) l.Start())
-            Ports = lo_Listeners.Select(Function(l) CType(l.LocalEndpoint, Net.IPEndPoint).Port).ToArray()
-            Array.ForEach(lo_Listeners, Sub(l) l.Stop())
-            Dim ls_Exe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LeadTests).Assembly.Location), "..", "..", "..", "..", "stubs", "Messaging", "bin", "Debug", "net48", "Messaging.exe")
-            wo_Process = Process.Start(New ProcessStartInfo("mono", """" & ls_Exe & """ """ & Folder & """ " & String.Join(" ", Ports)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            wo_Process.StandardOutput.ReadLine()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            wo_Process.Kill()
-            wo_Process.WaitForExit()
-            wo_Process.Dispose()
-            IO.Directory.Delete(Folder, True)
-        End Sub
-    End Class
-
     <Fact>
     Public Sub MyLeadIsAddedEditedAndDeleted()
         Dim ll_Type = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(1, 'LeadTestsType', 1)")

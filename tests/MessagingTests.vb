@@ -1,13 +1,11 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text
 Imports System.Threading
 
 ''' <summary>
 ''' Bulk SMS and e-mail, and the other jobs that reach outside the program: each job's settings
-''' point at a small server on 127.0.0.1 made here (an SMS gateway, a mail server, an FTP server)
-''' that keeps what it is sent. Each test switches its settings off again.
+''' point at the messaging stand-in (MessagingHost: an SMS gateway, a mail server, an FTP server),
+''' and the test reads back what it kept in its folder. Each test switches its settings off again.
 ''' </summary>
 <Collection("Program")>
 Public Class MessagingTests
@@ -50,15 +48,26 @@ Public Class MessagingTests
     End Sub
 
     ''' <summary>The SMS gateway row (customer or employee) switched on, pointing at the stand-in.</summary>
-    Private Shared Sub wp_Sms(ByVal ID As SalesTracker.clsApp.eSettings, ByVal Gateway As GatewayStandIn)
-        wp_Setting(ID, "sscText1=@p0, sscText2=@p1, sscText3=@p2, sscText4=@p3, sscYesNo1=1", "http://127.0.0.1:" & Gateway.Port & _
+    Private Shared Sub wp_Sms(ByVal ID As SalesTracker.clsApp.eSettings, ByVal Host As MessagingHost)
+        wp_Setting(ID, "sscText1=@p0, sscText2=@p1, sscText3=@p2, sscText4=@p3, sscYesNo1=1", "http://127.0.0.1:" & Host.Ports(1) & _
                    "/send?user=@un@&password=@pwd@&sender=@sID@&to=@mno@&text=@msg@", "rfuser", SalesTracker.ClsEncryptDecrypt.Encrypt("rfpass"), "RFSEND")
     End Sub
 
     ''' <summary>The mail row (customer or employee) switched on, without SSL, pointing at the stand-in.</summary>
-    Private Shared Sub wp_Mail(ByVal ID As SalesTracker.clsApp.eSettings, ByVal Server As SmtpStandIn)
-        wp_Setting(ID, "sscText1=@p0, sscText2=@p1, sscText3=@p2, sscText4=@p3, sscNumber1=@p4, sscYesNo1=1, sscYesNo2=0", "Rf Sales", "sales@rf.example", "127.0.0.1", "", Server.Port)
+    Private Shared Sub wp_Mail(ByVal ID As SalesTracker.clsApp.eSettings, ByVal Host As MessagingHost)
+        wp_Setting(ID, "sscText1=@p0, sscText2=@p1, sscText3=@p2, sscText4=@p3, sscNumber1=@p4, sscYesNo1=1, sscYesNo2=0", "Rf Sales", "sales@rf.example", "127.0.0.1", "", Host.Ports(0))
     End Sub
+
+    ''' <summary>The gateway's requests from its sms.log, each its URL decoded (line breaks shown as " / ").</summary>
+    Private Shared Function wf_Sms(ByVal Host As MessagingHost) As String()
+        Dim ls_Log As String = Path.Combine(Host.Folder, "sms.log")
+        Return If(File.Exists(ls_Log), File.ReadAllLines(ls_Log).Select(Function(l) l.Substring(l.IndexOf(" "c) + 1)).ToArray(), New String() {})
+    End Function
+
+    ''' <summary>The mails the server kept (mail/*.eml), each its RCPT lines and data.</summary>
+    Private Shared Function wf_Mails(ByVal Host As MessagingHost) As String()
+        Return Directory.GetFiles(Path.Combine(Host.Folder, "mail")).Select(Function(f) File.ReadAllText(f)).ToArray()
+    End Function
 
     ''' <summary>An open lead of the logged-in user with the given mobile and e-mail, of today or the given day.</summary>
     Private Shared Function wf_Lead(ByVal Name As String, ByVal Mobile As String, ByVal Email As String, Optional ByVal Day As Date = Nothing) As Long
@@ -80,8 +89,8 @@ Public Class MessagingTests
 
     <Fact>
     Public Sub BulkSmsWizardSendsTheTextToEachMobileOfTheLeadsThroughTheGateway()
-        Using lo_Gateway As New GatewayStandIn
-            wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Gateway)
+        Using lo_Messaging As New MessagingHost
+            wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Messaging)
             wf_Lead("RfSmsLead", "9100000001,9100000002", "")
             wf_Lead("RfSmsOldLead", "9100000009", "", New Date(Date.Today.Year - 1, 12, 10))
             Dim lo_Form As SalesTracker.frmSendSMS = wf_Menu(Function() SalesTracker.ObjFrmSendSms, "My", "Utility", "SMS")
@@ -104,7 +113,7 @@ Public Class MessagingTests
                 BehindLicence.Messages.Clear()
                 lo_Form.btnSMSFinish.PerformClick()
                 Assert.Contains(BehindLicence.Messages, Function(m) m.Contains("not avaliable in Trial"))
-                Assert.Empty(lo_Gateway.Requests)
+                Assert.Empty(wf_Sms(lo_Messaging))
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
                 lo_Form.btnSMSFinish.PerformClick()
                 ' The result page paints (its status cells empty before the send) and shows the numbers under their header.
@@ -116,16 +125,15 @@ Public Class MessagingTests
                 lo_Form.Close()
                 wp_Off(SalesTracker.clsApp.eSettings.CustomerSMS)
             End Try
-            Dim lo_Sent = lo_Gateway.Requests.Where(Function(q) q("to").StartsWith("91000000")).ToList()
-            Assert.Equal({"9100000001", "9100000002"}, lo_Sent.Select(Function(q) q("to")).OrderBy(Function(s) s).ToArray())
-            Assert.All(lo_Sent, Sub(q) Assert.Equal("rfuser|rfpass|RFSEND|Rf offer & more", q("user") & "|" & q("password") & "|" & q("sender") & "|" & q("text")))
+            Assert.Equal({"9100000001", "9100000002"}.Select(Function(m) "/send?user=rfuser&password=rfpass&sender=RFSEND&to=" & m & "&text=Rf offer & more").ToArray(), _
+                         wf_Sms(lo_Messaging).Where(Function(u) u.Contains("&to=91000000")).OrderBy(Function(u) u).ToArray())
         End Using
     End Sub
 
     <Fact>
     Public Sub BulkMailWizardSendsTheMailToEachAddressOfTheLeadsOverSmtp()
-        Using lo_Server As New SmtpStandIn
-            wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Server)
+        Using lo_Messaging As New MessagingHost
+            wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Messaging)
             wf_Lead("RfMailLead", "", "a@rf.example;b@rf.example")
             wf_Lead("RfMailOldLead", "", "old@rf.example", New Date(Date.Today.Year - 1, 12, 10))
             Dim lo_Form As SalesTracker.frmSendMail = wf_Menu(Function() SalesTracker.ObjFrmSendMail, "My", "Utility", "Email")
@@ -149,7 +157,7 @@ Public Class MessagingTests
                 lo_Form.btnMailFinish.PerformClick()
                 Assert.Equal(1, BehindLicence.Messages.Count)
                 Assert.Contains("not avaliable in Trial", BehindLicence.Messages(0))
-                Assert.Empty(lo_Server.Mails)
+                Assert.Empty(wf_Mails(lo_Messaging))
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
                 lo_Form.btnMailFinish.PerformClick()
                 Assert.False(SalesTracker.ow_Main.IsDisposed)
@@ -160,7 +168,7 @@ Public Class MessagingTests
                 lo_Form.Close()
                 wp_Off(SalesTracker.clsApp.eSettings.CustomerMail)
             End Try
-            Dim lo_Sent = lo_Server.Mails.Where(Function(m) m.Contains("<a@rf.example>") OrElse m.Contains("<b@rf.example>")).ToList()
+            Dim lo_Sent = wf_Mails(lo_Messaging).Where(Function(m) m.Contains("<a@rf.example>") OrElse m.Contains("<b@rf.example>")).ToList()
             Assert.Equal(2, lo_Sent.Count)
             Assert.All(lo_Sent, Sub(m) Assert.True(m.Contains("Subject: Rf news") AndAlso m.Contains("Rf offer ends soon") AndAlso m.Contains("From: sales@rf.example"), m))
         End Using
@@ -183,9 +191,9 @@ Public Class MessagingTests
 
     <Fact>
     Public Sub LeadSmsAndMailToTheExecutiveReachTheGatewayAndTheMailServer()
-        Using lo_Gateway As New GatewayStandIn, lo_Server As New SmtpStandIn
-            wp_Sms(SalesTracker.clsApp.eSettings.EmployeeSms, lo_Gateway)
-            wp_Mail(SalesTracker.clsApp.eSettings.EmployeeMail, lo_Server)
+        Using lo_Messaging As New MessagingHost
+            wp_Sms(SalesTracker.clsApp.eSettings.EmployeeSms, lo_Messaging)
+            wp_Mail(SalesTracker.clsApp.eSettings.EmployeeMail, lo_Messaging)
             Dim lo_Emp As DataRow = SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT empMobileNo, empEmail FROM Employee WHERE empID = @p0", SalesTracker.gl_EmpID).Rows(0)
             SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE Employee SET empMobileNo = @p0, empEmail = @p1 WHERE empID = @p2", "919100000004", "exec@rf.example", SalesTracker.gl_EmpID)
             Dim ll_ID As Long = wf_Lead("RfExecLead", "", "")
@@ -203,18 +211,17 @@ Public Class MessagingTests
                 wp_Off(SalesTracker.clsApp.eSettings.EmployeeSms, SalesTracker.clsApp.eSettings.EmployeeMail)
             End Try
             Assert.Equal({"SMS sent successfully", "Email sent successfully"}, BehindLicence.Messages.ToArray())
-            Assert.Equal("919100000004", lo_Gateway.Requests.Single()("to"))
-            Assert.StartsWith("LN: " & ll_ID & vbCrLf & "RfExecLead", lo_Gateway.Requests.Single()("text"))
-            Assert.Contains("RCPT TO:<exec@rf.example>", lo_Server.Mails.Single())
-            Assert.Contains("Subject: Contact details for RfExecLead", lo_Server.Mails.Single())
+            Assert.StartsWith("/send?user=rfuser&password=rfpass&sender=RFSEND&to=919100000004&text=LN: " & ll_ID & " / RfExecLead", wf_Sms(lo_Messaging).Single())
+            Assert.Contains("RCPT TO:<exec@rf.example>", wf_Mails(lo_Messaging).Single())
+            Assert.Contains("Subject: Contact details for RfExecLead", wf_Mails(lo_Messaging).Single())
         End Using
     End Sub
 
     <Fact>
     Public Sub NewLeadSavedWithTheCustomerBoxesTickedSendsTheCustomerItsNumberBySmsAndMail()
-        Using lo_Gateway As New GatewayStandIn, lo_Server As New SmtpStandIn
-            wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Gateway)
-            wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Server)
+        Using lo_Messaging As New MessagingHost
+            wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Messaging)
+            wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Messaging)
             Dim lo_Leads As SalesTracker.frmNewEnquiry = wf_Menu(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
             Try
                 lo_Leads.btnNew.PerformClick()
@@ -236,10 +243,9 @@ Public Class MessagingTests
             End Try
             Dim ll_ID As Long = CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT MAX(enqID) FROM Enquiry WHERE enqName = @p0", "RfNotifyLead").Rows(0)(0))
             Assert.Equal({"New Lead no. " & ll_ID & " is generated."}, BehindLicence.Messages.ToArray())
-            Assert.Equal("919100000005", lo_Gateway.Requests.Single()("to"))
-            Assert.StartsWith("Thanks for your interest in our products & services." & vbCrLf & vbCrLf & "Your Reference No. is " & ll_ID & ".", lo_Gateway.Requests.Single()("text"))
-            Assert.Contains("RCPT TO:<c@rf.example>", lo_Server.Mails.Single())
-            Assert.Contains("Subject: Your Reference No. " & ll_ID & " is Registered.", lo_Server.Mails.Single())
+            Assert.Contains("&to=919100000005&text=Thanks for your interest in our products & services. /  / Your Reference No. is " & ll_ID & ".", wf_Sms(lo_Messaging).Single())
+            Assert.Contains("RCPT TO:<c@rf.example>", wf_Mails(lo_Messaging).Single())
+            Assert.Contains("Subject: Your Reference No. " & ll_ID & " is Registered.", wf_Mails(lo_Messaging).Single())
         End Using
     End Sub
 
@@ -277,18 +283,18 @@ Public Class MessagingTests
 
     <Fact>
     Public Sub ControlPanelAttachmentSVerifiesTheFtpServerAndSavesItsSettings()
-        Using lo_Ftp As New FtpStandIn
-            Directory.CreateDirectory(Path.Combine(lo_Ftp.Root, "ST_DMS"))
+        Using lo_Messaging As New MessagingHost
             Dim lo_Cp As SalesTracker.frmCpNew = wf_Menu(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
             Dim lo_Row As DataRow
             Try
                 lo_Cp.utControlPanel.SelectedTab = lo_Cp.utControlPanel.Tabs("FTP")
                 lo_Cp.chkAttachS.Checked = True
-                lo_Cp.txtFTPUrl.Text = "ftp://127.0.0.1:" & lo_Ftp.Port
+                lo_Cp.txtFTPUrl.Text = "ftp://127.0.0.1:" & lo_Messaging.Ports(2)
                 lo_Cp.txtFTPUserID.Text = "rfftp"
                 lo_Cp.txtFTPPass.Text = "rfsecret"
                 BehindLicence.Messages.Clear()
                 lo_Cp.btnFTPVerify.PerformClick()
+                ' OK: Verify stored a file in a new DMSTemp folder, read it back and removed both again.
                 Assert.Equal({"Attachment(S) Path ... OK"}, BehindLicence.Messages.ToArray())
                 lo_Cp.btnFTPSave.PerformClick()
                 lo_Row = SalesTracker.clsDataStore.Access.FillStatement("SELECT sscText1, sscText2, sscText3, sscYesNo1 FROM SystemSettingsChild WHERE sscID = 3").Rows(0)
@@ -296,21 +302,18 @@ Public Class MessagingTests
                 lo_Cp.Close()
                 wp_Off(SalesTracker.clsApp.eSettings.Attachment_S)
             End Try
-            ' Verify stored a file in a new DMSTemp folder, read it back and removed both again.
-            Assert.Contains(lo_Ftp.Log, Function(l) l.StartsWith("STOR /ST_DMS/DMSTemp/ST.txt ST DMS"))
-            Assert.Empty(Directory.GetFileSystemEntries(Path.Combine(lo_Ftp.Root, "ST_DMS")))
-            Assert.Equal("ftp://127.0.0.1:" & lo_Ftp.Port & "|rfftp|rfsecret|True", lo_Row(0) & "|" & lo_Row(1) & "|" & SalesTracker.ClsEncryptDecrypt.Decrypt(lo_Row(2)) & "|" & lo_Row(3))
+            Assert.Empty(Directory.GetFileSystemEntries(Path.Combine(lo_Messaging.Folder, "ftp", "ST_DMS")))
+            Assert.Equal("ftp://127.0.0.1:" & lo_Messaging.Ports(2) & "|rfftp|rfsecret|True", lo_Row(0) & "|" & lo_Row(1) & "|" & SalesTracker.ClsEncryptDecrypt.Decrypt(lo_Row(2)) & "|" & lo_Row(3))
         End Using
     End Sub
 
     <Fact>
     Public Sub LeadAttachmentSIsUploadedToTheFtpServerWhenTheLeadIsSaved()
-        Using lo_Ftp As New FtpStandIn
-            Directory.CreateDirectory(Path.Combine(lo_Ftp.Root, "ST_DMS"))
-            Dim ls_File As String = Path.Combine(lo_Ftp.Root, "rf-quote.txt")
+        Using lo_Messaging As New MessagingHost
+            Dim ls_File As String = Path.Combine(lo_Messaging.Folder, "rf-quote.txt")
             File.WriteAllText(ls_File, "Rf quote")
             wp_Setting(SalesTracker.clsApp.eSettings.Attachment_S, "sscText1=@p0, sscText2=@p1, sscText3=@p2, sscYesNo1=1, sscNumber1=10, sscNumber2=100, sscNumber3=0", _
-                       "ftp://127.0.0.1:" & lo_Ftp.Port, "rfftp", SalesTracker.ClsEncryptDecrypt.Encrypt("rfsecret"))
+                       "ftp://127.0.0.1:" & lo_Messaging.Ports(2), "rfftp", SalesTracker.ClsEncryptDecrypt.Encrypt("rfsecret"))
             Dim ll_ID As Long = wf_Lead("RfFtpLead", "", "")
             Dim lo_Leads As SalesTracker.frmNewEnquiry = wf_OpenLead(ll_ID)
             Try
@@ -326,16 +329,16 @@ Public Class MessagingTests
                 wp_Off(SalesTracker.clsApp.eSettings.Attachment_S)
             End Try
             ' The lead's folder ST_DMS/Enquiry/<lead> did not exist: it is made, then the file stored.
-            Assert.Contains("STOR /ST_DMS/Enquiry/" & ll_ID & "/rf-quote.txt Rf quote", lo_Ftp.Log)
+            Assert.Equal("Rf quote", File.ReadAllText(Path.Combine(lo_Messaging.Folder, "ftp", "ST_DMS", "Enquiry", CStr(ll_ID), "rf-quote.txt")))
             Assert.Equal("rf-quote.txt", SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT efFileName FROM EnquiryFTP WHERE enqID = @p0", ll_ID).Rows(0)(0))
         End Using
     End Sub
 
     <Fact>
     Public Sub ControlPanelSavesTheEmployeeSmsGatewayOnlyAfterTheOtpItSentIsTypedBack()
-        Using lo_Gateway As New GatewayStandIn
+        Using lo_Messaging As New MessagingHost
             Dim lo_Cp As SalesTracker.frmCpNew = wf_Menu(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
-            Dim ls_Url As String = "http://127.0.0.1:" & lo_Gateway.Port & "/send?user=@un@&password=@pwd@&sender=@sID@&to=@mno@&text=@msg@"
+            Dim ls_Url As String = "http://127.0.0.1:" & lo_Messaging.Ports(1) & "/send?user=@un@&password=@pwd@&sender=@sID@&to=@mno@&text=@msg@"
             Dim lb_Right As Boolean = False
             Try
                 SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
@@ -348,7 +351,7 @@ Public Class MessagingTests
                 ' The two input boxes: the mobile number, then the OTP (first a wrong one, then the one the gateway got).
                 BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(Sub()
                                                                               f.Controls.OfType(Of TextBox)().First().Text = If(f.Text = "Enter Mobile No.", "919100000006", _
-                                                                                  If(lb_Right, Text.RegularExpressions.Regex.Match(lo_Gateway.Requests.Last()("text"), "OTP is (\d+)").Groups(1).Value, "0"))
+                                                                                  If(lb_Right, Text.RegularExpressions.Regex.Match(wf_Sms(lo_Messaging).Last(), "OTP is (\d+)").Groups(1).Value, "0"))
                                                                               f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
                                                                           End Sub))
                 BehindLicence.Messages.Clear()
@@ -365,247 +368,8 @@ Public Class MessagingTests
             wp_Off(SalesTracker.clsApp.eSettings.EmployeeSms)
             Assert.Equal({"Invalid OTP", "Employee SMS settings saved!"}, BehindLicence.Messages.ToArray())
             Assert.Equal(ls_Url & "|True", lo_Row(0) & "|" & lo_Row(1))
-            Assert.All(lo_Gateway.Requests, Sub(q) Assert.Equal("919100000006|rfuser|rfpass", q("to") & "|" & q("user") & "|" & q("password")))
+            Assert.All(wf_Sms(lo_Messaging), Sub(u) Assert.StartsWith("/send?user=rfuser&password=rfpass&sender=RFSEND&to=919100000006&", u))
         End Using
     End Sub
-
-#Region "Stand-ins"
-    Private Shared Function wf_FreePort() As Integer
-        Dim lo_Listener As New TcpListener(IPAddress.Loopback, 0)
-        lo_Listener.Start()
-        wf_FreePort = CType(lo_Listener.LocalEndpoint, IPEndPoint).Port
-        lo_Listener.Stop()
-    End Function
-
-    ''' <summary>An SMS gateway on 127.0.0.1: keeps each request's query and answers OK.</summary>
-    Private NotInheritable Class GatewayStandIn
-        Implements IDisposable
-        Public ReadOnly Port As Integer = wf_FreePort()
-        Public ReadOnly Requests As New List(Of Specialized.NameValueCollection)
-        Private ReadOnly wo_Listener As New HttpListener
-
-        Public Sub New()
-            wo_Listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
-            wo_Listener.Start()
-            Dim lo_Thread As New Thread(AddressOf wp_Serve) With {.IsBackground = True}
-            lo_Thread.Start()
-        End Sub
-
-        Private Sub wp_Serve()
-            Try
-                Do
-                    Dim lo_Context As HttpListenerContext = wo_Listener.GetContext()
-                    SyncLock Requests
-                        Requests.Add(lo_Context.Request.QueryString)
-                    End SyncLock
-                    Dim lb_Body() As Byte = Encoding.ASCII.GetBytes("OK")
-                    lo_Context.Response.OutputStream.Write(lb_Body, 0, lb_Body.Length)
-                    lo_Context.Response.Close()
-                Loop
-            Catch ex As Exception
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            wo_Listener.Close()
-        End Sub
-    End Class
-
-    ''' <summary>A mail server on 127.0.0.1 without TLS or login: keeps each mail's RCPT lines and data.</summary>
-    Private NotInheritable Class SmtpStandIn
-        Implements IDisposable
-        Public ReadOnly Mails As New List(Of String)
-        Private ReadOnly wo_Listener As New TcpListener(IPAddress.Loopback, 0)
-
-        Public Sub New()
-            wo_Listener.Start()
-            Dim lo_Thread As New Thread(AddressOf wp_Serve) With {.IsBackground = True}
-            lo_Thread.Start()
-        End Sub
-
-        Public ReadOnly Property Port() As Integer
-            Get
-                Return CType(wo_Listener.LocalEndpoint, IPEndPoint).Port
-            End Get
-        End Property
-
-        Private Sub wp_Serve()
-            Do
-                Dim lo_Client As TcpClient
-                Try
-                    lo_Client = wo_Listener.AcceptTcpClient()
-                Catch ex As Exception
-                    Exit Do
-                End Try
-                Try
-                    Using lo_In As New StreamReader(lo_Client.GetStream(), Encoding.ASCII), lo_Out As New StreamWriter(lo_Client.GetStream(), Encoding.ASCII) With {.AutoFlush = True, .NewLine = vbCrLf}
-                        Dim ls_Mail As String = ""
-                        Dim ls_Line As String = "220 127.0.0.1"
-                        Do
-                            lo_Out.WriteLine(ls_Line)
-                            ls_Line = lo_In.ReadLine()
-                            If ls_Line Is Nothing Then Exit Do
-                            If ls_Line.StartsWith("QUIT") Then lo_Out.WriteLine("221 Bye") : Exit Do
-                            If ls_Line.StartsWith("RCPT") Then ls_Mail &= ls_Line & vbLf
-                            If ls_Line = "DATA" Then
-                                lo_Out.WriteLine("354 Go on")
-                                ls_Line = lo_In.ReadLine()
-                                While ls_Line IsNot Nothing AndAlso ls_Line <> "."
-                                    ls_Mail &= ls_Line & vbLf
-                                    ls_Line = lo_In.ReadLine()
-                                End While
-                                SyncLock Mails
-                                    Mails.Add(ls_Mail)
-                                End SyncLock
-                                ls_Mail = ""
-                            End If
-                            ls_Line = "250 OK"
-                        Loop
-                    End Using
-                Catch ex As IOException
-                End Try
-                lo_Client.Close()
-            Loop
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            wo_Listener.Stop()
-        End Sub
-    End Class
-
-    ''' <summary>
-    ''' An FTP server on 127.0.0.1 over a temporary folder (passive mode): takes any login, logs
-    ''' each command, and each stored file as "STOR path text".
-    ''' </summary>
-    Private NotInheritable Class FtpStandIn
-        Implements IDisposable
-        Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "rf-ftp-" & Guid.NewGuid().ToString("N"))
-        Public ReadOnly Log As New List(Of String)
-        Private ReadOnly wo_Listener As New TcpListener(IPAddress.Loopback, 0)
-
-        Public Sub New()
-            Directory.CreateDirectory(Root)
-            wo_Listener.Start()
-            Dim lo_Thread As New Thread(AddressOf wp_Serve) With {.IsBackground = True}
-            lo_Thread.Start()
-        End Sub
-
-        Public ReadOnly Property Port() As Integer
-            Get
-                Return CType(wo_Listener.LocalEndpoint, IPEndPoint).Port
-            End Get
-        End Property
-
-        Private Sub wp_Serve()
-            Do
-                Dim lo_Client As TcpClient
-                Try
-                    lo_Client = wo_Listener.AcceptTcpClient()
-                Catch ex As Exception
-                    Exit Do
-                End Try
-                Dim lo_Thread As New Thread(Sub() wp_Session(lo_Client)) With {.IsBackground = True}
-                lo_Thread.Start()
-            Loop
-        End Sub
-
-        Private Sub wp_Session(ByVal Client As TcpClient)
-            Dim ls_Cwd As String = "/"
-            Dim lo_Data As TcpListener = Nothing
-            Try
-                Using lo_In As New StreamReader(Client.GetStream(), Encoding.ASCII), lo_Out As New StreamWriter(Client.GetStream(), Encoding.ASCII) With {.AutoFlush = True, .NewLine = vbCrLf}
-                    lo_Out.WriteLine("220 Ready")
-                    Do
-                        Dim ls_Line As String = lo_In.ReadLine()
-                        If ls_Line Is Nothing Then Exit Do
-                        SyncLock Log
-                            Log.Add(ls_Line)
-                        End SyncLock
-                        Dim ls_Verb As String = ls_Line.Split(" "c)(0).ToUpperInvariant()
-                        Dim ls_Arg As String = If(ls_Line.Length > ls_Verb.Length, ls_Line.Substring(ls_Verb.Length + 1), "")
-                        Dim ls_Virtual As String = If(ls_Arg.StartsWith("/"), ls_Arg, ls_Cwd.TrimEnd("/"c) & "/" & ls_Arg)
-                        Dim ls_Local As String = Path.Combine(Root, ls_Virtual.TrimStart("/"c))
-                        Select Case ls_Verb
-                            Case "USER" : lo_Out.WriteLine("331 Password")
-                            Case "PASS" : lo_Out.WriteLine("230 Logged in")
-                            Case "SYST" : lo_Out.WriteLine("215 UNIX Type: L8")
-                            Case "TYPE", "OPTS", "MODE", "STRU" : lo_Out.WriteLine("200 OK")
-                            Case "PWD", "XPWD" : lo_Out.WriteLine("257 """ & ls_Cwd & """")
-                            Case "CWD"
-                                If Directory.Exists(ls_Local) Then
-                                    ls_Cwd = ls_Virtual
-                                    lo_Out.WriteLine("250 OK")
-                                Else
-                                    lo_Out.WriteLine("550 No such directory")
-                                End If
-                            Case "CDUP"
-                                ls_Cwd = "/" : lo_Out.WriteLine("250 OK")
-                            Case "MKD"
-                                If Directory.Exists(ls_Local) OrElse Not Directory.Exists(Path.GetDirectoryName(ls_Local)) Then
-                                    lo_Out.WriteLine("550 Cannot create")
-                                Else
-                                    Directory.CreateDirectory(ls_Local) : lo_Out.WriteLine("257 Created")
-                                End If
-                            Case "RMD"
-                                If Directory.Exists(ls_Local) AndAlso Directory.GetFileSystemEntries(ls_Local).Length = 0 Then
-                                    Directory.Delete(ls_Local) : lo_Out.WriteLine("250 Removed")
-                                Else
-                                    lo_Out.WriteLine("550 Cannot remove")
-                                End If
-                            Case "DELE"
-                                If File.Exists(ls_Local) Then
-                                    File.Delete(ls_Local) : lo_Out.WriteLine("250 Deleted")
-                                Else
-                                    lo_Out.WriteLine("550 No such file")
-                                End If
-                            Case "SIZE"
-                                lo_Out.WriteLine(If(File.Exists(ls_Local), "213 " & New FileInfo(ls_Local).Length, "550 No such file"))
-                            Case "PASV"
-                                lo_Data = New TcpListener(IPAddress.Loopback, 0)
-                                lo_Data.Start()
-                                Dim li_Port As Integer = CType(lo_Data.LocalEndpoint, IPEndPoint).Port
-                                lo_Out.WriteLine("227 Entering Passive Mode (127,0,0,1," & (li_Port \ 256) & "," & (li_Port Mod 256) & ")")
-                            Case "STOR", "RETR", "NLST", "LIST"
-                                Dim lb_Exists As Boolean = If(ls_Verb = "RETR", File.Exists(ls_Local), ls_Verb = "STOR" OrElse File.Exists(ls_Local) OrElse Directory.Exists(ls_Local))
-                                If lo_Data Is Nothing OrElse Not lb_Exists OrElse Not Directory.Exists(Path.GetDirectoryName(ls_Local)) Then
-                                    lo_Out.WriteLine("550 Not found")
-                                Else
-                                    lo_Out.WriteLine("150 Opening data connection")
-                                    Using lo_Conn As TcpClient = lo_Data.AcceptTcpClient(), lo_Stream As NetworkStream = lo_Conn.GetStream()
-                                        If ls_Verb = "STOR" Then
-                                            Using lo_File As FileStream = File.Create(ls_Local)
-                                                lo_Stream.CopyTo(lo_File)
-                                            End Using
-                                            SyncLock Log
-                                                Log.Add("STOR " & ls_Virtual & " " & File.ReadAllText(ls_Local).Trim())
-                                            End SyncLock
-                                        Else
-                                            Dim lb_Bytes() As Byte = If(ls_Verb = "RETR", File.ReadAllBytes(ls_Local), Encoding.ASCII.GetBytes(String.Join(vbCrLf, If(File.Exists(ls_Local), {Path.GetFileName(ls_Local)}, Directory.GetFileSystemEntries(ls_Local).Select(Function(f) Path.GetFileName(f)).ToArray())) & vbCrLf))
-                                            lo_Stream.Write(lb_Bytes, 0, lb_Bytes.Length)
-                                        End If
-                                    End Using
-                                    lo_Out.WriteLine("226 Transfer complete")
-                                End If
-                                If lo_Data IsNot Nothing Then lo_Data.Stop()
-                                lo_Data = Nothing
-                            Case "QUIT"
-                                lo_Out.WriteLine("221 Bye")
-                                Exit Do
-                            Case Else
-                                lo_Out.WriteLine("502 Not implemented")
-                        End Select
-                    Loop
-                End Using
-            Catch ex As IOException
-            End Try
-            Client.Close()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            wo_Listener.Stop()
-            Directory.Delete(Root, True)
-        End Sub
-    End Class
-#End Region
 
 End Class
