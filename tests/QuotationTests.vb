@@ -1,6 +1,6 @@
 Imports SalesTracker
 
-''' <summary>Quotation, Re-Assign, Re-Open and Reminder behind the licence check, opened from the main menu.</summary>
+''' <summary>Quotation, Assign, Re-Assign, Re-Open and Reminder behind the licence check, opened from the main menu.</summary>
 <Collection("Program")>
 Public Class QuotationTests
     Private ReadOnly wo_App As BehindLicence
@@ -30,9 +30,16 @@ Public Class QuotationTests
         Return clsDataStore.Access.GetSingleValue("SELECT MAX(" & IdColumn & ") FROM " & Table)
     End Function
 
-    ''' <summary>A lead of employee EmpID with the columns frmNewEnquiry writes (Status 0 = open; a closed one has a booked amount).</summary>
-    Private Function wf_Lead(ByVal Name As String, ByVal EmpID As Long, Optional ByVal Status As Long = 0) As Long
-        Return wf_Insert("Enquiry", "enqID", "INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,enqContactPerson,enqAddress,enqAmount,enqBookedAmount,empID,tID,enqStatus_syscID) VALUES(@p0,@p1,0,@p2,'Ravi','Pune',100,@p4,@p3,0,@p4)", Today, Today, Name, EmpID, Status)
+    ''' <summary>A lead of employee EmpID (0: unassigned) and team TeamID with the columns frmNewEnquiry writes (Status 0 = open; a closed one has a booked amount).</summary>
+    Private Function wf_Lead(ByVal Name As String, ByVal EmpID As Long, Optional ByVal Status As Long = 0, Optional ByVal TeamID As Long = 0) As Long
+        Return wf_Insert("Enquiry", "enqID", "INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,enqContactPerson,enqAddress,enqAmount,enqBookedAmount,empID,tID,enqStatus_syscID) VALUES(@p0,@p1,0,@p2,'Ravi','Pune',100,@p4,@p3,@p5,@p4)", Today, Today, Name, EmpID, Status, TeamID)
+    End Function
+
+    ''' <summary>An active team led by OwnerID with member MemberID, its report heading "&lt;tag&gt; Heading", as frmTeam writes it.</summary>
+    Private Function wf_Team(ByVal Name As String, ByVal OwnerID As Long, ByVal MemberID As Long) As Long
+        Dim ll_Team As Long = wf_Insert("Team", "tID", "INSERT INTO Team(tName,empID,tIsActive,tReportName) VALUES(@p0,@p1,1,@p2)", Name, OwnerID, ws_Tag & " Heading")
+        wf_Insert("TeamEmployee", "teID", "INSERT INTO TeamEmployee(tID,empID) VALUES(@p0,@p1)", ll_Team, MemberID)
+        Return ll_Team
     End Function
 
     ''' <summary>An active product at 12.50 named "&lt;tag&gt; Widget", as frmProduct writes it.</summary>
@@ -127,6 +134,27 @@ Public Class QuotationTests
         lo_Quot.Close()
     End Sub
 
+    ''' <summary>Organization › Quotation, New, for "&lt;tag&gt; Buyer" of team "&lt;tag&gt; Sales" by its member "&lt;tag&gt; Seller", saved; the screen stays open.</summary>
+    Private Function wf_TeamQuotation() As frmQuotation
+        wf_Product()
+        Dim ll_Seller As Long = wf_Employee(ws_Tag & " Seller")
+        wf_Team(ws_Tag & " Sales", ll_Seller, ll_Seller)
+        wp_Click("Organization", "Quotation")
+        Dim lo_Quot As frmQuotation = ObjfrmOrg_Quotation
+        lo_Quot.btnNew.PerformClick()
+        lo_Quot.txtCusName.Text = ws_Tag & " Buyer"
+        wp_Pick(lo_Quot.cboTeam, ws_Tag & " Sales")
+        wp_Pick(lo_Quot.cboCreatedBy, ws_Tag & " Seller")
+        wp_AddProduct(lo_Quot, "1")
+        lo_Quot.btnSave.PerformClick()
+        Return lo_Quot
+    End Function
+
+    ''' <summary>The id and creator of the quotation for "&lt;tag&gt; Buyer".</summary>
+    Private Function wf_TeamQuotationHead() As DataRow
+        Return clsDataStore.Access.FillStatement_Param("SELECT qhID, empID FROM QuotationHeader WHERE qhName=@p0", ws_Tag & " Buyer").Rows(0)
+    End Function
+
     <Fact>
     Public Sub QuotationIsEditedCopiedAndDeleted()
         wf_Product()
@@ -194,6 +222,40 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
+    Public Sub OrganizationQuotationOfATeamIsOpenedAgainAndSaved()
+        wf_TeamQuotation().Close()
+        wp_Click("Organization", "Quotation")
+        Dim lo_Quot As frmQuotation = ObjfrmOrg_Quotation
+        Dim lo_Head As DataRow = wf_TeamQuotationHead()
+        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID")))
+        Assert.Equal({ws_Tag & " Sales", CStr(lo_Head("empID"))}, {lo_Quot.cboTeam.Text, CStr(lo_Quot.cboCreatedBy.SelectedValue)})
+        BehindLicence.Messages.Clear()
+        lo_Quot.btnSave.PerformClick()
+        Assert.Equal({"Quotation Saved."}, BehindLicence.Messages.ToArray())
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewQuotationAfterALeadsQuotationCanTakeATeam()
+        wf_Product()
+        Dim lo_Quot As frmQuotation = wf_NewForLead(wf_Lead(ws_Tag & " Locking Lead", gl_EmpID), "1")
+        Assert.False(lo_Quot.cboTeam.Enabled)
+        lo_Quot.btnSave.PerformClick()
+        Assert.True(lo_Quot.cboTeam.Enabled)
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuotationOfATeamPrintsTheTeamHeadingOnPlainPaper()
+        Dim lo_Quot As frmQuotation = wf_TeamQuotation()
+        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", wf_TeamQuotationHead()("qhID")))
+        Dim lo_Report As frmReport = Nothing
+        wp_Dialog(Of frmReport)(AddressOf lo_Quot.tsmiPlainPaper.PerformClick, Sub(r) lo_Report = r)
+        Assert.Equal(ws_Tag & " Heading", lo_Report.pRtName)
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
     Public Sub ReAssignMovesTheLeadAndWritesItsHistory()
         Dim ll_To As Long = wf_Employee(ws_Tag & " To")
         Dim ll_Lead As Long = wf_Lead(ws_Tag & " Moving Lead", gl_EmpID)
@@ -213,6 +275,44 @@ Public Class QuotationTests
         Assert.Equal("On leave", lo_History("erhReason"))
         Assert.DoesNotContain(lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("EnqID").Value) = CStr(ll_Lead))
         lo_Form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AssignHandsTheTickedUnassignedLeadsToATeamMember()
+        Dim ll_Taker As Long = wf_Employee(ws_Tag & " Taker")
+        Dim ll_Team As Long = wf_Team(ws_Tag & " Desk", gl_EmpID, ll_Taker)
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Free Lead", 0, 0, ll_Team)
+        Dim ll_Loose As Long = wf_Lead(ws_Tag & " Loose Lead", 0)
+        Dim ll_Held As Long = wf_Lead(ws_Tag & " Held Lead", gl_EmpID, 0, ll_Team)
+        wp_Click("Team Manager", "Assign")
+        Dim lo_Form As frmAssgin = ObjFrmAssign_Team
+        wp_Dialog(Of frmSetTitleTeam)(AddressOf lo_Form.tsptitle.PerformClick, Sub(t)
+            wp_Pick(t.cboTeam, ws_Tag & " Desk")
+            wp_Pick(t.cboEmployee, " - ALL - ")
+            t.btnOk.PerformClick()
+        End Sub)
+        Assert.Equal({CStr(ll_Lead)}, lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("enqID").Value)).ToArray())
+        wf_Row(lo_Form.grdEnquiry, "enqID", ll_Lead).Cells("Select").Value = True
+        wp_Dialog(Of frmAssignDetails)(AddressOf lo_Form.btnSave.PerformClick, Sub(a)
+            wp_Pick(a.cboTeam, ws_Tag & " Desk")
+            wp_Pick(a.cboEmployee, ws_Tag & " Taker")
+            a.btnSave.PerformClick()
+        End Sub)
+        Assert.Equal({"Lead has been Assigned To  " & ws_Tag & " Taker"}, BehindLicence.Messages.ToArray())
+        Assert.Equal(ll_Taker, CLng(clsDataStore.Access.GetSingleValue("SELECT empID FROM Enquiry WHERE enqID=" & ll_Lead)))
+        Dim lo_History As DataRow = clsDataStore.Access.FillStatement_Param("SELECT empID_From, empID_To, tID_From, tID_To FROM EnquiryReassignHistory WHERE enqID=@p0", ll_Lead).Rows(0)
+        Assert.Equal({0L, ll_Taker, ll_Team, ll_Team}, lo_History.ItemArray.Select(Function(v) CLng(v)).ToArray())
+        Assert.Equal(0, lo_Form.grdEnquiry.Rows.Count)
+        lo_Form.Close()
+        wp_Click("Organization", "Assign")
+        Dim lo_Org As frmAssgin = ObjFrmAssign_Org
+        Dim lo_Shown = lo_Org.grdEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(r.Cells("enqID").Value)).ToList()
+        Assert.Contains(ll_Loose, lo_Shown)
+        Assert.DoesNotContain(ll_Lead, lo_Shown)
+        Assert.DoesNotContain(ll_Held, lo_Shown)
+        wp_ClickRow(lo_Org.grdEnquiry, wf_Row(lo_Org.grdEnquiry, "enqID", ll_Loose))
+        wp_Dialog(Of frmAssignEnquiryMoreDetail)(AddressOf lo_Org.btnDetails.PerformClick, Sub(d) Assert.Equal(ws_Tag & " Loose Lead", d.txtName.Text))
+        lo_Org.Close()
     End Sub
 
     <Fact>

@@ -64,9 +64,9 @@ Module ObjectForm
     Public ObjFrmEnquiryStatus_Team As frmEnquiryStatus
     Public ObjFrmEnquiryStatus_Coordinator As frmEnquiryStatus
     Public ObjFrmTax As frmTax
-    Public ObjFrmAssign As frmAssignDetails
-    Public ObjFrmAssign_Team As frmAssignDetails
-    Public ObjFrmAssign_Org As frmAssignDetails
+    Public ObjFrmAssign As frmAssgin
+    Public ObjFrmAssign_Team As frmAssgin
+    Public ObjFrmAssign_Org As frmAssgin
     Public ObjFrmAssignEnquiryMoreDetails As frmAssignEnquiryMoreDetail
     Public ObjFrmEnquiryStatus As frmEnquiryStatus
     Public ObjFrmNewEnquiry_My As frmNewEnquiry

@@ -37,12 +37,12 @@ Partial Public Class frmMain
             Case "mnuCoordinatorQuotation" : wp_ShowChild(go_FrmQuotation_Coordinator, Sub(f) f.CallingMenu = frmQuotation.CallingMenuList.Coordinator)
             Case "mnuCoordinatorReportsReport" : wp_ShowChild(ObjFrmReport_Coordinator, Sub(f) f.CallingFrm = "Coordinator")
             Case "mnuCoordinatorReportsMIS" : wp_ShowChild(go_frmMIS_Coordinator, Sub(f) f.CallingFrm = "Coordinator")
-            ' Team Manager (mnuTeamAssignEnquiry and mnuOrgAssignEnquiry have no case: their
-            ' Assign screen is not in the tree; frmAssignDetails is only the employee picker)
+            ' Team Manager
             Case "mnuTeamLeads" : wp_ShowChild(ObjFrmNewEnquiry_TeamManager, Sub(f) f.CallingFrm = "Team")
             Case "mnuTeamFollowup" : wp_ShowChild(ObjFrmFollowUp_Team, Sub(f) f.CallingFrm = "Team")
             Case "mnuTeamClosure" : wp_ShowChild(ObjFrmEnquiryStatus_Team, Sub(f) f.CallingFrm = "Team")
             Case "mnuTeamQuotation" : wp_ShowChild(go_FrmQuotation_Team, Sub(f) f.CallingMenu = frmQuotation.CallingMenuList.Team)
+            Case "mnuTeamAssignEnquiry" : wp_ShowChild(ObjFrmAssign_Team, Sub(f) f.CallingFrm = "Team")
             Case "mnuTeamReAssignEnquiry" : wp_ShowChild(ObjFrmReAssignEnquiry_Team, Sub(f) f.CallingFrm = "Team")
             Case "mnuTeamReOpenEnquiry" : wp_ShowChild(ObjFrmReOpenEnquiry_Team, Sub(f) f.CallingFrm = "Team")
             Case "mnuTeamUploadLeads" : wp_ShowChild(ObjFrmUploadEnquiry_Team, Sub(f) f.CallingFrm = "Team")
@@ -60,6 +60,7 @@ Partial Public Class frmMain
             Case "mnuOrgFollowUp" : tsmOrg_Followup_Click(sender, e)
             Case "mnuOrgClosure" : wp_ShowChild(ObjFrmEnquiryStatus_Org, Sub(f) f.CallingFrm = "Organization")
             Case "mnuOrgQuotation" : wp_ShowChild(ObjfrmOrg_Quotation, Sub(f) f.CallingMenu = frmQuotation.CallingMenuList.Organization)
+            Case "mnuOrgAssignEnquiry" : wp_ShowChild(ObjFrmAssign_Org, Sub(f) f.CallingFrm = "Organization")
             Case "mnuOrgReAssignEnquiry" : wp_ShowChild(ObjFrmReAssignEnquiry_Org, Sub(f) f.CallingFrm = "Organization")
             Case "mnuOrgReOpenEnquiry" : wp_ShowChild(ObjFrmReOpenEnquiry_Org, Sub(f) f.CallingFrm = "Organization")
             Case "mnuOrgSMS" : tsmOrg_SMS_Click(sender, e)

@@ -133,6 +133,9 @@ Partial Public Class frmQuotation
                 Select Case CallingMenu
                     Case CallingMenuList.My ' My Menu
                         wp_Fill_My_team()
+                        ' Free again after a lead's quotation locked it (frmQuotation.5), unless
+                        ' the title holds a team.
+                        cboTeam.Enabled = (wl_Title_TeamID = -1)
                         wp_fill_CboEmployee()
                         cboCreatedBy.SelectedValue = CInt(wl_Title_empID)
                         cboCreatedBy.Enabled = False
@@ -168,6 +171,9 @@ Partial Public Class frmQuotation
                         End If
 
                     Case CallingMenuList.Organization ' Organization
+                        ' Free again after a lead's quotation locked them (frmQuotation.5).
+                        cboTeam.Enabled = True
+                        cboCreatedBy.Enabled = True
                         If modLogin.lg_Edition = enumEdition.Enterprise Then
                             ' For Organization, only the team list is filled here. The employee
                             ' list is filled once the user commits a team.

@@ -138,7 +138,11 @@ Partial Public Class frmQuotation
             txtLead.Text = If(wl_LeadID = 0, "", CStr(wl_LeadID))
             btnContract.Visible = wl_LeadID <> 0
             btnContract.Tag = txtLead.Text
-            If lg_Edition = 5 Then cboTeam.SelectedValue = CInt(N("tID"))
+            If lg_Edition = 5 Then
+                cboTeam.SelectedValue = CInt(N("tID"))
+                ' The Organization employee list is the team's, as a team pick fills it.
+                If CallingMenu = CallingMenuList.Organization Then wp_Fill_Combo_Employee_By_TeamID_Org(N("tID"))
+            End If
             cboCreatedBy.SelectedValue = CInt(N("empID"))
 
             clsDataStore.Access.FillTable_Param("SELECT qd.*, p.prodName, b.bndName FROM (QuotationDetails qd LEFT JOIN Product p ON p.prodID=qd.prodID) " & _

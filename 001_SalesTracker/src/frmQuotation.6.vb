@@ -279,6 +279,13 @@ Partial Public Class frmQuotation
 
                 Else
                     wp_Set_ReportTitle_Team(lrTitleteamName, lrTitleteamAddress, lrTitleteamContact, lrTitleteamtaxno, wrpTitle)
+                    ' A team that is not found falls back to the company heading.
+                    If wrpTitle Then
+                        lrTitleteamName = pRtName
+                        lrTitleteamAddress = pRtAddress
+                        lrTitleteamContact = pRtContact
+                        lrTitleteamtaxno = pRtTaxNo
+                    End If
 
                     If IsPlanePaper = True Then
                         lfrm_Report.pRtName = lrTitleteamName
@@ -340,9 +347,9 @@ Partial Public Class frmQuotation
                 ' block fails on Nothing.
                 .PrimaryKey = New DataColumn() {wodt_ReportTitle_Team.Columns("tID")}
             End With
-            ' The lookup uses wl_teamID, not the team chosen in cboTeam. Rows.Find returns Nothing
+            ' The lookup uses the quotation's team, shown in cboTeam. Rows.Find returns Nothing
             ' when no team has that id, and IndexOf of Nothing gives -1.
-            drTeamrptTitle = wodt_ReportTitle_Team.Rows.Find(wl_teamID)
+            drTeamrptTitle = wodt_ReportTitle_Team.Rows.Find(cboTeam.SelectedValue)
             flag = wodt_ReportTitle_Team.Rows.IndexOf(drTeamrptTitle)
             ' With no matching team the flag is raised and the four ByRef values keep what the
             ' caller passed in, which is "" from wp_GetReport.
