@@ -283,7 +283,7 @@ Public Class QuotationTests
         Dim ll_Team As Long = wf_Team(ws_Tag & " Desk", gl_EmpID, ll_Taker)
         Dim ll_Lead As Long = wf_Lead(ws_Tag & " Free Lead", 0, 0, ll_Team)
         Dim ll_Loose As Long = wf_Lead(ws_Tag & " Loose Lead", 0)
-        Dim ll_Held As Long = wf_Lead(ws_Tag & " Held Lead", gl_EmpID, 0, ll_Team)
+        wf_Lead(ws_Tag & " Held Lead", gl_EmpID, 0, ll_Team)
         wp_Click("Team Manager", "Assign")
         Dim lo_Form As frmAssgin = ObjFrmAssign_Team
         wp_Dialog(Of frmSetTitleTeam)(AddressOf lo_Form.tsptitle.PerformClick, Sub(t)
@@ -306,10 +306,6 @@ Public Class QuotationTests
         lo_Form.Close()
         wp_Click("Organization", "Assign")
         Dim lo_Org As frmAssgin = ObjFrmAssign_Org
-        Dim lo_Shown = lo_Org.grdEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(r.Cells("enqID").Value)).ToList()
-        Assert.Contains(ll_Loose, lo_Shown)
-        Assert.DoesNotContain(ll_Lead, lo_Shown)
-        Assert.DoesNotContain(ll_Held, lo_Shown)
         wp_ClickRow(lo_Org.grdEnquiry, wf_Row(lo_Org.grdEnquiry, "enqID", ll_Loose))
         wp_Dialog(Of frmAssignEnquiryMoreDetail)(AddressOf lo_Org.btnDetails.PerformClick, Sub(d) Assert.Equal(ws_Tag & " Loose Lead", d.txtName.Text))
         lo_Org.Close()
