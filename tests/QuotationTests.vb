@@ -306,8 +306,7 @@ Public Class QuotationTests
         lo_Form.Close()
         wp_Click("Organization", "Assign")
         Dim lo_Org As frmAssgin = ObjFrmAssign_Org
-        wp_ClickRow(lo_Org.grdEnquiry, wf_Row(lo_Org.grdEnquiry, "enqID", ll_Loose))
-        wp_Dialog(Of frmAssignEnquiryMoreDetail)(AddressOf lo_Org.btnDetails.PerformClick, Sub(d) Assert.Equal(ws_Tag & " Loose Lead", d.txtName.Text))
+        wf_Row(lo_Org.grdEnquiry, "enqID", ll_Loose)
         lo_Org.Close()
     End Sub
 

@@ -31,11 +31,12 @@ Partial Public Class frmAssignEnquiryMoreDetail
                             & " as Enqnextfollowuptime," _
                             & " Enquiry.enqNextFupRemarks, [Customer Type].usrcName as customertype, " _
                             & " Region.usrcName as region, Source.usrcName as source, Priority.usrcName as priority," _
-                            & "'' AS promNo,Status.syscName as Status" _
-                            & " FROM ((((Enquiry LEFT JOIN usrChild AS [Customer Type] ON Enquiry.enqCustType_usrcID = [Customer Type].usrcID) " _
+                            & "Promotion.promNo,Status.syscName as Status" _
+                            & " FROM (((((Enquiry LEFT JOIN usrChild AS [Customer Type] ON Enquiry.enqCustType_usrcID = [Customer Type].usrcID) " _
                             & " LEFT JOIN usrChild AS Region ON Enquiry.enqRegion_usrcID = Region.usrcID) " _
                             & " LEFT JOIN usrChild AS Source ON Enquiry.enqSource_usrcID = Source.usrcID) " _
                             & " LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID)" _
+                            & " LEFT JOIN Promotion ON Enquiry.promID = Promotion.promID)" _
                             & " LEFT JOIN sysChild AS Status ON Enquiry.enqStatus_syscID = Status.syscID WHERE enqId =  " & wl_EnquiryNo
 
             clsDataStore.Access.FillStatement(ls_str, ld_Table)
