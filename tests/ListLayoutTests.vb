@@ -1,4 +1,4 @@
-''' <summary>Lists keep their captions and hidden columns when their data is bound again (Refresh, Search, Show All).</summary>
+''' <summary>Lists keep their captions and hidden columns when their data is bound again (Refresh, Search, Show All, Save, Delete).</summary>
 <Collection("Program")>
 Public Class ListLayoutTests
 
@@ -67,6 +67,62 @@ Public Class ListLayoutTests
             lo_Forms.Add(lo_Team)
             wp_Check(lo_Team, lo_Team.grdTeam, "tID", "tName", "Team Name", lo_Team.btnSearch, lo_Team.btnSearchAll)
         Finally
+            lo_Forms.ForEach(Sub(f) f.Close())
+        End Try
+    End Sub
+
+    ''' <summary>Save, then Delete of the row it added: each master list keeps its layout and shows only those steps' messages.</summary>
+    <Fact>
+    Public Sub MasterListsKeepLayoutAfterSaveAndDelete()
+        Dim lo_Forms As New List(Of Form)
+        Dim lp_SaveDelete = Sub(Screen As Form, Grid As DataGridView, Hidden As String, Column As String, Caption As String, Name As String, Save As ToolStripItem, Delete As ToolStripItem)
+                                lo_Forms.Add(Screen)
+                                For Each lo_Button As ToolStripItem In {Save, Delete}
+                                    If lo_Button Is Delete Then
+                                        Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) (r.Cells(Column).Value & "") = Name).Cells(Column)
+                                        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, Grid.CurrentCell.RowIndex)})
+                                    End If
+                                    lo_Button.PerformClick()
+                                    Assert.False(Grid.Columns(Hidden).Visible, Screen.Name & " " & lo_Button.Name)
+                                    Assert.Equal(Caption, Grid.Columns(Column).HeaderText)
+                                Next
+                                Assert.True(BehindLicence.Messages.Count = 3, String.Join(" | ", BehindLicence.Messages))
+                            End Sub
+        Try
+            Dim lo_Cus = wf_Open(Function() SalesTracker.ObjFrmCustomer, "Master", "Customer")
+            lo_Cus.txtCusName.Text = "Layout Customer"
+            lp_SaveDelete(lo_Cus, lo_Cus.grdCustomer, "cusID", "cusName", "Name", "Layout Customer", lo_Cus.btnSave, lo_Cus.btnDelete)
+            Dim lo_Prod = wf_Open(Function() SalesTracker.ObjFrmProduct, "Master", "Product")
+            lo_Prod.txtProName.Text = "Layout Product"
+            lp_SaveDelete(lo_Prod, lo_Prod.grdProduct, "prodID", "prodName", "Name", "Layout Product", lo_Prod.btnSave, lo_Prod.btnDelete)
+            Dim lo_Team = wf_Open(Function() SalesTracker.ObjFrmTeam, "Master", "Team")
+            lo_Team.txtTeamName.Text = "Layout Team"
+            lo_Team.cboOwner.SelectedIndex = lo_Team.cboOwner.FindStringExact("Administrator")
+            lp_SaveDelete(lo_Team, lo_Team.grdTeam, "tID", "tName", "Team Name", "Layout Team", lo_Team.btnSave, lo_Team.btnDelete)
+            Dim lo_Emp = wf_Open(Function() SalesTracker.ObjFrmEmployee, "Master", "Employee (Users)")
+            lo_Emp.txtName.Text = "Layout Employee" : lo_Emp.txtLogin.Text = "layout" : lo_Emp.txtPassword.Text = "x"
+            lo_Emp.cboProfile.SelectedValue = 1
+            lp_SaveDelete(lo_Emp, lo_Emp.grdEmployee, "empID", "empName", "Name", "Layout Employee", lo_Emp.btnSave, lo_Emp.btnDelete)
+            Dim lo_Brand = wf_Open(Function() SalesTracker.go_objfrmBrand, "Master", "Brand")
+            lo_Brand.txtbndName.Text = "Layout Brand"
+            lp_SaveDelete(lo_Brand, lo_Brand.grdBrand, "bndID", "bndName", "Name", "Layout Brand", lo_Brand.btnSave, lo_Brand.btnDelete)
+            Dim lo_Terms = wf_Open(Function() SalesTracker.go_frmMasterTerms, "Master", "Terms")
+            lo_Terms.txtName.Text = "Layout Terms"
+            BehindLicence.OnDialog = Sub(f)
+                                         CType(f, SalesTracker.frmTermsDetails).txtTermsCondition.Text = "Layout line"
+                                         CType(f, SalesTracker.frmTermsDetails).btnOk.PerformClick()
+                                     End Sub
+            lo_Terms.tsmTermsAdd.PerformClick()
+            lp_SaveDelete(lo_Terms, lo_Terms.grdTerms, "tcID", "tcName", "Name", "Layout Terms", lo_Terms.btnSave, lo_Terms.btnDelete)
+            Dim lo_Para = wf_Open(Function() SalesTracker.ObjFrmParameter, "Master", "Parameter")
+            lo_Para.cboParaType.SelectedValue = 8
+            lo_Para.TxtParameterName.Text = "Layout Region"
+            lp_SaveDelete(lo_Para, lo_Para.grdParameter, "User ID", "Name", "Parameter Name", "Layout Region", lo_Para.btnSave, lo_Para.btnDelete)
+            Dim lo_Tax = wf_Open(Function() SalesTracker.ObjFrmTax, "Master", "Tax")
+            lo_Tax.txtTaxname.Text = "Layout Tax" : lo_Tax.txtPercentage.Text = "5"
+            lp_SaveDelete(lo_Tax, lo_Tax.grdTax, "taxID", "taxName", "Tax Name", "Layout Tax", lo_Tax.btnSave, lo_Tax.btnMainDelete)
+        Finally
+            BehindLicence.OnDialog = Nothing
             lo_Forms.ForEach(Sub(f) f.Close())
         End Try
     End Sub

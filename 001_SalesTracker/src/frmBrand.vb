@@ -388,6 +388,7 @@ Public Class frmBrand
             Dim lssql As String
             lssql = "SELECT Brand.bndID, Brand.bndName,Brand.bndContactPerson,Brand.bndAddress,Brand.bndTelephone,Brand.bndMobileNo,Brand.bndFaxNo,Brand.bndEmail,Brand.bndWebsite,Brand.bndNotes FROM Brand ORDER BY bndName"
             grdBrand.DataSource = Access.FillStatement(lssql)
+            wp_AddTbleStyles()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

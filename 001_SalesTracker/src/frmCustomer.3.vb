@@ -327,6 +327,7 @@ Partial Public Class frmCustomer
             End If
 
             grdCustomer.DataSource = clsDataStore.Access.FillStatement(strSQLQuery)
+            wp_AddTableStyles()
 
             '------------
             ' Fill Type

@@ -268,6 +268,7 @@ Partial Public Class frmEmployee
             If ll_recs > 0 Then
                 MsgBox("Employee Deleted.", MsgBoxStyle.Information)
                 wp_Fill()
+                wp_AddtableStyles()
                 wp_Clear()
             End If
         Catch ex As Exception

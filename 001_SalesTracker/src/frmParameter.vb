@@ -145,6 +145,7 @@ Public Class frmParameter
                              " ORDER BY usrpName"
             End Select
             grdParameter.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+            wp_AddTableStyles()
 
             'Fill parameter type combo
             Select Case lg_Edition

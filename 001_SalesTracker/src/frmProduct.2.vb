@@ -455,6 +455,7 @@ Partial Public Class frmProduct
 
             lsSql = " SELECT prodID,prodName, prodCode, prodDescription, prodPrice FROM Product ORDER BY prodName "
             grdProduct.DataSource = clsDataStore.Access.FillStatement(lsSql)
+            wp_Addtablestyles()
 
             lsSql = "SELECT prodID,prodName FROM Product ORDER BY prodName"
             cboSProduct.DataSource = clsDataStore.Access.FillStatement(lsSql)

@@ -547,6 +547,7 @@ Public Class frmTax
 
             lstr_Querystring = "SELECT TaxID,TaxName,TaxPercentage,TaxAmount,TaxAddDeduct,TaxIsActive FROM Tax "
             grdTax.DataSource = clsDataStore.Access.FillStatement(lstr_Querystring)
+            wp_AddtableStyles()
             grdTax.ClearSelection()
 
         Catch ex As Exception

@@ -120,6 +120,7 @@ Partial Public Class frmTeam
             ' which ends the edit of this team.
             Me.wp_Fill()
             Me.wp_Clear()
+            wp_AddTableStyles()
         Catch ex As Exception
             lo_Trans.RollbackTransaction()
             MsgBox(ex.Message,  MsgBoxStyle.Critical, "SalesTracker")
@@ -200,6 +201,7 @@ Partial Public Class frmTeam
                 MsgBox("Team Deleted.", MsgBoxStyle.Information)
                 wp_Fill()
                 wp_Clear()
+                wp_AddTableStyles()
             End If
         Catch ex As Exception
             lo_Trans.RollbackTransaction()
@@ -365,6 +367,7 @@ Partial Public Class frmTeam
             MsgBox("Team Saved.",  MsgBoxStyle.Information, "SalesTracker")
             Me.wp_Fill()
             Me.wp_Clear()
+            wp_AddTableStyles()
         Catch ex As Exception
             lo_Trans.RollbackTransaction()
             MsgBox(ex.Message,  MsgBoxStyle.Critical, "SalesTracker")

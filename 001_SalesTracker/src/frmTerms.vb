@@ -499,6 +499,7 @@ Public Class frmTerms
                         MsgBox("Terms Deleted", MsgBoxStyle.Information, "SalesTracker")
                         Call wp_Clear()
                         Call wp_Fill()
+                        Call wp_AddTableStyles()
                         wl_tcID = 0
                     Else
                         MsgBox("Could not delete Terms" & vbCrLf & "The Selected Terms is being used in one or more of the following modules:" & vbCrLf & Me.wf_UsedInModules(), MsgBoxStyle.Critical, "SalesTracker")
@@ -981,6 +982,7 @@ Public Class frmTerms
                 wl_tcID = 0
                 Call wp_Fill()
                 Call wp_Clear()
+                Call wp_AddTableStyles()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
