@@ -234,6 +234,16 @@ Public Class ReportTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TeamDashboardOpensWithTheMonthsFollowupTypes()
+        wf_Insert("INSERT INTO Followup(enqID,fupDate,fupTime,fupRemarks,empID) VALUES(" & wl_OpenID & ",'" & Format(Today, "yyyy/MM/dd") & "','11:00 AM','RC Call',1)")
+        Dim lo_Team = wf_Open(Function() SalesTracker.go_frmDash_Team, "Team Manager", "Reports", "Dashboard")
+        Dim lo_Pie = CType(lo_Team.Controls.Find("ucPieChartFollowUp", True)(0), Infragistics.Win.UltraWinChart.UltraChart)
+        Dim ll_Count As Long = CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COUNT(*) FROM Followup f JOIN Enquiry e ON e.enqID=f.enqID WHERE e.tID=@p0 AND YEAR(f.fupDate)=@p1 AND MONTH(f.fupDate)=@p2", wl_TeamID, Today.Year, Today.Month).Rows(0)(0))
+        Assert.Equal(ll_Count, CType(lo_Pie.DataSource, DataTable).Rows.Cast(Of DataRow)().Sum(Function(r) CLng(r("Count"))))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
     Private Shared Sub wp_OrgDashboardRight(ByVal CanView As Boolean)
         SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE ProfileRights SET prCanView = @p0 WHERE profID = 1 AND modID = @p1", If(CanView, 1, 0), CInt(SalesTracker.g_enmModule.ORGENQUIRYLEAD_REPORTDASHBOARD))
     End Sub

@@ -777,7 +777,7 @@ Partial Class frmDash_Team
         Me.lblPchartFupType.Name = "lblPchartFupType"
         Me.lblPchartFupType.Size = New System.Drawing.Size(117, 14)
         Me.lblPchartFupType.TabIndex = 717
-        Me.lblPchartFupType.Text = "Follow Up Type ..."
+        Me.lblPchartFupType.Text = "Follow-Up Type ..."
         Me.lblPchartFupType.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ugbSub6
