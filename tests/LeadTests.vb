@@ -366,4 +366,27 @@ Public Class LeadTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OrganizationLeadSmsAndMailToMeAddressTheUser()
+        Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
+        lo_Org.btnNew.PerformClick()
+        lo_Org.txtName.Text = "LeadTestsToMe"
+        wp_Pick(lo_Org.cboTeam, "- NO TEAM -")
+        wp_Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
+        lo_Org.btnSave.PerformClick()
+        wf_Click(lo_Org.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsToMe'"))
+        Dim lo_To As New List(Of String)
+        BehindLicence.OnDialog = Sub(d)
+                                     lo_To.Add(d.Controls.Find(If(TypeOf d Is SalesTracker.frmSMS, "txtSMSTo", "txtMailTo"), True)(0).Text)
+                                     d.BeginInvoke(Sub() d.Close())
+                                 End Sub
+        BehindLicence.Messages.Clear()
+        lo_Org.tsmiSmsMe.PerformClick()
+        lo_Org.tsmiMailMe.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Empty(BehindLicence.Messages)
+        Assert.Equal(2, lo_To.Count)
+        Assert.All(lo_To, Sub(t) Assert.StartsWith("Administrator", t))
+    End Sub
+
 End Class

@@ -427,11 +427,11 @@ Partial Public Class frmNewEnquiry
             ' The enquiry number text is converted to a number here. If the text is not numeric,
             ' such as "auto", the conversion throws and the handler below shows the message.
             wl_EnqueryID = Me.txtEnquiryNo.Text
-            ' True takes the employee chosen in the assigned-to box. False takes wl_Title_empID.
+            ' True takes the employee chosen in the assigned-to box. False takes the logged-in user (Me).
             If Executive = True Then
                 wl_EmpID = Me.cboEmpAssignedTo.SelectedValue
             Else
-                wl_EmpID = wl_Title_empID
+                wl_EmpID = gl_EmpID
             End If
             ' An ID of 0 means nobody is assigned, so no lookup is made. The SMS goes to "-
             ' UNASSIGNED -" with no number.

@@ -7,7 +7,7 @@ Partial Public Class frmNewEnquiry
 
     ''' <summary>
     ''' Opens the mail form addressed to an employee with this lead's contact details. When
-    ''' Executive is True, the employee comes from cboEmpAssignedTo, otherwise from wl_Title_empID.
+    ''' Executive is True, the employee comes from cboEmpAssignedTo, otherwise it is the logged-in user (Me).
     ''' </summary>
     Private Sub wp_EmployeeMail(ByVal Executive As Boolean)
         Me.Cursor = Cursors.WaitCursor
@@ -28,7 +28,7 @@ Partial Public Class frmNewEnquiry
                 ' leads to the unassigned branch.
                 lg_empID = cboEmpAssignedTo.SelectedValue
             Else
-                lg_empID = wl_Title_empID
+                lg_empID = gl_EmpID
             End If
 
             ' An ID of 0 means no employee. The mail form still opens with "- UNASSIGNED -" and
