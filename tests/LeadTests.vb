@@ -389,4 +389,24 @@ Public Class LeadTests
         Assert.All(lo_To, Sub(t) Assert.StartsWith("Administrator", t))
     End Sub
 
+    <Fact>
+    Public Sub TeamLeadPrintsTheTeamHeadingOnPlainPaper()
+        Dim ll_Team = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Team(tName, empID, tIsActive, tReportName) VALUES('LeadTestsTeam', 1, 1, 'LeadTests Heading')")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO TeamEmployee(tID, empID) VALUES(" & ll_Team & ", 1)")
+        Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+        lo_Leads.btnNew.PerformClick()
+        lo_Leads.txtName.Text = "LeadTestsTeamLead"
+        wp_Pick(lo_Leads.cboTeam, "LeadTestsTeam")
+        lo_Leads.btnSave.PerformClick()
+        wf_Click(lo_Leads.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsTeamLead'"))
+        Dim ls_Heading As String = Nothing
+        BehindLicence.OnDialog = Sub(d)
+                                     ls_Heading = CType(d, SalesTracker.frmReport).pRtName
+                                     d.BeginInvoke(Sub() d.Close())
+                                 End Sub
+        lo_Leads.tsmiWonPlainPaper.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal("LeadTests Heading", ls_Heading)
+    End Sub
+
 End Class

@@ -270,6 +270,7 @@ Partial Public Class frmNewEnquiry
             wp_SetCboEnqStage(N("enqStage_usrcID"))
             wp_SetCboEnqType(N("enqType_usrcID"))
             If lg_Edition = 5 Then wp_SetCbo_Team(N("tID"))
+            wl_teamID = N("tID")
             wp_SetCboAssignedTo(N("empID"))
             dtpClosureDate.Checked = Not IsDBNull(lo_Row("enqClosureDate"))
             If dtpClosureDate.Checked Then dtpClosureDate.Value = CDate(lo_Row("enqClosureDate"))
