@@ -366,4 +366,47 @@ Public Class LeadTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OrganizationLeadSmsAndMailToMeAddressTheUser()
+        Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
+        lo_Org.btnNew.PerformClick()
+        lo_Org.txtName.Text = "LeadTestsToMe"
+        wp_Pick(lo_Org.cboTeam, "- NO TEAM -")
+        wp_Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
+        lo_Org.btnSave.PerformClick()
+        wf_Click(lo_Org.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsToMe'"))
+        Dim lo_To As New List(Of String)
+        BehindLicence.OnDialog = Sub(d)
+                                     lo_To.Add(d.Controls.Find(If(TypeOf d Is SalesTracker.frmSMS, "txtSMSTo", "txtMailTo"), True)(0).Text)
+                                     d.BeginInvoke(Sub() d.Close())
+                                 End Sub
+        BehindLicence.Messages.Clear()
+        lo_Org.tsmiSmsMe.PerformClick()
+        lo_Org.tsmiMailMe.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Empty(BehindLicence.Messages)
+        Assert.Equal(2, lo_To.Count)
+        Assert.All(lo_To, Sub(t) Assert.StartsWith("Administrator", t))
+    End Sub
+
+    <Fact>
+    Public Sub TeamLeadPrintsTheTeamHeadingOnPlainPaper()
+        Dim ll_Team = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Team(tName, empID, tIsActive, tReportName) VALUES('LeadTestsTeam', 1, 1, 'LeadTests Heading')")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO TeamEmployee(tID, empID) VALUES(" & ll_Team & ", 1)")
+        Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+        lo_Leads.btnNew.PerformClick()
+        lo_Leads.txtName.Text = "LeadTestsTeamLead"
+        wp_Pick(lo_Leads.cboTeam, "LeadTestsTeam")
+        lo_Leads.btnSave.PerformClick()
+        wf_Click(lo_Leads.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsTeamLead'"))
+        Dim ls_Heading As String = Nothing
+        BehindLicence.OnDialog = Sub(d)
+                                     ls_Heading = CType(d, SalesTracker.frmReport).pRtName
+                                     d.BeginInvoke(Sub() d.Close())
+                                 End Sub
+        lo_Leads.tsmiWonPlainPaper.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal("LeadTests Heading", ls_Heading)
+    End Sub
+
 End Class
