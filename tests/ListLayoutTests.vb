@@ -1,4 +1,4 @@
-''' <summary>Lists keep their captions and hidden columns when their data is bound again (Refresh, Search, Show All, Save, Delete).</summary>
+''' <summary>Lists keep their captions and hidden columns when their data is bound again (Refresh, Search, Show All, Save, Delete, Activate, Deactivate).</summary>
 <Collection("Program")>
 Public Class ListLayoutTests
 
@@ -53,10 +53,24 @@ Public Class ListLayoutTests
     <Fact>
     Public Sub MasterListsKeepLayoutAfterSearchAndShowAll()
         Dim lo_Forms As New List(Of Form)
+        Dim ll_Type As Long = SalesTracker.lg_LicenseType
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team (tName, empID, tIsActive) VALUES (@p0, 1, 1)", "Layout Listed Team")
         Try
             Dim lo_Emp = wf_Open(Function() SalesTracker.ObjFrmEmployee, "Master", "Employee (Users)")
             lo_Forms.Add(lo_Emp)
             wp_Check(lo_Emp, lo_Emp.grdEmployee, "empID", "empName", "Name", lo_Emp.btnSearch, lo_Emp.btnShowAll)
+            ' Activate (closed), Deactivate (cancelled) and Deactivate with transfer (saved, cancelled) each bind the list again.
+            SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
+            BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                        If TypeOf f Is SalesTracker.FrmDeactivateEmployee Then CType(f, SalesTracker.FrmDeactivateEmployee).txtEmployee.Text = "Layout Heir" : CType(f, SalesTracker.FrmDeactivateEmployee).btnSave.PerformClick()
+                                                                        f.Close()
+                                                                    End Sub))
+            For Each lo_Item As ToolStripMenuItem In {lo_Emp.tsmiActivateUsers, lo_Emp.tsmiDeactivateUsers, lo_Emp.tsmiDeactivateUsersTransferData}
+                lo_Emp.grdEmployee.CurrentCell = lo_Emp.grdEmployee.Rows(0).Cells("empName")
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Emp.grdEmployee, {New DataGridViewCellEventArgs(1, 0)})
+                lo_Item.PerformClick()
+                Assert.False(lo_Emp.grdEmployee.Columns("empID").Visible, lo_Item.Name)
+            Next
             Dim lo_Cus = wf_Open(Function() SalesTracker.ObjFrmCustomer, "Master", "Customer")
             lo_Forms.Add(lo_Cus)
             wp_Check(lo_Cus, lo_Cus.grdCustomer, "cusID", "cusName", "Name", lo_Cus.btnSearch1, lo_Cus.btnSearchAll1)
@@ -66,7 +80,24 @@ Public Class ListLayoutTests
             Dim lo_Team = wf_Open(Function() SalesTracker.ObjFrmTeam, "Master", "Team")
             lo_Forms.Add(lo_Team)
             wp_Check(lo_Team, lo_Team.grdTeam, "tID", "tName", "Team Name", lo_Team.btnSearch, lo_Team.btnSearchAll)
+            lo_Team.grdTeam.CurrentCell = lo_Team.grdTeam.Rows.Cast(Of DataGridViewRow)().First(Function(r) (r.Cells("tName").Value & "") = "Layout Listed Team").Cells("tName")
+            lo_Team.tsmiTeamDeactivate.PerformClick()
+            Assert.False(lo_Team.grdTeam.Columns("tID").Visible)
+            Dim lo_Brand = wf_Open(Function() SalesTracker.go_objfrmBrand, "Master", "Brand")
+            lo_Forms.Add(lo_Brand)
+            wp_Check(lo_Brand, lo_Brand.grdBrand, "bndID", "bndName", "Name", lo_Brand.btnSearch, lo_Brand.btnShowAll)
+            Dim lo_Terms = wf_Open(Function() SalesTracker.go_frmMasterTerms, "Master", "Terms")
+            lo_Forms.Add(lo_Terms)
+            wp_Check(lo_Terms, lo_Terms.grdTerms, "tcID", "tcName", "Name", lo_Terms.btnSearch, lo_Terms.btnShowAll)
+            Dim lo_Para = wf_Open(Function() SalesTracker.ObjFrmParameter, "Master", "Parameter")
+            lo_Forms.Add(lo_Para)
+            wp_Check(lo_Para, lo_Para.grdParameter, "User ID", "Name", "Parameter Name", lo_Para.btnSearch, lo_Para.btnShowAll)
+            Dim lo_Tax = wf_Open(Function() SalesTracker.ObjFrmTax, "Master", "Tax")
+            lo_Forms.Add(lo_Tax)
+            wp_Check(lo_Tax, lo_Tax.grdTax, "taxID", "taxName", "Tax Name", lo_Tax.btnSearch, lo_Tax.btnSearchAll)
         Finally
+            SalesTracker.lg_LicenseType = ll_Type
+            BehindLicence.OnDialog = Nothing
             lo_Forms.ForEach(Sub(f) f.Close())
         End Try
     End Sub

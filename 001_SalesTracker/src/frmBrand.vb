@@ -871,6 +871,7 @@ Public Class frmBrand
             lsSQLBrand = lsSQLBrand + " ORDER BY bndName"
 
             grdBrand.DataSource = Access.FillStatement(lsSQLBrand)
+            wp_AddTbleStyles()
             grdBrand.ClearSelection()
             Cursor = Cursors.Arrow
         Catch ex As Exception

@@ -480,6 +480,7 @@ Partial Public Class frmEmployee
             ' Reloads after the dialog closes, however it was closed, so any activations made in
             ' the dialog show on this form.
             wp_Fill()
+            wp_AddtableStyles()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -552,6 +553,7 @@ Partial Public Class frmEmployee
             ' Runs whether the employee was deactivated, the prompt was cancelled, or deactivation
             ' was refused. The grid is reloaded and the detail fields cleared in every case.
             wp_fillgrdEmployee()
+            wp_AddtableStyles()
             wp_Clear()
 
         Catch ex As Exception

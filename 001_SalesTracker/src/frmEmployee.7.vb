@@ -24,6 +24,7 @@ Partial Public Class frmEmployee
                 objfrmDeactivateEmployee.EmployeeID = wl_EmpID
                 objfrmDeactivateEmployee.EmployeeName = txtName.Text
                 objfrmDeactivateEmployee.ShowDialog()
+                wp_AddtableStyles()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")

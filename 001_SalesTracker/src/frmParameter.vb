@@ -282,6 +282,7 @@ Public Class frmParameter
         Try
             clsDataStore.Access.FillStatement(SQL, dt)
             grdParameter.DataSource = dt
+            wp_AddTableStyles()
             grdParameter.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -841,6 +842,7 @@ Public Class frmParameter
             End Select
 
             grdParameter.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+            wp_AddTableStyles()
             grdParameter.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception

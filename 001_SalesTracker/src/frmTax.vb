@@ -256,6 +256,7 @@ Public Class frmTax
             lstr_Query = lstr_Search.GetQuery
 
             grdTax.DataSource = clsDataStore.Access.FillStatement(lstr_Query)
+            wp_AddtableStyles()
             grdTax.ClearSelection()
 
         Catch ex As Exception

@@ -218,6 +218,7 @@ Partial Public Class frmTeam
             MsgBox(If(lb_Active, "Team activated.", "Team deactivated."), MsgBoxStyle.Information, "SalesTracker")
             wp_Clear()
             wp_Fill()
+            wp_AddTableStyles()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

@@ -800,6 +800,7 @@ Public Class frmTerms
             ls_SQLStmt = ls_SQLStmt & "  ORDER BY tcID DESC"
 
             grdTerms.DataSource = clsDataStore.Access.FillStatement(ls_SQLStmt)
+            Call wp_AddTableStyles()
 
             grdTerms.ClearSelection()
 
@@ -834,6 +835,7 @@ Public Class frmTerms
 
         Try
             Call wp_Fill_TermsGrid()
+            Call wp_AddTableStyles()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
