@@ -118,4 +118,44 @@ Public Class FollowUpTests
         Assert.Equal({True, True, True, True, False}, {lo_Columns("fupNextDate").Visible, lo_Columns("fupNextTime").Visible, lo_Columns("fupNextRemarks").Visible, lo_Columns("empName").Visible, lo_Columns("IsDeleted").Visible})
     End Sub
 
+    <Fact>
+    Public Sub DeletingALinkAsksNothingElse()
+        Dim ls_File As String = Path.Combine(Path.GetTempPath(), "fu-link-" & Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllText(ls_File, "link")
+        Dim ll_ID = wf_NewLead("FuTestsLink")
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Try
+            wp_OnDialog(Of SalesTracker.frmFollowupLink)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+            lo_FollowUp.tsmAddLinkFile.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+            File.Delete(ls_File)
+        End Try
+        Assert.Equal(1L, wf_Count("SELECT COUNT(*) FROM EnquiryLink WHERE enqID = @p0", ll_ID))
+        BehindLicence.Messages.Clear()
+        Dim lo_Grid As DataGridView = lo_FollowUp.grdFollowupLink
+        lo_Grid.CurrentCell = lo_Grid.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        lo_FollowUp.tsmDeleteLinkFile.PerformClick()
+        Assert.Equal(0L, wf_Count("SELECT COUNT(*) FROM EnquiryLink WHERE enqID = @p0", ll_ID))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub TeamShowAllListsTheTeamsLeadsDueLater()
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team(tName,empID,tIsActive) VALUES('AAA FuTests Team',@p0,1)", SalesTracker.gl_EmpID)
+        Dim ll_Team As Long = wf_Count("SELECT MAX(tID) FROM Team WHERE empID = @p0", SalesTracker.gl_EmpID)
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,empID,tID,enqStatus_syscID,enqNextFupDate) VALUES(@p0,@p0,0,'FuTestsLater',@p1,@p2,0,@p3)", Today, SalesTracker.gl_EmpID, ll_Team, Today.AddDays(7))
+        Dim ll_ID As Long = wf_Count("SELECT MAX(enqID) FROM Enquiry WHERE tID = @p0", ll_Team)
+        lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
+        BehindLicence.Messages.Clear()
+        Assert.False(wf_Pick(lo_FollowUp, ll_ID))
+        lo_FollowUp.ChkShowAll.Checked = True
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        lo_FollowUp.ChkShowAll.Checked = False
+        Assert.False(wf_Pick(lo_FollowUp, ll_ID))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
 End Class

@@ -130,7 +130,8 @@ Partial Public Class frmFollowUp
             ' only leads due today or later, or with no date set. The columns are named as in
             ' wp_Search, as the grid click and the follow-up dialog read them by those names.
             If ChkShowAll.Checked = True Then
-                ' Only "My" and "Organization" build a query here. "My" limits rows to gl_EmpID.
+                ' "My" and "Organization" build a query here; "My" limits rows to gl_EmpID. Team
+                ' and Coordinator list their scope as Show All does.
                 Select Case CallingFrm
                     Case "My"
                         ls_sql = " SELECT Enquiry.enqID as [Lead No], Enquiry.enqDate as [Lead Date], Enquiry.enqName as [Name], Enquiry.enqContactPerson, Enquiry.enqAmount," _
@@ -152,6 +153,9 @@ Partial Public Class frmFollowUp
                                & " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                                & " WHERE ((Enquiry.enqStatus_syscID)=0) " _
                                & " ORDER BY Enquiry.EnqId DESC"
+                    Case Else
+                        wp_Search(True)
+                        Exit Sub
                 End Select
 
                 dt_FollowUp = clsDataStore.Access.FillStatement(ls_sql)
@@ -196,6 +200,10 @@ Partial Public Class frmFollowUp
                         ls_sql = ls_sql & ls_WhereCondition & " Or Enquiry.enqNextFupDate Is Null) " _
                                  & "AND Enquiry.enqStatus_syscID=0 " _
                                  & " ORDER BY Enquiry.EnqId DESC"
+                    Case Else
+                        ' Team and Coordinator go back to their list of due leads.
+                        wp_Fill_PendingFollowup()
+                        Exit Sub
                 End Select
 
                 dt_FollowUp = clsDataStore.Access.FillStatement(ls_sql)

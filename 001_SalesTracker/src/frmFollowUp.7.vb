@@ -26,10 +26,10 @@ Partial Public Class frmFollowUp
 
     Private Sub wp_DeleteDMS(ByVal FileName As String)
         Try
-            Dim lo_Attachment As New clsApp.Attachment
+            Dim lo_Attachment As New clsControlPanel.Attachment
             ' Removes the stored copy for this lead under the Lead module. Errors are shown and
             ' not rethrown, so the caller's database delete stands.
-            lo_Attachment.DeleteFile(clsApp.Attachment.eAttachmentModule.Lead, wl_enqID, FileName)
+            lo_Attachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, FileName)
             lo_Attachment = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
