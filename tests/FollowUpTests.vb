@@ -158,4 +158,26 @@ Public Class FollowUpTests
         Assert.Empty(BehindLicence.Messages)
     End Sub
 
+    <Fact>
+    Public Sub EditShowsTheFollowUpsRemindBefore()
+        Dim ll_ID = wf_NewLead("FuTestsRemind")
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        lo_FollowUp.ChkShowAll.Checked = True
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Dim ls_Shown As String = ""
+        Try
+            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+                                                                 d.chkRemindme.Checked = True
+                                                                 d.cboRemindBefore.SelectedIndex = d.cboRemindBefore.FindStringExact("10 Min.")
+                                                             End Sub, Function(d) d.btnSave)
+            lo_FollowUp.tsmAddFollowupDetail.PerformClick()
+            lo_FollowUp.grdFollowUp.CurrentCell = lo_FollowUp.grdFollowUp.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) ls_Shown = d.cboRemindBefore.Text, Function(d) d.btnSave)
+            lo_FollowUp.tsmEditFollowupDetail.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        Assert.Equal("10 Min.", ls_Shown)
+    End Sub
+
 End Class

@@ -371,7 +371,7 @@ Public Class frmFollowupDetails : Implements ITransaction
             dtpNextFupTime.Value = Today.Add(CDate(ldr_Followup("fupNextTime")).TimeOfDay)
             txtNextFupRemarks.Text = ldr_Followup("fupNextRemarks")
             chkRemindme.Checked = CBool(ldr_Followup("enqIsReminderNeeded"))
-            cboRemindBefore.SelectedValue = ldr_Followup("enqRemindBefore_syscID")
+            cboRemindBefore.SelectedValue = CInt(ldr_Followup("enqRemindBefore_syscID"))
             If lg_Edition = 5 Then
                 wp_TotalCount()
             End If
