@@ -185,6 +185,24 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
+    Public Sub ALinesDiscountAmountStaysWhenTheSavedQuotationIsEdited()
+        wf_Product()
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Discount Lead", gl_EmpID)
+        Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "2")
+        For Each ls_Step In {"discount", "again"}
+            lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
+                If ls_Step = "discount" Then p.chkDiscount.Checked = True : p.txtDiscountAmt.Text = "5"
+                p.btnOk.PerformClick()
+            End Sub)
+            lo_Quot.btnSave.PerformClick()
+            wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
+        Next
+        Assert.Equal(20.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT qd.qdAmount FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
     Public Sub OrganizationQuotationForACustomerIsPrintedAndFound()
         wf_Product()
         Dim ll_Cus As Long = wf_Insert("Customer", "cusID", "INSERT INTO Customer(cusName,cusAddress,cusContactPerson,cusIsActive) VALUES(@p0,'Mumbai','Asha',1)", ws_Tag & " Cust")

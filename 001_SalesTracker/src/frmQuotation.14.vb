@@ -147,6 +147,7 @@ Partial Public Class frmQuotation
 
             clsDataStore.Access.FillTable_Param("SELECT qd.*, p.prodName, b.bndName FROM (QuotationDetails qd LEFT JOIN Product p ON p.prodID=qd.prodID) " & _
                                                  "LEFT JOIN Brand b ON b.bndID=qd.bndID WHERE qd.qhID = @p0 ORDER BY qd.qdID", wodt_Qproducts, QuotationID)
+            wp_Grid_Products_Formating()
             clsDataStore.Access.FillTable_Param("SELECT qt.*, t.taxName FROM QuotationTax qt LEFT JOIN Tax t ON t.taxID=qt.taxID WHERE qt.qhID = @p0 ORDER BY qt.qtaxID", wodt_Qtax, QuotationID)
             clsDataStore.Access.FillTable_Param("SELECT qtID, qtTerms FROM QuotationTerms WHERE qhID = @p0 ORDER BY qtID", wodt_TermsDetails, QuotationID)
             wp_CheckRightsOnGridClick()
