@@ -180,4 +180,26 @@ Public Class FollowUpTests
         Assert.Equal("10 Min.", ls_Shown)
     End Sub
 
+    <Fact>
+    Public Sub AttachmentSIsSentToTheFtpServer()
+        Using lo_Messaging As New MessagingHost
+            Dim ls_File As String = Path.Combine(lo_Messaging.Folder, "fu-ftp.txt")
+            File.WriteAllText(ls_File, "ftp offer")
+            Dim ll_ID = wf_NewLead("FuTestsFtp")
+            Dim ll_Setting As Integer = SalesTracker.clsApp.eSettings.Attachment_S
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0, sscText2 = 'fu', sscText3 = @p1, sscYesNo1 = 1, sscNumber1 = 10, sscNumber2 = 100, sscNumber3 = 0 WHERE sscID = @p2", "ftp://127.0.0.1:" & lo_Messaging.Ports(2), SalesTracker.ClsEncryptDecrypt.Encrypt("fu"), ll_Setting)
+            Try
+                Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+                Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+                wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+                lo_FollowUp.tsmiAddFile.PerformClick()
+            Finally
+                BehindLicence.OnDialog = Nothing
+                SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = @p0", ll_Setting)
+            End Try
+            Assert.Equal("ftp offer", File.ReadAllText(Path.Combine(lo_Messaging.Folder, "ftp", "ST_DMS", "Enquiry", CStr(ll_ID), "fu-ftp.txt")))
+            Assert.Equal(1L, wf_Count("SELECT COUNT(*) FROM EnquiryFTP WHERE efFileName = 'fu-ftp.txt' AND enqID = @p0", ll_ID))
+        End Using
+    End Sub
+
 End Class

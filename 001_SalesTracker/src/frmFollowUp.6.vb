@@ -272,8 +272,9 @@ Partial Public Class frmFollowUp
             'followup ftp
 
             With grdFTP
-                ' Indexes follow dt_FollowupFTP's eight columns: 3 efDate, 4 efFileName and 6
-                ' efRemarks show. The keys, enqID, efType_usrcID and IsDeleted stay hidden.
+                ' Indexes follow dt_FollowupFTP's ten columns: 3 efDate, 4 efFileName and 6
+                ' efRemarks show. The keys, enqID, efType_usrcID, IsDeleted, Document Type and
+                ' efFileSize stay hidden.
                 .Columns(0).Visible = False
                 .Columns(1).Visible = False
                 .Columns(2).Visible = False
@@ -297,6 +298,8 @@ Partial Public Class frmFollowUp
                 .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
                 .Columns(7).Visible = False
+                .Columns(8).Visible = False
+                .Columns(9).Visible = False
 
             End With
         Catch ex As Exception
@@ -575,6 +578,8 @@ Partial Public Class frmFollowUp
             dt_FollowupFTP.Columns("IsDeleted").DataType = System.Type.GetType("System.Boolean")
             ' Defaults to False so new rows pass the grid filter and show at once.
             dt_FollowupFTP.Columns("IsDeleted").DefaultValue = False
+            dt_FollowupFTP.Columns.Add("Document Type", GetType(System.String)).DefaultValue = ""
+            dt_FollowupFTP.Columns.Add("efFileSize", GetType(System.Double)).DefaultValue = 0
             'calling procedure to fill here will consume more memory and slow down various other processes above..
             'so call this procedure after defining the editing datacolumns
             wp_FillFollowupFTP()
