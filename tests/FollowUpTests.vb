@@ -144,18 +144,24 @@ Public Class FollowUpTests
     <Fact>
     Public Sub TeamShowAllListsTheTeamsLeadsDueLater()
         Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
-        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team(tName,empID,tIsActive) VALUES('AAA FuTests Team',@p0,1)", SalesTracker.gl_EmpID)
+        ' "!" sorts first, so Team Manager opens on this team.
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team(tName,empID,tIsActive) VALUES('!FuTests Team',@p0,1)", SalesTracker.gl_EmpID)
         Dim ll_Team As Long = wf_Count("SELECT MAX(tID) FROM Team WHERE empID = @p0", SalesTracker.gl_EmpID)
         SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,empID,tID,enqStatus_syscID,enqNextFupDate) VALUES(@p0,@p0,0,'FuTestsLater',@p1,@p2,0,@p3)", Today, SalesTracker.gl_EmpID, ll_Team, Today.AddDays(7))
         Dim ll_ID As Long = wf_Count("SELECT MAX(enqID) FROM Enquiry WHERE tID = @p0", ll_Team)
-        lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
-        BehindLicence.Messages.Clear()
-        Assert.False(wf_Pick(lo_FollowUp, ll_ID))
-        lo_FollowUp.ChkShowAll.Checked = True
-        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
-        lo_FollowUp.ChkShowAll.Checked = False
-        Assert.False(wf_Pick(lo_FollowUp, ll_ID))
-        Assert.Empty(BehindLicence.Messages)
+        Try
+            lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
+            BehindLicence.Messages.Clear()
+            Assert.False(wf_Pick(lo_FollowUp, ll_ID))
+            lo_FollowUp.ChkShowAll.Checked = True
+            Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+            lo_FollowUp.ChkShowAll.Checked = False
+            Assert.False(wf_Pick(lo_FollowUp, ll_ID))
+            Assert.Empty(BehindLicence.Messages)
+        Finally
+            ' Other tests' Team Manager screens open on their own first team again.
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE Team SET tIsActive = 0 WHERE tID = @p0", ll_Team)
+        End Try
     End Sub
 
     <Fact>
@@ -167,6 +173,7 @@ Public Class FollowUpTests
         Dim ls_Shown As String = ""
         Try
             wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+                                                                 d.dtpNextFupDate.Value = Today.AddDays(7)
                                                                  d.chkRemindme.Checked = True
                                                                  d.cboRemindBefore.SelectedIndex = d.cboRemindBefore.FindStringExact("10 Min.")
                                                              End Sub, Function(d) d.btnSave)
