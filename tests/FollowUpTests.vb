@@ -118,4 +118,95 @@ Public Class FollowUpTests
         Assert.Equal({True, True, True, True, False}, {lo_Columns("fupNextDate").Visible, lo_Columns("fupNextTime").Visible, lo_Columns("fupNextRemarks").Visible, lo_Columns("empName").Visible, lo_Columns("IsDeleted").Visible})
     End Sub
 
+    <Fact>
+    Public Sub DeletingALinkAsksNothingElse()
+        Dim ls_File As String = Path.Combine(Path.GetTempPath(), "fu-link-" & Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllText(ls_File, "link")
+        Dim ll_ID = wf_NewLead("FuTestsLink")
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Try
+            wp_OnDialog(Of SalesTracker.frmFollowupLink)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+            lo_FollowUp.tsmAddLinkFile.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+            File.Delete(ls_File)
+        End Try
+        Assert.Equal(1L, wf_Count("SELECT COUNT(*) FROM EnquiryLink WHERE enqID = @p0", ll_ID))
+        BehindLicence.Messages.Clear()
+        Dim lo_Grid As DataGridView = lo_FollowUp.grdFollowupLink
+        lo_Grid.CurrentCell = lo_Grid.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        lo_FollowUp.tsmDeleteLinkFile.PerformClick()
+        Assert.Equal(0L, wf_Count("SELECT COUNT(*) FROM EnquiryLink WHERE enqID = @p0", ll_ID))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub TeamShowAllListsTheTeamsLeadsDueLater()
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        ' "!" sorts first, so Team Manager opens on this team.
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team(tName,empID,tIsActive) VALUES('!FuTests Team',@p0,1)", SalesTracker.gl_EmpID)
+        Dim ll_Team As Long = wf_Count("SELECT MAX(tID) FROM Team WHERE empID = @p0", SalesTracker.gl_EmpID)
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,empID,tID,enqStatus_syscID,enqNextFupDate) VALUES(@p0,@p0,0,'FuTestsLater',@p1,@p2,0,@p3)", Today, SalesTracker.gl_EmpID, ll_Team, Today.AddDays(7))
+        Dim ll_ID As Long = wf_Count("SELECT MAX(enqID) FROM Enquiry WHERE tID = @p0", ll_Team)
+        Try
+            lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
+            BehindLicence.Messages.Clear()
+            Assert.False(wf_Pick(lo_FollowUp, ll_ID))
+            lo_FollowUp.ChkShowAll.Checked = True
+            Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+            lo_FollowUp.ChkShowAll.Checked = False
+            Assert.False(wf_Pick(lo_FollowUp, ll_ID))
+            Assert.Empty(BehindLicence.Messages)
+        Finally
+            ' Other tests' Team Manager screens open on their own first team again.
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE Team SET tIsActive = 0 WHERE tID = @p0", ll_Team)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditShowsTheFollowUpsRemindBefore()
+        Dim ll_ID = wf_NewLead("FuTestsRemind")
+        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        lo_FollowUp.ChkShowAll.Checked = True
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Dim ls_Shown As String = ""
+        Try
+            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+                                                                 d.dtpNextFupDate.Value = Today.AddDays(7)
+                                                                 d.chkRemindme.Checked = True
+                                                                 d.cboRemindBefore.SelectedIndex = d.cboRemindBefore.FindStringExact("10 Min.")
+                                                             End Sub, Function(d) d.btnSave)
+            lo_FollowUp.tsmAddFollowupDetail.PerformClick()
+            lo_FollowUp.grdFollowUp.CurrentCell = lo_FollowUp.grdFollowUp.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) ls_Shown = d.cboRemindBefore.Text, Function(d) d.btnSave)
+            lo_FollowUp.tsmEditFollowupDetail.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        Assert.Equal("10 Min.", ls_Shown)
+    End Sub
+
+    <Fact>
+    Public Sub AttachmentSIsSentToTheFtpServer()
+        Using lo_Messaging As New MessagingHost
+            Dim ls_File As String = Path.Combine(lo_Messaging.Folder, "fu-ftp.txt")
+            File.WriteAllText(ls_File, "ftp offer")
+            Dim ll_ID = wf_NewLead("FuTestsFtp")
+            Dim ll_Setting As Integer = SalesTracker.clsApp.eSettings.Attachment_S
+            SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0, sscText2 = 'fu', sscText3 = @p1, sscYesNo1 = 1, sscNumber1 = 10, sscNumber2 = 100, sscNumber3 = 0 WHERE sscID = @p2", "ftp://127.0.0.1:" & lo_Messaging.Ports(2), SalesTracker.ClsEncryptDecrypt.Encrypt("fu"), ll_Setting)
+            Try
+                Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+                Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+                wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+                lo_FollowUp.tsmiAddFile.PerformClick()
+            Finally
+                BehindLicence.OnDialog = Nothing
+                SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = @p0", ll_Setting)
+            End Try
+            Assert.Equal("ftp offer", File.ReadAllText(Path.Combine(lo_Messaging.Folder, "ftp", "ST_DMS", "Enquiry", CStr(ll_ID), "fu-ftp.txt")))
+            Assert.Equal(1L, wf_Count("SELECT COUNT(*) FROM EnquiryFTP WHERE efFileName = 'fu-ftp.txt' AND enqID = @p0", ll_ID))
+        End Using
+    End Sub
+
 End Class
