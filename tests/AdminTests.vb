@@ -18,20 +18,9 @@ Public Class AdminTests
         Return SalesTracker.ow_Main
     End Function
 
-    ''' <summary>The main menu's tool at Path (captions without "&amp;").</summary>
-    Private Shared Function wf_Tool(ByVal ParamArray Path() As String) As ToolStripMenuItem
-        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
-        Dim lo_Item As ToolStripMenuItem = Nothing
-        For Each ls_Caption As String In Path
-            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
-            lo_Items = lo_Item.DropDownItems
-        Next
-        Return lo_Item
-    End Function
-
     ''' <summary>Clicks the tool at Path, which must be enabled.</summary>
     Private Shared Sub wp_Click(ByVal ParamArray Path() As String)
-        Dim lo_Item As ToolStripMenuItem = wf_Tool(Path)
+        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
         Assert.True(lo_Item.Enabled, String.Join(" > ", Path))
         lo_Item.PerformClick()
     End Sub
@@ -172,9 +161,9 @@ Public Class AdminTests
             wo_App.Login(ls_Name, "pw")
             wo_App.AgreeToTerms()
             SalesTracker.ow_Main.wp_CheckViewRights()
-            Assert.False(wf_Tool("Admin", "Profile").Enabled)
-            Assert.False(wf_Tool("Admin", "Force Logout").Enabled)
-            Assert.True(wf_Tool("User", "Change Password").Enabled)
+            Assert.False(BehindLicence.MenuTool("Admin", "Profile").Enabled)
+            Assert.False(BehindLicence.MenuTool("Admin", "Force Logout").Enabled)
+            Assert.True(BehindLicence.MenuTool("User", "Change Password").Enabled)
             Assert.False(SalesTracker.gf_GetModuleRights(SalesTracker.g_enmModule.PROFILE).canView)
             Assert.True(SalesTracker.gf_GetModuleRights(SalesTracker.g_enmModule.MYENQUIRYLEAD_CHANGEPASSWORD).canView)
             ' Viewing is not changing: the screen opens with Save disabled (wf_CheckModuleRights).
@@ -184,7 +173,7 @@ Public Class AdminTests
         Finally
             wf_Admin().wp_CheckViewRights()
         End Try
-        Assert.True(wf_Tool("Admin", "Profile").Enabled)
+        Assert.True(BehindLicence.MenuTool("Admin", "Profile").Enabled)
         ' Editing the profile takes a right away; a profile that users have cannot be deleted.
         wp_Click("Admin", "Profile")
         lo_Form = SalesTracker.ObjFrmProfileRights

@@ -67,6 +67,17 @@ Public Class BehindLicence
         Return lo_Login
     End Function
 
+    ''' <summary>The main menu's tool at Path (captions without "&amp;"), as the user finds it.</summary>
+    Friend Shared Function MenuTool(ByVal ParamArray Path() As String) As ToolStripMenuItem
+        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
+        Dim lo_Item As ToolStripMenuItem = Nothing
+        For Each ls_Caption As String In Path
+            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
+            lo_Items = lo_Item.DropDownItems
+        Next
+        Return lo_Item
+    End Function
+
     ''' <summary>
     ''' After Application.Exit (Create Database ends with it): its quit messages would end the next
     ''' modal loops at once, so empty message boxes take them until one is really shown.

@@ -17,12 +17,7 @@ Public Class FollowUpTests
             wo_App.AgreeToTerms()
         End If
         If Screen() IsNot Nothing Then Screen().Close()
-        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
-        Dim lo_Item As ToolStripMenuItem = Nothing
-        For Each ls_Caption As String In Path
-            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
-            lo_Items = lo_Item.DropDownItems
-        Next
+        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
         lo_Item.PerformClick()
         Return Screen()
     End Function

@@ -15,7 +15,7 @@ Public Class MessagingHost
         Array.ForEach(lo_Listeners, Sub(l) l.Start())
         Ports = lo_Listeners.Select(Function(l) CType(l.LocalEndpoint, Net.IPEndPoint).Port).ToArray()
         Array.ForEach(lo_Listeners, Sub(l) l.Stop())
-        Dim ls_Exe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MessagingHost).Assembly.Location), "..", "..", "..", "..", "stubs", "Messaging", "bin", "Debug", "net48", "Messaging.exe")
+        Dim ls_Exe As String = SqlServerHost.wf_StandInPath("Messaging")
         wo_Process = Process.Start(New ProcessStartInfo("mono", """" & ls_Exe & """ """ & Folder & """ " & String.Join(" ", Ports)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         wo_Process.StandardOutput.ReadLine()
     End Sub

@@ -15,12 +15,7 @@ Public Class QuotationTests
 
     ''' <summary>Clicks the main menu tool at Path (captions without "&amp;").</summary>
     Private Sub wp_Click(ByVal ParamArray Path() As String)
-        Dim lo_Items As ToolStripItemCollection = ow_Main.MainMenuStrip.Items
-        Dim lo_Item As ToolStripMenuItem = Nothing
-        For Each ls_Caption As String In Path
-            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
-            lo_Items = lo_Item.DropDownItems
-        Next
+        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
         lo_Item.PerformClick()
     End Sub
 

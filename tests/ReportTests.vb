@@ -37,21 +37,10 @@ Public Class ReportTests
         Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COUNT(*) FROM Enquiry WHERE YEAR(" & Field & ")=@p0 AND MONTH(" & Field & ")=@p1 AND " & Where, Today.Year, Today.Month).Rows(0)(0))
     End Function
 
-    ''' <summary>The main menu's tool at Path (captions).</summary>
-    Private Shared Function wf_Menu(ByVal ParamArray Path() As String) As ToolStripMenuItem
-        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
-        Dim lo_Item As ToolStripMenuItem = Nothing
-        For Each ls_Caption As String In Path
-            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
-            lo_Items = lo_Item.DropDownItems
-        Next
-        Return lo_Item
-    End Function
-
     ''' <summary>Opens a screen from the menu at Path (captions), anew if it is open, as the user would.</summary>
     Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
         If Screen() IsNot Nothing Then Screen().Close()
-        wf_Menu(Path).PerformClick()
+        BehindLicence.MenuTool(Path).PerformClick()
         Assert.True(Screen() IsNot Nothing AndAlso Screen().Visible, String.Join(" > ", Path))
         Return Screen()
     End Function
@@ -250,7 +239,7 @@ Public Class ReportTests
 
     ''' <summary>User › Exit and a fresh login: a new main window, whose load opens the dashboard.</summary>
     Private Sub wp_Relogin()
-        wf_Menu("User", "Exit").PerformClick()
+        BehindLicence.MenuTool("User", "Exit").PerformClick()
         BehindLicence.AfterExit()
         wo_App.Login("admin", "admin")
         wo_App.AgreeToTerms()

@@ -20,7 +20,7 @@ Public Class SqlServerHost
 
     Friend Sub New(ByVal DatabaseName As String)
         Database = DatabaseName
-        Dim ls_Exe As String = wf_StandInPath()
+        Dim ls_Exe As String = wf_StandInPath("SqlServer")
         Dim lo_Listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         lo_Listener.Start()
         Port = CType(lo_Listener.LocalEndpoint, Net.IPEndPoint).Port
@@ -53,13 +53,13 @@ Public Class SqlServerHost
         Return New ProcessStartInfo("mono", """" & Exe & """ " & Args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
     End Function
 
-    ''' <summary>stubs/SqlServer/bin/Debug/net48/SqlServer.exe, found upwards from the test assembly.</summary>
-    Private Shared Function wf_StandInPath() As String
+    ''' <summary>stubs/Name/bin/Debug/net48/Name.exe, found upwards from the test assembly.</summary>
+    Friend Shared Function wf_StandInPath(ByVal Name As String) As String
         Dim ls_Dir As String = Path.GetDirectoryName(GetType(SqlServerHost).Assembly.Location)
         While ls_Dir IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(ls_Dir, "stubs"))
             ls_Dir = Path.GetDirectoryName(ls_Dir)
         End While
-        Return Path.Combine(ls_Dir, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServer.exe")
+        Return Path.Combine(ls_Dir, "stubs", Name, "bin", "Debug", "net48", Name & ".exe")
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -15,17 +15,6 @@ Public Class StartTests
         Return SalesTracker.clsDataStore.Access.GetSingleValue("SELECT usrSessionID FROM Employee WHERE empID = 1") & ""
     End Function
 
-    ''' <summary>Clicks the main menu tool at Path (captions without "&amp;").</summary>
-    Private Function wf_Menu(ByVal ParamArray Path() As String) As ToolStripMenuItem
-        Dim lo_Items As ToolStripItemCollection = SalesTracker.ow_Main.MainMenuStrip.Items
-        Dim lo_Item As ToolStripMenuItem = Nothing
-        For Each ls_Caption As String In Path
-            lo_Item = lo_Items.OfType(Of ToolStripMenuItem)().First(Function(i) (i.Text & "").Replace("&", "") = ls_Caption)
-            lo_Items = lo_Item.DropDownItems
-        Next
-        Return lo_Item
-    End Function
-
 
     ''' <summary>
     ''' S-01: frmWelcome's own start, in a domain of its own where the program, not the test runner,
@@ -129,14 +118,14 @@ Public Class StartTests
         wo_App.Login("admin", "admin")
         wo_App.AgreeToTerms()
         Dim lo_Main = SalesTracker.ow_Main
-        wf_Menu("User", "Exit").PerformClick()
+        BehindLicence.MenuTool("User", "Exit").PerformClick()
         BehindLicence.AfterExit()
         Assert.Equal("", wf_Session())
         Assert.True(lo_Main.IsDisposed)
         wo_App.Login("admin", "admin")
         wo_App.AgreeToTerms()
         Assert.StartsWith("SalesTracker Enterprise ", SalesTracker.ow_Main.Text)
-        Assert.Equal("Logged in as Administrator", wf_Menu("User").DropDownItems(0).Text)
+        Assert.Equal("Logged in as Administrator", BehindLicence.MenuTool("User").DropDownItems(0).Text)
         Assert.Same(SalesTracker.ow_Main, SalesTracker.objfrmDash_Org.MdiParent)
         Assert.True(SalesTracker.objfrmDash_Org.Visible)
     End Sub
@@ -145,7 +134,7 @@ Public Class StartTests
     Public Sub ChangePasswordFromTheUserMenu()
         wo_App.Login("admin", "admin")
         wo_App.AgreeToTerms()
-        wf_Menu("User", "Change Password").PerformClick()
+        BehindLicence.MenuTool("User", "Change Password").PerformClick()
         Dim lo_Form = SalesTracker.ObjFrmChangePassword
         Try
             For Each ls_Old As String In {"wrong", "admin"}
@@ -190,7 +179,7 @@ Public Class StartTests
         Dim ls_Saved As String = SalesTracker.clsDataStore.Access.GetSingleValue("SELECT sscText1 FROM SystemSettingsChild WHERE sscID = " & SalesTracker.clsApp.eSettings.Backup) & ""
         SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0 WHERE sscID = @p1", ls_Path, SalesTracker.clsApp.eSettings.Backup)
         Try
-            wf_Menu("Admin", "Data", "Backup").PerformClick()
+            BehindLicence.MenuTool("Admin", "Data", "Backup").PerformClick()
             Assert.Contains(BehindLicence.Messages, Function(m) m.StartsWith("Backup Completed."))
             Assert.Single(IO.Directory.GetFiles(ls_Path, "*.bak", IO.SearchOption.AllDirectories))
         Finally
