@@ -334,6 +334,16 @@ Public Class LeadTests
     End Sub
 
     <Fact>
+    Public Sub CustomerNameAndContactPersonCaseMenusChangeTheirBoxes()
+        Dim lo_Customer = wf_Open(Function() SalesTracker.ObjFrmCustomer, "Master", "Customer")
+        lo_Customer.txtCusName.Text = "lead tests CUSTOMER"
+        lo_Customer.txtContactPerson.Text = "LEAD TESTS contact"
+        wp_Case(lo_Customer.txtCusName, "Proper Case")
+        wp_Case(lo_Customer.txtContactPerson, "Lower Case")
+        Assert.Equal({"Lead Tests Customer", "lead tests contact"}, {lo_Customer.txtCusName.Text, lo_Customer.txtContactPerson.Text})
+    End Sub
+
+    <Fact>
     Public Sub FtpQuotaSetInTheControlPanelLetsALeadAttachToTheServer()
         Using lo_Messaging As New MessagingHost
             Dim ls_File = IO.Path.Combine(lo_Messaging.Folder, "offer.txt")

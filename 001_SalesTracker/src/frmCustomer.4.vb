@@ -315,12 +315,6 @@ Partial Public Class frmCustomer
   Private Sub frmCustomer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' loads initial things in the form viz. sets default icon to the form
     ' The text of the form is "".
-    ' Hides the toolstripLowerCase,
-    ' Hides the toolstripProperCase,
-    ' hides the toolstripUppercase,
-    ' Hides the toolstripCpPropercase,
-    ' hides the toolstripCpUppercase
-    ' Hides the toolstripCpLowercase
     ' Calls the procedures
     '  wp_Fill
     '  wp_AddTableStyles
@@ -342,14 +336,6 @@ Partial Public Class frmCustomer
       'Checks the Delete rights On Form Load
       wp_CheckRightsOnLoad()
       wp_Fill()
-
-      toolstripLowerCase.Visible = False
-      toolstripProperCase.Visible = False
-      toolstripUpperCase.Visible = False
-
-      toolstripCpPropercase.Visible = False
-      toolstripCPuppercase.Visible = False
-      toolstripCpLowercase.Visible = False
 
       wp_AddTableStyles()
       wp_TableFormatCustomerContact()
