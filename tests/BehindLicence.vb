@@ -79,6 +79,61 @@ Public Class BehindLicence
     End Function
 
     ''' <summary>
+    ''' The screen opened afresh with the menu tool at Path (logged in as admin first when no main
+    ''' window is shown): closed first if it is open, so that it reads the settings as they are now.
+    ''' </summary>
+    Friend Function Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
+        If SalesTracker.ow_Main Is Nothing OrElse Not SalesTracker.ow_Main.Visible Then
+            Login("admin", "admin")
+            AgreeToTerms()
+        End If
+        If Screen() IsNot Nothing Then Screen().Close()
+        MenuTool(Path).PerformClick()
+        Return Screen()
+    End Function
+
+    ''' <summary>A lead of the user's own, made on the My › Leads screen (which opens without an error); returns its number.</summary>
+    Friend Function NewLead(ByVal Name As String) As Long
+        Messages.Clear()
+        Dim lo_Leads = Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+        Assert.Empty(Messages)
+        lo_Leads.btnNew.PerformClick()
+        lo_Leads.txtName.Text = Name
+        Pick(lo_Leads.cboTeam, "- NO TEAM -")
+        lo_Leads.btnSave.PerformClick()
+        Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT MAX(enqID) FROM Enquiry WHERE enqName = @p0", Name).Rows(0)(0))
+    End Function
+
+    ''' <summary>The user's choice of the item shown as Text.</summary>
+    Friend Shared Sub Pick(ByVal Combo As ComboBox, ByVal Text As String)
+        Combo.SelectedIndex = Enumerable.Range(0, Combo.Items.Count).First(Function(i) Combo.GetItemText(Combo.Items(i)).Trim() = Text.Trim())
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Combo, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The row made current at its first shown cell and clicked there (on its content when Content), as the user clicks it.</summary>
+    Friend Shared Sub ClickRow(ByVal Grid As DataGridView, ByVal Row As DataGridViewRow, Optional ByVal Content As Boolean = False)
+        Grid.CurrentCell = Row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        GetType(DataGridView).GetMethod(If(Content, "OnCellContentClick", "OnCellClick"), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, Row.Index)})
+    End Sub
+
+    ''' <summary>Clicks the grid row whose Column holds Value, as ClickRow does; its index, -1 if none.</summary>
+    Friend Shared Function ClickRow(ByVal Grid As DataGridView, ByVal Column As String, ByVal Value As Object, Optional ByVal Content As Boolean = False) As Integer
+        Dim lo_Row As DataGridViewRow = Grid.Rows.Cast(Of DataGridViewRow)().LastOrDefault(Function(r) CStr(r.Cells(Column).Value) = CStr(Value))
+        If lo_Row Is Nothing Then Return -1
+        ClickRow(Grid, lo_Row, Content)
+        Return lo_Row.Index
+    End Function
+
+    ''' <summary>Answers the next modal dialog of type T with Fill, then clicks its Save (and closes it if it stays open).</summary>
+    Friend Shared Sub AnswerDialog(Of T As Form)(ByVal Fill As Action(Of T), ByVal Save As Func(Of T, ToolStripButton))
+        OnDialog = Sub(d) d.BeginInvoke(Sub()
+                                            Fill(CType(d, T))
+                                            Save(CType(d, T)).PerformClick()
+                                            If d.Visible Then d.Close()
+                                        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' After Application.Exit (Create Database ends with it): its quit messages would end the next
     ''' modal loops at once, so empty message boxes take them until one is really shown.
     ''' </summary>

@@ -10,46 +10,10 @@ Public Class FollowUpTests
         wo_App = App
     End Sub
 
-    ''' <summary>The screen opened afresh with the menu tool at Path (logged in first if need be).</summary>
-    Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
-        If SalesTracker.ow_Main Is Nothing OrElse Not SalesTracker.ow_Main.Visible Then
-            wo_App.Login("admin", "admin")
-            wo_App.AgreeToTerms()
-        End If
-        If Screen() IsNot Nothing Then Screen().Close()
-        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
-        lo_Item.PerformClick()
-        Return Screen()
-    End Function
-
-    ''' <summary>A lead of the user's own, made on the My › Leads screen; returns its number.</summary>
-    Private Function wf_NewLead(ByVal Name As String) As Long
-        Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
-        lo_Leads.btnNew.PerformClick()
-        lo_Leads.txtName.Text = Name
-        lo_Leads.cboTeam.SelectedIndex = Enumerable.Range(0, lo_Leads.cboTeam.Items.Count).First(Function(i) lo_Leads.cboTeam.GetItemText(lo_Leads.cboTeam.Items(i)).Trim() = "- NO TEAM -")
-        lo_Leads.btnSave.PerformClick()
-        Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT MAX(enqID) FROM Enquiry WHERE enqName = @p0", Name).Rows(0)(0))
-    End Function
-
     ''' <summary>Clicks the lead's row in the Follow Up list (which shows it in the panes); False if it is not listed.</summary>
     Private Shared Function wf_Pick(ByVal Screen As SalesTracker.frmFollowUp, ByVal ID As Long) As Boolean
-        Dim lo_Grid As DataGridView = Screen.grdEnquiry
-        Dim lo_Row = lo_Grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CLng(r.Cells("Lead No").Value) = ID)
-        If lo_Row Is Nothing Then Return False
-        lo_Grid.CurrentCell = lo_Row.Cells(lo_Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Grid, {New DataGridViewCellEventArgs(lo_Grid.CurrentCell.ColumnIndex, lo_Row.Index)})
-        Return True
+        Return BehindLicence.ClickRow(Screen.grdEnquiry, "Lead No", ID, True) >= 0
     End Function
-
-    ''' <summary>Answers the next modal dialog of type T with Fill, then clicks its Save.</summary>
-    Private Shared Sub wp_OnDialog(Of T As Form)(ByVal Fill As Action(Of T), ByVal Save As Func(Of T, ToolStripButton))
-        BehindLicence.OnDialog = Sub(d) d.BeginInvoke(Sub()
-                                                          Fill(CType(d, T))
-                                                          Save(CType(d, T)).PerformClick()
-                                                          If d.Visible Then d.Close()
-                                                      End Sub)
-    End Sub
 
     Private Shared Function wf_Count(ByVal Sql As String, ByVal ID As Long) As Long
         Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param(Sql, ID).Rows(0)(0))
@@ -57,20 +21,20 @@ Public Class FollowUpTests
 
     <Fact>
     Public Sub FollowUpsLandOnTheLeadThePanesShow()
-        Dim ll_ID = wf_NewLead("FuTestsAlpha")
-        wf_NewLead("FuTestsBravo")
-        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Dim ll_ID = wo_App.NewLead("FuTestsAlpha")
+        wo_App.NewLead("FuTestsBravo")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
         lo_FollowUp.ChkShowAll.Checked = True
         Assert.True(wf_Pick(lo_FollowUp, ll_ID))
         Try
-            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today, Function(d) d.btnSave)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today, Function(d) d.btnSave)
             lo_FollowUp.btnFollowupAdd.PerformClick()
             ' Due today, and with Show All ticked, the lead stays listed.
             Assert.Contains(lo_FollowUp.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CLng(r.Cells("Lead No").Value) = ll_ID)
             ' Due only next week, the lead leaves the due list; a further follow-up still goes to the lead shown.
             lo_FollowUp.ChkShowAll.Checked = False
             Assert.True(wf_Pick(lo_FollowUp, ll_ID))
-            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today.AddDays(7), Function(d) d.btnSave)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today.AddDays(7), Function(d) d.btnSave)
             lo_FollowUp.tsmAddFollowupDetail.PerformClick()
             Assert.DoesNotContain(lo_FollowUp.grdEnquiry.Rows.Cast(Of DataGridViewRow)(), Function(r) CLng(r.Cells("Lead No").Value) = ll_ID)
             lo_FollowUp.tsmAddFollowupDetail.PerformClick()
@@ -87,14 +51,14 @@ Public Class FollowUpTests
         Dim ls_File As String = Path.Combine(ls_Root, "fu-offer.txt")
         Directory.CreateDirectory(Path.Combine(ls_Root, "ST_DMS"))
         File.WriteAllText(ls_File, "offer")
-        Dim ll_ID = wf_NewLead("FuTestsAttach")
+        Dim ll_ID = wo_App.NewLead("FuTestsAttach")
         SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0, sscYesNo1 = 1, sscNumber1 = 10, sscNumber2 = 100, sscNumber3 = 0 WHERE sscID = 2", ls_Root)
         Try
-            Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+            Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
             Assert.True(lo_FollowUp.utcFollowup.Tabs("FUAttachment").Visible)
             Assert.True(lo_FollowUp.AddAttachmentToolStripMenuItem.Available)
             Assert.True(wf_Pick(lo_FollowUp, ll_ID))
-            wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
             lo_FollowUp.AddAttachmentToolStripMenuItem.PerformClick()
             Assert.Equal(1L, wf_Count("SELECT COUNT(*) FROM EnquiryAttachment WHERE eaFileName = 'fu-offer.txt' AND enqID = @p0", ll_ID))
             Assert.Equal("offer", File.ReadAllText(Path.Combine(ls_Root, "ST_DMS", "Enquiry", CStr(ll_ID), "fu-offer.txt")))
@@ -107,7 +71,7 @@ Public Class FollowUpTests
 
     <Fact>
     Public Sub ShowMoreDetailsShowsTheNextFollowUpColumns()
-        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
         lo_FollowUp.chkShowNextDetail.Checked = True
         Dim lo_Columns = lo_FollowUp.grdFollowUp.Columns
         Assert.Equal({True, True, True, True, False}, {lo_Columns("fupNextDate").Visible, lo_Columns("fupNextTime").Visible, lo_Columns("fupNextRemarks").Visible, lo_Columns("empName").Visible, lo_Columns("IsDeleted").Visible})
@@ -117,11 +81,11 @@ Public Class FollowUpTests
     Public Sub DeletingALinkAsksNothingElse()
         Dim ls_File As String = Path.Combine(Path.GetTempPath(), "fu-link-" & Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllText(ls_File, "link")
-        Dim ll_ID = wf_NewLead("FuTestsLink")
-        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Dim ll_ID = wo_App.NewLead("FuTestsLink")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
         Assert.True(wf_Pick(lo_FollowUp, ll_ID))
         Try
-            wp_OnDialog(Of SalesTracker.frmFollowupLink)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupLink)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
             lo_FollowUp.tsmAddLinkFile.PerformClick()
         Finally
             BehindLicence.OnDialog = Nothing
@@ -138,14 +102,14 @@ Public Class FollowUpTests
 
     <Fact>
     Public Sub TeamShowAllListsTheTeamsLeadsDueLater()
-        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
         ' "!" sorts first, so Team Manager opens on this team.
         SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team(tName,empID,tIsActive) VALUES('!FuTests Team',@p0,1)", SalesTracker.gl_EmpID)
         Dim ll_Team As Long = wf_Count("SELECT MAX(tID) FROM Team WHERE empID = @p0", SalesTracker.gl_EmpID)
         SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Enquiry(enqDate,enqTime,cusID,enqName,empID,tID,enqStatus_syscID,enqNextFupDate) VALUES(@p0,@p0,0,'FuTestsLater',@p1,@p2,0,@p3)", Today, SalesTracker.gl_EmpID, ll_Team, Today.AddDays(7))
         Dim ll_ID As Long = wf_Count("SELECT MAX(enqID) FROM Enquiry WHERE tID = @p0", ll_Team)
         Try
-            lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
+            lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
             BehindLicence.Messages.Clear()
             Assert.False(wf_Pick(lo_FollowUp, ll_ID))
             lo_FollowUp.ChkShowAll.Checked = True
@@ -161,20 +125,20 @@ Public Class FollowUpTests
 
     <Fact>
     Public Sub EditShowsTheFollowUpsRemindBefore()
-        Dim ll_ID = wf_NewLead("FuTestsRemind")
-        Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        Dim ll_ID = wo_App.NewLead("FuTestsRemind")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
         lo_FollowUp.ChkShowAll.Checked = True
         Assert.True(wf_Pick(lo_FollowUp, ll_ID))
         Dim ls_Shown As String = ""
         Try
-            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
                                                                  d.dtpNextFupDate.Value = Today.AddDays(7)
                                                                  d.chkRemindme.Checked = True
                                                                  d.cboRemindBefore.SelectedIndex = d.cboRemindBefore.FindStringExact("10 Min.")
                                                              End Sub, Function(d) d.btnSave)
             lo_FollowUp.tsmAddFollowupDetail.PerformClick()
             lo_FollowUp.grdFollowUp.CurrentCell = lo_FollowUp.grdFollowUp.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-            wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) ls_Shown = d.cboRemindBefore.Text, Function(d) d.btnSave)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) ls_Shown = d.cboRemindBefore.Text, Function(d) d.btnSave)
             lo_FollowUp.tsmEditFollowupDetail.PerformClick()
         Finally
             BehindLicence.OnDialog = Nothing
@@ -187,13 +151,13 @@ Public Class FollowUpTests
         Using lo_Messaging As New MessagingHost
             Dim ls_File As String = Path.Combine(lo_Messaging.Folder, "fu-ftp.txt")
             File.WriteAllText(ls_File, "ftp offer")
-            Dim ll_ID = wf_NewLead("FuTestsFtp")
+            Dim ll_ID = wo_App.NewLead("FuTestsFtp")
             Dim ll_Setting As Integer = SalesTracker.clsApp.eSettings.Attachment_S
             SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1 = @p0, sscText2 = 'fu', sscText3 = @p1, sscYesNo1 = 1, sscNumber1 = 10, sscNumber2 = 100, sscNumber3 = 0 WHERE sscID = @p2", "ftp://127.0.0.1:" & lo_Messaging.Ports(2), SalesTracker.ClsEncryptDecrypt.Encrypt("fu"), ll_Setting)
             Try
-                Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+                Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
                 Assert.True(wf_Pick(lo_FollowUp, ll_ID))
-                wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+                BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
                 lo_FollowUp.tsmiAddFile.PerformClick()
             Finally
                 BehindLicence.OnDialog = Nothing

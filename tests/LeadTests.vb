@@ -8,62 +8,16 @@ Public Class LeadTests
         wo_App = App
     End Sub
 
-    ''' <summary>Closes the screen if it is open, then opens it with the menu tool at Path, without an error.</summary>
+    ''' <summary>The screen opened afresh with the menu tool at Path, without an error.</summary>
     Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
-        If SalesTracker.ow_Main Is Nothing OrElse Not SalesTracker.ow_Main.Visible Then
-            wo_App.Login("admin", "admin")
-            wo_App.AgreeToTerms()
-        End If
-        If Screen() IsNot Nothing Then Screen().Close()
-        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
         BehindLicence.Messages.Clear()
-        lo_Item.PerformClick()
+        Dim lo_Screen As T = wo_App.Open(Screen, Path)
         Assert.Empty(BehindLicence.Messages)
-        Return Screen()
+        Return lo_Screen
     End Function
-
-    ''' <summary>The user's choice of the item shown as Text.</summary>
-    Private Shared Sub wp_Pick(ByVal Combo As ComboBox, ByVal Text As String)
-        Combo.SelectedIndex = Enumerable.Range(0, Combo.Items.Count).First(Function(i) Combo.GetItemText(Combo.Items(i)).Trim() = Text)
-        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Combo, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Makes the grid row whose Column holds Value the current one and clicks it; -1 if none.</summary>
-    Private Shared Function wf_Click(ByVal Grid As DataGridView, ByVal Column As String, ByVal Value As Object, Optional ByVal Content As Boolean = False) As Integer
-        Dim li_Row As Integer = -1
-        For i As Integer = 0 To Grid.RowCount - 1
-            If CStr(Grid.Item(Column, i).Value) = CStr(Value) Then li_Row = i
-        Next
-        If li_Row < 0 Then Return -1
-        Grid.CurrentCell = Grid.Rows(li_Row).Cells(Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
-        GetType(DataGridView).GetMethod(If(Content, "OnCellContentClick", "OnCellClick"), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, li_Row)})
-        Return li_Row
-    End Function
-
-    ''' <summary>Answers the next modal dialog of type T with Fill, then clicks its Save (and closes it if it stays open).</summary>
-    Private Shared Sub wp_OnDialog(Of T As Form)(ByVal Fill As Action(Of T), ByVal Save As Func(Of T, ToolStripButton))
-        BehindLicence.OnDialog = Sub(d)
-                                     Dim lo_Dialog As T = CType(d, T)
-                                     Fill(lo_Dialog)
-                                     lo_Dialog.BeginInvoke(Sub()
-                                                               Save(lo_Dialog).PerformClick()
-                                                               If lo_Dialog.Visible Then lo_Dialog.Close()
-                                                           End Sub)
-                                 End Sub
-    End Sub
 
     Private Shared Function wf_Value(ByVal Sql As String) As String
         Return CStr(SalesTracker.clsDataStore.Access.GetSingleValue(Sql))
-    End Function
-
-    ''' <summary>A lead of the user's own, made on the My Leads screen; returns its number.</summary>
-    Private Function wf_NewLead(ByVal Name As String) As Long
-        Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
-        lo_Leads.btnNew.PerformClick()
-        lo_Leads.txtName.Text = Name
-        wp_Pick(lo_Leads.cboTeam, "- NO TEAM -")
-        lo_Leads.btnSave.PerformClick()
-        Return CLng(wf_Value("SELECT enqID FROM Enquiry WHERE enqName = '" & Name & "'"))
     End Function
 
     ''' <summary>Control Panel › Attachment set to a new folder holding ST_DMS, with a disk quota; returns the folder.</summary>
@@ -97,32 +51,32 @@ Public Class LeadTests
         ' My leads are the user's own: Assigned To is set and locked.
         Assert.Equal("Administrator", lo_Leads.cboEmpAssignedTo.Text)
         Assert.False(lo_Leads.cboEmpAssignedTo.Enabled)
-        wp_Pick(lo_Leads.cboTeam, "- NO TEAM -")
+        BehindLicence.Pick(lo_Leads.cboTeam, "- NO TEAM -")
         Dim ls_Count = wf_Value("SELECT COUNT(*) FROM Enquiry")
         lo_Leads.btnSave.PerformClick()
         Assert.Equal(ls_Count, wf_Value("SELECT COUNT(*) FROM Enquiry"))
         lo_Leads.txtName.Text = "LeadTestsMine"
         lo_Leads.txtContactPerson.Text = "Lead Tests Contact"
-        wp_Pick(lo_Leads.cboCustType, "LeadTestsType")
-        wp_Pick(lo_Leads.cboSource, "LeadTestsSource")
+        BehindLicence.Pick(lo_Leads.cboCustType, "LeadTestsType")
+        BehindLicence.Pick(lo_Leads.cboSource, "LeadTestsSource")
         lo_Leads.btnSave.PerformClick()
         Dim ls_Lead = "SELECT enqID, enqCustType_usrcID, enqSource_usrcID, empID, enqStatus_syscID FROM Enquiry WHERE enqContactPerson = 'Lead Tests Contact'"
         Dim lo_Row = SalesTracker.clsDataStore.Access.FillStatement(ls_Lead).Rows(0)
         Assert.Equal({ll_Type, ll_Source, 1L, 0L}, {CLng(lo_Row(1)), CLng(lo_Row(2)), CLng(lo_Row(3)), CLng(lo_Row(4))})
         ' The lead is listed; a click loads it with its lists set, and Save keeps them.
-        Assert.True(wf_Click(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)) >= 0)
+        Assert.True(BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)) >= 0)
         Assert.Equal({"LeadTestsMine", "LeadTestsType", "LeadTestsSource", "Administrator"}, {lo_Leads.txtName.Text, lo_Leads.cboCustType.Text, lo_Leads.cboSource.Text, lo_Leads.cboEmpAssignedTo.Text})
         lo_Leads.txtName.Text = "LeadTestsMine2"
         lo_Leads.btnSave.PerformClick()
         Assert.Equal("LeadTestsMine2|" & ll_Type & "|1", wf_Value("SELECT enqName + '|' + CAST(enqCustType_usrcID AS varchar) + '|' + CAST(empID AS varchar) FROM Enquiry WHERE enqID = " & lo_Row(0)))
         ' The date filter: today's lead is listed for Today, not for the previous week.
         lo_Leads.tsmiPreWeek.PerformClick()
-        Assert.Equal(-1, wf_Click(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)))
+        Assert.Equal(-1, BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)))
         lo_Leads.tsmiCurToday.PerformClick()
-        wf_Click(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0))
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0))
         lo_Leads.btnDelete.PerformClick()
         Assert.Equal("0", wf_Value("SELECT COUNT(*) FROM Enquiry WHERE enqID = " & lo_Row(0)))
-        Assert.Equal(-1, wf_Click(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)))
+        Assert.Equal(-1, BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)))
     End Sub
 
     <Fact>
@@ -131,9 +85,9 @@ Public Class LeadTests
         Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
         lo_Leads.btnNew.PerformClick()
         lo_Leads.txtName.Text = "LeadTestsProducts"
-        wp_Pick(lo_Leads.cboTeam, "- NO TEAM -")
-        wp_OnDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
-                                                                wp_Pick(d.cboProduct, "LeadTestsProduct")
+        BehindLicence.Pick(lo_Leads.cboTeam, "- NO TEAM -")
+        BehindLicence.AnswerDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
+                                                                BehindLicence.Pick(d.cboProduct, "LeadTestsProduct")
                                                                 d.txtQty.Text = "3"
                                                             End Sub, Function(d) d.btnSave)
         lo_Leads.tsmAdd.PerformClick()
@@ -143,13 +97,13 @@ Public Class LeadTests
         Dim lo_Line = SalesTracker.clsDataStore.Access.FillStatement(ls_Line).Rows(0)
         Assert.Equal({3D, 37.5D}, {CDec(lo_Line(0)), CDec(lo_Line(1))})
         ' The line comes back with the lead, and its edit dialog shows the product.
-        wf_Click(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
         Dim ls_Shown As String = Nothing
-        wp_OnDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
                                                                 ls_Shown = d.cboProduct.Text
                                                                 d.txtQty.Text = "4"
                                                             End Sub, Function(d) d.btnSave)
-        Assert.True(wf_Click(lo_Leads.grdProductDetail, "ProdName", "LeadTestsProduct") >= 0)
+        Assert.True(BehindLicence.ClickRow(lo_Leads.grdProductDetail, "ProdName", "LeadTestsProduct") >= 0)
         lo_Leads.tsmEdit.PerformClick()
         BehindLicence.OnDialog = Nothing
         lo_Leads.btnSave.PerformClick()
@@ -162,23 +116,23 @@ Public Class LeadTests
         Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
         lo_Org.btnNew.PerformClick()
         lo_Org.txtName.Text = "LeadTestsUnassigned"
-        wp_Pick(lo_Org.cboTeam, "- NO TEAM -")
-        wp_Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
+        BehindLicence.Pick(lo_Org.cboTeam, "- NO TEAM -")
+        BehindLicence.Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
         lo_Org.btnSave.PerformClick()
         Dim ll_ID = CLng(wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsUnassigned' AND empID = 0"))
-        Assert.True(wf_Click(lo_Org.grdNewEnquiry, "enqID", ll_ID) >= 0)
+        Assert.True(BehindLicence.ClickRow(lo_Org.grdNewEnquiry, "enqID", ll_ID) >= 0)
         Dim lo_My = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
-        Assert.Equal(-1, wf_Click(lo_My.grdNewEnquiry, "enqID", ll_ID))
+        Assert.Equal(-1, BehindLicence.ClickRow(lo_My.grdNewEnquiry, "enqID", ll_ID))
     End Sub
 
     <Fact>
     Public Sub FollowUpIsAddedEditedAndDeleted()
-        Dim ll_ID = wf_NewLead("LeadTestsFollowUp")
+        Dim ll_ID = wo_App.NewLead("LeadTestsFollowUp")
         Dim ll_Type = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(4, 'LeadTestsCall', 1)")
         Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
-        Assert.True(wf_Click(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True) >= 0)
-        wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
-                                                           wp_Pick(d.cboFupType, "LeadTestsCall")
+        Assert.True(BehindLicence.ClickRow(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True) >= 0)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+                                                           BehindLicence.Pick(d.cboFupType, "LeadTestsCall")
                                                            d.txtFupRemarks.Text = "Called"
                                                            d.dtpNextFupDate.Value = Today.AddDays(3)
                                                        End Sub, Function(d) d.btnSave)
@@ -186,21 +140,21 @@ Public Class LeadTests
         Assert.Equal(ll_Type & "|Called", wf_Value("SELECT CAST(fupType_usrcID AS varchar) + '|' + fupRemarks FROM Followup WHERE enqID = " & ll_ID))
         Assert.Equal(Today.AddDays(3), CDate(wf_Value("SELECT enqNextFupDate FROM Enquiry WHERE enqID = " & ll_ID)))
         ' Not due before its next date, the lead leaves the list; Show All lists it again.
-        Assert.Equal(-1, wf_Click(lo_FollowUp.grdEnquiry, "Lead No", ll_ID))
+        Assert.Equal(-1, BehindLicence.ClickRow(lo_FollowUp.grdEnquiry, "Lead No", ll_ID))
         lo_FollowUp.ChkShowAll.Checked = True
-        Assert.True(wf_Click(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True) >= 0)
+        Assert.True(BehindLicence.ClickRow(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True) >= 0)
         Assert.Equal("Called", CStr(lo_FollowUp.grdFollowUp.Rows(0).Cells("fupRemarks").Value))
         Dim ls_Shown As String = Nothing
-        wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
                                                            ls_Shown = d.cboFupType.Text & "|" & d.txtFupRemarks.Text
                                                            d.txtFupRemarks.Text = "Called again"
                                                        End Sub, Function(d) d.btnSave)
-        wf_Click(lo_FollowUp.grdFollowUp, "fupRemarks", "Called")
+        BehindLicence.ClickRow(lo_FollowUp.grdFollowUp, "fupRemarks", "Called")
         lo_FollowUp.btnFollowUpEdit.PerformClick()
         BehindLicence.OnDialog = Nothing
         Assert.Equal("LeadTestsCall|Called", ls_Shown)
         Assert.Equal("Called again", wf_Value("SELECT fupRemarks FROM Followup WHERE enqID = " & ll_ID))
-        wf_Click(lo_FollowUp.grdFollowUp, "fupRemarks", "Called again")
+        BehindLicence.ClickRow(lo_FollowUp.grdFollowUp, "fupRemarks", "Called again")
         lo_FollowUp.btnFollowUpDelete.PerformClick()
         Assert.Equal("0", wf_Value("SELECT COUNT(*) FROM Followup WHERE enqID = " & ll_ID))
         Assert.Equal(0, lo_FollowUp.grdFollowUp.RowCount)
@@ -208,19 +162,19 @@ Public Class LeadTests
 
     <Fact>
     Public Sub LeadTypeAndPriorityAreChangedFromFollowUpAndItsDetailView()
-        Dim ll_ID = wf_NewLead("LeadTestsChanged")
+        Dim ll_ID = wo_App.NewLead("LeadTestsChanged")
         Dim ll_Type = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(14, 'LeadTestsKind', 1)")
         Dim ll_Priority = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(3, 'LeadTestsHot', 1)")
         Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
-        wf_Click(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True)
-        wp_OnDialog(Of SalesTracker.frmChangeEnquiryType)(Sub(d) wp_Pick(d.cboEnquiryType, "LeadTestsKind"), Function(d) d.btnSave)
+        BehindLicence.ClickRow(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmChangeEnquiryType)(Sub(d) BehindLicence.Pick(d.cboEnquiryType, "LeadTestsKind"), Function(d) d.btnSave)
         lo_FollowUp.tsmiChangeEnquiryType.PerformClick()
         Assert.Equal(CStr(ll_Type), wf_Value("SELECT enqType_usrcID FROM Enquiry WHERE enqID = " & ll_ID))
         lo_FollowUp.tsmiMoreDetails.PerformClick()
         Dim lo_Detail = SalesTracker.go_frmLeadDetails
         lo_Detail.utcFollowup.Tabs("FUMoreDetails").Selected = True
         Assert.Equal("LeadTestsKind", lo_Detail.txtEnqType.Text)
-        wp_OnDialog(Of SalesTracker.frmPriority)(Sub(d) wp_Pick(d.cboPriority, "LeadTestsHot"), Function(d) d.btnSave)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmPriority)(Sub(d) BehindLicence.Pick(d.cboPriority, "LeadTestsHot"), Function(d) d.btnSave)
         lo_Detail.btnPriority.PerformClick()
         BehindLicence.OnDialog = Nothing
         Assert.Equal(CStr(ll_Priority), wf_Value("SELECT enqPriority_usrcID FROM Enquiry WHERE enqID = " & ll_ID))
@@ -229,22 +183,22 @@ Public Class LeadTests
 
     <Fact>
     Public Sub ClosureClosesLeadsAsWonOrLostInEachScope()
-        Dim ll_Won = wf_NewLead("LeadTestsWon")
-        Dim ll_Lost = wf_NewLead("LeadTestsLost")
+        Dim ll_Won = wo_App.NewLead("LeadTestsWon")
+        Dim ll_Lost = wo_App.NewLead("LeadTestsLost")
         For Each lo_Case In {Tuple.Create(ll_Won, "Won", "My", 1), Tuple.Create(ll_Lost, "Lost", "Organization", 2)}
             Dim lo_Closure = If(lo_Case.Item3 = "My", wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_My, "My", "Closure"), wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_Org, "Organization", "Closure"))
-            Assert.True(wf_Click(lo_Closure.grdOpenEnquiry, "enqID", lo_Case.Item1) >= 0, lo_Case.Item3)
-            wp_OnDialog(Of SalesTracker.frmUpdateEnquiry)(Sub(d) wp_Pick(d.cboStatus, lo_Case.Item2), Function(d) d.btnSave)
+            Assert.True(BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", lo_Case.Item1) >= 0, lo_Case.Item3)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmUpdateEnquiry)(Sub(d) BehindLicence.Pick(d.cboStatus, lo_Case.Item2), Function(d) d.btnSave)
             lo_Closure.btnUpdateEnquiry.PerformClick()
             BehindLicence.OnDialog = Nothing
             Assert.Equal(CStr(lo_Case.Item4), wf_Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = " & lo_Case.Item1))
-            Assert.Equal(-1, wf_Click(lo_Closure.grdOpenEnquiry, "enqID", lo_Case.Item1))
+            Assert.Equal(-1, BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", lo_Case.Item1))
         Next
     End Sub
 
     <Fact>
     Public Sub LeadDetailViewShowsTheLeadAndTakesAFollowUp()
-        Dim ll_ID = wf_NewLead("LeadTestsDetail")
+        Dim ll_ID = wo_App.NewLead("LeadTestsDetail")
         ' As after a fresh start, no Follow Up screen has loaded its list yet.
         SalesTracker.ObjectForm.dt_followup = New DataTable
         Dim lo_Closure = wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_Org, "Organization", "Closure")
@@ -252,12 +206,12 @@ Public Class LeadTests
         lo_Closure.txtSCustomer.Text = "LeadTestsDetail"
         lo_Closure.btnSearchEC.PerformClick()
         Assert.Equal(1, lo_Closure.grdOpenEnquiry.RowCount)
-        wf_Click(lo_Closure.grdOpenEnquiry, "enqID", ll_ID)
+        BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", ll_ID)
         lo_Closure.tsbView.PerformClick()
         Dim lo_Detail = SalesTracker.go_frmLeadDetails
         Assert.True(lo_Detail.Visible)
         Assert.Equal({CStr(ll_ID), "LeadTestsDetail", "Administrator"}, {lo_Detail.txtEnquiryNo.Text, lo_Detail.txtEnqName.Text, lo_Detail.txtAssignedTo.Text})
-        wp_OnDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.txtFupRemarks.Text = "Seen in detail", Function(d) d.btnSave)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.txtFupRemarks.Text = "Seen in detail", Function(d) d.btnSave)
         lo_Detail.tsmAddFollowupDetail.PerformClick()
         BehindLicence.OnDialog = Nothing
         Assert.Equal("Seen in detail", wf_Value("SELECT fupRemarks FROM Followup WHERE enqID = " & ll_ID))
@@ -275,8 +229,8 @@ Public Class LeadTests
                 Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
                 lo_Org.btnNew.PerformClick()
                 lo_Org.txtName.Text = "LeadTestsNotified"
-                wp_Pick(lo_Org.cboTeam, "- NO TEAM -")
-                wp_Pick(lo_Org.cboEmpAssignedTo, "Administrator")
+                BehindLicence.Pick(lo_Org.cboTeam, "- NO TEAM -")
+                BehindLicence.Pick(lo_Org.cboEmpAssignedTo, "Administrator")
                 lo_Org.chkEmpSMS.Checked = True
                 lo_Org.btnSave.PerformClick()
             Finally
@@ -294,10 +248,10 @@ Public Class LeadTests
         Dim ls_Folder = wf_Attachment()
         Dim ls_File = IO.Path.Combine(ls_Folder, "quote.txt")
         IO.File.WriteAllText(ls_File, "LeadTests quote")
-        Dim ll_ID = wf_NewLead("LeadTestsAttached")
+        Dim ll_ID = wo_App.NewLead("LeadTestsAttached")
         Dim lo_Leads = SalesTracker.ObjFrmNewEnquiry_My
-        wf_Click(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
-        wp_OnDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
         lo_Leads.tsmiAttachmentAdd.PerformClick()
         BehindLicence.OnDialog = Nothing
         lo_Leads.btnSave.PerformClick()
@@ -310,11 +264,11 @@ Public Class LeadTests
         Dim ls_Folder = wf_Attachment()
         Dim ls_File = IO.Path.Combine(ls_Folder, "visit.txt")
         IO.File.WriteAllText(ls_File, "LeadTests visit")
-        Dim ll_ID = wf_NewLead("LeadTestsFollowUpAttached")
+        Dim ll_ID = wo_App.NewLead("LeadTestsFollowUpAttached")
         Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
-        wf_Click(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True)
+        BehindLicence.ClickRow(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True)
         lo_FollowUp.tsmiMoreDetails.PerformClick()
-        wp_OnDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupAttacment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnSave)
         SalesTracker.go_frmLeadDetails.tsmAddAttachFile.PerformClick()
         BehindLicence.OnDialog = Nothing
         SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = 2")
@@ -359,10 +313,10 @@ Public Class LeadTests
             lo_Cp.btnFTPSave.PerformClick()
             lo_Cp.Close()
             Assert.Equal(250L, CLng(wf_Value("SELECT sscNumber2 FROM SystemSettingsChild WHERE sscID = 3")))
-            Dim ll_ID = wf_NewLead("LeadTestsOnTheServer")
+            Dim ll_ID = wo_App.NewLead("LeadTestsOnTheServer")
             Dim lo_Leads = SalesTracker.ObjFrmNewEnquiry_My
-            wf_Click(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
-            wp_OnDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
+            BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
             lo_Leads.tsmiAddFile.PerformClick()
             BehindLicence.OnDialog = Nothing
             lo_Leads.btnSave.PerformClick()
@@ -376,10 +330,10 @@ Public Class LeadTests
         Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
         lo_Org.btnNew.PerformClick()
         lo_Org.txtName.Text = "LeadTestsToMe"
-        wp_Pick(lo_Org.cboTeam, "- NO TEAM -")
-        wp_Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
+        BehindLicence.Pick(lo_Org.cboTeam, "- NO TEAM -")
+        BehindLicence.Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
         lo_Org.btnSave.PerformClick()
-        wf_Click(lo_Org.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsToMe'"))
+        BehindLicence.ClickRow(lo_Org.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsToMe'"))
         Dim lo_To As New List(Of String)
         BehindLicence.OnDialog = Sub(d)
                                      lo_To.Add(d.Controls.Find(If(TypeOf d Is SalesTracker.frmSMS, "txtSMSTo", "txtMailTo"), True)(0).Text)
@@ -401,9 +355,9 @@ Public Class LeadTests
         Dim lo_Leads = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
         lo_Leads.btnNew.PerformClick()
         lo_Leads.txtName.Text = "LeadTestsTeamLead"
-        wp_Pick(lo_Leads.cboTeam, "LeadTestsTeam")
+        BehindLicence.Pick(lo_Leads.cboTeam, "LeadTestsTeam")
         lo_Leads.btnSave.PerformClick()
-        wf_Click(lo_Leads.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsTeamLead'"))
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsTeamLead'"))
         Dim ls_Heading As String = Nothing
         BehindLicence.OnDialog = Sub(d)
                                      ls_Heading = CType(d, SalesTracker.frmReport).pRtName

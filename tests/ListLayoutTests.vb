@@ -8,17 +8,10 @@ Public Class ListLayoutTests
         wo_App = App
     End Sub
 
-    ''' <summary>Closes the screen if it is open, then opens it with the menu tool at Path.</summary>
+    ''' <summary>The screen opened afresh with the menu tool at Path.</summary>
     Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
-        If SalesTracker.ow_Main Is Nothing OrElse Not SalesTracker.ow_Main.Visible Then
-            wo_App.Login("admin", "admin")
-            wo_App.AgreeToTerms()
-        End If
-        If Screen() IsNot Nothing Then Screen().Close()
-        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
         BehindLicence.Messages.Clear()
-        lo_Item.PerformClick()
-        Return Screen()
+        Return wo_App.Open(Screen, Path)
     End Function
 
     ''' <summary>Clicks each button (opening the search panel first) and checks the grid still hides Hidden and shows Column as Caption.</summary>

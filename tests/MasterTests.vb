@@ -29,9 +29,7 @@ Public Class MasterTests
     ''' <summary>Clicks the grid row that shows Text, as the user would; fails when no row shows it.</summary>
     Private Shared Sub wp_ClickRow(ByVal Grid As DataGridView, ByVal Text As String)
         Dim lo_Row As DataGridViewRow = Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) (c.Value & "") = Text))
-        Dim lo_Cell As DataGridViewCell = lo_Row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-        Grid.CurrentCell = lo_Cell
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(lo_Cell.ColumnIndex, lo_Row.Index)})
+        BehindLicence.ClickRow(Grid, lo_Row)
     End Sub
 
     Private Shared Sub wp_SelectFirstRow(ByVal Grid As DataGridView)

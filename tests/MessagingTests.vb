@@ -18,18 +18,6 @@ Public Class MessagingTests
         wo_App.AgreeToTerms()
     End Sub
 
-    ''' <summary>
-    ''' Clicks the main menu tool at Path (captions without "&amp;") and returns its screen, Screen
-    ''' (its ObjectForm variable); a screen left open by another test is closed first, so that the
-    ''' new one reads the settings as they are now.
-    ''' </summary>
-    Private Shared Function wf_Menu(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
-        If Screen() IsNot Nothing Then Screen().Close()
-        Dim lo_Item As ToolStripMenuItem = BehindLicence.MenuTool(Path)
-        lo_Item.PerformClick()
-        Return Screen()
-    End Function
-
     ''' <summary>Writes a SystemSettingsChild row as the control panel saves it.</summary>
     Private Shared Sub wp_Setting(ByVal ID As SalesTracker.clsApp.eSettings, ByVal SetList As String, ByVal ParamArray Values() As Object)
         SalesTracker.clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET " & SetList & " WHERE sscID = " & CLng(ID), Values)
@@ -72,8 +60,8 @@ Public Class MessagingTests
     End Function
 
     ''' <summary>My Leads with the lead loaded by its number, as the user types it and presses Enter.</summary>
-    Private Shared Function wf_OpenLead(ByVal ID As Long) As SalesTracker.frmNewEnquiry
-        wf_OpenLead = wf_Menu(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+    Private Function wf_OpenLead(ByVal ID As Long) As SalesTracker.frmNewEnquiry
+        wf_OpenLead = wo_App.Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
         wf_OpenLead.txtEnquiryNo.Text = CStr(ID)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(wf_OpenLead.txtEnquiryNo, {New KeyPressEventArgs(ChrW(Keys.Enter))})
     End Function
@@ -88,7 +76,7 @@ Public Class MessagingTests
             wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Messaging)
             wf_Lead("RfSmsLead", "9100000001,9100000002", "")
             wf_Lead("RfSmsOldLead", "9100000009", "", New Date(Date.Today.Year - 1, 12, 10))
-            Dim lo_Form As SalesTracker.frmSendSMS = wf_Menu(Function() SalesTracker.ObjFrmSendSms, "My", "Utility", "SMS")
+            Dim lo_Form As SalesTracker.frmSendSMS = wo_App.Open(Function() SalesTracker.ObjFrmSendSms, "My", "Utility", "SMS")
             Try
                 Assert.Equal(43L, lo_Form.LoadSMS)
                 lo_Form.btnSMSNext.PerformClick()
@@ -131,7 +119,7 @@ Public Class MessagingTests
             wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Messaging)
             wf_Lead("RfMailLead", "", "a@rf.example;b@rf.example")
             wf_Lead("RfMailOldLead", "", "old@rf.example", New Date(Date.Today.Year - 1, 12, 10))
-            Dim lo_Form As SalesTracker.frmSendMail = wf_Menu(Function() SalesTracker.ObjFrmSendMail, "My", "Utility", "Email")
+            Dim lo_Form As SalesTracker.frmSendMail = wo_App.Open(Function() SalesTracker.ObjFrmSendMail, "My", "Utility", "Email")
             Try
                 Assert.Equal(44L, lo_Form.LoadMail)
                 lo_Form.btnEmailNext.PerformClick()
@@ -174,7 +162,7 @@ Public Class MessagingTests
         ' Mono makes "C:\Temp\SalesTracker" as one name (folder calls are not mapped), so the folder the copy needs is made here.
         Dim ls_File As String = Directory.CreateDirectory("C:/Temp/SalesTracker").FullName & "/ST-Lead.xls"
         If File.Exists(ls_File) Then File.Delete(ls_File)
-        Dim lo_Form As SalesTracker.frmUploadEnquiry = wf_Menu(Function() SalesTracker.ObjFrmUploadEnquiry_Org, "Organization", "Upload", "Leads")
+        Dim lo_Form As SalesTracker.frmUploadEnquiry = wo_App.Open(Function() SalesTracker.ObjFrmUploadEnquiry_Org, "Organization", "Upload", "Leads")
         Try
             lo_Form.btnuploadformat.PerformClick()
         Finally
@@ -217,7 +205,7 @@ Public Class MessagingTests
         Using lo_Messaging As New MessagingHost
             wp_Sms(SalesTracker.clsApp.eSettings.CustomerSMS, lo_Messaging)
             wp_Mail(SalesTracker.clsApp.eSettings.CustomerMail, lo_Messaging)
-            Dim lo_Leads As SalesTracker.frmNewEnquiry = wf_Menu(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
+            Dim lo_Leads As SalesTracker.frmNewEnquiry = wo_App.Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
             Try
                 lo_Leads.btnNew.PerformClick()
                 lo_Leads.txtName.Text = "RfNotifyLead"
@@ -279,7 +267,7 @@ Public Class MessagingTests
     <Fact>
     Public Sub ControlPanelAttachmentSVerifiesTheFtpServerAndSavesItsSettings()
         Using lo_Messaging As New MessagingHost
-            Dim lo_Cp As SalesTracker.frmCpNew = wf_Menu(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
+            Dim lo_Cp As SalesTracker.frmCpNew = wo_App.Open(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
             Dim lo_Row As DataRow
             Try
                 lo_Cp.utControlPanel.SelectedTab = lo_Cp.utControlPanel.Tabs("FTP")
@@ -332,7 +320,7 @@ Public Class MessagingTests
     <Fact>
     Public Sub ControlPanelSavesTheEmployeeSmsGatewayOnlyAfterTheOtpItSentIsTypedBack()
         Using lo_Messaging As New MessagingHost
-            Dim lo_Cp As SalesTracker.frmCpNew = wf_Menu(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
+            Dim lo_Cp As SalesTracker.frmCpNew = wo_App.Open(Function() SalesTracker.ObjFrmCpNew, "Admin", "Settings", "Control Panel")
             Dim ls_Url As String = "http://127.0.0.1:" & lo_Messaging.Ports(1) & "/send?user=@un@&password=@pwd@&sender=@sID@&to=@mno@&text=@msg@"
             Dim lb_Right As Boolean = False
             Try

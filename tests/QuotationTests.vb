@@ -52,19 +52,6 @@ Public Class QuotationTests
         Return Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(Column).Value) = CStr(Value))
     End Function
 
-    ''' <summary>The row made current and clicked, as the user clicks a cell.</summary>
-    Private Shared Sub wp_ClickRow(ByVal Grid As DataGridView, ByVal Row As DataGridViewRow)
-        Grid.CurrentCell = Row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, Row.Index)})
-    End Sub
-
-    ''' <summary>The item shown as Text picked in the combo, as the user picks it.</summary>
-    Private Shared Sub wp_Pick(ByVal Combo As ComboBox, ByVal Text As String)
-        Combo.SelectedIndex = Combo.FindStringExact(Text)
-        Assert.NotEqual(-1, Combo.SelectedIndex)
-        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Combo, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Click, answering the modal dialog it opens with Answer (closed if Answer leaves it open).</summary>
     Private Shared Sub wp_Dialog(Of T As Form)(ByVal Click As Action, ByVal Answer As Action(Of T))
         Dim lo_Error As Exception = Nothing
@@ -84,7 +71,7 @@ Public Class QuotationTests
     ''' <summary>A product line through frmQuotProducts: the product picked, Qty typed, Ok.</summary>
     Private Sub wp_AddProduct(ByVal Quot As frmQuotation, ByVal Qty As String)
         wp_Dialog(Of frmQuotProducts)(AddressOf Quot.tsmProductsAdd.PerformClick, Sub(p)
-            wp_Pick(p.cboProduct, ws_Tag & " Widget")
+            BehindLicence.Pick(p.cboProduct, ws_Tag & " Widget")
             p.txtQty.Text = Qty
             p.btnOk.PerformClick()
         End Sub)
@@ -112,7 +99,7 @@ Public Class QuotationTests
         Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "2")
         Assert.Equal(ws_Tag & " Quote Lead", lo_Quot.txtCusName.Text)
         wp_Dialog(Of frmQuotTax)(AddressOf lo_Quot.tsmiTaxAdd.PerformClick, Sub(t)
-            wp_Pick(t.cboTax, ws_Tag & " GST")
+            BehindLicence.Pick(t.cboTax, ws_Tag & " GST")
             t.btnOk.PerformClick()
         End Sub)
         lo_Quot.utcQuotation.Tabs("Tax").Selected = True
@@ -138,8 +125,8 @@ Public Class QuotationTests
         Dim lo_Quot As frmQuotation = ObjfrmOrg_Quotation
         lo_Quot.btnNew.PerformClick()
         lo_Quot.txtCusName.Text = ws_Tag & " Buyer"
-        wp_Pick(lo_Quot.cboTeam, ws_Tag & " Sales")
-        wp_Pick(lo_Quot.cboCreatedBy, ws_Tag & " Seller")
+        BehindLicence.Pick(lo_Quot.cboTeam, ws_Tag & " Sales")
+        BehindLicence.Pick(lo_Quot.cboCreatedBy, ws_Tag & " Seller")
         wp_AddProduct(lo_Quot, "1")
         lo_Quot.btnSave.PerformClick()
         Return lo_Quot
@@ -157,7 +144,7 @@ Public Class QuotationTests
         Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "1")
         lo_Quot.btnSave.PerformClick()
         Dim ll_qhID As Long = clsDataStore.Access.GetSingleValue("SELECT qhID FROM QuotationHeader WHERE enqID=" & ll_Lead)
-        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
+        BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
         Assert.Equal({"0", CStr(gl_EmpID)}, {CStr(lo_Quot.cboTeam.SelectedValue), CStr(lo_Quot.cboCreatedBy.SelectedValue)})
         lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
         wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
@@ -166,12 +153,12 @@ Public Class QuotationTests
         End Sub)
         lo_Quot.btnSave.PerformClick()
         Assert.Equal(3.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT qdQty FROM QuotationDetails WHERE qhID=" & ll_qhID)))
-        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
+        BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
         lo_Quot.tsmiCreateCopy.PerformClick()
         lo_Quot.btnSave.PerformClick()
         Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(DISTINCT qhNo) FROM QuotationHeader WHERE enqID=" & ll_Lead)))
         Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qd.qdQty=3 AND qh.enqID=" & ll_Lead)))
-        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
+        BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", ll_qhID))
         lo_Quot.btnMainDelete.PerformClick()
         Assert.Equal(0L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationDetails WHERE qhID=" & ll_qhID)))
         Assert.Equal(1L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationHeader WHERE enqID=" & ll_Lead)))
@@ -191,7 +178,7 @@ Public Class QuotationTests
                 p.btnOk.PerformClick()
             End Sub)
             lo_Quot.btnSave.PerformClick()
-            wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
+            BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
         Next
         Assert.Equal(20.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT qd.qdAmount FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
         lo_Quot.Close()
@@ -210,13 +197,13 @@ Public Class QuotationTests
             c.btnOk.PerformClick()
         End Sub)
         Assert.Equal({ws_Tag & " Cust", "Mumbai"}, {lo_Quot.txtCusName.Text, lo_Quot.txtAddress.Text})
-        wp_Pick(lo_Quot.cboTeam, " - NO TEAM - ")
-        wp_Pick(lo_Quot.cboCreatedBy, ws_Tag & " Seller")
+        BehindLicence.Pick(lo_Quot.cboTeam, " - NO TEAM - ")
+        BehindLicence.Pick(lo_Quot.cboCreatedBy, ws_Tag & " Seller")
         wp_AddProduct(lo_Quot, "4")
         lo_Quot.btnSave.PerformClick()
         Dim lo_Head As DataRow = clsDataStore.Access.FillStatement_Param("SELECT qhID, empID, qhNetAmount FROM QuotationHeader WHERE cusID=@p0", ll_Cus).Rows(0)
         Assert.Equal({ll_Seller, 50L}, {CLng(lo_Head("empID")), CLng(lo_Head("qhNetAmount"))})
-        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID")))
+        BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID")))
         Dim lo_Report As frmReport = Nothing
         wp_Dialog(Of frmReport)(AddressOf lo_Quot.tsmiPlainPaper.PerformClick, Sub(r)
             lo_Report = r
@@ -240,7 +227,7 @@ Public Class QuotationTests
         wp_Click("Organization", "Quotation")
         Dim lo_Quot As frmQuotation = ObjfrmOrg_Quotation
         Dim lo_Head As DataRow = wf_TeamQuotationHead()
-        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID")))
+        BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", lo_Head("qhID")))
         Assert.Equal({ws_Tag & " Sales", CStr(lo_Head("empID"))}, {lo_Quot.cboTeam.Text, CStr(lo_Quot.cboCreatedBy.SelectedValue)})
         BehindLicence.Messages.Clear()
         lo_Quot.btnSave.PerformClick()
@@ -261,7 +248,7 @@ Public Class QuotationTests
     <Fact>
     Public Sub QuotationOfATeamPrintsTheTeamHeadingOnPlainPaper()
         Dim lo_Quot As frmQuotation = wf_TeamQuotation()
-        wp_ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", wf_TeamQuotationHead()("qhID")))
+        BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", wf_TeamQuotationHead()("qhID")))
         Dim lo_Report As frmReport = Nothing
         wp_Dialog(Of frmReport)(AddressOf lo_Quot.tsmiPlainPaper.PerformClick, Sub(r) lo_Report = r)
         Assert.Equal(ws_Tag & " Heading", lo_Report.pRtName)
@@ -276,8 +263,8 @@ Public Class QuotationTests
         Dim lo_Form As frmReAssignEnquiry = go_frmReAssign_My
         wf_Row(lo_Form.grdEnquiry, "EnqID", ll_Lead).Cells("Select").Value = True
         wp_Dialog(Of frmAssignDetails)(AddressOf lo_Form.btnSave.PerformClick, Sub(a)
-            wp_Pick(a.cboTeam, " - NO TEAM - ")
-            wp_Pick(a.cboEmployee, ws_Tag & " To")
+            BehindLicence.Pick(a.cboTeam, " - NO TEAM - ")
+            BehindLicence.Pick(a.cboEmployee, ws_Tag & " To")
             a.txtReason.Text = "On leave"
             a.btnSave.PerformClick()
         End Sub)
@@ -300,15 +287,15 @@ Public Class QuotationTests
         wp_Click("Team Manager", "Assign")
         Dim lo_Form As frmAssgin = ObjFrmAssign_Team
         wp_Dialog(Of frmSetTitleTeam)(AddressOf lo_Form.tsptitle.PerformClick, Sub(t)
-            wp_Pick(t.cboTeam, ws_Tag & " Desk")
-            wp_Pick(t.cboEmployee, " - ALL - ")
+            BehindLicence.Pick(t.cboTeam, ws_Tag & " Desk")
+            BehindLicence.Pick(t.cboEmployee, " - ALL - ")
             t.btnOk.PerformClick()
         End Sub)
         Assert.Equal({CStr(ll_Lead)}, lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("enqID").Value)).ToArray())
         wf_Row(lo_Form.grdEnquiry, "enqID", ll_Lead).Cells("Select").Value = True
         wp_Dialog(Of frmAssignDetails)(AddressOf lo_Form.btnSave.PerformClick, Sub(a)
-            wp_Pick(a.cboTeam, ws_Tag & " Desk")
-            wp_Pick(a.cboEmployee, ws_Tag & " Taker")
+            BehindLicence.Pick(a.cboTeam, ws_Tag & " Desk")
+            BehindLicence.Pick(a.cboEmployee, ws_Tag & " Taker")
             a.btnSave.PerformClick()
         End Sub)
         Assert.Equal({"Lead has been Assigned To  " & ws_Tag & " Taker"}, BehindLicence.Messages.ToArray())
@@ -330,7 +317,7 @@ Public Class QuotationTests
         Dim lo_Form As frmReOpenEnquiry = go_frmReOpen_My
         lo_Form.btnSave.PerformClick()
         Assert.Equal({"Please select lead to be re-open."}, BehindLicence.Messages.ToArray())
-        wp_ClickRow(lo_Form.grdEnquiry, wf_Row(lo_Form.grdEnquiry, 0, ll_Lead))
+        BehindLicence.ClickRow(lo_Form.grdEnquiry, wf_Row(lo_Form.grdEnquiry, 0, ll_Lead))
         lo_Form.btnSave.PerformClick()
         Assert.Equal("Lead re-opened.", BehindLicence.Messages.Last())
         Dim lo_Lead As DataRow = clsDataStore.Access.FillStatement_Param("SELECT enqStatus_syscID, enqBookedAmount, empID FROM Enquiry WHERE enqID=@p0", ll_Lead).Rows(0)
@@ -354,10 +341,10 @@ Public Class QuotationTests
         Assert.Contains(ll_Due, lo_Shown)
         Assert.Contains(ll_Late, lo_Shown)
         Assert.DoesNotContain(ll_Later, lo_Shown)
-        wp_ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Due))
+        BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Due))
         lo_Form.tsmDonotRemind.PerformClick()
         Assert.Equal(0L, CLng(clsDataStore.Access.GetSingleValue("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID=" & ll_Due)))
-        wp_ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Late))
+        BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Late))
         lo_Form.tsmTomorrow.PerformClick()
         Assert.Equal(Today.AddDays(1).AddHours(8), CDate(clsDataStore.Access.GetSingleValue("SELECT enqRemindOn FROM Enquiry WHERE enqID=" & ll_Late)))
         Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())

@@ -39,10 +39,9 @@ Public Class ReportTests
 
     ''' <summary>Opens a screen from the menu at Path (captions), anew if it is open, as the user would.</summary>
     Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
-        If Screen() IsNot Nothing Then Screen().Close()
-        BehindLicence.MenuTool(Path).PerformClick()
-        Assert.True(Screen() IsNot Nothing AndAlso Screen().Visible, String.Join(" > ", Path))
-        Return Screen()
+        Dim lo_Screen As T = wo_App.Open(Screen, Path)
+        Assert.True(lo_Screen IsNot Nothing AndAlso lo_Screen.Visible, String.Join(" > ", Path))
+        Return lo_Screen
     End Function
 
     ''' <summary>Raises a protected event method (a click on a picture, a grid cell) as the user's click does.</summary>
