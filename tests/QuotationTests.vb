@@ -310,6 +310,106 @@ Public Class QuotationTests
         lo_Org.Close()
     End Sub
 
+    ''' <summary>A tick as the user makes it with the mouse on the Select box: the cell's edit stays open until the grid moves on or loses the focus.</summary>
+    Private Shared Sub wp_Tick(ByVal Grid As DataGridView, ByVal Row As DataGridViewRow)
+        Grid.CurrentCell = Row.Cells("Select")
+        Grid.BeginEdit(False)
+        Dim lo_Cell As IDataGridViewEditingCell = CType(Grid.CurrentCell, IDataGridViewEditingCell)
+        lo_Cell.EditingCellFormattedValue = True
+        lo_Cell.EditingCellValueChanged = True
+        Grid.NotifyCurrentCellDirty(True)
+    End Sub
+
+    <Fact>
+    Public Sub AssignHandsBothLeadsTickedWithTheMouseOverWithOneNotice()
+        Using lo_Messaging As New MessagingHost
+            Dim ll_Taker As Long = wf_Employee(ws_Tag & " Mouse Taker")
+            clsDataStore.Access.FillStatement_Param("UPDATE Employee SET empMobileNo='919100000031', empEmail='taker31@rf.example' WHERE empID=@p0", ll_Taker)
+            wf_Team(ws_Tag & " Mouse Desk", gl_EmpID, ll_Taker)
+            Dim ll_Leads() As Long = {wf_Lead(ws_Tag & " Tick One", 0), wf_Lead(ws_Tag & " Tick Two", 0), wf_Lead(ws_Tag & " Left Alone", 0)}
+            clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1=@p0, sscText2='rf', sscText3=@p1, sscText4='RFSEND', sscYesNo1=1 WHERE sscID=7", _
+                "http://127.0.0.1:" & lo_Messaging.Ports(1) & "/send?user=@un@&password=@pwd@&sender=@sID@&to=@mno@&text=@msg@", ClsEncryptDecrypt.Encrypt("rf"))
+            clsDataStore.Access.FillStatement_Param("UPDATE SystemSettingsChild SET sscText1='Rf Sales', sscText2='sales@rf.example', sscText3='127.0.0.1', sscText4='', sscNumber1=@p0, sscYesNo1=1, sscYesNo2=0 WHERE sscID=9", lo_Messaging.Ports(0))
+            wp_Click("Organization", "Assign")
+            Dim lo_Form As frmAssgin = ObjFrmAssign_Org
+            Try
+                wp_Tick(lo_Form.grdEnquiry, wf_Row(lo_Form.grdEnquiry, "enqID", ll_Leads(0)))
+                wp_Tick(lo_Form.grdEnquiry, wf_Row(lo_Form.grdEnquiry, "enqID", ll_Leads(1)))
+                wp_Dialog(Of frmAssignDetails)(AddressOf lo_Form.btnSave.PerformClick, Sub(a)
+                    BehindLicence.Pick(a.cboTeam, ws_Tag & " Mouse Desk")
+                    BehindLicence.Pick(a.cboEmployee, ws_Tag & " Mouse Taker")
+                    a.chkEmployeeMail.Checked = True
+                    a.chkEmployeeSMS.Checked = True
+                    a.btnSave.PerformClick()
+                End Sub)
+                Assert.Equal({"Lead has been Assigned To  " & ws_Tag & " Mouse Taker"}, BehindLicence.Messages.ToArray())
+                Assert.Equal({ll_Taker, ll_Taker, 0L}, ll_Leads.Select(Function(l) CLng(clsDataStore.Access.GetSingleValue("SELECT empID FROM Enquiry WHERE enqID=" & l))).ToArray())
+                Assert.Equal({CStr(ll_Leads(2))}, lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("enqID").Value)).Where(Function(v) ll_Leads.Contains(CLng(v))).ToArray())
+            Finally
+                lo_Form.Close()
+                clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1=0 WHERE sscID IN (7, 9)")
+            End Try
+            Dim ls_Sms() As String = IO.File.ReadAllLines(IO.Path.Combine(lo_Messaging.Folder, "sms.log"))
+            Assert.Single(ls_Sms)
+            Assert.Contains("to=919100000031&text=2 Leads have been Assigned to you.", ls_Sms(0))
+            Dim ls_Mails() As String = IO.Directory.GetFiles(IO.Path.Combine(lo_Messaging.Folder, "mail")).Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+            Assert.Single(ls_Mails)
+            Assert.Contains("2 Leads Assigned to you.", ls_Mails(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MyQuotationsOfATitleTeamAreSavedOneAfterAnother()
+        wf_Product()
+        Dim ll_Team As Long = wf_Insert("Team", "tID", "INSERT INTO Team(tName,empID,tIsActive) VALUES(@p0,@p1,1)", ws_Tag & " North", gl_EmpID)
+        wp_Click("My", "Quotation")
+        Dim lo_Quot As frmQuotation = ObjfrmMy_Quotation
+        Try
+            wp_Dialog(Of frmSetTitleMy)(AddressOf lo_Quot.tsptitle.PerformClick, Sub(t)
+                BehindLicence.Pick(t.cboMyTeam, ws_Tag & " North (Owner)")
+                t.btnOk.PerformClick()
+            End Sub)
+            For Each ls_Buyer In {" North Buyer A", " North Buyer B"}
+                Assert.Equal({ls_Buyer, CStr(ll_Team), "False"}, {ls_Buyer, CStr(lo_Quot.cboTeam.SelectedValue), CStr(lo_Quot.cboTeam.Enabled)})
+                lo_Quot.txtCusName.Text = ws_Tag & ls_Buyer
+                wp_AddProduct(lo_Quot, "1")
+                lo_Quot.btnSave.PerformClick()
+                Assert.Equal("", lo_Quot.errProvider.GetError(lo_Quot.cboTeam))
+                Assert.Equal(ll_Team, CLng(clsDataStore.Access.FillStatement_Param("SELECT tID FROM QuotationHeader WHERE qhName=@p0", ws_Tag & ls_Buyer).Rows(0)(0)))
+            Next
+        Finally
+            lo_Quot.Close()
+        End Try
+    End Sub
+
+    ''' <summary>The quotation list's captions and hidden key column, as wp_AddTableStyles sets them.</summary>
+    Private Shared Sub wp_CheckListLayout(ByVal Quot As frmQuotation, ByVal After As String)
+        Dim lo_Columns = Quot.grdQuotation.Columns.Cast(Of DataGridViewColumn)().ToDictionary(Function(c) c.Name.ToLower())
+        Assert.False(lo_Columns("qhid").Visible, After)
+        Assert.Equal({After, "Quotation No.", "Lead No", "Net Amount", "Team", "Created By"}, {After, lo_Columns("qhno").HeaderText, lo_Columns("enqid").HeaderText, lo_Columns("qhnetamount").HeaderText, lo_Columns("tname").HeaderText, lo_Columns("created by").HeaderText})
+    End Sub
+
+    <Fact>
+    Public Sub QuotationListKeepsItsLayoutAfterSaveAndDelete()
+        Dim lo_Quot As frmQuotation = wf_TeamQuotation()
+        Try
+            wp_CheckListLayout(lo_Quot, "Organization Save")
+            BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "qhID", wf_TeamQuotationHead()("qhID")))
+            lo_Quot.btnMainDelete.PerformClick()
+            wp_CheckListLayout(lo_Quot, "Organization Delete")
+        Finally
+            lo_Quot.Close()
+        End Try
+        lo_Quot = wf_NewForLead(wf_Lead(ws_Tag & " Layout Lead", gl_EmpID), "1")
+        Try
+            lo_Quot.btnSave.PerformClick()
+            wp_CheckListLayout(lo_Quot, "My Save")
+        Finally
+            lo_Quot.Close()
+        End Try
+        Assert.Equal({"Do you wish to delete selected Quotation ?", "Quotation Deleted."}, BehindLicence.Messages.Where(Function(m) Not m.StartsWith("New Quotation no.")).ToArray())
+    End Sub
+
     <Fact>
     Public Sub ReOpenOpensAClosedLead()
         Dim ll_Lead As Long = wf_Lead(ws_Tag & " Closed Lead", gl_EmpID, 1)

@@ -136,6 +136,9 @@ Public Class frmAssgin
     End Function
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        ' Moving focus off the grid ends any open cell edit, as in frmReAssignEnquiry. A tick just
+        ' made in the Select column is then committed before wf_Isvalid reads the cell values.
+        chkbxSelectAll.Focus()
         If wf_Isvalid() Then wp_AssignDetails()
     End Sub
 

@@ -134,7 +134,8 @@ Partial Public Class frmQuotation
                     Case CallingMenuList.My ' My Menu
                         wp_Fill_My_team()
                         ' Free again after a lead's quotation locked it (frmQuotation.5), unless
-                        ' the title holds a team.
+                        ' the title holds a team, which stays selected as tsptitle_Click left it.
+                        If wl_Title_TeamID <> -1 Then cboTeam.SelectedValue = CInt(wl_Title_TeamID)
                         cboTeam.Enabled = (wl_Title_TeamID = -1)
                         wp_fill_CboEmployee()
                         cboCreatedBy.SelectedValue = CInt(wl_Title_empID)

@@ -278,6 +278,10 @@ Partial Public Class frmQuotation
 
 
             grdQuotation.DataSource = clsDataStore.Access.FillStatement(str)
+            ' Binding again drops the captions and hidden columns, so the list is restyled as the
+            ' search paths do. On load the product grid is bound only later, and the load styles
+            ' both grids itself.
+            If grdProducts.DataSource IsNot Nothing Then wp_AddTableStyles()
 
             ' Only license type 1 on an edition other than 1 shows the red trial text. In every
             ' other case the label still appears, naming the row limit.
