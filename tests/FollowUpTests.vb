@@ -146,6 +146,70 @@ Public Class FollowUpTests
         Assert.Equal("10 Min.", ls_Shown)
     End Sub
 
+    ''' <summary>The lead's reminder as stored: Remind me, Remind Before and Remind On (Nothing when NULL).</summary>
+    Private Shared Function wf_Reminder(ByVal ID As Long) As Object()
+        Dim lo_Row As DataRow = SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT enqIsReminderNeeded, enqRemindBefore_syscID, enqRemindOn FROM Enquiry WHERE enqID = @p0", ID).Rows(0)
+        Return {CBool(lo_Row(0)), CLng(lo_Row(1)), If(IsDBNull(lo_Row(2)), Nothing, CObj(CDate(lo_Row(2))))}
+    End Function
+
+    <Fact>
+    Public Sub EditStoresTheRemindMeAndTheReminderComesUpAtItsTime()
+        Dim ll_ID = wo_App.NewLead("FuTestsRemindEdit")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        lo_FollowUp.ChkShowAll.Checked = True
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Dim lo_Shown As New List(Of Object)
+        ' The lead's only follow-up edited: what the dialog shows as it opens is kept, then Remind
+        ' me, Remind Before and the next follow-up (today, at At) are set and saved.
+        Dim lp_Edit = Sub(ByVal Remind As Boolean, ByVal Before As String, ByVal At As Date)
+                          BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(
+                              Sub(d)
+                                  lo_Shown.AddRange({d.chkRemindme.Visible, d.chkRemindme.Checked, d.cboRemindBefore.Text})
+                                  d.dtpNextFupDate.Value = At.Date
+                                  d.dtpNextFupTime.Value = At
+                                  d.chkRemindme.Checked = Remind
+                                  If Remind Then BehindLicence.Pick(d.cboRemindBefore, Before)
+                              End Sub, Function(d) d.btnSave)
+                          BehindLicence.ClickRow(lo_FollowUp.grdFollowUp, lo_FollowUp.grdFollowUp.Rows(0))
+                          lo_FollowUp.tsmEditFollowupDetail.PerformClick()
+                      End Sub
+        Dim lf_Listed = Function() As DataRow
+                            SalesTracker.ObjFrmReminder?.Close()
+                            BehindLicence.MenuTool("My", "Reminder").PerformClick()
+                            Dim lo_Rows = CType(SalesTracker.ObjFrmReminder.grdReminder.DataSource, DataTable).Rows.Cast(Of DataRow)()
+                            Dim lo_Lead As DataRow = lo_Rows.FirstOrDefault(Function(r) CLng(r("enqID")) = ll_ID)
+                            SalesTracker.ObjFrmReminder.Close()
+                            Return lo_Lead
+                        End Function
+        ' Minutes only, as the dialog stores the reminder.
+        Dim ld_Now As Date = Now.Date.AddHours(Now.Hour).AddMinutes(Now.Minute)
+        BehindLicence.Messages.Clear()
+        Try
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today, Function(d) d.btnSave)
+            lo_FollowUp.tsmAddFollowupDetail.PerformClick()
+            Assert.Equal({False, 0L, Nothing}, wf_Reminder(ll_ID))
+            ' Ticked on edit, "On Time" two minutes ahead: stored, and the reminder timer set for it.
+            SalesTracker.ow_Main.tmrReminder.Interval = 7200000
+            lp_Edit(True, "On Time", ld_Now.AddMinutes(2))
+            Assert.Equal({True, 8L, CObj(ld_Now.AddMinutes(2))}, wf_Reminder(ll_ID))
+            Assert.True(SalesTracker.ow_Main.tmrReminder.Enabled)
+            Assert.InRange(SalesTracker.ow_Main.tmrReminder.Interval, 1, 180000)
+            ' Another time and "5 Min.": the reminder, now due, is listed by the reminder window.
+            lp_Edit(True, "5 Min.", ld_Now.AddMinutes(3))
+            Assert.Equal({True, 4L, CObj(ld_Now.AddMinutes(-2))}, wf_Reminder(ll_ID))
+            Assert.Equal(ld_Now.AddMinutes(-2), CDate(lf_Listed()("enqRemindOn")))
+            ' Unticked: no reminder left, and the window no longer lists the lead.
+            lp_Edit(False, "", ld_Now.AddMinutes(3))
+            Assert.Equal({False, 0L, Nothing}, wf_Reminder(ll_ID))
+            Assert.Null(lf_Listed())
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        ' Each edit opened on what was stored before it.
+        Assert.Equal({True, False, "", True, True, "On Time", True, True, "5 Min."}, lo_Shown)
+        Assert.Equal(Enumerable.Repeat("Followup Saved", 4), BehindLicence.Messages)
+    End Sub
+
     <Fact>
     Public Sub AttachmentSIsSentToTheFtpServer()
         Using lo_Messaging As New MessagingHost

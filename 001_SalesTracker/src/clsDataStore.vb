@@ -400,6 +400,24 @@ Public Class clsDataStore
                     oCmd.Dispose()
                 End Try
             End Function
+            ''' <summary>
+            ''' UpdateStatement with Values passed as the parameters @p0, @p1 ... of sqlQuery, run in
+            ''' the transaction begun (BeginTransaction first).
+            ''' </summary>
+            Public Function UpdateStatement_Param(ByVal sqlQuery As String, ByVal ParamArray Values() As Object) As Integer
+                Using oCmd As Data.Common.DbCommand = wf_DBProvider.CreateCommand
+                    oCmd.Connection = oConnection
+                    oCmd.Transaction = oTransaction
+                    oCmd.CommandText = sqlQuery
+                    For li_Index As Integer = 0 To Values.Length - 1
+                        Dim oParam As Data.Common.DbParameter = oCmd.CreateParameter
+                        oParam.ParameterName = "@p" & li_Index
+                        oParam.Value = Values(li_Index)
+                        oCmd.Parameters.Add(oParam)
+                    Next
+                    Return oCmd.ExecuteNonQuery()
+                End Using
+            End Function
             Public Function UpdateStatement_SQL_Temp(ByVal sqlQuery As String) As Integer
                 Dim bFlag As Boolean = False
                 Dim oCmd As Data.Common.DbCommand = wf_DBProvider.CreateCommand

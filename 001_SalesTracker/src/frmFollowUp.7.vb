@@ -463,6 +463,7 @@ Partial Public Class frmFollowUp
             ' id of the grid's current row, and loads it only when it has the lead's id.
             wf_EditFollowup.SetFollowupID = grdFollowUp.CurrentRow.Cells("fupID").Value
             wf_EditFollowup.pEnquiryID = wl_enqID
+            wf_EditFollowup.pCallingFrm = CallingFrm
             wf_EditFollowup.Text = "Followup Details: " & grdEnquiry.Item("Name", grdEnquiry.CurrentRow.Index).Value
 
             wf_EditFollowup.SetEditMode = True

@@ -272,7 +272,8 @@ Public Class frmFollowupDetails : Implements ITransaction
                 ObjectForm.gs_nextfupdate = CDate(Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd"))
                 dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("enqIsReminderNeeded") = chkRemindme.Checked
 
-                wpl_remindBefore_syscID = CLng(IIf(IsNothing(cboRemindBefore.SelectedValue), 0, cboRemindBefore.SelectedValue))
+                'As in wp_Add: no Remind Before without Remind me.
+                wpl_remindBefore_syscID = CLng(IIf(chkRemindme.Checked = False OrElse IsNothing(cboRemindBefore.SelectedValue), 0, cboRemindBefore.SelectedValue))
                 If wf_SetReminder() IsNot Nothing Then
                     td_RemindOn = wf_SetReminder()
                     ts_enremindertime = "'" & Format(td_RemindOn.Value, "yyyy-MM-dd") & " " & FormatDateTime(td_RemindOn.Value, DateFormat.ShortTime) & "'"
@@ -283,6 +284,8 @@ Public Class frmFollowupDetails : Implements ITransaction
 
                     End If
                 End If
+                .Rows(CInt(RowIndex)).Item("enqRemindBefore_syscID") = wpl_remindBefore_syscID
+                .Rows(CInt(RowIndex)).Item("enqRemindOn") = If(td_RemindOn.HasValue, CObj(td_RemindOn.Value), DBNull.Value)
 
                 td_currentfuptime = CDate(Format(CDate(ldr_Followup("fupTime")), "HH:mm"))
                 td_Nextfuptime = CDate(Format(CDate(ldr_Followup("fupNextTime")), "HH:mm"))
@@ -305,6 +308,10 @@ Public Class frmFollowupDetails : Implements ITransaction
                     tobjTransaction.UpdateStatement("UPDATE Enquiry SET enqNextFupDate='" & IIf(IsDBNull(ldr_Followup("fupnextdate")), "", Format(ldr_Followup("fupNextDate"), "yyyy/MM/dd")) & "'" & ",enqNextFupTime='" & _
                             FormatDateTime(CDate(td_Nextfuptime.ToShortTimeString), DateFormat.ShortTime) & "'" & ",enqNextFupRemarks='" & _
                             ldr_Followup("fupRemarks") & "'" & " WHERE enqID=" & ldr_Followup("enqid"))
+                    'The lead's reminder, as wp_Add stores it; wp_Save then resets the reminder timer.
+                    tobjTransaction.UpdateStatement_Param("UPDATE Enquiry SET enqIsReminderNeeded=@p0, enqRemindBefore_syscID=@p1, enqRemindOn=@p2 WHERE enqID=@p3", _
+                            ldr_Followup("enqIsReminderNeeded"), ldr_Followup("enqRemindBefore_syscID"), ldr_Followup("enqRemindOn"), ldr_Followup("enqid"))
+                    bl_ResetTimer = chkRemindme.Checked
                 End If
 
                 'Update the Datatable For a Leads When TO-Do Action From Home Bar is Edited (once the
@@ -512,10 +519,7 @@ Public Class frmFollowupDetails : Implements ITransaction
                     wp_Retrieve()
                     dtpNextFupDate.Enabled = True
                     dtpNextFupTime.Enabled = True
-
-                    chkRemindme.Visible = False
-                    cboRemindBefore.Visible = False
-                    lblBefore.Visible = False
+                    'Remind me and Remind Before stay shown: an edit of the lead's latest follow-up stores them.
 
                     Me.Text = "Modify Follow Up"
                 End If
@@ -817,51 +821,48 @@ Public Class frmFollowupDetails : Implements ITransaction
             tl_Diff = 0L
             If wb_EditMode = False Then
                 wp_Add()
-                If pCallingFrm = "My" Then
-                    tm_Remindme = frmMain.tmrReminder
-                    If bl_ResetTimer = True Then 'Used in Window/My Followup during adding new fup the timer of lead in the lately added fup is reset.
-                        tm_Remindme.Enabled = False 'stop the main remindme timer which checks after every min that wheteher today's lead need to be reminded..
-                        ts_query = "SELECT " & ClsFieldParser.FormatTimeField("Enquiry.enqRemindOn", ClsFieldParser.TimeFormat.hhmm, ":") & " as RemindMeOn " & _
-                                    " FROM Enquiry"
-                        tobj_ConditionBuilder.BaseQuery = ts_query
-                        tobj_ConditionBuilder.Add(ClsFieldParser.FormatDateField("Enquiry.enqRemindOn", ClsFieldParser.dateformat.yyyyMMdd, "-"), ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, False)
-                        tobj_ConditionBuilder.Add("Enquiry.enqIsReminderNeeded", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
-                        tobj_ConditionBuilder.Add("Enquiry.empID ", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
-                        tobj_ConditionBuilder.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
-                        ts_query = tobj_ConditionBuilder.GetQuery()
-
-                        ts_query += " order by Enquiry.enqRemindOn"
-
-                        tdt_Table = clsDataStore.Access.FillStatement(ts_query)
-
-                        If tdt_Table.Rows.Count > 0 Then
-                            For Each tdr_Row In tdt_Table.Rows()
-                                'Get the Value of Leadremindmeon time which is grater then system date and send it for calculating diff.
-                                If tdr_Row("RemindMeOn") > (Format(Now, "HH:mm tt")) Then
-                                    td_LeadNextReminder = tdr_Row("RemindMeOn")
-                                    Exit For
-                                End If
-                            Next tdr_Row
-                        End If
-
-                        tl_Diff = DateDiff(DateInterval.Second, tdt_currTime, td_LeadNextReminder)
-
-                        If tl_Diff <= 0 Then
-                            tm_Remindme.Interval = 7200000
-
-                        Else
-                            tm_Remindme.Interval = CType(tl_Diff * 1000, Integer)
-
-                        End If
-                        tm_Remindme.Enabled = True
-                    End If
-                End If
-
             Else
-                If wb_EditMode Then
-                    wp_Edit()
-                End If
+                wp_Edit()
+            End If
+            'After an add or an edit that sets a reminder, the timer of the lead's reminder is reset.
+            If pCallingFrm = "My" Then
+                tm_Remindme = frmMain.tmrReminder
+                If bl_ResetTimer = True Then 'Used in Window/My Followup during adding new fup the timer of lead in the lately added fup is reset.
+                    tm_Remindme.Enabled = False 'stop the main remindme timer which checks after every min that wheteher today's lead need to be reminded..
+                    ts_query = "SELECT " & ClsFieldParser.FormatTimeField("Enquiry.enqRemindOn", ClsFieldParser.TimeFormat.hhmm, ":") & " as RemindMeOn " & _
+                                " FROM Enquiry"
+                    tobj_ConditionBuilder.BaseQuery = ts_query
+                    tobj_ConditionBuilder.Add(ClsFieldParser.FormatDateField("Enquiry.enqRemindOn", ClsFieldParser.dateformat.yyyyMMdd, "-"), ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, False)
+                    tobj_ConditionBuilder.Add("Enquiry.enqIsReminderNeeded", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
+                    tobj_ConditionBuilder.Add("Enquiry.empID ", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
+                    tobj_ConditionBuilder.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
+                    ts_query = tobj_ConditionBuilder.GetQuery()
 
+                    ts_query += " order by Enquiry.enqRemindOn"
+
+                    tdt_Table = clsDataStore.Access.FillStatement(ts_query)
+
+                    If tdt_Table.Rows.Count > 0 Then
+                        For Each tdr_Row In tdt_Table.Rows()
+                            'Get the Value of Leadremindmeon time which is grater then system date and send it for calculating diff.
+                            If tdr_Row("RemindMeOn") > (Format(Now, "HH:mm tt")) Then
+                                td_LeadNextReminder = tdr_Row("RemindMeOn")
+                                Exit For
+                            End If
+                        Next tdr_Row
+                    End If
+
+                    tl_Diff = DateDiff(DateInterval.Second, tdt_currTime, td_LeadNextReminder)
+
+                    If tl_Diff <= 0 Then
+                        tm_Remindme.Interval = 7200000
+
+                    Else
+                        tm_Remindme.Interval = CType(tl_Diff * 1000, Integer)
+
+                    End If
+                    tm_Remindme.Enabled = True
+                End If
             End If
             'Used in TO-Do Actions Form
             td_LeadNextReminder = Nothing
