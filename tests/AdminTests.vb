@@ -34,9 +34,16 @@ Public Class AdminTests
     ''' <summary>The file or folder dialog that opens next is answered with Path, as the user would pick it.</summary>
     Private Shared Sub wp_PickNext(ByVal Path As String)
         BehindLicence.OnDialog = Sub(f)
-                                     Dim lo_Dialog As Object = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                     If TypeOf lo_Dialog Is FolderBrowserDialog Then CType(lo_Dialog, FolderBrowserDialog).SelectedPath = Path Else CType(lo_Dialog, FileDialog).FileName = Path
-                                     f.DialogResult = DialogResult.OK
+                                     Dim lo_Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                     Dim lo_Dialog As Object = f.GetType().GetField("owner", lo_Flags).GetValue(f)
+                                     If TypeOf lo_Dialog Is FolderBrowserDialog Then
+                                         CType(lo_Dialog, FolderBrowserDialog).SelectedPath = Path
+                                         f.DialogResult = DialogResult.OK
+                                     Else
+                                         ' Mono's file dialog says OK only from its Open button: the path typed into its name box, then Open.
+                                         CType(GetType(FileDialog).GetField("fileNameComboBox", lo_Flags).GetValue(lo_Dialog), ComboBox).Text = Path
+                                         CType(GetType(FileDialog).GetField("openSaveButton", lo_Flags).GetValue(lo_Dialog), Button).PerformClick()
+                                     End If
                                  End Sub
     End Sub
 
@@ -352,6 +359,47 @@ Public Class AdminTests
             wp_Click("Admin", "Data", "Restore")
             Assert.StartsWith("Restore option is not available in current edition.", BehindLicence.Messages.Last())
         Finally
+            Directory.Delete(ls_Folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReplaceReportCopiesTheReportWhereTheQuotationPrintOpensIt()
+        Dim ls_Folder As String = Path.Combine(Path.GetTempPath(), wf_Unique("re-rpt"))
+        Dim ls_File As String = Path.Combine(ls_Folder, "ST_Ent_Quote_SQL.rpt")
+        Dim ls_Replaced As String = Path.Combine(PririLio.modconnection.sl_ApplicationPath, "RPT", "ST_Ent_Quote_SQL.rpt")
+        Directory.CreateDirectory(ls_Folder)
+        File.WriteAllText(ls_File, "re quotation layout")
+        Try
+            wf_Admin()
+            Dim ll_Quotation As Long = Access.InsertStatement("INSERT INTO QuotationHeader(qhNo,qhDate,cusID,qhNetAmount,qhName,enqID,empID,tID) VALUES(1,'" & Format(Today, "yyyy/MM/dd") & "',0,10,'Re Report',0,1,0)")
+            wp_Click("Admin", "Settings", "Control Panel")
+            With SalesTracker.ObjFrmCpNew
+                .utControlPanel.Tabs("Report").Selected = True
+                wp_PickNext(ls_File)
+                .btnReportPath.PerformClick()
+                BehindLicence.OnDialog = Nothing
+                .btnVerifyReport.PerformClick()
+                .btnSaveReport.PerformClick()
+                .Close()
+            End With
+            Assert.Equal({" Report ...  OK ", "Report replaced successfully"}, BehindLicence.Messages.ToArray())
+            ' The quotation's print hands the viewer the replaced file.
+            wp_Click("Organization", "Quotation")
+            Dim lo_Quotation As SalesTracker.frmQuotation = SalesTracker.ObjfrmOrg_Quotation
+            BehindLicence.ClickRow(lo_Quotation.grdQuotation, "qhID", ll_Quotation)
+            Dim lo_Document As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
+            BehindLicence.OnDialog = Sub(f)
+                                         lo_Document = CType(f, SalesTracker.frmReport).crvReport.ReportSource
+                                         f.Close()
+                                     End Sub
+            lo_Quotation.tsmiPlainPaper.PerformClick()
+            lo_Quotation.Close()
+            Assert.Equal("re quotation layout", File.ReadAllText(lo_Document.FileName.Replace("\", "/")))
+        Finally
+            BehindLicence.OnDialog = Nothing
+            ' The folder keeps no replaced report for the other tests.
+            File.Delete(ls_Replaced)
             Directory.Delete(ls_Folder, True)
         End Try
     End Sub

@@ -49,6 +49,16 @@ Public Class ReportTests
         Target.GetType().GetMethod(Method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
     End Sub
 
+    ''' <summary>One left click on the list's item Index, as the mouse gives it: the button's down and up messages.</summary>
+    Private Shared Sub wp_ClickItem(ByVal List As ListBox, ByVal Index As Integer)
+        Dim lo_At As Drawing.Rectangle = List.GetItemRectangle(Index)
+        Dim lo_WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        ' WM_LBUTTONDOWN (with MK_LBUTTON) and WM_LBUTTONUP, a little inside the item.
+        For Each li_Message As Integer In {&H201, &H202}
+            lo_WndProc.Invoke(List, {Message.Create(List.Handle, li_Message, New IntPtr(If(li_Message = &H201, 1, 0)), New IntPtr((lo_At.Top + 2) << 16 Or (lo_At.Left + 2)))})
+        Next
+    End Sub
+
     Private Shared Function wf_Column(ByVal Grid As UltraGrid, ByVal Key As String) As List(Of String)
         Return Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) CStr(Grid.Rows(i).Cells(Key).Value)).ToList()
     End Function
@@ -273,10 +283,13 @@ Public Class ReportTests
         Dim ld_Next As Date = New Date(Today.Year, Today.Month, 1).AddMonths(1)
         Dim ll_Lead As Long = wf_Insert("INSERT INTO Enquiry(enqDate,enqTime,enqName,enqAmount,empID,tID,enqStatus_syscID,enqNextFupDate,enqNextFupTime) VALUES('" & Format(ld_Next, "yyyy/MM/dd") & "','10:00 AM','RC Due Lead',100,1," & wl_TeamID & ",0,'" & Format(Today, "yyyy/MM/dd") & "','11:30 AM')")
         Dim lo_Calendar = wf_Open(Function() SalesTracker.ObjFrmMyDashboard, "My", "Reports", "Dashboard")
-        ' The day view lists today's follow-ups; Followup on the one picked opens it.
+        ' The day view lists today's follow-ups; one click on one enables Followup, which opens it.
         Dim lo_Day As ListBox = lo_Calendar.udvDay.Controls.OfType(Of ListBox)().Single()
-        lo_Day.SelectedItem = lo_Day.Items.Cast(Of Object)().Single(Function(a) a.ToString().EndsWith("RC Due Lead"))
-        wp_Raise(lo_Calendar.udvDay, "OnClick", EventArgs.Empty)
+        Dim li_Clicks As Integer
+        AddHandler lo_Calendar.udvDay.Click, Sub() li_Clicks += 1
+        wp_ClickItem(lo_Day, lo_Day.Items.Cast(Of Object)().ToList().FindIndex(Function(a) a.ToString().EndsWith("RC Due Lead")))
+        Assert.Equal(1, li_Clicks)
+        Assert.True(lo_Calendar.tsmiFollowup.Enabled)
         lo_Calendar.tsmiFollowup.PerformClick()
         Assert.True(SalesTracker.ObjFrmFollowUp_My IsNot Nothing AndAlso SalesTracker.ObjFrmFollowUp_My.Visible)
         Assert.Equal(CStr(ll_Lead), SalesTracker.ObjFrmFollowUp_My.txtEnquiryNo.Text)

@@ -377,16 +377,17 @@ Partial Public Class frmCpNew
             Dim SourcePath As String
             Dim DestinationPath, strReportPath As String
             filename = System.IO.Path.GetFileName(txtReportPath.Text)
-            ' Licence type 3 and editions 5 and 7 copy into the application folder. All others
+            ' Licence type 3 and editions 5 and 7 copy into the application folder's RPT, where
+            ' frmReport opens reports from (the name's case counts off Windows). All others
             ' copy next to the database named in the INI.
             If lg_LicenseType = 3 Or lg_Edition = 7 Or lg_Edition = 5 Then
-                DestinationPath = sl_ApplicationPath & "\rpt"
+                DestinationPath = sl_ApplicationPath & "\RPT"
             Else
                 ' The INI path is lower-cased first so the Replace matches whatever case it was
-                ' written in. For example, \\srv\st\db\salestracker.mdb becomes \\srv\st\rpt. If
+                ' written in. For example, \\srv\st\db\salestracker.mdb becomes \\srv\st\RPT. If
                 ' the path does not end that way, it is left unchanged.
                 strReportPath = LCase(wf_ReadINI_DBPath())
-                DestinationPath = Replace(strReportPath, "\db\salestracker.mdb", "\rpt")
+                DestinationPath = Replace(strReportPath, "\db\salestracker.mdb", "\RPT")
             End If
             ' Overwrite is True, so a report with the same file name is replaced. If the copy
             ' fails, the path box and button keep their values because the reset lines are

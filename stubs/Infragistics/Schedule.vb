@@ -332,7 +332,9 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property TimeSlotInterval As TimeSlotInterval
 
         Public Sub New()
-            AddHandler mList.Click, Sub(s, e) OnClick(e)
+            ' Raised on the button's release, after the list has stored the pick (Mono's ListBox
+            ' raises its own Click before SelectedIndexChanged).
+            AddHandler mList.MouseUp, Sub(s, e) OnClick(e)
             AddHandler mList.SelectedIndexChanged, AddressOf ListSelected
             Controls.Add(mList)
             CalendarInfo = New UltraCalendarInfo
