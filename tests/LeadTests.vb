@@ -35,9 +35,25 @@ Public Class LeadTests
         Return ls_Folder
     End Function
 
-    ''' <summary>Right-click on Box: its context menu opens, and the item shown as Item is clicked.</summary>
+    ''' <summary>
+    ''' A right-click on Box as the mouse gives it (button down and up through its window procedure): its
+    ''' case menu must be the one that opens, and the item shown as Item is clicked. Mono's TextBox keeps an
+    ''' edit menu of its own (field "menu"; ContextMenu reads Nothing while it is that one), which would open
+    ''' first and hold the test in its loop: it is emptied as it pops, and the test fails.
+    ''' </summary>
     Private Shared Sub wp_Case(ByVal Box As TextBox, ByVal Item As String)
-        Box.ContextMenuStrip.Show(Box, Drawing.Point.Empty)
+        Dim lb_Edit As Boolean = False
+        Dim lo_Edit = GetType(TextBox).GetField("menu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If lo_Edit IsNot Nothing Then AddHandler CType(lo_Edit.GetValue(Box), ContextMenu).Popup, Sub(m, e)
+                                                                                                     lb_Edit = True
+                                                                                                     CType(m, ContextMenu).MenuItems.Clear()
+                                                                                                 End Sub
+        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each li_Msg As Integer In {&H204, &H205} ' WM_RBUTTONDOWN, WM_RBUTTONUP: the right button (MK_RBUTTON) at (5, 5)
+            lo_WndProc.Invoke(Box, {Message.Create(Box.Handle, li_Msg, New IntPtr(2), New IntPtr(5 << 16 Or 5))})
+        Next
+        Assert.False(lb_Edit, "Mono's edit menu opened on " & Box.Name)
+        Assert.True(Box.ContextMenuStrip.Visible, Box.Name)
         Box.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Available AndAlso i.Text = Item).PerformClick()
         Box.ContextMenuStrip.Close()
     End Sub

@@ -329,6 +329,8 @@ Partial Public Class frmCustomer
 
       Me.Icon = My.Resources.ST_Bg_Icon
       Me.Text = ""
+      Me.txtCusName.ContextMenu = Nothing
+      Me.txtContactPerson.ContextMenu = Nothing
 
       ' Keeps the search panel above any controls that overlap it.
       Me.SearchBox.BringToFront()

@@ -10,6 +10,8 @@ Partial Public Class frmNewEnquiry
             Me.Text = ""
             Me.WindowState = FormWindowState.Maximized
             SearchBox.BringToFront()
+            txtName.ContextMenu = Nothing
+            txtContactPerson.ContextMenu = Nothing
             wp_CP_Settings()
             wp_set_Title_onLoad()
             wp_TableFormat()
