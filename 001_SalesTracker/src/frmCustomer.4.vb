@@ -329,6 +329,7 @@ Partial Public Class frmCustomer
 
       Me.Icon = My.Resources.ST_Bg_Icon
       Me.Text = ""
+      ' A right-click shows the case menus: Mono's text boxes would show their own edit menu first.
       Me.txtCusName.ContextMenu = Nothing
       Me.txtContactPerson.ContextMenu = Nothing
 

@@ -10,6 +10,7 @@ Partial Public Class frmNewEnquiry
             Me.Text = ""
             Me.WindowState = FormWindowState.Maximized
             SearchBox.BringToFront()
+            ' A right-click shows the case menus: Mono's text boxes would show their own edit menu first.
             txtName.ContextMenu = Nothing
             txtContactPerson.ContextMenu = Nothing
             wp_CP_Settings()
