@@ -139,17 +139,22 @@ Public Class clsDataStore
                 oConnection.Open()
                 oCmd.CommandText = sqlQuery
                 oCmd.Connection = oConnection
-                For li_Index As Integer = 0 To Values.Length - 1
-                    Dim oParam As Data.Common.DbParameter = oCmd.CreateParameter
-                    oParam.ParameterName = "@p" & li_Index
-                    oParam.Value = Values(li_Index)
-                    oCmd.Parameters.Add(oParam)
-                Next
+                wp_AddParameters(oCmd, Values)
                 oDa.SelectCommand = oCmd
                 oDa.Fill(tblTemp)
             End Using
             Return tblTemp
         End Function
+
+        ''' <summary>Values as the parameters @p0, @p1 ... of oCmd.</summary>
+        Private Shared Sub wp_AddParameters(ByVal oCmd As Data.Common.DbCommand, ByVal Values() As Object)
+            For li_Index As Integer = 0 To Values.Length - 1
+                Dim oParam As Data.Common.DbParameter = oCmd.CreateParameter
+                oParam.ParameterName = "@p" & li_Index
+                oParam.Value = Values(li_Index)
+                oCmd.Parameters.Add(oParam)
+            Next
+        End Sub
 
         Public Shared Sub FillStatement(ByVal sqlQuery As String, ByRef Filltable As DataTable)
             Dim tblTemp As New DataTable
@@ -409,12 +414,7 @@ Public Class clsDataStore
                     oCmd.Connection = oConnection
                     oCmd.Transaction = oTransaction
                     oCmd.CommandText = sqlQuery
-                    For li_Index As Integer = 0 To Values.Length - 1
-                        Dim oParam As Data.Common.DbParameter = oCmd.CreateParameter
-                        oParam.ParameterName = "@p" & li_Index
-                        oParam.Value = Values(li_Index)
-                        oCmd.Parameters.Add(oParam)
-                    Next
+                    wp_AddParameters(oCmd, Values)
                     Return oCmd.ExecuteNonQuery()
                 End Using
             End Function
