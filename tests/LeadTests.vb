@@ -127,14 +127,20 @@ Public Class LeadTests
         Assert.Equal(50D, CDec(SalesTracker.clsDataStore.Access.FillStatement(ls_Line).Rows(0)(1)))
     End Sub
 
-    <Fact>
-    Public Sub OrganizationLeadIsListedThereButNotInMyLeads()
+    ''' <summary>A lead of no team, left unassigned, saved on Organization › Leads; that screen.</summary>
+    Private Function wf_NewOrganizationLead(ByVal Name As String) As SalesTracker.frmNewEnquiry
         Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
         lo_Org.btnNew.PerformClick()
-        lo_Org.txtName.Text = "LeadTestsUnassigned"
+        lo_Org.txtName.Text = Name
         BehindLicence.Pick(lo_Org.cboTeam, "- NO TEAM -")
         BehindLicence.Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
         lo_Org.btnSave.PerformClick()
+        Return lo_Org
+    End Function
+
+    <Fact>
+    Public Sub OrganizationLeadIsListedThereButNotInMyLeads()
+        Dim lo_Org = wf_NewOrganizationLead("LeadTestsUnassigned")
         Dim ll_ID = CLng(wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsUnassigned' AND empID = 0"))
         Assert.True(BehindLicence.ClickRow(lo_Org.grdNewEnquiry, "enqID", ll_ID) >= 0)
         Dim lo_My = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads")
@@ -343,12 +349,7 @@ Public Class LeadTests
 
     <Fact>
     Public Sub OrganizationLeadSmsAndMailToMeAddressTheUser()
-        Dim lo_Org = wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Org, "Organization", "Leads")
-        lo_Org.btnNew.PerformClick()
-        lo_Org.txtName.Text = "LeadTestsToMe"
-        BehindLicence.Pick(lo_Org.cboTeam, "- NO TEAM -")
-        BehindLicence.Pick(lo_Org.cboEmpAssignedTo, "- UNASSIGNED -")
-        lo_Org.btnSave.PerformClick()
+        Dim lo_Org = wf_NewOrganizationLead("LeadTestsToMe")
         BehindLicence.ClickRow(lo_Org.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsToMe'"))
         Dim lo_To As New List(Of String)
         BehindLicence.OnDialog = Sub(d)
