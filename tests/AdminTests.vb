@@ -47,6 +47,33 @@ Public Class AdminTests
                                  End Sub
     End Sub
 
+    ''' <summary>
+    ''' The file dialog that opens next is taken to Folder (typed, then Open) and Name is clicked in
+    ''' its list, then Open; Clicked says whether the list showed Name (the dialog is cancelled if not).
+    ''' </summary>
+    Private Shared Sub wp_ClickListedNext(ByVal Folder As String, ByVal Name As String, ByVal Clicked As Action(Of Boolean))
+        BehindLicence.OnDialog = Sub(f)
+                                     Dim lo_Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                     Dim lo_Dialog As Object = f.GetType().GetField("owner", lo_Flags).GetValue(f)
+                                     Dim lo_Open As Button = CType(GetType(FileDialog).GetField("openSaveButton", lo_Flags).GetValue(lo_Dialog), Button)
+                                     CType(GetType(FileDialog).GetField("fileNameComboBox", lo_Flags).GetValue(lo_Dialog), ComboBox).Text = Folder
+                                     lo_Open.PerformClick()
+                                     Application.DoEvents()
+                                     Dim lo_List As ListView = CType(GetType(FileDialog).GetField("mwfFileView", lo_Flags).GetValue(lo_Dialog), ListView)
+                                     Dim lo_Item As ListViewItem = lo_List.Items.Cast(Of ListViewItem)().FirstOrDefault(Function(i) i.Text = Name)
+                                     Clicked(lo_Item IsNot Nothing)
+                                     If lo_Item Is Nothing Then f.DialogResult = DialogResult.Cancel : Return
+                                     ' The mouse's down and up messages on the item, in the list's item area.
+                                     Dim lo_Items As Control = CType(GetType(ListView).GetField("item_control", lo_Flags).GetValue(lo_List), Control)
+                                     Dim lo_At As Drawing.Point = lo_Items.PointToClient(lo_List.PointToScreen(New Drawing.Point(lo_Item.Bounds.Left + 4, lo_Item.Bounds.Top + lo_Item.Bounds.Height \ 2)))
+                                     Dim lo_WndProc = GetType(Control).GetMethod("WndProc", lo_Flags)
+                                     For Each li_Message As Integer In {&H201, &H202}
+                                         lo_WndProc.Invoke(lo_Items, {Message.Create(lo_Items.Handle, li_Message, New IntPtr(If(li_Message = &H201, 1, 0)), New IntPtr(lo_At.Y << 16 Or lo_At.X))})
+                                     Next
+                                     lo_Open.PerformClick()
+                                 End Sub
+    End Sub
+
     Private Shared Function wf_Value(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
         Dim lo_Table As DataTable = Access.FillStatement_Param(Sql, Values)
         Return If(lo_Table.Rows.Count = 0, Nothing, lo_Table.Rows(0)(0))
@@ -365,7 +392,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub ReplaceReportCopiesTheReportWhereTheQuotationPrintOpensIt()
-        Dim ls_Folder As String = Path.Combine(Path.GetTempPath(), wf_Unique("re-rpt"))
+        Dim ls_Folder As String = Path.Combine(Path.GetTempPath(), "re-rpt")
         Dim ls_File As String = Path.Combine(ls_Folder, "ST_Ent_Quote_SQL.rpt")
         Dim ls_Replaced As String = Path.Combine(PririLio.modconnection.sl_ApplicationPath, "RPT", "ST_Ent_Quote_SQL.rpt")
         Directory.CreateDirectory(ls_Folder)
@@ -376,9 +403,13 @@ Public Class AdminTests
             wp_Click("Admin", "Settings", "Control Panel")
             With SalesTracker.ObjFrmCpNew
                 .utControlPanel.Tabs("Report").Selected = True
-                wp_PickNext(ls_File)
+                ' Browse lists the report in its folder, and a click on it picks it.
+                Dim lb_Listed As Boolean
+                wp_ClickListedNext(ls_Folder, "ST_Ent_Quote_SQL.rpt", Sub(b) lb_Listed = b)
                 .btnReportPath.PerformClick()
                 BehindLicence.OnDialog = Nothing
+                Assert.True(lb_Listed)
+                Assert.Equal(ls_File, .txtReportPath.Text)
                 .btnVerifyReport.PerformClick()
                 .btnSaveReport.PerformClick()
                 .Close()
@@ -398,9 +429,10 @@ Public Class AdminTests
             Assert.Equal("re quotation layout", File.ReadAllText(lo_Document.FileName.Replace("\", "/")))
         Finally
             BehindLicence.OnDialog = Nothing
-            ' The folder keeps no replaced report for the other tests.
+            ' The folder keeps no replaced report for the other tests. The picked report goes but its
+            ' folder stays: Mono's file dialog now starts there, and hangs in a folder that is gone.
             File.Delete(ls_Replaced)
-            Directory.Delete(ls_Folder, True)
+            File.Delete(ls_File)
         End Try
     End Sub
 

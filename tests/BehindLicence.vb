@@ -78,6 +78,25 @@ Public Class BehindLicence
         Return lo_Item
     End Function
 
+    ''' <summary>The menu tool at Path clicked with the mouse, as the user does: the pointer's move, down and up messages on each item in turn.</summary>
+    Friend Shared Sub ClickMenu(ByVal ParamArray Path() As String)
+        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For li_Depth As Integer = 1 To Path.Length
+            Dim lo_Item As ToolStripMenuItem = MenuTool(Path.Take(li_Depth).ToArray())
+            Dim lo_At As Drawing.Rectangle = lo_Item.Bounds
+            For Each li_Message As Integer In {&H200, &H201, &H202} ' WM_MOUSEMOVE, WM_LBUTTONDOWN (MK_LBUTTON), WM_LBUTTONUP
+                lo_WndProc.Invoke(lo_Item.Owner, {Message.Create(lo_Item.Owner.Handle, li_Message, New IntPtr(If(li_Message = &H201, 1, 0)), New IntPtr((lo_At.Top + lo_At.Height \ 2) << 16 Or (lo_At.Left + lo_At.Width \ 2)))})
+            Next
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>Whether Screen covers the main window's whole client area, as a maximized screen does.</summary>
+    Friend Shared Function Fills(ByVal Screen As Form) As Boolean
+        Dim lo_Area As Drawing.Size = SalesTracker.ow_Main.Controls.OfType(Of MdiClient)().Single().ClientSize
+        Return Screen.Width >= lo_Area.Width AndAlso Screen.Height >= lo_Area.Height
+    End Function
+
     ''' <summary>
     ''' The screen opened afresh with the menu tool at Path (logged in as admin first when no main
     ''' window is shown): closed first if it is open, so that it reads the settings as they are now.

@@ -434,6 +434,9 @@ Public Class QuotationTests
         For Each lo_Remind In {Tuple.Create(ll_Due, Now.AddMinutes(-1)), Tuple.Create(ll_Late, Now.AddDays(-2)), Tuple.Create(ll_Later, Now.AddDays(1))}
             clsDataStore.Access.FillStatement_Param("UPDATE Enquiry SET enqIsReminderNeeded=1, enqRemindOn=@p0, enqNextFupDate=@p0, enqNextFupRemarks='Call back' WHERE enqID=@p1", Format(lo_Remind.Item2, "yyyy-MM-dd HH:mm"), lo_Remind.Item1)
         Next
+        ' Follow Up open behind Leads: the reminder's Go To brings it back filling the main window.
+        wp_Click("My", "Follow Up")
+        wp_Click("My", "Leads")
         wp_Click("My", "Reminder")
         Dim lo_Form As frmReminder = ObjFrmReminder
         Assert.True(lo_Form.Visible)
@@ -441,6 +444,13 @@ Public Class QuotationTests
         Assert.Contains(ll_Due, lo_Shown)
         Assert.Contains(ll_Late, lo_Shown)
         Assert.DoesNotContain(ll_Later, lo_Shown)
+        BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Due))
+        lo_Form.tsmFollowup.PerformClick()
+        Assert.True(BehindLicence.Fills(ObjFrmFollowUp_My), ObjFrmFollowUp_My.Size.ToString())
+        ObjFrmFollowUp_My.Close()
+        ObjFrmNewEnquiry_My.Close()
+        wp_Click("My", "Reminder")
+        lo_Form = ObjFrmReminder
         BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Due))
         lo_Form.tsmDonotRemind.PerformClick()
         Assert.Equal(0L, CLng(clsDataStore.Access.GetSingleValue("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID=" & ll_Due)))

@@ -287,12 +287,19 @@ Public Class ReportTests
         Dim lo_Day As ListBox = lo_Calendar.udvDay.Controls.OfType(Of ListBox)().Single()
         Dim li_Clicks As Integer
         AddHandler lo_Calendar.udvDay.Click, Sub() li_Clicks += 1
-        wp_ClickItem(lo_Day, lo_Day.Items.Cast(Of Object)().ToList().FindIndex(Function(a) a.ToString().EndsWith("RC Due Lead")))
+        Dim li_Due As Integer = lo_Day.Items.Cast(Of Object)().ToList().FindIndex(Function(a) a.ToString().EndsWith("RC Due Lead"))
+        wp_ClickItem(lo_Day, li_Due)
         Assert.Equal(1, li_Clicks)
         Assert.True(lo_Calendar.tsmiFollowup.Enabled)
         lo_Calendar.tsmiFollowup.PerformClick()
         Assert.True(SalesTracker.ObjFrmFollowUp_My IsNot Nothing AndAlso SalesTracker.ObjFrmFollowUp_My.Visible)
         Assert.Equal(CStr(ll_Lead), SalesTracker.ObjFrmFollowUp_My.txtEnquiryNo.Text)
+        ' The calendar chosen again from the menu, and its Followup again, each fill the main window.
+        BehindLicence.ClickMenu("My", "Reports", "Dashboard")
+        Assert.True(BehindLicence.Fills(lo_Calendar), lo_Calendar.Size.ToString())
+        wp_ClickItem(lo_Day, li_Due)
+        lo_Calendar.tsmiFollowup.PerformClick()
+        Assert.True(BehindLicence.Fills(SalesTracker.ObjFrmFollowUp_My), SalesTracker.ObjFrmFollowUp_My.Size.ToString())
         ' Next month shows the next month, and the new leads counted are that month's.
         lo_Calendar.btnNextMonth.PerformClick()
         Assert.Equal(ld_Next, lo_Calendar.umvmMonth.Controls.OfType(Of MonthCalendar)().Single().GetDisplayRange(True).Start)

@@ -274,7 +274,7 @@ Partial Public Class frmCpNew
     Private Sub btnReportPath_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReportPath.Click, lbllnkQuotation.LinkClicked
         Try
             Dim ofd As New OpenFileDialog()
-            ofd.Filter = "RPT files(*.RPT*)|*.RPT*"
+            ofd.Filter = "RPT files(*.RPT*)|*.RPT*;*.rpt"
             If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 txtReportPath.Text = ofd.FileName
                 btnSaveReport.Enabled = False

@@ -289,8 +289,8 @@ Partial Public Class frmFollowUp
             End Select
             lo_Form.MdiParent = ow_Main
             lo_Form.Show()
+            lo_Form.Activate()
             lo_Form.WindowState = FormWindowState.Maximized
-            lo_Form.Focus()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

@@ -531,7 +531,7 @@ Partial Public Class frmLeadDetails
                     Else
                         ' An already open window is brought forward and maximized instead of
                         ' opening a second copy.
-                        ObjectForm.ObjfrmMy_Quotation.Focus()
+                        ObjectForm.ObjfrmMy_Quotation.Activate()
                         ObjectForm.ObjfrmMy_Quotation.WindowState = FormWindowState.Maximized
                     End If
 
@@ -542,7 +542,7 @@ Partial Public Class frmLeadDetails
                         ObjectForm.go_FrmQuotation_Coordinator.CallingMenu = frmQuotation.CallingMenuList.Coordinator
                         ObjectForm.go_FrmQuotation_Coordinator.Show()
                     Else
-                        ObjectForm.go_FrmQuotation_Coordinator.Focus()
+                        ObjectForm.go_FrmQuotation_Coordinator.Activate()
                         ObjectForm.go_FrmQuotation_Coordinator.WindowState = FormWindowState.Maximized
                     End If
 
@@ -553,7 +553,7 @@ Partial Public Class frmLeadDetails
                         ObjectForm.go_FrmQuotation_Team.CallingMenu = frmQuotation.CallingMenuList.Team
                         ObjectForm.go_FrmQuotation_Team.Show()
                     Else
-                        ObjectForm.go_FrmQuotation_Team.Focus()
+                        ObjectForm.go_FrmQuotation_Team.Activate()
                         ObjectForm.go_FrmQuotation_Team.WindowState = FormWindowState.Maximized
                     End If
 
@@ -564,7 +564,7 @@ Partial Public Class frmLeadDetails
                         ObjectForm.ObjfrmOrg_Quotation.CallingMenu = frmQuotation.CallingMenuList.Organization
                         ObjectForm.ObjfrmOrg_Quotation.Show()
                     Else
-                        ObjectForm.ObjfrmOrg_Quotation.Focus()
+                        ObjectForm.ObjfrmOrg_Quotation.Activate()
                         ObjectForm.ObjfrmOrg_Quotation.WindowState = FormWindowState.Maximized
                     End If
             End Select

@@ -140,7 +140,7 @@ Partial Public Class frmMain
                 Frm.MdiParent = Me
                 Frm.Show()
             Else
-                Frm.Focus()
+                Frm.Activate()
                 Frm.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception

@@ -182,7 +182,7 @@ Partial Public Class frmMain
                             objfrmDash_Org.MdiParent = Me
                             objfrmDash_Org.Show()
                         Else
-                            objfrmDash_Org.Focus()
+                            objfrmDash_Org.Activate()
                             objfrmDash_Org.WindowState = FormWindowState.Maximized
 
                         End If
@@ -195,7 +195,7 @@ Partial Public Class frmMain
                             go_frmDash_Org_Pro.MdiParent = Me
                             go_frmDash_Org_Pro.Show()
                         Else
-                            go_frmDash_Org_Pro.Focus()
+                            go_frmDash_Org_Pro.Activate()
                             go_frmDash_Org_Pro.WindowState = FormWindowState.Maximized
 
                         End If
@@ -207,7 +207,7 @@ Partial Public Class frmMain
                             go_frmDash_Org_Std.MdiParent = Me
                             go_frmDash_Org_Std.Show()
                         Else
-                            go_frmDash_Org_Std.Focus()
+                            go_frmDash_Org_Std.Activate()
                             go_frmDash_Org_Std.WindowState = FormWindowState.Maximized
 
                         End If
@@ -219,7 +219,7 @@ Partial Public Class frmMain
                             go_frmDash_Org_Bas.MdiParent = Me
                             go_frmDash_Org_Bas.Show()
                         Else
-                            go_frmDash_Org_Bas.Focus()
+                            go_frmDash_Org_Bas.Activate()
                             go_frmDash_Org_Bas.WindowState = FormWindowState.Maximized
 
                         End If
@@ -230,7 +230,7 @@ Partial Public Class frmMain
                             go_frmDash_Org_Lite.MdiParent = Me
                             go_frmDash_Org_Lite.Show()
                         Else
-                            go_frmDash_Org_Lite.Focus()
+                            go_frmDash_Org_Lite.Activate()
                             go_frmDash_Org_Lite.WindowState = FormWindowState.Maximized
 
                         End If
@@ -247,7 +247,7 @@ Partial Public Class frmMain
                             objfrmDash_My.MdiParent = Me
                             objfrmDash_My.Show()
                         Else
-                            objfrmDash_My.Focus()
+                            objfrmDash_My.Activate()
                             objfrmDash_My.WindowState = FormWindowState.Maximized
 
                         End If
@@ -258,7 +258,7 @@ Partial Public Class frmMain
                             go_frmDash_My_Pro.MdiParent = Me
                             go_frmDash_My_Pro.Show()
                         Else
-                            go_frmDash_My_Pro.Focus()
+                            go_frmDash_My_Pro.Activate()
                             go_frmDash_My_Pro.WindowState = FormWindowState.Maximized
 
                         End If
@@ -282,7 +282,7 @@ Partial Public Class frmMain
                 ObjFrmSelfEnquiry.MdiParent = Me
                 ObjFrmSelfEnquiry.Show()
             Else
-                ObjFrmSelfEnquiry.Focus()
+                ObjFrmSelfEnquiry.Activate()
                 ObjFrmSelfEnquiry.WindowState = FormWindowState.Maximized
 
             End If
@@ -301,7 +301,7 @@ Partial Public Class frmMain
                 go_frmReAssign_My.MdiParent = Me
                 go_frmReAssign_My.Show()
             Else
-                go_frmReAssign_My.Focus()
+                go_frmReAssign_My.Activate()
                 go_frmReAssign_My.WindowState = FormWindowState.Maximized
 
             End If
@@ -319,7 +319,7 @@ Partial Public Class frmMain
                 ObjFrmPromotion.MdiParent = Me
                 ObjFrmPromotion.Show()
             Else
-                ObjFrmPromotion.Focus()
+                ObjFrmPromotion.Activate()
                 ObjFrmPromotion.WindowState = FormWindowState.Maximized
 
             End If
@@ -358,7 +358,7 @@ Partial Public Class frmMain
                 ObjFrmColdCallFollowUp.MdiParent = Me
                 ObjFrmColdCallFollowUp.Show()
             Else
-                ObjFrmColdCallFollowUp.Focus()
+                ObjFrmColdCallFollowUp.Activate()
                 ObjFrmColdCallFollowUp.WindowState = FormWindowState.Maximized
 
             End If
@@ -376,7 +376,7 @@ Partial Public Class frmMain
                 ObjFrmReports.MdiParent = Me
                 ObjFrmReports.Show()
             Else
-                ObjFrmReports.Focus()
+                ObjFrmReports.Activate()
                 ObjFrmReports.WindowState = FormWindowState.Maximized
 
             End If
@@ -396,7 +396,7 @@ Partial Public Class frmMain
                 ObjFrmReminder = New frmReminder
                 ObjFrmReminder.Show()
             Else
-                ObjFrmReminder.Focus()
+                ObjFrmReminder.Activate()
                 ObjFrmReminder.WindowState = FormWindowState.Maximized
 
             End If
@@ -418,7 +418,7 @@ Partial Public Class frmMain
                 ObjFrmDashBoard.MdiParent = Me
                 ObjFrmDashBoard.Show()
             Else
-                ObjFrmDashBoard.Focus()
+                ObjFrmDashBoard.Activate()
                 ObjFrmDashBoard.WindowState = FormWindowState.Maximized
 
             End If
@@ -478,7 +478,7 @@ Partial Public Class frmMain
                 ObjFrmReminder = New frmReminder
                 ObjFrmReminder.Show()
             Else
-                ObjFrmReminder.Focus()
+                ObjFrmReminder.Activate()
                 ObjFrmReminder.WindowState = FormWindowState.Maximized
 
             End If
@@ -496,7 +496,7 @@ Partial Public Class frmMain
                 ObjFrmChangePassword.MdiParent = Me
                 ObjFrmChangePassword.Show()
             Else
-                ObjFrmChangePassword.Focus()
+                ObjFrmChangePassword.Activate()
                 ObjFrmChangePassword.WindowState = FormWindowState.Maximized
 
             End If

@@ -247,8 +247,8 @@ Partial Public Class frmMain
             Else
                 ' An already open window is brought back maximised even if the user had restored
                 ' or minimised it.
+                ObjectForm.ObjFrmNewEnquiry_My.Activate()
                 ObjectForm.ObjFrmNewEnquiry_My.WindowState = FormWindowState.Maximized
-                ObjectForm.ObjFrmNewEnquiry_My.Focus()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -270,8 +270,8 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmParameter.MdiParent = Me
                 ObjectForm.ObjFrmParameter.Show()
             Else
+                ObjectForm.ObjFrmParameter.Activate()
                 ObjectForm.ObjFrmParameter.WindowState = FormWindowState.Maximized
-                ObjectForm.ObjFrmParameter.Focus()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -289,7 +289,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmProduct.MdiParent = Me
                 ObjectForm.ObjFrmProduct.Show()
             Else
-                ObjectForm.ObjFrmProduct.Focus()
+                ObjectForm.ObjFrmProduct.Activate()
                 ObjectForm.ObjFrmProduct.WindowState = FormWindowState.Maximized
 
             End If
@@ -309,7 +309,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmCustomer.MdiParent = Me
                 ObjectForm.ObjFrmCustomer.Show()
             Else
-                ObjectForm.ObjFrmCustomer.Focus()
+                ObjectForm.ObjFrmCustomer.Activate()
                 ObjectForm.ObjFrmCustomer.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -330,7 +330,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmEmployee.MdiParent = Me
                 ObjectForm.ObjFrmEmployee.Show()
             Else
-                ObjectForm.ObjFrmEmployee.Focus()
+                ObjectForm.ObjFrmEmployee.Activate()
                 ObjectForm.ObjFrmEmployee.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -350,7 +350,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmTeam.MdiParent = Me
                 ObjectForm.ObjFrmTeam.Show()
             Else
-                ObjectForm.ObjFrmTeam.Focus()
+                ObjectForm.ObjFrmTeam.Activate()
                 ObjectForm.ObjFrmTeam.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception

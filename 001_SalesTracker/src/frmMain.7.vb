@@ -16,9 +16,9 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmUploadParameter.MdiParent() = Me
                 ObjectForm.ObjFrmUploadParameter.Show()
             Else
-                ' Focus is set before maximizing, so the reused child comes forward inside the
+                ' It is activated before maximizing, so the reused child comes forward inside the
                 ' main window.
-                ObjectForm.ObjFrmUploadParameter.Focus()
+                ObjectForm.ObjFrmUploadParameter.Activate()
                 ObjectForm.ObjFrmUploadParameter.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -48,7 +48,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmCreateDatabase.MdiParent() = Me
                 ObjectForm.ObjFrmCreateDatabase.Show()
             Else
-                ObjectForm.ObjFrmCreateDatabase.Focus()
+                ObjectForm.ObjFrmCreateDatabase.Activate()
                 ObjectForm.ObjFrmCreateDatabase.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -150,7 +150,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmUploadProduct.MdiParent() = Me
                 ObjectForm.ObjFrmUploadProduct.Show()
             Else
-                ObjectForm.ObjFrmUploadProduct.Focus()
+                ObjectForm.ObjFrmUploadProduct.Activate()
                 ObjectForm.ObjFrmUploadProduct.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -164,7 +164,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmUploadCustomer.MdiParent() = Me
                 ObjectForm.ObjFrmUploadCustomer.Show()
             Else
-                ObjectForm.ObjFrmUploadCustomer.Focus()
+                ObjectForm.ObjFrmUploadCustomer.Activate()
                 ObjectForm.ObjFrmUploadCustomer.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -179,7 +179,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmUploadEnquiry_Org.MdiParent() = Me
                 ObjectForm.ObjFrmUploadEnquiry_Org.Show()
             Else
-                ObjectForm.ObjFrmUploadEnquiry_Org.Focus()
+                ObjectForm.ObjFrmUploadEnquiry_Org.Activate()
                 ObjectForm.ObjFrmUploadEnquiry_Org.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -193,7 +193,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmTax.MdiParent = Me
                 ObjectForm.ObjFrmTax.Show()
             Else
-                ObjectForm.ObjFrmTax.Focus()
+                ObjectForm.ObjFrmTax.Activate()
                 ObjectForm.ObjFrmTax.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -241,7 +241,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmMyDashboard.MdiParent = Me
                 ObjectForm.ObjFrmMyDashboard.Show()
             Else
-                ObjectForm.ObjFrmMyDashboard.Focus()
+                ObjectForm.ObjFrmMyDashboard.Activate()
                 ObjectForm.ObjFrmMyDashboard.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -255,7 +255,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmProfileRights.MdiParent = Me
                 ObjectForm.ObjFrmProfileRights.Show()
             Else
-                ObjectForm.ObjFrmProfileRights.Focus()
+                ObjectForm.ObjFrmProfileRights.Activate()
                 ObjectForm.ObjFrmProfileRights.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -307,7 +307,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmMyProfile.MdiParent = Me
                 ObjectForm.ObjFrmMyProfile.Show()
             Else
-                ObjectForm.ObjFrmMyProfile.Focus()
+                ObjectForm.ObjFrmMyProfile.Activate()
                 ObjectForm.ObjFrmMyProfile.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
@@ -334,7 +334,7 @@ Partial Public Class frmMain
                 ObjectForm.ObjFrmReports.MdiParent = Me
                 ObjectForm.ObjFrmReports.Show()
             Else
-                ObjectForm.ObjFrmReports.Focus()
+                ObjectForm.ObjFrmReports.Activate()
                 ObjectForm.ObjFrmReports.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception

@@ -81,7 +81,7 @@ Partial Public Class frmMain
                 ObjFrmCreateDatabase.MdiParent = Me
                 ObjFrmCreateDatabase.Show()
             Else
-                ObjFrmCreateDatabase.Focus()
+                ObjFrmCreateDatabase.Activate()
                 ObjFrmCreateDatabase.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception

@@ -558,7 +558,7 @@ Public Class frmMy_Dashboard
                 ObjectForm.ObjFrmFollowUp_My.wp_FillByRemind()
             Else
                 ObjectForm.ObjFrmFollowUp_My.Remind_EnquiryNo = wl_EnqID
-                ObjectForm.ObjFrmFollowUp_My.Focus()
+                ObjectForm.ObjFrmFollowUp_My.Activate()
                 ObjectForm.ObjFrmFollowUp_My.wp_FillByRemind()
                 ObjectForm.ObjFrmFollowUp_My.WindowState = FormWindowState.Maximized
             End If

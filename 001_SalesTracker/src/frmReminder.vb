@@ -431,7 +431,7 @@ Public Class frmReminder
             Else
                 ObjectForm.ObjFrmFollowUp_My.Remind_EnquiryNo = wl_enqno
                 Me.Close()
-                ObjectForm.ObjFrmFollowUp_My.Focus()
+                ObjectForm.ObjFrmFollowUp_My.Activate()
                 ObjectForm.ObjFrmFollowUp_My.wp_FillByRemind()
                 ObjectForm.ObjFrmFollowUp_My.WindowState = FormWindowState.Maximized
             End If
@@ -470,7 +470,7 @@ Public Class frmReminder
                 Else
                     ObjectForm.ObjFrmNewEnquiry_My.Remind_EnquiryNo = wl_enqno
                     Me.Close()
-                    ObjectForm.ObjFrmNewEnquiry_My.Focus()
+                    ObjectForm.ObjFrmNewEnquiry_My.Activate()
                     ObjectForm.ObjFrmNewEnquiry_My.wp_FillByRemind()
                     ObjectForm.ObjFrmNewEnquiry_My.WindowState = FormWindowState.Maximized
                 End If
