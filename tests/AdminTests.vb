@@ -66,10 +66,7 @@ Public Class AdminTests
                                      ' The mouse's down and up messages on the item, in the list's item area.
                                      Dim lo_Items As Control = CType(GetType(ListView).GetField("item_control", lo_Flags).GetValue(lo_List), Control)
                                      Dim lo_At As Drawing.Point = lo_Items.PointToClient(lo_List.PointToScreen(New Drawing.Point(lo_Item.Bounds.Left + 4, lo_Item.Bounds.Top + lo_Item.Bounds.Height \ 2)))
-                                     Dim lo_WndProc = GetType(Control).GetMethod("WndProc", lo_Flags)
-                                     For Each li_Message As Integer In {&H201, &H202}
-                                         lo_WndProc.Invoke(lo_Items, {Message.Create(lo_Items.Handle, li_Message, New IntPtr(If(li_Message = &H201, 1, 0)), New IntPtr(lo_At.Y << 16 Or lo_At.X))})
-                                     Next
+                                     BehindLicence.Mouse(lo_Items, lo_At, &H201, &H202)
                                      lo_Open.PerformClick()
                                  End Sub
     End Sub

@@ -80,14 +80,24 @@ Public Class BehindLicence
 
     ''' <summary>The menu tool at Path clicked with the mouse, as the user does: the pointer's move, down and up messages on each item in turn.</summary>
     Friend Shared Sub ClickMenu(ByVal ParamArray Path() As String)
-        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For li_Depth As Integer = 1 To Path.Length
             Dim lo_Item As ToolStripMenuItem = MenuTool(Path.Take(li_Depth).ToArray())
             Dim lo_At As Drawing.Rectangle = lo_Item.Bounds
-            For Each li_Message As Integer In {&H200, &H201, &H202} ' WM_MOUSEMOVE, WM_LBUTTONDOWN (MK_LBUTTON), WM_LBUTTONUP
-                lo_WndProc.Invoke(lo_Item.Owner, {Message.Create(lo_Item.Owner.Handle, li_Message, New IntPtr(If(li_Message = &H201, 1, 0)), New IntPtr((lo_At.Top + lo_At.Height \ 2) << 16 Or (lo_At.Left + lo_At.Width \ 2)))})
-            Next
+            Mouse(lo_Item.Owner, New Drawing.Point(lo_At.Left + lo_At.Width \ 2, lo_At.Top + lo_At.Height \ 2), &H200, &H201, &H202)
             Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The mouse's Messages (WM_MOUSEMOVE &amp;H200, WM_LBUTTONDOWN &amp;H201, WM_LBUTTONUP &amp;H202,
+    ''' WM_RBUTTONDOWN &amp;H204, WM_RBUTTONUP &amp;H205) at At on Target, through its window procedure,
+    ''' as the pointer gives them: a button's down message says that button is held.
+    ''' </summary>
+    Friend Shared Sub Mouse(ByVal Target As Control, ByVal At As Drawing.Point, ByVal ParamArray Messages() As Integer)
+        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each li_Message As Integer In Messages
+            Dim li_Held As Integer = If(li_Message = &H201, 1, If(li_Message = &H204, 2, 0)) ' MK_LBUTTON, MK_RBUTTON
+            lo_WndProc.Invoke(Target, {Message.Create(Target.Handle, li_Message, New IntPtr(li_Held), New IntPtr(At.Y << 16 Or At.X))})
         Next
     End Sub
 

@@ -48,10 +48,7 @@ Public Class LeadTests
                                                                                                      lb_Edit = True
                                                                                                      CType(m, ContextMenu).MenuItems.Clear()
                                                                                                  End Sub
-        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        For Each li_Msg As Integer In {&H204, &H205} ' WM_RBUTTONDOWN, WM_RBUTTONUP: the right button (MK_RBUTTON) at (5, 5)
-            lo_WndProc.Invoke(Box, {Message.Create(Box.Handle, li_Msg, New IntPtr(2), New IntPtr(5 << 16 Or 5))})
-        Next
+        BehindLicence.Mouse(Box, New Drawing.Point(5, 5), &H204, &H205) ' the right button's down and up
         Assert.False(lb_Edit, "Mono's edit menu opened on " & Box.Name)
         Assert.True(Box.ContextMenuStrip.Visible, Box.Name)
         Box.ContextMenuStrip.Items.Cast(Of ToolStripItem)().First(Function(i) i.Available AndAlso i.Text = Item).PerformClick()

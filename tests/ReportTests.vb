@@ -52,11 +52,8 @@ Public Class ReportTests
     ''' <summary>One left click on the list's item Index, as the mouse gives it: the button's down and up messages.</summary>
     Private Shared Sub wp_ClickItem(ByVal List As ListBox, ByVal Index As Integer)
         Dim lo_At As Drawing.Rectangle = List.GetItemRectangle(Index)
-        Dim lo_WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
-        ' WM_LBUTTONDOWN (with MK_LBUTTON) and WM_LBUTTONUP, a little inside the item.
-        For Each li_Message As Integer In {&H201, &H202}
-            lo_WndProc.Invoke(List, {Message.Create(List.Handle, li_Message, New IntPtr(If(li_Message = &H201, 1, 0)), New IntPtr((lo_At.Top + 2) << 16 Or (lo_At.Left + 2)))})
-        Next
+        ' A little inside the item.
+        BehindLicence.Mouse(List, New Drawing.Point(lo_At.Left + 2, lo_At.Top + 2), &H201, &H202)
     End Sub
 
     Private Shared Function wf_Column(ByVal Grid As UltraGrid, ByVal Key As String) As List(Of String)
