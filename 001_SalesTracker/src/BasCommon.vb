@@ -92,7 +92,8 @@ Module BasCommon
             myProcessInfo.UseShellExecute = True
             myProcessInfo.WindowStyle = ProcessWindowStyle.Maximized
             myprocess.StartInfo = myProcessInfo
-            System.Diagnostics.Process.Start(myProcessInfo)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(myProcessInfo)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
             myprocess.Dispose()
             myProcessInfo = Nothing
         Catch ex As Exception
