@@ -343,7 +343,7 @@ Public Class ClsConditionBuilder
                     ElseIf condDataType = DataType.DateType Then
                         tempcondition = " >= " & DateChar & Format(CDate(Condition1), "yyyy-MM-dd") & DateChar & ""
                     ElseIf condDataType = DataType.TimeType Then
-                        tempcondition = " >= " & DateChar & Format(Condition1, "HH:mm:ss") & DateChar & ""
+                        tempcondition = " >= " & DateChar & Format(CDate(Condition1), "HH:mm:ss") & DateChar & ""
                     End If
 
                 Case ComparisionOperator.LesserThanEquals
