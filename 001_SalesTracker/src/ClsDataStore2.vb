@@ -117,6 +117,9 @@ Public Class ClsDataStore2
                 oConnection.Open()
                 oTransaction = oConnection.BeginTransaction
             Catch ex As Exception
+                If oConnection IsNot Nothing Then oConnection.Dispose()
+                oConnection = Nothing
+                oTransaction = Nothing
                 Throw ex
             End Try
         End Sub
@@ -127,6 +130,8 @@ Public Class ClsDataStore2
                 oTransaction.Commit()
                 oTransaction.Dispose()
                 oConnection.Dispose()
+                oConnection = Nothing
+                oTransaction = Nothing
             Catch ex As Exception
                 Throw ex
             End Try
@@ -420,17 +425,17 @@ Public Class ClsDataStore2
                 End If
                 oAdapter.SelectCommand = oCommand
                 oAdapter.Fill(resulttable)
-                If lb_deleteParent Then
-                    oConnection.Close()
-                    oConnection.Dispose()
-                    oConnection = Nothing
-                End If
                 Return resulttable
             Catch ex As Exception
                 Throw ex
             Finally
 
                 'lets release the memory
+                If lb_deleteParent Then
+                    oConnection.Close()
+                    oConnection.Dispose()
+                    oConnection = Nothing
+                End If
                 oAdapter.Dispose()
                 oCommand.Dispose()
                 If tblParameters IsNot Nothing Then
