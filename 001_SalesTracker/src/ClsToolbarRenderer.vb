@@ -5,6 +5,8 @@
 Public Class ClsToolbarRenderer
     Inherits System.Windows.Forms.ToolStripRenderer
     Private ow_MouseOverColor As Color = Color.FromArgb(237, 240, 248)
+    Private ow_TextFont As Font = New Font("Tahoma", 9, FontStyle.Regular)
+    Private ow_SymbolFont As Font = New Font("Webdings", 14, FontStyle.Regular)
 
     Protected Overrides Sub OnRenderItemText(ByVal e As System.Windows.Forms.ToolStripItemTextRenderEventArgs)
         ' The item named tsptitle keeps its own font, and only its colour changes.
@@ -13,10 +15,10 @@ Public Class ClsToolbarRenderer
         Else
             ' Webdings items draw symbols as glyphs, so they keep that font at a larger size.
             If e.Item.Font.Name <> "Webdings" Then
-                e.TextFont = New Font("Tahoma", 9, FontStyle.Regular)
+                e.TextFont = ow_TextFont
                 e.TextColor = Color.FromArgb(77, 77, 77)
             Else
-                e.TextFont = New Font("Webdings", 14, FontStyle.Regular)
+                e.TextFont = ow_SymbolFont
                 e.TextColor = Color.Firebrick
             End If
         End If
@@ -50,6 +52,7 @@ Public Class ClsToolbarRenderer
             End Using
             e.Graphics.DrawRectangle(p, rec)
         End If
+        p.Dispose()
     End Sub
 
     Protected Overrides Sub OnRenderDropDownButtonBackground(ByVal e As ToolStripItemRenderEventArgs)
@@ -65,6 +68,7 @@ Public Class ClsToolbarRenderer
             End Using
             e.Graphics.DrawRectangle(p, rec)
         End If
+        p.Dispose()
     End Sub
 
     Protected Overrides Sub OnRenderImageMargin(ByVal e As ToolStripRenderEventArgs)
@@ -99,6 +103,7 @@ Public Class ClsToolbarRenderer
             End Using
             e.Graphics.DrawRectangle(p, rec)
         End If
+        p.Dispose()
     End Sub
     Protected Overrides Sub OnRenderToolStripBorder(ByVal e As ToolStripRenderEventArgs)
         MyBase.OnRenderToolStripBorder(e)
