@@ -34,6 +34,9 @@ Public Class ClsValidation
                                 ' The domain needs at least one dot, as in example.com.
                                 If _domain.Split(".".ToCharArray, 2).Length = 2 Then
                                     isemailadd = True
+                                Else
+                                    isemailadd = False
+                                    Exit For
                                 End If
                             Else
                                 isemailadd = False
