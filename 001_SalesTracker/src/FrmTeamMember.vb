@@ -110,6 +110,13 @@ Public Class FrmTeamMember
             ' Rows.Find needs a primary key on odt_Team. If no row matches, IndexOf gives -1, the
             ' indexer throws, and the Catch reports it.
             Dim odr_Row As DataRow = odt_Team.Rows.Find(wl_TMemberID)
+            Dim wl_Memberid As Long = CType(cboTeamMember.SelectedValue, Long)
+            For Each odr_Other As DataRow In odt_Team.Rows
+                If odr_Other IsNot odr_Row AndAlso odr_Other.Item("IsDeleted") = False AndAlso odr_Other.Item("empID") = wl_Memberid Then
+                    errProvider.SetError(cboTeamMember, "The employee already exists")
+                    Exit Sub
+                End If
+            Next
             Dim wl_Index As Long
             wl_Index = odt_Team.Rows.IndexOf(odr_Row)
             odt_Team.Rows(wl_Index).Item("empID") = cboTeamMember.SelectedValue
