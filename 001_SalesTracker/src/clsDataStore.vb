@@ -298,6 +298,9 @@ Public Class clsDataStore
                     oConnection.Open()
                     oTransaction = oConnection.BeginTransaction
                 Catch ex As Exception
+                    If Not IsNothing(oConnection) Then oConnection.Dispose()
+                    oConnection = Nothing
+                    oTransaction = Nothing
                     Throw ex
                 End Try
             End Sub
@@ -310,16 +313,21 @@ Public Class clsDataStore
                     oConnection.Open()
                     oTransaction = oConnection.BeginTransaction
                 Catch ex As Exception
+                    If Not IsNothing(oConnection) Then oConnection.Dispose()
+                    oConnection = Nothing
+                    oTransaction = Nothing
                     Throw ex
                 End Try
             End Sub
             Public Sub CommitTransaction()
                 Try
-                    ' The connection is disposed right after commit, so further statements on this
-                    ' instance need a new BeginTransaction.
+                    ' The connection is disposed right after commit and both fields are cleared, so
+                    ' further statements on this instance run standalone or after a new BeginTransaction.
                     oTransaction.Commit()
                     oTransaction.Dispose()
                     oConnection.Dispose()
+                    oConnection = Nothing
+                    oTransaction = Nothing
                 Catch ex As Exception
                     Throw ex
                 End Try
@@ -647,8 +655,9 @@ Public Class clsDataStore
                     oCmd.CommandText = ws_spname
                     oCmd.CommandType = CommandType.StoredProcedure
                     oCmd.Connection = oConnection
-                    ' SpAddParameters must have been called at least once. Otherwise tblParameters
-                    ' is Nothing, and both this loop and the Finally block fail.
+                    ' When SpAddParameters was never called, tblParameters is Nothing and the
+                    ' procedure runs without parameters.
+                    If Not IsNothing(tblParameters) Then
                     For Each oDr In tblParameters.Rows
                         ' Parameters are added in the order they were registered. Under OleDb that
                         ' order, not the name, decides which procedure argument each value binds
@@ -658,12 +667,13 @@ Public Class clsDataStore
                         oParam.Value = oDr("ParameterValue")
                         oCmd.Parameters.Add(oParam)
                     Next
+                    End If
 
                     oDa.SelectCommand = oCmd
                     oDa.Fill(tblTemp)
 
-                    ' A connection opened here is closed only on success. Inside a transaction the
-                    ' connection is left open for the caller to commit or roll back.
+                    ' A connection opened here is closed on success here and on error in Catch. Inside
+                    ' a transaction the connection is left open for the caller to commit or roll back.
                     If bFlag = True Then
                         oConnection.Close()
                         oConnection.Dispose()
@@ -673,6 +683,10 @@ Public Class clsDataStore
                     Return tblTemp
 
                 Catch ex As Exception
+                    If bFlag = True AndAlso Not IsNothing(oConnection) Then
+                        oConnection.Dispose()
+                        oConnection = Nothing
+                    End If
                     Throw ex
                 Finally
                     oDa.Dispose()
@@ -680,7 +694,7 @@ Public Class clsDataStore
                     ' The parameter list is used up by every SpFill call, whether it succeeds or
                     ' fails. SpName is kept, but its parameters must be added again before the
                     ' next call.
-                    tblParameters.Dispose()
+                    If Not IsNothing(tblParameters) Then tblParameters.Dispose()
                     tblParameters = Nothing
                 End Try
             End Function
