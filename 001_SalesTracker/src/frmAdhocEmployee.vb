@@ -88,6 +88,12 @@ Public Class frmAdhocEmployee
             ' If no row matches, IndexOf returns -1, the indexer throws, and the catch shows the
             ' message while the dialog stays open.
             Dim drv_AdhocEmployee As DataRow = odt_Employee.Rows.Find(wl_AdhocEmployeeID)
+            For Each row As DataRow In odt_Employee.Rows
+                If row IsNot drv_AdhocEmployee And row.Item("IsDeleted") = False And row.Item("empID") = CType(cboTeam.SelectedValue, Long) Then
+                    errProvider.SetError(cboTeam, "The employee already exists")
+                    Exit Sub
+                End If
+            Next
             Dim arrayIndex As Long = odt_Employee.Rows.IndexOf(drv_AdhocEmployee)
             odt_Employee.Rows(arrayIndex).Item("empID") = cboTeam.SelectedValue
             odt_Employee.Rows(arrayIndex).Item("empName") = cboTeam.Text
@@ -281,6 +287,7 @@ Public Class frmAdhocEmployee
 
 
         Catch ex As Exception
+            btnAddEmployee.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
 
