@@ -78,6 +78,12 @@ Public Class frmAdhocTeam
             ' Rows.Find needs a primary key on the caller's table. If no row has this key, the
             ' update ends in the message box and the form stays open.
             Dim odr_Row As DataRow = odt_Team.Rows.Find(wl_AdhocTeamID)
+            For Each odr_Other As DataRow In odt_Team.Rows
+                If odr_Other IsNot odr_Row AndAlso odr_Other("IsDeleted") = False AndAlso odr_Other("tID") = CType(cboTeam.SelectedValue, Long) Then
+                    errProvider.SetError(cboTeam, "Team already exists")
+                    Exit Sub
+                End If
+            Next
             Dim ll_Index As Long = odt_Team.Rows.IndexOf(odr_Row)
 
             odt_Team.Rows(ll_Index)("tID") = cboTeam.SelectedValue
@@ -200,9 +206,10 @@ Public Class frmAdhocTeam
 
     Private Sub btnTeamRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeamRefresh.Click
         Try
-            ' Unlike wp_Fill, this list is not filtered on tIsActive.
+            ' Like wp_Fill, this list is filtered on tIsActive.
             Dim ls_SQL As String = " SELECT tID, tName " & _
                         "FROM Team" & _
+                  " WHERE tIsActive= " & ClsValueParser.BooleanValue(True) & _
                   " ORDER BY tName asc"
             cboTeam.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboTeam.DisplayMember = "tName"
@@ -269,6 +276,7 @@ Public Class frmAdhocTeam
             End If
 
         Catch ex As Exception
+            btnAddTeam.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
