@@ -316,7 +316,7 @@ Public Class frmAdmin
                     If (ls_str <> "") Then
                         ' All parameters travel in the query string; the second argument of
                         ' UploadString is the request body, sent here as the literal text "POST".
-                        ls_fstr = ls_url & "?username=" & ls_username & "&password=" & ls_password & "&sendername=" & ls_sendername & "&mobileno=" & ls_str & "&message=" & ls_msg
+                        ls_fstr = ls_url & "?username=" & Uri.EscapeDataString(ls_username) & "&password=" & Uri.EscapeDataString(ls_password) & "&sendername=" & Uri.EscapeDataString(ls_sendername) & "&mobileno=" & Uri.EscapeDataString(ls_str) & "&message=" & Uri.EscapeDataString(ls_msg)
                         objClient.UploadString(ls_fstr, "POST")
                         ' Reached whenever the upload returns without an exception; the response
                         ' text is not read.
@@ -329,6 +329,8 @@ Public Class frmAdmin
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            objClient.Dispose()
         End Try
     End Sub
 
