@@ -340,7 +340,8 @@ Public Class frmBrand
             Access.FillStatement(lsSQLInsertBrand)
             MsgBox("Brand Saved", MsgBoxStyle.Information, "SalesTracker")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            Cursor = Cursors.Arrow
+            Throw
         End Try
         Cursor = Cursors.Arrow
     End Sub
@@ -767,7 +768,8 @@ Public Class frmBrand
             wp_Fill()
             wp_Clear()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            Cursor = Cursors.Arrow
+            Throw
         End Try
         Cursor = Cursors.Arrow
     End Sub
