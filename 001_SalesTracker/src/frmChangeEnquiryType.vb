@@ -89,6 +89,7 @@ Public Class frmChangeEnquiryType
             Else : btnAddEnquiryType.Enabled = False
             End If
         Catch ex As Exception
+            btnAddEnquiryType.Enabled = False
         End Try
         Cursor = Cursors.Arrow
     End Sub
@@ -285,7 +286,7 @@ Public Class frmChangeEnquiryType
                                     " SET enqType_usrcID=" & ll_NewEnqType & _
                                     " WHERE Enqid =" & ll_EnqId)
 
-            ls_TypeName = cboEnquiryType.SelectedText
+            ls_TypeName = cboEnquiryType.GetItemText(cboEnquiryType.SelectedItem)
             ' An empty message removes any error marker left by an earlier attempt.
             Me.errProvider.SetError(Me.cboEnquiryType, "")
             Me.Close()
