@@ -223,9 +223,10 @@ Public Class frmColdCallFollowUp
 
             cls.BeginTransaction()
 
-            wl_CcID = clsDataStore.Access.InsertStatement("INSERT INTO ColdCall (ccCusName,ccAddress,ccEmail,ccType_usrcid) VALUES ('" & lstrCustomerName & "','" & lstrAddress & "','" & lstrEmail & "'," & cboCusType.SelectedValue & ")")
+            wl_CcID = cls.InsertStatement("INSERT INTO ColdCall (ccCusName,ccAddress,ccEmail,ccType_usrcid) VALUES ('" & lstrCustomerName & "','" & lstrAddress & "','" & lstrEmail & "'," & cboCusType.SelectedValue & ")")
 
             For Each drw In dt_FollowUpDetail.Rows
+                If drw.Item("IsDeleted") = True Then Continue For
                 ll_Id = cls.InsertStatement(" INSERT INTO ColdCallFollowup(ccID,empID,cfupDate,cfupTime,cfupType_usrchID,cfupNextDate,cfupNextTime,cfupNextRemarks)" _
                                     & " VALUES (" & wl_CcID & "," & drw.Item("empID") & ",'" & drw.Item("cfupDate") & "','" & drw.Item("cfupTime") & "'," & drw.Item("cfupType_usrchID") & ",'" & drw.Item("cfupNextDate") & "','" & drw.Item("cfupNextTime") & "','" & drw.Item("cfupNextRemarks").ToString().Replace("'", "''") & "')")
             Next
@@ -240,6 +241,7 @@ Public Class frmColdCallFollowUp
         Catch ex As Exception
             'InsertRollback
             cls.RollbackTransaction()
+            wl_CcID = 0
             MsgBox(ex.Message, MsgBoxStyle.Critical, "wp_Add()")
         Finally
             cls = Nothing
@@ -273,7 +275,7 @@ Public Class frmColdCallFollowUp
         Try
             cls.BeginTransaction()
             'UpdateQuery
-            ll_UpdCount = clsDataStore.Access.UpdateStatement("UPDATE ColdCall SET ccCusName='" & lstrCustomerName & "',ccAddress='" & lstrAddress & "',ccEmail='" & lstrEmail & "',ccType_usrcid=" & cboCusType.SelectedValue & " WHERE ccID=" & wl_CcID)
+            cls.UpdateStatement("UPDATE ColdCall SET ccCusName='" & lstrCustomerName & "',ccAddress='" & lstrAddress & "',ccEmail='" & lstrEmail & "',ccType_usrcid=" & cboCusType.SelectedValue & " WHERE ccID=" & wl_CcID)
 
             'Details
             For Each drw In dt_FollowUpDetail.Rows
@@ -420,7 +422,6 @@ Public Class frmColdCallFollowUp
                 End If
 
             End If
-            wp_Clear()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Save Click")
