@@ -25,7 +25,7 @@ Partial Public Class frmCpNew
         Me.Cursor = Cursors.WaitCursor
         Try
 
-            If txtEmpEmail.Text = "" Then
+            If Trim(txtEmpEmail.Text) = "" Then
                 epControlPanel.SetError(txtEmpEmail, "Please enter emailId")
                 txtEmpEmail.Focus()
                 wf_Isvalid_Employee = False
@@ -67,6 +67,8 @@ Partial Public Class frmCpNew
             Exit Function
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
         Me.Cursor = Cursors.Arrow
     End Function
@@ -78,7 +80,7 @@ Partial Public Class frmCpNew
 
         Me.Cursor = Cursors.WaitCursor
         Try
-            If txtCusEmail.Text = "" Then
+            If Trim(txtCusEmail.Text) = "" Then
                 epControlPanel.SetError(txtCusEmail, "Please enter emailId")
                 txtCusEmail.Focus()
                 wf_Isvalid_Customer = False
@@ -118,6 +120,8 @@ Partial Public Class frmCpNew
             Exit Function
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
         Me.Cursor = Cursors.Arrow
     End Function
