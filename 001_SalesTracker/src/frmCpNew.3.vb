@@ -107,7 +107,7 @@ Partial Public Class frmCpNew
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
-        Cursor = Cursors.WaitCursor
+        Cursor = Cursors.Arrow
     End Sub
 
     Private Sub frmCpNew_ClientSizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.ClientSizeChanged
