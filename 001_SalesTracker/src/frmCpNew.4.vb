@@ -247,6 +247,8 @@ Partial Public Class frmCpNew
                     ftp.Method = "MKD"
                     ftp.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Pass)
                     response = CType(ftp.GetResponse(), FtpWebResponse)
+                    response.Close()
+                    response = Nothing
                 End If
 
                 ftp = CType(WebRequest.Create(ls_DMSPath + "/ST.txt"), FtpWebRequest)
