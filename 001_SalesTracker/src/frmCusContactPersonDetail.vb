@@ -114,12 +114,12 @@ Public Class frmCusContactPersonDetail
         Dim odr_NewRow As DataRow
         odr_NewRow = odt_Customer.NewRow()
         Try
-            odr_NewRow("CPCntName") = txtCPDName.Text.Replace("'", "''")
-            odr_NewRow("CPCntAddress") = txtCPDAddress.Text.Replace("'", "''")
-            odr_NewRow("CPCntTelephone") = txtCPDTelNo.Text.Replace("'", "''")
-            odr_NewRow("CPCntMobileNo") = txtCPMobNo.Text.Replace("'", "''")
-            odr_NewRow("CPCntEmail") = txtCPDEmail.Text.Replace("'", "''")
-            odr_NewRow("CPCntPersonalEmail") = txtCPEmailAddress.Text.Replace("'", "''")
+            odr_NewRow("CPCntName") = txtCPDName.Text
+            odr_NewRow("CPCntAddress") = txtCPDAddress.Text
+            odr_NewRow("CPCntTelephone") = txtCPDTelNo.Text
+            odr_NewRow("CPCntMobileNo") = txtCPMobNo.Text
+            odr_NewRow("CPCntEmail") = txtCPDEmail.Text
+            odr_NewRow("CPCntPersonalEmail") = txtCPEmailAddress.Text
             odr_NewRow("CPCntDesignation_usrchID") = cboDesignation.SelectedValue
 
             ' The form closes only after the row is added. On error it stays open and keeps the
@@ -153,12 +153,12 @@ Public Class frmCusContactPersonDetail
             odr_Edit = odt_Customer.Rows.Find(wl_CpidStaticID)
             ol_Index = odt_Customer.Rows.IndexOf(odr_Edit)
 
-            odt_Customer.Rows(ol_Index)("CPCntName") = txtCPDName.Text.Replace("'", "''")
-            odt_Customer.Rows(ol_Index)("CPCntAddress") = txtCPDAddress.Text.Replace("'", "''")
-            odt_Customer.Rows(ol_Index)("CPCntTelephone") = txtCPDTelNo.Text.Replace("'", "''")
-            odt_Customer.Rows(ol_Index)("CPCntMobileNo") = txtCPMobNo.Text.Replace("'", "''")
-            odt_Customer.Rows(ol_Index)("CPCntEmail") = txtCPDEmail.Text.Replace("'", "''")
-            odt_Customer.Rows(ol_Index)("CPCntPersonalEmail") = txtCPEmailAddress.Text.Replace("'", "''")
+            odt_Customer.Rows(ol_Index)("CPCntName") = txtCPDName.Text
+            odt_Customer.Rows(ol_Index)("CPCntAddress") = txtCPDAddress.Text
+            odt_Customer.Rows(ol_Index)("CPCntTelephone") = txtCPDTelNo.Text
+            odt_Customer.Rows(ol_Index)("CPCntMobileNo") = txtCPMobNo.Text
+            odt_Customer.Rows(ol_Index)("CPCntEmail") = txtCPDEmail.Text
+            odt_Customer.Rows(ol_Index)("CPCntPersonalEmail") = txtCPEmailAddress.Text
             odt_Customer.Rows(ol_Index)("CPCntDesignation_usrchID") = cboDesignation.SelectedValue
 
             Me.Close()
