@@ -175,7 +175,7 @@ Public Class frmCusImportantDate
         Try
 
             ldr_Edit = odt_Customer.Rows.Find(wl_CidStaticID)
-            Me.txtImpDtRemarks.Text = CStr(ldr_Edit.Item("CidRemarks"))
+            Me.txtImpDtRemarks.Text = CStr(ldr_Edit.Item("CidRemarks")).Replace("''", "'")
             Me.dptImportantDates.Value = CDate(ldr_Edit.Item("CidDate"))
             ' A reason that is no longer active is not in the list, so nothing is selected and OK
             ' asks for a reason again.
