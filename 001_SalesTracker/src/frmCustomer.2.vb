@@ -82,6 +82,7 @@ Partial Public Class frmCustomer
 
             ' Email is optional, and a blank field skips both checks. The separators are checked
             ' before the address format. An email error does not move the focus.
+            errProvider.SetError(txtCusEmail, "")
             If Not Trim(txtCusEmail.Text) = "" Then
                 If ClsValidation.IsVaildEmailSeperator(txtCusEmail.Text) = True Then
                     If Not ClsValidation.IsValidEmail(txtCusEmail.Text) = True Then
@@ -101,6 +102,7 @@ Partial Public Class frmCustomer
             wf_Isvalid = True
 
         Catch ex As Exception
+            wf_Isvalid = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Function
