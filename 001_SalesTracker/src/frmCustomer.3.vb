@@ -317,12 +317,12 @@ Partial Public Class frmCustomer
 
         Try
             If lg_Edition = 5 Then
-                strSQLQuery = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,Team.tName  " & _
-                        "FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN Team ON Team.tID=Customer.tID " & _
+                strSQLQuery = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,typ.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,Team.tName  " & _
+                        "FROM ((Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN usrChild AS typ ON Customer.cusType_usrcID = typ.usrcID) LEFT JOIN Team ON Team.tID=Customer.tID " & _
                         "ORDER BY CusName asc"
             Else
-                strSQLQuery = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,'' AS Team  " & _
-                        "FROM Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID " & _
+                strSQLQuery = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,typ.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,'' AS Team  " & _
+                        "FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN usrChild AS typ ON Customer.cusType_usrcID = typ.usrcID " & _
                         "ORDER BY CusName asc"
             End If
 
