@@ -491,6 +491,7 @@ Partial Public Class frmCustomer
       Me.Cursor = Cursors.Arrow
 
     End Try
+    Me.Cursor = Cursors.Arrow
 
   End Sub
   Private Sub wp_ShowAll()
@@ -506,11 +507,12 @@ Partial Public Class frmCustomer
 
       ls_sql = " SELECT cusID,cusName,cusContactPerson,cusAddress," & _
               "cusEmail,cusWebsite,cusTelNo, cusMobileNo," & _
-              "usrcName AS [Customer Type]," & _
-              "usrcName AS [Region]," & _
+              "usrType.usrcName AS [Customer Type]," & _
+              "usrReg.usrcName AS [Region]," & _
               "cusFaxNo,cusRemarks,cusIsActive " & _
-              " FROM Customer" & _
-              " LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID "
+              " FROM (Customer" & _
+              " LEFT JOIN usrChild AS usrReg ON Customer.cusRegion_usrcID = usrReg.usrcID)" & _
+              " LEFT JOIN usrChild AS usrType ON Customer.cusType_usrcID = usrType.usrcID "
 
       grdCustomer.DataSource = clsDataStore.Access.FillStatement(ls_sql)
 
@@ -642,7 +644,8 @@ Partial Public Class frmCustomer
   Private Sub btnWww_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWww.Click
     'Opens the website with whcich the Customer is associated
     Try
-      Dim ls_URL As String = "http://" & Trim(txtCusWebsite.Text)
+      Dim ls_URL As String = Trim(txtCusWebsite.Text)
+      If Not ls_URL.StartsWith("http://", StringComparison.OrdinalIgnoreCase) AndAlso Not ls_URL.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then ls_URL = "http://" & ls_URL
       Me.Cursor = Cursors.WaitCursor
       wp_ProcessInfo(ls_URL)
       Me.Cursor = Cursors.Arrow
