@@ -87,7 +87,8 @@ Partial Public Class frmCustomer
             loProcess.StartInfo = loProcessStart
             ' UseShellExecute lets ProcessName be a document or address that opens in its
             ' associated program, as well as an executable.
-            System.Diagnostics.Process.Start(loProcessStart)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(loProcessStart)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
             loProcess.Dispose()
             loProcessStart = Nothing
         Catch ex As Exception
@@ -191,17 +192,21 @@ Partial Public Class frmCustomer
             ' Grid column 0 is read as the contact's static ID, while the delete path reads the
             ' named CContactStaticID column. Keep column 0 bound to that ID.
             ll_Id = CLng(grdCustomerContact(0, grdCustomerContact.CurrentRow.Index).Value)
+            go_frmCusContact.Dispose()
             go_frmCusContact = New frmCustomerContact
             go_frmCusContact.CusContactstaticID = ll_Id
             ' The dialog gets this form's own DataTable reference, so its changes land directly in
             ' wodt_CustomerContact.
             go_frmCusContact.CustomerContact = Me.wodt_CustomerContact
-            go_frmCusContact.ShowDialog()
+            Dim loDialog As frmCustomerContact = go_frmCusContact
+            loDialog.ShowDialog()
+            loDialog.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
             loRow = Nothing
+            If go_frmCusContact IsNot Nothing Then go_frmCusContact.Dispose()
             go_frmCusContact = Nothing
         End Try
         Me.Cursor = Cursors.Arrow
@@ -214,12 +219,15 @@ Partial Public Class frmCustomer
             ' 0 is the ID the add path passes. The edit path passes the selected contact's ID.
             go_frmCusContact.CusContactstaticID = 0
             go_frmCusContact.CustomerContact = Me.wodt_CustomerContact
-            go_frmCusContact.ShowDialog()
+            Dim loDialog As frmCustomerContact = go_frmCusContact
+            loDialog.ShowDialog()
+            loDialog.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
             ' The shared dialog reference is cleared after every add, edit or delete so that no
             ' closed dialog is held.
+            If go_frmCusContact IsNot Nothing Then go_frmCusContact.Dispose()
             go_frmCusContact = Nothing
         End Try
 
