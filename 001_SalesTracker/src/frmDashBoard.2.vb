@@ -23,7 +23,7 @@ Partial Public Class frmDashBoard
     ''' Fills every figure on the dashboard for team wl_TeamID. Most figures cover dtpFromDate to
     ''' dtpToDate, but the open count, the pending follow-ups and both pie charts ignore that range.
     ''' Each query has two branches, one for employees found through TeamEmployee and one for
-    ''' employees found through Team under the same TID. They are joined with UNION, and the outer
+    ''' employees found through Team under the same TID. They are joined with a union, and the outer
     ''' select sums whatever rows the UNION returns.
     ''' </summary>
     Private Sub wp_FillTeamData()
@@ -61,7 +61,7 @@ Partial Public Class frmDashBoard
             ' condition. It opens with AND, so it relies on GetQuery having already written the
             ' WHERE clause. The inner select counts per date and employee, and the outer select
             ' sums those counts per date, giving one chart point per day.
-            query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID UNION "
+            query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID UNION ALL "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Count(Enquiry.enqID) AS CountOfenqID," + ClsFieldParser.FormatDateField("Enquiry.enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [enqDate]  FROM Enquiry"
@@ -108,7 +108,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
 
             cf = New clsConditionBuilder
@@ -140,7 +140,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
 
             cf = New clsConditionBuilder
@@ -183,7 +183,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqStatusDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND Enquiry.enqStatus_syscID=1 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND Enquiry.enqStatus_syscID=1 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
 
             cf = New clsConditionBuilder
@@ -213,7 +213,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqStatusDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND Enquiry.enqStatus_syscID=1 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND Enquiry.enqStatus_syscID=1 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Sum(Enquiry.enqAmount) AS Amount FROM Enquiry"
@@ -248,7 +248,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqStatusDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND Enquiry.enqStatus_syscID=2 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND Enquiry.enqStatus_syscID=2 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Count(Enquiry.enqID) AS CountOfenqID FROM Enquiry"
@@ -278,7 +278,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqStatusDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND Enquiry.enqStatus_syscID=2 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND Enquiry.enqStatus_syscID=2 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Sum(Enquiry.enqAmount) AS Amount FROM Enquiry"
@@ -314,7 +314,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqStatusDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND Enquiry.enqStatus_syscID=3 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND Enquiry.enqStatus_syscID=3 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Count(Enquiry.enqID) AS CountOfenqID FROM Enquiry"
@@ -344,7 +344,7 @@ Partial Public Class frmDashBoard
             cf.Add("Enquiry.enqStatusDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
 
-            query2 = query2 + " AND Enquiry.enqStatus_syscID=3 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union "
+            query2 = query2 + " AND Enquiry.enqStatus_syscID=3 AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") union all "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Sum(Enquiry.enqAmount) AS Amount FROM Enquiry "
@@ -386,7 +386,7 @@ Partial Public Class frmDashBoard
 
             query2 = cf.GetQuery()
 
-            query2 = query2 + " And Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") Union"
+            query2 = query2 + " And Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") Union All"
 
 
             cf = New clsConditionBuilder
@@ -424,7 +424,7 @@ Partial Public Class frmDashBoard
 
             query2 = cf.GetQuery()
 
-            query2 = query2 + " And Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") Union"
+            query2 = query2 + " And Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") Union All"
 
 
             cf = New clsConditionBuilder
@@ -459,7 +459,7 @@ Partial Public Class frmDashBoard
             ' whatever its dates.
             Query = "SELECT sum(CountOfenqID) as [CountEnq] FROM( SELECT Count(Enquiry.enqID) AS CountOfenqID FROM Enquiry " & _
             " WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.empID IN " & _
-            " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") UNION SELECT Count(Enquiry.enqID) AS CountOfenqID FROM Enquiry " & _
+            " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") UNION ALL SELECT Count(Enquiry.enqID) AS CountOfenqID FROM Enquiry " & _
             " WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.empID IN " & _
             " (SELECT empID FROM Team WHERE TID=" & wl_TeamID & ")) as a"
 
@@ -484,7 +484,7 @@ Partial Public Class frmDashBoard
 
             query2 = cf.GetQuery()
 
-            query2 = query2 + " UNION "
+            query2 = query2 + " UNION ALL "
 
             query3 = " SELECT Count(Followup.enqID) AS CountOfenqID FROM Followup WHERE " & _
             "Followup.empID IN (SELECT empID FROM Team WHERE TID=" & wl_TeamID & ")"
@@ -519,7 +519,7 @@ Partial Public Class frmDashBoard
 
             query2 = cf.GetQuery()
 
-            query2 = query2 + " UNION "
+            query2 = query2 + " UNION ALL "
 
             cf = New clsConditionBuilder
             query3 = " SELECT Count(EnquiryAttachment.enqID) AS CountOfenqID" & _
@@ -546,11 +546,11 @@ Partial Public Class frmDashBoard
             ' Counts per enquiry type across all dates. FieldIsNull turns a missing type name into
             ' an empty string, so enquiries with no matching usrChild row fall into one group. The
             ' [%] column is a 0 placeholder that is filled in after binding.
-            Query = " SELECT EnquiryType,sum(enquiry1) AS [Enquiry],0 as [%] FROM( SELECT " & _
+            Query = " SELECT EnquiryType,sum(enquiry1) AS [Enquiry],0.0 as [%] FROM( SELECT " & _
             ClsFieldParser.FieldIsNull("usrChild.usrcName", "") & " AS [EnquiryType], count(Enquiry.enqID) As [Enquiry1],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
             " Enquiry.enqType_usrcID = usrChild.usrcID " & _
             " WHERE Enquiry.empID IN  (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
-            " Group by usrChild.usrcName UNION " & _
+            " Group by usrChild.usrcName UNION ALL " & _
             " SELECT " & ClsFieldParser.FieldIsNull("usrChild.usrcName", "") & " AS [EnquiryType], count(Enquiry.enqID) As [Enquiry1],0 AS [%]  FROM Enquiry LEFT JOIN usrChild ON" & _
             " Enquiry.enqType_usrcID = usrChild.usrcID " & _
             " WHERE Enquiry.empID IN  (SELECT empID FROM Team WHERE TID=" & wl_TeamID & ") Group by usrChild.usrcName )" & _
@@ -603,10 +603,10 @@ Partial Public Class frmDashBoard
             ' Counts per status across all dates. Testing sysChild.syspID=1 in WHERE drops
             ' enquiries whose status has no sysChild row, so the LEFT JOIN behaves as an inner
             ' join here.
-            Query = " SELECT Status,Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM ( SELECT " & _
+            Query = " SELECT Status,Sum(Enquiry1) AS [Enquiry],0.0 AS [%] FROM ( SELECT " & _
             ClsFieldParser.FieldIsNull("sysChild.syscName", "") & " AS [Status], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%]" & _
             " FROM Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID WHERE sysChild.syspID=1 And " & _
-            " Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY sysChild.syscName UNION " & _
+            " Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY sysChild.syscName UNION ALL " & _
             " SELECT " & ClsFieldParser.FieldIsNull("sysChild.syscName", "") & " AS [Status], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] FROM" & _
             " Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID WHERE sysChild.syspID=1 And " & _
             " Enquiry.empID IN (SELECT empID FROM Team WHERE TID=" & wl_TeamID & ") GROUP BY sysChild.syscName) as a GROUP BY Status ORDER BY Status"
