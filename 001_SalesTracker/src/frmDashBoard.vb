@@ -382,7 +382,7 @@ Partial Public Class frmDashBoard
             ' Covers all of the employee's enquiries, with no date filter. A missing type name
             ' becomes an empty string. [%] starts at 0 as a placeholder column and is filled in
             ' per grid row below.
-            ls_SQl = "SELECT " & ClsFieldParser.FieldIsNull("usrChild.usrcName", "") & " AS [Enquiry Type],  count(Enquiry.enqID) As [Enquiry],0 AS [%]" & _
+            ls_SQl = "SELECT " & ClsFieldParser.FieldIsNull("usrChild.usrcName", "") & " AS [Enquiry Type],  count(Enquiry.enqID) As [Enquiry],0.0 AS [%]" & _
                     " FROM Enquiry" & _
                     " LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID" & _
                     " WHERE(Enquiry.empID = " & wl_EmpID & ") Group by usrChild.usrcName" & _
@@ -439,7 +439,7 @@ Partial Public Class frmDashBoard
             ls_SQl = String.Empty
             ' Keeps only sysChild rows whose syspID is 1, and applies no date filter. Rows are not
             ' ordered, so slice and grid order follow what the database returns.
-            ls_SQl = "SELECT " & ClsFieldParser.FieldIsNull("sysChild.syscName", "") & " AS [Status],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM Enquiry" & _
+            ls_SQl = "SELECT " & ClsFieldParser.FieldIsNull("sysChild.syscName", "") & " AS [Status],Count(Enquiry.enqID) AS [Enquiry],0.0 AS [%] FROM Enquiry" & _
                     " LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID" & _
                     " WHERE(sysChild.syspID=1 And Enquiry.empID = " & wl_EmpID & ") GROUP BY sysChild.syscName"
 
