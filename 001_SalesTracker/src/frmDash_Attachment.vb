@@ -72,7 +72,7 @@ Public Class frmDash_Attachment
 
                 Case enumEdition.Premium, enumEdition.Enterprise
 
-                    ls_SQL = "SELECT isnull(usrChild.usrcName,'') AS [Name],  Count(EnquiryAttachment.eaID) AS [Count],0 AS [%]" & _
+                    ls_SQL = "SELECT isnull(usrChild.usrcName,'') AS [Name],  Count(EnquiryAttachment.eaID) AS [Count],0.0 AS [%]" & _
                            " FROM (EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID)  LEFT JOIN usrChild ON EnquiryAttachment.eaType_usrcID = usrChild.usrcID" & _
                            " WHERE(Enquiry.empID = " & wl_EmpID & " )  "
             End Select
@@ -334,16 +334,15 @@ Public Class frmDash_Attachment
                     ' A column's Caption defaults to its name, which is the type name read by the
                     ' first query. The else branch matches attachments whose eaType_usrcID is 0
                     ' instead of comparing a name.
-                    If ldt_Data.Columns(li_UltraCol_Index).Caption <> "" Then
+                    If ldt_Data.Columns(li_UltraCol_Index).Caption.Trim() <> "" Then
                         lcls_ConBuilder.Add("usrChild.usrcName", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, ldt_Data.Columns(li_UltraCol_Index).Caption, Nothing, True)
                     Else
                         lcls_ConBuilder.Add("EnquiryAttachment.eaType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
                     End If
 
-                    ' The dd/mm/yyyy text in the Date column is read back with CDate under the
-                    ' current culture. It yields the same day only where the culture puts the day
-                    ' before the month.
-                    lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, CDate(ldr_Detail_Row(0)), Nothing, True)
+                    ' The dd/mm/yyyy text in the Date column is read back day first, whatever
+                    ' order the current culture uses.
+                    lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Date.ParseExact(CStr(ldr_Detail_Row(0)), New String() {"dd/MM/yyyy", "dd'/'MM'/'yyyy"}, System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None), Nothing, True)
 
                     ls_SQL = lcls_ConBuilder.GetQuery
 
@@ -483,7 +482,7 @@ Public Class frmDash_Attachment
             lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_Query2 = lcls_ConBuilder.GetQuery
 
-            ls_Query2 = ls_Query2 & " GROUP BY EnquiryAttachment.eaDate, Enquiry.empID) GROUP BY EnquiryDate"
+            ls_Query2 = ls_Query2 & " GROUP BY EnquiryAttachment.eaDate, Enquiry.empID) AS A GROUP BY EnquiryDate"
 
             ls_SQL = ls_Query1 & ls_Query2
             clsDataStore.Access.FillStatement(ls_SQL, ldt_Table)
@@ -504,8 +503,12 @@ Public Class frmDash_Attachment
 
                     lcls_ConBuilder.BaseQuery = ls_Query1
 
-                    lcls_ConBuilder.Add("usrChild.usrcName", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, ldt_Data.Columns(li_UltraCol_Index).Caption, Nothing, True)
-                    lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, CDate(ldr_Detail_Row(0)), Nothing, True)
+                    If ldt_Data.Columns(li_UltraCol_Index).Caption.Trim() <> "" Then
+                        lcls_ConBuilder.Add("usrChild.usrcName", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, ldt_Data.Columns(li_UltraCol_Index).Caption, Nothing, True)
+                    Else
+                        lcls_ConBuilder.Add("EnquiryAttachment.eaType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
+                    End If
+                    lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Date.ParseExact(CStr(ldr_Detail_Row(0)), New String() {"dd/MM/yyyy", "dd'/'MM'/'yyyy"}, System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None), Nothing, True)
 
                     ls_Query1 = lcls_ConBuilder.GetQuery
                     ' UNION ALL keeps both counts even when they are equal. With a plain UNION, a
@@ -521,8 +524,12 @@ Public Class frmDash_Attachment
 
                     lcls_ConBuilder.BaseQuery = ls_Query2
 
-                    lcls_ConBuilder.Add("usrChild.usrcName", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, ldt_Data.Columns(li_UltraCol_Index).Caption, Nothing, True)
-                    lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, CDate(ldr_Detail_Row(0)), Nothing, True)
+                    If ldt_Data.Columns(li_UltraCol_Index).Caption.Trim() <> "" Then
+                        lcls_ConBuilder.Add("usrChild.usrcName", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, ldt_Data.Columns(li_UltraCol_Index).Caption, Nothing, True)
+                    Else
+                        lcls_ConBuilder.Add("EnquiryAttachment.eaType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
+                    End If
+                    lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Date.ParseExact(CStr(ldr_Detail_Row(0)), New String() {"dd/MM/yyyy", "dd'/'MM'/'yyyy"}, System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None), Nothing, True)
 
                     ls_Query2 = lcls_ConBuilder.GetQuery
 
@@ -622,7 +629,7 @@ Public Class frmDash_Attachment
 
                         'TeamOwner
                         ls_SQL = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID" & _
-                                 " WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & ldr_Row2("tid")
+                                 " WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & ldr_Row2("tid")
 
                         ' The node is added with the ID as its text, then renamed; only Tag is
                         ' read on selection. The owner node carries the logged-in employee's ID,
@@ -774,7 +781,7 @@ Public Class frmDash_Attachment
 
 
                 Case enumEdition.Premium, enumEdition.Enterprise
-                    ls_Query1 = "SELECT Name,sum(count1)AS [Count],0 as [%] FROM (" & _
+                    ls_Query1 = "SELECT Name,sum(count1)AS [Count],0.0 as [%] FROM (" & _
                     "SELECT isnull(usrChild.usrcName,' ') AS [Name], " & _
                     " Count(EnquiryAttachment.eaID) AS [Count1],0 AS [%]" & _
                     " FROM (EnquiryAttachment LEFT JOIN Enquiry ON EnquiryAttachment.enqID = Enquiry.enqID) " & _
@@ -824,7 +831,7 @@ Public Class frmDash_Attachment
             lcls_ConBuilder.Add("EnquiryAttachment.eaDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_Query2 = lcls_ConBuilder.GetQuery
 
-            ls_Query2 = ls_Query2 & " GROUP BY usrChild.usrcName, Enquiry.empID) GROUP BY name"
+            ls_Query2 = ls_Query2 & " GROUP BY usrChild.usrcName, Enquiry.empID) AS A GROUP BY name"
 
             ls_SQL = ls_Query1 & ls_Query2
 
@@ -1001,10 +1008,10 @@ Public Class frmDash_Attachment
                     End If
                 Case "Last Week"
 
-                    ' Subtracting DayOfWeek lands on the most recent Sunday, and 6 days before
-                    ' that is Monday, giving a Monday to Sunday week. On a Wednesday the week ends
-                    ' 3 days ago.
-                    ld_WeekEnd = Now.Date.AddDays(-(CInt(Now.DayOfWeek)))
+                    ' Subtracting DayOfWeek (7 on a Sunday) lands on the most recent Sunday before
+                    ' today, and 6 days before that is Monday, giving a Monday to Sunday week. On
+                    ' a Wednesday the week ends 3 days ago.
+                    ld_WeekEnd = Now.Date.AddDays(-(If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek))))
                     ld_WeekStart = ld_WeekEnd.AddDays(-6)
                     dtpFromDate.Value = ld_WeekStart
                     dtpToDate.Value = ld_WeekEnd
@@ -1012,10 +1019,8 @@ Public Class frmDash_Attachment
                 Case "This Month"
 
                     ls_Date = Now.Month
-                    ' The text is built day first, "01/month/year", and CDate parses it with the
-                    ' current culture. The first of the month comes out only under a day-first
-                    ' culture; the same holds for the Last Month strings.
-                    ld_fromDate = CDate("01" & "/" & ls_Date & "/" & Now.Year)
+                    ' The text is built day first, "01/month/year", and is read back day first.
+                    ld_fromDate = Date.ParseExact("01" & "/" & ls_Date & "/" & Now.Year, "d/M/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     ls_toDate = CStr(Now.Date)
 
                     dtpFromDate.Value = ld_fromDate
@@ -1028,9 +1033,9 @@ Public Class frmDash_Attachment
                     ' is used. DaysInMonth gives the last day, for example 28 or 29 for February.
                     ld_fromDate = CDate(Now.Date.AddMonths(-1))
                     ls_fromDate = "01" & "/" & CStr(ld_fromDate.Month) & "/" & CStr(ld_fromDate.Year)
-                    dtpFromDate.Value = CDate(ls_fromDate)
+                    dtpFromDate.Value = Date.ParseExact(ls_fromDate, "d/M/yyyy", System.Globalization.CultureInfo.InvariantCulture)
                     ls_toDate = CStr(DateTime.DaysInMonth(ld_fromDate.Year, ld_fromDate.Month)) & "/" & CStr(ld_fromDate.Month) & "/" & CStr(ld_fromDate.Year)
-                    dtpToDate.Value = CDate(ls_toDate)
+                    dtpToDate.Value = Date.ParseExact(ls_toDate, "d/M/yyyy", System.Globalization.CultureInfo.InvariantCulture)
 
                 Case "Today"
 
