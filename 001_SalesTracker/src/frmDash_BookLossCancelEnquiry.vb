@@ -229,7 +229,7 @@ Public Class frmDash_BookLossCancelEnquiry
                 ' The 0 AS [%] column is a placeholder that the loop below overwrites. The grid
                 ' reads its columns by position: 0 is the status name, 1 the count and 2 the
                 ' percentage.
-                wlStr = "SELECT sysChild.syscName as [Enquiry Type], count(Enquiry.enqID) As Enquiry,0 AS [%] FROM Enquiry " _
+                wlStr = "SELECT sysChild.syscName as [Enquiry Type], count(Enquiry.enqID) As Enquiry,0.0 AS [%] FROM Enquiry " _
                 & "LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                 & " WHERE(Enquiry.empID = " & wl_EmpID & ") AND Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 " _
                & " Group by sysChild.syscName " _
@@ -317,7 +317,7 @@ Public Class frmDash_BookLossCancelEnquiry
                                 & " Enquiry.enqRemarks AS [Remarks],sysChild.syscName AS [EnquiryType] " _
                                 & " FROM Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                                 & " WHERE Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 AND " _
-                                & " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")order by enquirytype)"
+                                & " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) AS A order by enquirytype"
                 End Select
 
                 clsDataStore.Access.FillStatement(wlStr, wltempTable)
@@ -333,7 +333,7 @@ Public Class frmDash_BookLossCancelEnquiry
                 ' Counts are grouped per status within each source, then summed by the outer GROUP
                 ' BY. Example: members with 4 Booked and an owner with 2 Booked give a single
                 ' Booked row of 6.
-                wlStr = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (" _
+                wlStr = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS [Enquiry],0.0 AS [%] FROM (" _
                     & " SELECT sysChild.syscName as [EnquiryType], count(Enquiry.enqID) As Enquiry1,0.0 AS [%] FROM Enquiry" _
                     & " LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                     & " WHERE Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" _
@@ -344,7 +344,7 @@ Public Class frmDash_BookLossCancelEnquiry
                     & "LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                     & " WHERE Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" _
                     & " AND Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 " _
-                    & " Group by sysChild.syscName) GROUP BY EnquiryType"
+                    & " Group by sysChild.syscName) AS A GROUP BY EnquiryType"
 
 
                 clsDataStore.Access.FillStatement(wlStr, wlTable)
@@ -438,7 +438,7 @@ Public Class frmDash_BookLossCancelEnquiry
                     ' This query names its first column [Status] rather than [Enquiry Type]. The
                     ' table reads columns by position and the pie uses the Enquiry column, so only
                     ' the header text differs.
-                    wlStr = "SELECT sysChild.syscName AS [Status],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM " _
+                    wlStr = "SELECT sysChild.syscName AS [Status],Count(Enquiry.enqID) AS [Enquiry],0.0 AS [%] FROM " _
                     & "Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID" _
                     & " WHERE(Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 And Enquiry.empID = " & wl_EmpID & ")" _
                     & " GROUP BY sysChild.syscName"
@@ -497,10 +497,12 @@ Public Class frmDash_BookLossCancelEnquiry
 
                     If wltempTable.Rows.Count > 0 Then
                         grdEnquiry.DataSource = wltempTable
+                    Else
+                        grdEnquiry.DataSource = Nothing
                     End If
 
                     wlStr = String.Empty
-                    wlStr = "SELECT sysChild.syscName AS [Status],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM " _
+                    wlStr = "SELECT sysChild.syscName AS [Status],Count(Enquiry.enqID) AS [Enquiry],0.0 AS [%] FROM " _
                     & "Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID" _
                     & " WHERE(Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 And " _
                     & " Enquiry.empID = " & wl_EmpID & ")" _
@@ -521,6 +523,9 @@ Public Class frmDash_BookLossCancelEnquiry
                             Next
                         End If
 
+                    Else
+                        ultraPieEnquiryType.DataSource = Nothing
+                        grdTypeOfEnquiry.DataSource = Nothing
                     End If
                 End If
 
@@ -569,7 +574,7 @@ Public Class frmDash_BookLossCancelEnquiry
                                     & " Enquiry.enqRemarks AS [Remarks],sysChild.syscName AS [EnquiryType] " _
                                     & " FROM Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                                     & " WHERE Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 AND " _
-                                    & " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")order by enquirytype)"
+                                    & " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) AS A order by enquirytype"
                     End Select
 
                     clsDataStore.Access.FillStatement(wlStr, wltempTable)
@@ -581,7 +586,7 @@ Public Class frmDash_BookLossCancelEnquiry
                     End If
 
                     wlStr = String.Empty
-                    wlStr = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (" _
+                    wlStr = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS [Enquiry],0.0 AS [%] FROM (" _
                         & " SELECT sysChild.syscName as [EnquiryType], count(Enquiry.enqID) As Enquiry1,0.0 AS [%] FROM Enquiry" _
                         & " LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                         & " WHERE Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" _
@@ -592,7 +597,7 @@ Public Class frmDash_BookLossCancelEnquiry
                         & "LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                         & " WHERE Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" _
                         & " AND Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID=1 " _
-                        & " Group by sysChild.syscName) GROUP BY EnquiryType"
+                        & " Group by sysChild.syscName) AS A GROUP BY EnquiryType"
 
 
                     clsDataStore.Access.FillStatement(wlStr, wlTable)
@@ -665,7 +670,7 @@ Public Class frmDash_BookLossCancelEnquiry
                                     & " WHERE Enquiry.enqStatus_syscID <> 0 AND sysChild.syspID =1 And " _
                                     & " sysChild.syscID=" & cboBookLossCancelEnquiry.SelectedValue _
                                     & " AND Enquiry.empID IN " _
-                                    & "(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")order by enquirytype)"
+                                    & "(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) AS A order by enquirytype"
                     End Select
 
                     clsDataStore.Access.FillStatement(wlStr, wltempTable)
@@ -677,7 +682,7 @@ Public Class frmDash_BookLossCancelEnquiry
                     End If
 
                     wlStr = String.Empty
-                    wlStr = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (" _
+                    wlStr = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS [Enquiry],0.0 AS [%] FROM (" _
                     & " SELECT sysChild.syscName as [EnquiryType], count(Enquiry.enqID) As Enquiry1,0.0 AS [%] FROM Enquiry" _
                     & " LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID " _
                     & " WHERE Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" _
@@ -690,7 +695,7 @@ Public Class frmDash_BookLossCancelEnquiry
                     & " WHERE Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" _
                     & " AND Enquiry.enqStatus_syscID <> 0" _
                     & " AND sysChild.syspID =1  AND sysChild.syscID=" & cboBookLossCancelEnquiry.SelectedValue _
-                    & " Group by sysChild.syscName) GROUP BY EnquiryType"
+                    & " Group by sysChild.syscName) AS A GROUP BY EnquiryType"
 
                     clsDataStore.Access.FillStatement(wlStr, wlTable)
 
@@ -790,7 +795,7 @@ Public Class frmDash_BookLossCancelEnquiry
                         ' The "T" prefix keeps team ids apart from employee ids, since both are
                         ' plain numbers.
                         wlMyTeamSubNode.Tag = "T" & wl2ndDr("tid")
-                        wlstr = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & wl2ndDr("tid")
+                        wlstr = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & wl2ndDr("tid")
                         ' The key passed to Add is replaced by the Text set on the next line. The
                         ' owner node is tagged with the current employee's id, so selecting it
                         ' shows that person's own enquiries.
