@@ -88,6 +88,8 @@ Partial Public Class frmDash_BookedEnquiry
             ' On the first selection after load, whichever of the team and employee IDs is zero
             ' decides which view is filled.
             If wb_Flag = True Then
+                ' From here on, every selection is driven by the clicked node's Tag.
+                wb_Flag = False
                 If wlTeamID = 0 Then
                     wp_Clear()
                     wp_FillEmployeeName()
@@ -99,8 +101,6 @@ Partial Public Class frmDash_BookedEnquiry
                     wp_FillTeamName()
                     wp_FillTeamData()
                 End If
-                ' From here on, every selection is driven by the clicked node's Tag.
-                wb_Flag = False
             ElseIf wb_Flag = False Then
 
                 ' A numeric Tag is an employee ID. Any other Tag has its first character dropped,
