@@ -64,7 +64,7 @@ Partial Public Class frmDash_BookedEnquiry
             ' The outer GROUP BY merges rows by the formatted date text. Enquiries from different
             ' employees, and from different times on the same day, add up to one bar; rows of 2
             ' and 3 for the same day give 5.
-            ls_SQLMonth = ls_SQLMonth + " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) GROUP BY Date"
+            ls_SQLMonth = ls_SQLMonth + " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) AS tblBooked GROUP BY Date"
 
             ls_SQL = ls_SQLYear & ls_SQLMonth
 
@@ -104,7 +104,7 @@ Partial Public Class frmDash_BookedEnquiry
                     ls_SQLYear = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],cdbl(0) AS [%] FROM (SELECT  iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                              " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 5, 7
-                    ls_SQLYear = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (SELECT isnull(usrChild.usrcName,' ') AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
+                    ls_SQLYear = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],cast(0 as float) AS [%] FROM (SELECT isnull(usrChild.usrcName,' ') AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                              " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
             End Select
 
@@ -128,7 +128,7 @@ Partial Public Class frmDash_BookedEnquiry
             lcls_Condition.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQLMonth = lcls_Condition.GetQuery
-            ls_SQLMonth = ls_SQLMonth + " GROUP BY usrChild.usrcName) GROUP BY reason"
+            ls_SQLMonth = ls_SQLMonth + " GROUP BY usrChild.usrcName) AS tblBooked GROUP BY reason"
 
             ls_SQL = ls_SQLYear & ls_SQLMonth
 
@@ -182,7 +182,7 @@ Partial Public Class frmDash_BookedEnquiry
                     ls_SQLYear = " SELECT ProductName,Sum(Count1) AS [Count],cdbl(0) AS [%] FROM (SELECT iif(isnull(Product.prodName)=true,' ',Product.prodName) AS [ProductName], Count(OrderProduct.enqID) AS [Count1],0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON  Enquiry.enqID = OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                   " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 5, 7
-                    ls_SQLYear = " SELECT ProductName,Sum(Count1) AS [Count],0 AS [%] FROM (SELECT isnull(Product.prodName,' ') AS [ProductName], Count(OrderProduct.enqID) AS [Count1],0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON  Enquiry.enqID = OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
+                    ls_SQLYear = " SELECT ProductName,Sum(Count1) AS [Count],cast(0 as float) AS [%] FROM (SELECT isnull(Product.prodName,' ') AS [ProductName], Count(OrderProduct.enqID) AS [Count1],0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON  Enquiry.enqID = OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                   " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
             End Select
 
@@ -206,7 +206,7 @@ Partial Public Class frmDash_BookedEnquiry
             lcls_Condition.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQLMonth = lcls_Condition.GetQuery
-            ls_SQLMonth = ls_SQLMonth + " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SQLMonth = ls_SQLMonth + " GROUP BY Product.prodName) AS tblBooked GROUP BY ProductName"
 
             ls_SQL = ls_SQLYear & ls_SQLMonth
 
@@ -253,7 +253,7 @@ Partial Public Class frmDash_BookedEnquiry
                     ls_SQLYear = " SELECT Name, SUM(ProductValue) as [Value],cdbl(0) AS [%] FROM ( SELECT iif(isnull(Product.prodName)=true,' ',Product.prodName) AS [Name], Sum(OrderProduct.opAmount) AS [ProductValue],0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON Enquiry.enqID =  OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                  " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 5, 7
-                    ls_SQLYear = " SELECT Name, SUM(ProductValue) as [Value],0 AS [%] FROM ( SELECT isnull(Product.prodName,' ') AS [Name], Sum(OrderProduct.opAmount) AS [ProductValue],0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON Enquiry.enqID =  OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
+                    ls_SQLYear = " SELECT Name, SUM(ProductValue) as [Value],cast(0 as float) AS [%] FROM ( SELECT isnull(Product.prodName,' ') AS [Name], Sum(OrderProduct.opAmount) AS [ProductValue],0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON Enquiry.enqID =  OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                  " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
             End Select
 
@@ -278,7 +278,7 @@ Partial Public Class frmDash_BookedEnquiry
             lcls_Condition.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQLMonth = lcls_Condition.GetQuery
-            ls_SQLMonth = ls_SQLMonth + " GROUP BY Product.prodName) GROUP BY Name"
+            ls_SQLMonth = ls_SQLMonth + " GROUP BY Product.prodName) AS tblBooked GROUP BY Name"
 
             ls_SQL = ls_SQLYear & ls_SQLMonth
 
