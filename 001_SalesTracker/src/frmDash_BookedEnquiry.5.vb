@@ -71,7 +71,7 @@ Partial Public Class frmDash_BookedEnquiry
 
                 Case 5, 7
                     ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason]," & _
-                         "Count(Enquiry.enqID) AS [Enquiry],0 AS [%] " & _
+                         "Count(Enquiry.enqID) AS [Enquiry],convert(float,0) AS [%] " & _
                          "FROM Enquiry LEFT JOIN usrChild " & _
                          "ON Enquiry.enqReason_usrcID = usrChild.usrcID " & _
                          "WHERE Enquiry.enqStatus_syscID = 1 "
@@ -132,7 +132,7 @@ Partial Public Class frmDash_BookedEnquiry
 
                 Case 5, 7
                     ls_SQL = "SELECT isnull(Product.prodName,' ') AS [Product Name]," & _
-                        "Count(OrderProduct.enqID) AS [Count],0 AS [%] " & _
+                        "Count(OrderProduct.enqID) AS [Count],convert(float,0) AS [%] " & _
                         "FROM Product RIGHT JOIN " & _
                         "(Enquiry RIGHT JOIN OrderProduct ON  Enquiry.enqID = OrderProduct.enqID) " & _
                         "ON Product.prodID = OrderProduct.prodID " & _
@@ -187,7 +187,7 @@ Partial Public Class frmDash_BookedEnquiry
                                 "WHERE Enquiry.enqStatus_syscID = 1"
                 Case 5, 7
                     ls_SQL = "SELECT isnull(Product.prodName,' ') AS [Name]," & _
-                                "Sum(OrderProduct.opAmount) AS [ProductValue],0 AS [%] " & _
+                                "Sum(OrderProduct.opAmount) AS [ProductValue],convert(float,0) AS [%] " & _
                                 "FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct " & _
                                 "ON Enquiry.enqID =  OrderProduct.enqID) " & _
                                 "ON Product.prodID = OrderProduct.prodID " & _
