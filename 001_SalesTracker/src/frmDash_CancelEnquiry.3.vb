@@ -55,18 +55,17 @@ Partial Public Class frmDash_CancelEnquiry
                     End If
 
                 Case "Last Week"
-                    ' DayOfWeek counts Sunday as 0, so this is the most recent Sunday (today if
-                    ' today is Sunday). The range is the Monday six days earlier through that
+                    ' Sunday is counted as 7 here, so this is the most recent Sunday before
+                    ' today. The range is the Monday six days earlier through that
                     ' Sunday. On a Wednesday it ends three days back.
-                    Dim monday As DateTime = (Now.Date.AddDays(0 - Now.DayOfWeek))
+                    Dim monday As DateTime = (Now.Date.AddDays(0 - (((Now.DayOfWeek + 6) Mod 7) + 1)))
                     Dim sunday As DateTime = monday.AddDays(-6)
                     dtpFromDate.Value = sunday
                     dtpToDate.Value = monday
                 Case "This Month"
                     wl_SingleMonth = Now.Month
-                    ' This text is parsed under the current culture's date order. It reads as the
-                    ' 1st of the month only where that order is day/month/year.
-                    wl_FromDate = "01" & "/" & wl_SingleMonth & "/" & Now.Year
+                    ' The 1st of the month is built from its parts, whatever the culture's date order.
+                    wl_FromDate = New DateTime(Now.Year, Now.Month, 1)
                     ToDate = Now.Date
                     dtpFromDate.Value = wl_FromDate
                     dtpToDate.Value = ToDate
@@ -75,12 +74,12 @@ Partial Public Class frmDash_CancelEnquiry
                     wl_Date = Now.Date
                     wl_Date = wl_Date.AddMonths(-1)
                     wl_ToMonth = "01" & "/" & wl_Date.Month & "/" & wl_Date.Year
-                    dtpFromDate.Value = wl_ToMonth
+                    dtpFromDate.Value = New DateTime(wl_Date.Year, wl_Date.Month, 1)
                     ' DaysInMonth gives the last day of the previous month, for example 29 for
-                    ' February 2024. The string is parsed like the one above.
+                    ' February 2024. The picker value is built from the parts directly.
                     ToDate = DateTime.DaysInMonth(wl_Date.Year, wl_Date.Month) & "/" & wl_Date.Month & "/" & wl_Date.Year
 
-                    dtpToDate.Value = ToDate
+                    dtpToDate.Value = New DateTime(wl_Date.Year, wl_Date.Month, DateTime.DaysInMonth(wl_Date.Year, wl_Date.Month))
                 Case "Today"
                     wl_SingleMonth = Now.Date
                     wl_FromDate = wl_SingleMonth
@@ -293,7 +292,7 @@ Partial Public Class frmDash_CancelEnquiry
                         "FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID " & _
                         "WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
                 Case 5, 7
-                    ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] " & _
+                    ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],0.0 AS [%] " & _
                              "FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID " & _
                              "WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
             End Select
@@ -336,7 +335,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ' This counts EnquiryProduct rows per product. An enquiry with two products adds one
             ' to each, so the shares are of product lines, not of enquiries.
-            ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID) AS [Count],0 AS [%] FROM " & _
+            ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM " & _
                      "(Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) " & _
                      "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                      "WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
@@ -374,7 +373,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ' The summed amount is aliased [Count] so that Sum(Count) and the grid cell indexes
             ' below work for both product sections.
-            ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount) AS [Count],0 AS [%] FROM " & _
+            ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount) AS [Count],0.0 AS [%] FROM " & _
                      "(Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) " & _
                      "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                      "WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
@@ -393,11 +392,15 @@ Partial Public Class frmDash_CancelEnquiry
                 Call wp_AddTableStyles_ProductValue()
 
                 wl_Sum = 0
-                wl_Sum = ldt_ProductValue.Compute("Sum(Count)", "")
+                If Not IsDBNull(ldt_ProductValue.Compute("Sum(Count)", "")) Then
+                    wl_Sum = ldt_ProductValue.Compute("Sum(Count)", "")
+                End If
 
-                For Each gr As DataGridViewRow In grdProductValue.Rows
-                    gr.Cells(2).Value = Math.Round(((gr.Cells(1).Value / wl_Sum) * 100), 2)
-                Next
+                If wl_Sum <> 0 Then
+                    For Each gr As DataGridViewRow In grdProductValue.Rows
+                        gr.Cells(2).Value = Math.Round(((gr.Cells(1).Value / wl_Sum) * 100), 2)
+                    Next
+                End If
             Else
                 Me.ultraPieProductValue.DataSource = Nothing
                 Me.grdProductValue.DataSource = Nothing
