@@ -69,7 +69,7 @@ Partial Public Class frmDash_CancelEnquiry
 
 
                         'Get Team Owner
-                        sql = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & gl_EmpID & "AND Team.tid=" & drTeam("tid")
+                        sql = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & gl_EmpID & " AND Team.tid=" & drTeam("tid")
 
                         ' Teams here come from Team.empID = gl_EmpID, so the owner is always the
                         ' signed-in employee. The text given to Add is replaced on the next line.
