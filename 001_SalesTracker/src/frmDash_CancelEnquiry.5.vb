@@ -180,7 +180,7 @@ Partial Public Class frmDash_CancelEnquiry
 
                 Case 5, 7
 
-                    ls_QuryReasonCount = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0 AS [%]" & _
+                    ls_QuryReasonCount = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],cast(0 as float) AS [%]" & _
 " FROM (" & _
 " SELECT  isnull(usrChild.usrcName,' ') AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%]" & _
 " FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID" & _
@@ -229,7 +229,7 @@ Partial Public Class frmDash_CancelEnquiry
             ls_QuryEnqCount = lCondBuilder.GetQuery
 
             ls_QuryEnqCount = ls_QuryEnqCount & "" & _
-" GROUP BY usrChild.usrcName) GROUP BY Reason"
+" GROUP BY usrChild.usrcName) AS A GROUP BY Reason"
 
 
             ls_SQL = ls_QuryReasonCount & ls_QuryEnqCount
@@ -274,7 +274,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ' Rows are counted per EnquiryProduct line, so an enquiry with two products adds one
             ' to each product.
-            ls_QuryReasonCount = "SELECT ProductName AS [Product Name], Sum(Count) AS [Count],0 AS [%]" & _
+            ls_QuryReasonCount = "SELECT ProductName AS [Product Name], Sum(Count) AS [Count],0.0 AS [%]" & _
 " FROM (" & _
 " SELECT  Product.prodName AS [ProductName],count(Enquiry.enqID) AS [Count],0 AS [%]" & _
 " FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" & _
@@ -307,7 +307,7 @@ Partial Public Class frmDash_CancelEnquiry
             ls_QuryEnqCount = lCondBuilder.GetQuery
 
             ls_QuryEnqCount = ls_QuryEnqCount & "" & _
-" GROUP BY Product.prodName) GROUP BY ProductName"
+" GROUP BY Product.prodName) AS A GROUP BY ProductName"
 
             ls_SQL = ls_QuryReasonCount & ls_QuryEnqCount
 
@@ -342,7 +342,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ' The column is still named Count, but here it holds summed epAmount values, so the
             ' grid percentages below are shares of value, not of enquiries.
-            ls_QuryReasonCount = "SELECT ProductName AS [Product Name],Sum(Count) AS [Count],0 AS [%]" & _
+            ls_QuryReasonCount = "SELECT ProductName AS [Product Name],Sum(Count) AS [Count],0.0 AS [%]" & _
 " FROM (" & _
 " SELECT Product.prodName AS [ProductName],Sum(EnquiryProduct.epAmount) AS [Count],0 AS [%]" & _
 " FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" & _
@@ -374,7 +374,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ls_QuryEnqCount = lCondBuilder.GetQuery
             ls_QuryEnqCount = ls_QuryEnqCount & "" & _
-" GROUP BY Product.prodName) GROUP BY ProductName"
+" GROUP BY Product.prodName) AS A GROUP BY ProductName"
 
             ls_SQL = ls_QuryReasonCount & ls_QuryEnqCount
 
@@ -389,11 +389,15 @@ Partial Public Class frmDash_CancelEnquiry
                 wp_AddTableStyles_ProductValue()
 
                 ld_TotalcancelbyProduct = 0
-                ld_TotalcancelbyProduct = ldsProductValue.Compute("Sum(Count)", "")
+                If Not IsDBNull(ldsProductValue.Compute("Sum(Count)", "")) Then
+                    ld_TotalcancelbyProduct = ldsProductValue.Compute("Sum(Count)", "")
+                End If
 
-                For Each dgr As DataGridViewRow In grdProductValue.Rows
-                    dgr.Cells(2).Value = Math.Round((dgr.Cells(1).Value / ld_TotalcancelbyProduct) * 100, 2)
-                Next
+                If ld_TotalcancelbyProduct <> 0 Then
+                    For Each dgr As DataGridViewRow In grdProductValue.Rows
+                        dgr.Cells(2).Value = Math.Round((dgr.Cells(1).Value / ld_TotalcancelbyProduct) * 100, 2)
+                    Next
+                End If
 
             Else
                 ultraPieProductValue.DataSource = Nothing
