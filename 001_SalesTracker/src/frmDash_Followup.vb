@@ -91,7 +91,7 @@ Public Class frmDash_Followup
                              " WHERE(Followup.empID =" & wl_EmpID & ")"
                 Case 5, 7
                     ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Name]," & _
-                             "Count(Followup.fupID) AS [Count],0 AS [%]" & _
+                             "Count(Followup.fupID) AS [Count],0.0 AS [%]" & _
                              " FROM Followup LEFT JOIN usrChild ON Followup.fupType_usrcID = usrChild.usrcID" & _
                              " WHERE(Followup.empID =" & wl_EmpID & ")"
             End Select
@@ -236,8 +236,8 @@ Public Class frmDash_Followup
                 Case "Last Week"
                     Dim ld_Today As Date = Now.Date
                     ' DayOfWeek runs from Sunday = 0, so this steps back to the most recent
-                    ' Sunday; on a Wednesday, i is -3.
-                    Dim i = (0 - Now.DayOfWeek)
+                    ' Sunday before today; on a Wednesday, i is -3, and on a Sunday, -7.
+                    Dim i = If(Now.DayOfWeek = DayOfWeek.Sunday, -7, 0 - Now.DayOfWeek)
                     Dim ld_StartMonday As Date = ld_Today.AddDays(i)
                     ' Six days before that Sunday is the Monday that starts its week, giving a
                     ' Monday-to-Sunday range.
@@ -246,9 +246,8 @@ Public Class frmDash_Followup
                     dtpToDate.Value = ld_StartMonday
                 Case "This Month"
                     ls_ThisMonthFrmDate = Now.Month
-                    ' The text "01/m/yyyy" is converted to a Date in the current culture, so
-                    ' day-first order is assumed.
-                    wd_Today = "01/" & ls_ThisMonthFrmDate & "/" & Now.Year
+                    ' The 1st of the month is built from its parts, whatever the culture's date order.
+                    wd_Today = New Date(Now.Year, Now.Month, 1)
                     ls_ThisMonthToDate = Now.Date
                     dtpFromDate.Value = wd_Today
                     dtpToDate.Value = ls_ThisMonthToDate
@@ -259,11 +258,11 @@ Public Class frmDash_Followup
                     ' Same day-first text as This Month, built for the month before the current
                     ' one.
                     ls_LastMonthFrmDate = "01/" & wd_Today.Month & "/" & wd_Today.Year
-                    dtpFromDate.Value = ls_LastMonthFrmDate
+                    dtpFromDate.Value = New Date(wd_Today.Year, wd_Today.Month, 1)
                     ' DaysInMonth gives the month's last day, for example 30 for April or 29 for
                     ' February in a leap year.
                     ls_lastMonthToDate = DateTime.DaysInMonth(wd_Today.Year, wd_Today.Month) & "/" & wd_Today.Month & "/" & wd_Today.Year
-                    dtpToDate.Value = ls_lastMonthToDate
+                    dtpToDate.Value = New Date(wd_Today.Year, wd_Today.Month, DateTime.DaysInMonth(wd_Today.Year, wd_Today.Month))
                 Case "Today"
                     ls_ThisMonthToDate = Now.Date
                     wd_Today = CDate(ls_ThisMonthToDate)
@@ -400,8 +399,8 @@ Public Class frmDash_Followup
             Dtable = New DataTable
             Select Case lg_Edition
                 Case 1, 3, 4, 6
-                    ' Both forms give day/month/year text (style 103 is dd/mm/yyyy). CDate reads
-                    ' it back below in the current culture, so a day-first culture is assumed.
+                    ' Both forms give day/month/year text (style 103 is dd/mm/yyyy), read back
+                    ' day first below, whatever the current culture.
                     ls_SQL = "SELECT format(Followup.fupDate,'dd/MM/yyyy') FROM(Followup) WHERE(Followup.empID =" & wl_EmpID & ")"
                 Case 5, 7
                     ls_SQL = "SELECT convert(varchar,Followup.fupDate,103) FROM Followup WHERE(Followup.empID =" & wl_EmpID & ")"
@@ -419,10 +418,11 @@ Public Class frmDash_Followup
                 ' This makes one database round trip per date and type, so 10 dates and 6 types
                 ' make 60 queries.
                 For index As Short = 1 To DT.Columns.Count - 1
+                    wl_Conditions = New ClsConditionBuilder
                     ls_SQL = "SELECT Count(Followup.enqID) AS CountOfenqID " & _
                              "FROM Followup LEFT JOIN usrChild ON Followup.fupType_usrcID = usrChild.usrcID"
                     wl_Conditions.BaseQuery = ls_SQL
-                    wl_Conditions.Add("Followup.fupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, CDate(Dtablerow(0)), Nothing, True)
+                    wl_Conditions.Add("Followup.fupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Date.ParseExact(CStr(Dtablerow(0)), New String() {"dd/MM/yyyy", "dd'/'MM'/'yyyy"}, System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None), Nothing, True)
                     wl_Conditions.Add("Followup.EmpID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, wl_EmpID, Nothing, True)
                     ls_SQL = wl_Conditions.GetQuery
                     ' Doubling apostrophes keeps a type name that contains one inside the SQL
@@ -515,7 +515,7 @@ Public Class frmDash_Followup
                         MyTeamEmp.Tag = "T" & TeamDRow("tid")
                         'Add Owner
                         EmpSql = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID " & _
-                                 "WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & TeamDRow("tid")
+                                 "WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & TeamDRow("tid")
                         MyTeamNode = MyTeamEmp.Nodes.Add(ObjectForm.gl_EmpID)
                         MyTeamNode.Text = clsDataStore.Access.GetSingleValue(EmpSql) & " (Owner)"
                         ' The owner node carries the manager's own ID, so selecting it shows the
@@ -695,11 +695,12 @@ Public Class frmDash_Followup
             For Each Dtablerow As DataRow In Dtable.Rows
                 NewDataRow = DT.NewRow
                 For index As Short = 1 To DT.Columns.Count - 1
+                    wl_Conditions = New ClsConditionBuilder
                     ls_SQLMonthlyTaskCounts = "SELECT SUM(CountOfenqID) AS [Type] " & _
                                     "FROM ( SELECT Count(Followup.enqID) AS CountOfenqID " & _
                                      "FROM Followup LEFT JOIN usrChild ON Followup.fupType_usrcID = usrChild.usrcID"
                     wl_Conditions.BaseQuery = ls_SQLMonthlyTaskCounts
-                    wl_Conditions.Add("Followup.fupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, CDate(Dtablerow(0)), Nothing, True)
+                    wl_Conditions.Add("Followup.fupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Date.ParseExact(CStr(Dtablerow(0)), New String() {"dd/MM/yyyy", "dd'/'MM'/'yyyy"}, System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None), Nothing, True)
                     ls_SQLMonthlyTaskCounts = wl_Conditions.GetQuery
                     ls_SQLMonthlyTaskCounts = ls_SQLMonthlyTaskCounts & " AND Followup.EmpID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
                                     " AND usrChild.usrcName='" & DT.Columns(index).Caption.Replace("'", "''") & "' " & "GROUP BY usrChild.usrcName UNION ALL "
@@ -708,7 +709,7 @@ Public Class frmDash_Followup
                     ls_SQLTakAmount = " SELECT Count(Followup.enqID) AS CountOfenqID " & _
                                      "FROM Followup LEFT JOIN usrChild ON Followup.fupType_usrcID = usrChild.usrcID"
                     wl_Conditions.BaseQuery = ls_SQLTakAmount
-                    wl_Conditions.Add("Followup.fupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, CDate(Dtablerow(0)), Nothing, True)
+                    wl_Conditions.Add("Followup.fupDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Date.ParseExact(CStr(Dtablerow(0)), New String() {"dd/MM/yyyy", "dd'/'MM'/'yyyy"}, System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None), Nothing, True)
                     ls_SQLTakAmount = wl_Conditions.GetQuery
                     ls_SQLTakAmount = ls_SQLTakAmount & " AND Followup.EmpID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
                                     " AND usrChild.usrcName='" & DT.Columns(index).Caption.Replace("'", "''") & "' " & "GROUP BY usrChild.usrcName)"
@@ -766,7 +767,7 @@ Public Class frmDash_Followup
                                               " FROM Followup LEFT JOIN usrChild ON Followup.fupType_usrcID = usrChild.usrcID WHERE " & _
                                              "Followup.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 5, 7
-                    ls_SQLMonthlyTaskCounts = "SELECT Name,Sum(Count1) AS [Count],0 AS [%] FROM ( " & _
+                    ls_SQLMonthlyTaskCounts = "SELECT Name,Sum(Count1) AS [Count],0.0 AS [%] FROM ( " & _
                                             "SELECT isnull(usrChild.usrcName,' ') AS [Name], " & _
                                             "Count(Followup.fupID) AS [Count1],0 AS [%]" & _
                                             " FROM Followup LEFT JOIN usrChild ON Followup.fupType_usrcID = usrChild.usrcID WHERE " & _
@@ -797,7 +798,7 @@ Public Class frmDash_Followup
             ' The outer GROUP BY Name adds the member and owner counts for each type. For example,
             ' 5 member follow-ups and 2 owner follow-ups of one type give a single row with Count
             ' 7.
-            ls_SQLTakAmount = ls_SQLTakAmount & " GROUP BY usrChild.usrcName) GROUP BY Name"
+            ls_SQLTakAmount = ls_SQLTakAmount & " GROUP BY usrChild.usrcName) AS A GROUP BY Name"
             ls_SQL = ls_SQLMonthlyTaskCounts + ls_SQLTakAmount
             clsDataStore.Access.FillStatement(ls_SQL, Dtable)
             If Dtable.Rows.Count > 0 Then
