@@ -67,7 +67,7 @@ Partial Public Class frmDash_LossEnquiry
                     ls_SQL = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Reason],Count(Enquiry.enqID) AS [Enquiry],cdbl(0) AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
 
                 Case enumEdition.Enterprise, enumEdition.Premium
-                    ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
+                    ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],CAST(0 AS float) AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
             End Select
 
             lo_CB.BaseQuery = ls_SQL
@@ -115,7 +115,7 @@ Partial Public Class frmDash_LossEnquiry
 
             ' Counts enquiry IDs per product line, so an enquiry with several products is counted
             ' once for each product.
-            ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID) AS [Count],0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
+            ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
 
             lo_CB.BaseQuery = ls_SQL
             lo_CB.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
@@ -151,7 +151,7 @@ Partial Public Class frmDash_LossEnquiry
 
             ' The summed amount is aliased [Count] so the same Sum(Count) total and the
             ' Cells(1)/Cells(2) layout work for both product grids.
-            ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount) AS [Count],0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
+            ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount) AS [Count],0.0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
 
             lo_CB.BaseQuery = ls_SQL
             lo_CB.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
@@ -292,7 +292,7 @@ Partial Public Class frmDash_LossEnquiry
 
                         ' For the user's own teams the owner is always gl_EmpID, because
                         ' Team.empID is filtered to that value.
-                        ls_SQL = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & gl_EmpID & "AND Team.tid=" & ldr_Team.Item("tid")
+                        ls_SQL = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & gl_EmpID & " AND Team.tid=" & ldr_Team.Item("tid")
 
                         'fill team lead of my team
                         lo_TeamHeadLead = lo_TeamHead.Nodes.Add(gl_EmpID)
