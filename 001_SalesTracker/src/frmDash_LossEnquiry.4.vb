@@ -115,7 +115,7 @@ Partial Public Class frmDash_LossEnquiry
             ls_SubUnionSQL = Condition.GetQuery()
             ' The closing parenthesis ends the derived table opened in ls_SubSQL. The outer GROUP
             ' BY Date gives one row per day.
-            ls_SubUnionSQL += " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) GROUP BY Date"
+            ls_SubUnionSQL += " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) AS tblLoss GROUP BY Date"
 
             ' Order matters because the first half holds the outer SELECT and the open
             ' parenthesis.
@@ -159,7 +159,7 @@ Partial Public Class frmDash_LossEnquiry
                                 " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 ' In case of SQL and SQL Mobile
                 Case 5, 7
-                    ls_SubSQL = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (" & _
+                    ls_SubSQL = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],CAST(0 AS float) AS [%] FROM (" & _
                                 "SELECT isnull(usrChild.usrcName,' ') AS [Reason], " & _
                                        "Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] " & _
                                 "FROM Enquiry LEFT JOIN " & _
@@ -211,7 +211,7 @@ Partial Public Class frmDash_LossEnquiry
 
             'Get the Query
             ls_SubUnionSQL = Condition.GetQuery()
-            ls_SubUnionSQL += " GROUP BY usrChild.usrcName) GROUP BY reason"
+            ls_SubUnionSQL += " GROUP BY usrChild.usrcName) AS tblLoss GROUP BY reason"
 
             ls_SQL = ls_SubSQL & ls_SubUnionSQL
 
@@ -265,7 +265,7 @@ Partial Public Class frmDash_LossEnquiry
                             " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 ' In case of SQL and SQL Mobile
                 Case 5, 7
-                    ls_SubSQL = " SELECT ProductName,Sum(Count1) AS [Count],0 AS [%] FROM ( " & _
+                    ls_SubSQL = " SELECT ProductName,Sum(Count1) AS [Count],CAST(0 AS float) AS [%] FROM ( " & _
                           "SELECT isnull(Product.prodName,' ') AS [ProductName], count(Enquiry.enqID) AS [Count1],0 AS [%] " & _
                         "FROM (Enquiry RIGHT JOIN " & _
                               "EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN " & _
@@ -315,7 +315,7 @@ Partial Public Class frmDash_LossEnquiry
 
             'Get the Query
             ls_SubUnionSQL = Condition.GetQuery()
-            ls_SubUnionSQL += " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SubUnionSQL += " GROUP BY Product.prodName) AS tblLoss GROUP BY ProductName"
 
             ls_SQL = ls_SubSQL & ls_SubUnionSQL
 
@@ -353,7 +353,7 @@ Partial Public Class frmDash_LossEnquiry
             ' One query text serves every edition, unlike the sections above. The outer [Value]
             ' column is the per-product sum of epAmount, and its total is the base for the value
             ' percentages.
-            ls_SubSQL = " SELECT ProductName,Sum(Count1) AS [Value],0 AS [%] FROM ( " & _
+            ls_SubSQL = " SELECT ProductName,Sum(Count1) AS [Value],0.0 AS [%] FROM ( " & _
                       "SELECT  Product.prodName AS [ProductName],Sum(EnquiryProduct.epAmount) AS [Count1], 0 AS [%] " & _
                     "FROM (Enquiry RIGHT JOIN " & _
                           "EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN " & _
@@ -388,7 +388,7 @@ Partial Public Class frmDash_LossEnquiry
 
             'Get the Query
             ls_SubUnionSQL = Condition.GetQuery()
-            ls_SubUnionSQL += " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SubUnionSQL += " GROUP BY Product.prodName) AS tblLoss GROUP BY ProductName"
 
             ls_SQL = ls_SubSQL & ls_SubUnionSQL
 
