@@ -54,16 +54,16 @@ Partial Public Class frmDash_LossEnquiry
                     End Select
                 Case "Last Week"
                     ldt_Date = Now.Date
-                    ' Subtracting the day number lands on the latest Sunday, or on today if today
-                    ' is Sunday. The From date is the Monday 6 days before that. From Wednesday,
+                    ' Subtracting the day number lands on the latest Sunday before today, with
+                    ' Sunday counted as 7. The From date is the Monday 6 days before that. From Wednesday,
                     ' To is 3 days back and From is 9 days back.
-                    ldt_TDate = ldt_Date.AddDays(0 - Now.DayOfWeek)
+                    ldt_TDate = ldt_Date.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek)))
                     ldt_Date1 = ldt_TDate.AddDays(-6)
                     Me.dtpFromDate.Value = ldt_Date1
                     Me.dtpToDate.Value = ldt_TDate
                 Case "This Month"
                     ls_Date = Now.Month
-                    ldt_Date = CDate("01" & "/" & ls_Date & "/" & Now.Year)
+                    ldt_Date = New Date(Now.Year, Now.Month, 1)
                     ls_Day = Now.Date
                     Me.dtpFromDate.Value = ldt_Date
                     Me.dtpToDate.Value = CDate(ls_Day)
@@ -73,11 +73,11 @@ Partial Public Class frmDash_LossEnquiry
                     ' effect. January rolls back to December of the previous year.
                     ldt_Date = ldt_TDate.AddMonths(-1)
                     ls_FDate = "01" & "/" & ldt_Date.Month & "/" & ldt_Date.Year
-                    Me.dtpFromDate.Value = CDate(ls_FDate)
+                    Me.dtpFromDate.Value = New Date(ldt_Date.Year, ldt_Date.Month, 1)
                     ' DaysInMonth gives the last day of the previous month, for example 28 or 29
                     ' for February.
                     ls_Day = Date.DaysInMonth(ldt_Date.Year, ldt_Date.Month) & "/" & ldt_Date.Month & "/" & ldt_Date.Year
-                    Me.dtpToDate.Value = CDate(ls_Day)
+                    Me.dtpToDate.Value = New Date(ldt_Date.Year, ldt_Date.Month, Date.DaysInMonth(ldt_Date.Year, ldt_Date.Month))
                 Case "Today"
                     ls_Date = Now.Date
                     ldt_Date = CDate(ls_Date)
