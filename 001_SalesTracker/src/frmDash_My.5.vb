@@ -331,8 +331,8 @@ Partial Public Class frmDash_My
             _c.Add("enqStatus_syscID", ComparisionOperator.Equals, DataType.NumericType, 1, Nothing, True)
             _c.Add("enq.enqStatusDate", ComparisionOperator.Between, DataType.DateType, _from, _to, True)
 
-            ' Rows are grouped by the full enqStatusDate value.
-            _Sql = _c.GetQuery & " GROUP BY enqStatusDate "
+            ' Rows are grouped by the day of enqStatusDate.
+            _Sql = _c.GetQuery & " GROUP BY DATENAME(DAY,enqStatusDate) "
 
             _workdt = Access.FillStatement(_Sql)
 
@@ -483,9 +483,8 @@ Partial Public Class frmDash_My
 
             lblCancelLeads.Text = _lCancelLeads
             ' Commas between # placeholders turn on grouping, with group sizes taken from the
-            ' current culture. A zero amount formats as an empty string because # shows no digit
-            ' for zero.
-            lblCancelAmount.Text = Format(_lCancelAmount, "##,##,##,###")
+            ' current culture. The last placeholder is 0, so a zero amount shows 0.
+            lblCancelAmount.Text = Format(_lCancelAmount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -522,6 +521,7 @@ Partial Public Class frmDash_My
             _frmMISZoom.pDataTable = _dt
 
             _frmMISZoom.ShowDialog()
+            _frmMISZoom.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
