@@ -82,10 +82,10 @@ Partial Public Class frmDash_My_Pro
 
             'Assign the value & format'.
             lblLostLeads.Text = li_Count
-            ' The pattern has only # placeholders, so a zero sum shows as an empty label rather
-            ' than "0". The commas only switch grouping on; group sizes come from the current
+            ' The last placeholder is 0, so a zero sum shows as "0" rather than an empty label.
+            ' The commas only switch grouping on; group sizes come from the current
             ' culture, so under en-US 1234567 shows as 1,234,567.
-            lblLostAmount.Text = Format(li_Sum, "##,##,##,###")
+            lblLostAmount.Text = Format(li_Sum, "##,##,##,##0")
 
         Catch ex As Exception
             ' Errors are shown and swallowed, so the cursor reset after End Try is always reached.
@@ -201,7 +201,7 @@ Partial Public Class frmDash_My_Pro
 
             'Assign the value & format'.
             lblQuotLeads.Text = li_Count
-            lblQuotAmount.Text = Format(li_Sum, "##,##,##,###")
+            lblQuotAmount.Text = Format(li_Sum, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -381,12 +381,13 @@ Partial Public Class frmDash_My_Pro
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt As New DataTable
-            Dim frmZoom As New frmMISZoom
-            frmZoom.pTitle = ws_PieChartTitle_Lead
-            frmZoom.pCanExportToPng = wb_CanExportToExcel
-            dt = ucPieChartLead.DataSource
-            frmZoom.pDataTable = dt
-            frmZoom.ShowDialog()
+            Using frmZoom As New frmMISZoom
+                frmZoom.pTitle = ws_PieChartTitle_Lead
+                frmZoom.pCanExportToPng = wb_CanExportToExcel
+                dt = ucPieChartLead.DataSource
+                frmZoom.pDataTable = dt
+                frmZoom.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
@@ -399,12 +400,13 @@ Partial Public Class frmDash_My_Pro
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt As New DataTable
-            Dim frmZoom As New frmMISZoom
-            frmZoom.pTitle = ws_PieChartTitle_FollowUp
-            frmZoom.pCanExportToPng = wb_CanExportToExcel
-            dt = ucPieChartFollowUp.DataSource
-            frmZoom.pDataTable = dt
-            frmZoom.ShowDialog()
+            Using frmZoom As New frmMISZoom
+                frmZoom.pTitle = ws_PieChartTitle_FollowUp
+                frmZoom.pCanExportToPng = wb_CanExportToExcel
+                dt = ucPieChartFollowUp.DataSource
+                frmZoom.pDataTable = dt
+                frmZoom.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
