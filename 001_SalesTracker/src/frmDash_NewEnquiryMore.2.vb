@@ -110,29 +110,28 @@ Partial Public Class frmDash_NewEnquiryMore
                         Loop
                     End If
                 Case "Last Week"
-                    ' Subtracting DayOfWeek gives the latest Sunday. On a Sunday that is today, so
-                    ' the range ends today. On a Wednesday it is three days back, and the Monday
-                    ' is six days before that.
-                    Dim LastSunday As Date = Now.Date.AddDays(0 - Now.DayOfWeek)
+                    ' Subtracting DayOfWeek gives the latest Sunday. On a Sunday seven days are
+                    ' subtracted, so the range ends a week back. On a Wednesday it is three days
+                    ' back, and the Monday is six days before that.
+                    Dim LastSunday As Date = Now.Date.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek)))
                     Dim LastMonday As Date = LastSunday.AddDays(-6)
                     dtpFromDate.Value = LastMonday
                     dtpToDate.Value = LastSunday
                 Case "This Month"
                     ls_Date = Now.Month
-                    ' Builds the first of the current month as a day-first string, which is
-                    ' converted to a Date when assigned.
-                    ld_Date = "01/" & ls_Date & "/" & Now.Year
+                    ' Builds the first of the current month as a Date.
+                    ld_Date = New Date(Now.Year, Now.Month, 1)
                     ls_AllDate = Now.Date
                     dtpFromDate.Value = ld_Date
                     dtpToDate.Value = ls_AllDate
                 Case "Last Month"
                     ld_Date = Now.Date.AddMonths(-1)
                     ls_MonthStartDate = "01/" & ld_Date.Month & "/" & ld_Date.Year
-                    dtpFromDate.Value = ls_MonthStartDate
+                    dtpFromDate.Value = New Date(ld_Date.Year, ld_Date.Month, 1)
                     ' DaysInMonth supplies the last day of the previous month, such as 28 or 29
                     ' for February.
                     ls_AllDate = Date.DaysInMonth(ld_Date.Year, ld_Date.Month) & "/" & ld_Date.Month & "/" & ld_Date.Year
-                    dtpToDate.Value = ls_AllDate
+                    dtpToDate.Value = New Date(ld_Date.Year, ld_Date.Month, Date.DaysInMonth(ld_Date.Year, ld_Date.Month))
                 Case "Today"
                     ls_Date = Now.Date
                     ld_Date = ls_Date
