@@ -164,7 +164,9 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_SqlStr = lst_ConditionBuilder.GetQuery
                 ' Ordering by the outer alias EnquiryNo applies to the combined result of both
                 ' halves.
-                ls_SqlStr = ls_SqlStr + ") ORDER BY EnquiryNo"
+                ls_SqlStr = ls_SqlStr + ")"
+                If lg_Edition = 5 Or lg_Edition = 7 Then ls_SqlStr = ls_SqlStr + " AS EnqList"
+                ls_SqlStr = ls_SqlStr + " ORDER BY EnquiryNo"
                 ls_Query = ls_ConditionSql + ls_SqlStr
             End If
 
@@ -354,9 +356,10 @@ Partial Public Class frmDash_NewEnquiryMore
                 'code to retrive totalamount
                 ls_SqlString = " SELECT sum( EnquiryProduct.epAmount) as amount FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" & " WHERE EnquiryProduct.enqID =" & wl_EnqID
 
-                ' The displayed amount is the sum of EnquiryProduct.epAmount for this enquiry, not
-                ' enqAmount. For example, two lines of 1500 and 250 show 1750.
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_SqlString).ToString
+                ' When the enquiry has product lines, the displayed amount is the sum of
+                ' EnquiryProduct.epAmount, not enqAmount. For example, lines of 1500 and 250 show 1750.
+                Dim lo_ProdSum As Object = clsDataStore.Access.GetSingleValue(ls_SqlString)
+                If Not IsDBNull(lo_ProdSum) Then txtAmount.Text = lo_ProdSum.ToString
                 'Fetching Followup order details from Followup Table
                 Select Case lg_Edition
                     Case 1
