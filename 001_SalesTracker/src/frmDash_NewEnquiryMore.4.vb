@@ -177,7 +177,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_2ndQuery = lcls_Conditions.GetQuery
                 ' Closes the derived table and groups by the Source alias, so each source appears
                 ' once for the team.
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) GROUP BY Source"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY Source"
 
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
@@ -208,7 +208,7 @@ Partial Public Class frmDash_NewEnquiryMore
                                  " Enquiry.enqSource_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ")"
                     Case 5, 7
                         ls_SQL = " SELECT isnull(usrChild.usrcName,' ') AS [Source Name], " & _
-                                 " Count(Enquiry.enqID) AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
+                                 " Count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
                                  " Enquiry.enqSource_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ")"
                 End Select
                 lcls_Conditions.BaseQuery = ls_SQL
@@ -226,7 +226,7 @@ Partial Public Class frmDash_NewEnquiryMore
                                  " Count(Enquiry.enqID) AS [Count1],cdbl(0) AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
                                  " Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                     Case 5, 7
-                        ls_1stQuery = "SELECT SourceName AS [Source Name],SUM(Count1) As [Count],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [SourceName], " & _
+                        ls_1stQuery = "SELECT SourceName AS [Source Name],SUM(Count1) As [Count],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [SourceName], " & _
                                  " Count(Enquiry.enqID) AS [Count1],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
                                  " Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 End Select
@@ -249,7 +249,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) GROUP BY SourceName"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY SourceName"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
 
@@ -306,8 +306,8 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions = New ClsConditionBuilder
                 ' The outer Sum adds the counts from the TeamEmployee half and the Team half per
                 ' product name.
-                ls_1stQuery = "SELECT Sum(TotalNumberofEnquiry) AS [Total Number of Enquiry],Product.prodName FROM ( SELECT Count(EnquiryProduct.enqID) AS [TotalNumberofEnquiry], " & _
-                        "Product.prodName FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON " & _
+                ls_1stQuery = "SELECT Sum(TotalNumberofEnquiry) AS [Total Number of Enquiry],prodName FROM ( SELECT Count(EnquiryProduct.enqID) AS [TotalNumberofEnquiry], " & _
+                        "Product.prodName AS [prodName] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON " & _
                         "EnquiryProduct.prodID = Product.prodID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
 
                 lcls_Conditions.BaseQuery = ls_1stQuery
@@ -323,7 +323,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) GROUP BY Product.prodName"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) AS A GROUP BY prodName"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
 
@@ -345,7 +345,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ' Same column order rule as the source grid: name, count, %, addressed by index
                 ' below.
                 ls_SQL = "SELECT  Product.prodName AS [Product Name]," & _
-                         " Count(EnquiryProduct.enqID) AS [Count],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON" & _
+                         " Count(EnquiryProduct.enqID) AS [Count],0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON" & _
                          " EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON " & _
                          "EnquiryProduct.prodID = Product.prodID WHERE(Enquiry.empID = " & wl_EmpID & ")"
                 lcls_Conditions.BaseQuery = ls_SQL
@@ -356,7 +356,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions = New ClsConditionBuilder
                 ' The outer query sums Count1 per ProductName and keeps the three-column layout
                 ' the grid code expects.
-                ls_1stQuery = "SELECT ProductName AS [Product Name],Sum(Count1) AS [Count],0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName]," & _
+                ls_1stQuery = "SELECT ProductName AS [Product Name],Sum(Count1) AS [Count],0.0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName]," & _
                          " Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON" & _
                          " EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON " & _
                          "EnquiryProduct.prodID = Product.prodID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
@@ -374,7 +374,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) AS A GROUP BY ProductName"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
 
@@ -435,7 +435,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) AS A GROUP BY ProductName"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
 
@@ -459,7 +459,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions = New ClsConditionBuilder
                 ' The Value column holds summed epAmount, so the percentages below are shares of
                 ' total value, not of count.
-                ls_SQL = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0 AS [%] FROM" & _
+                ls_SQL = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0.0 AS [%] FROM" & _
                           " (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)" & _
                           "  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE (Enquiry.empID=" & wl_EmpID & ")"
                 lcls_Conditions.BaseQuery = ls_SQL
@@ -468,7 +468,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_SQL = ls_SQL & " GROUP BY Product.prodName"
             ElseIf Not wl_TeamID = 0 Then
                 lcls_Conditions = New ClsConditionBuilder
-                ls_1stQuery = "SELECT ProductName AS [Product Name],Sum(value1) AS [Value],0 AS [%] FROM ( SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM" & _
+                ls_1stQuery = "SELECT ProductName AS [Product Name],Sum(value1) AS [Value],0.0 AS [%] FROM ( SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM" & _
                           " (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)" & _
                           "  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 lcls_Conditions.BaseQuery = ls_1stQuery
@@ -483,7 +483,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY Product.prodName) AS A GROUP BY ProductName"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
             clsDataStore.Access.FillStatement(ls_SQL, ldt_GridProdValue)
@@ -568,7 +568,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) GROUP BY Region"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY Region"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
 
@@ -594,7 +594,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         ls_SQL = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName),Count(Enquiry.enqID) AS [Value],cdbl(0) AS [%] FROM Enquiry LEFT JOIN usrChild ON " & _
                                  "Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE (Enquiry.empID=" & wl_EmpID & ")"
                     Case 5, 7
-                        ls_SQL = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Value],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON " & _
+                        ls_SQL = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Value],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON " & _
                                  "Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE (Enquiry.empID=" & wl_EmpID & ")"
                 End Select
 
@@ -612,7 +612,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         ls_1stQuery = "SELECT Region,Sum(CountOfenqID) AS [Value],cdbl(0) AS [%] FROM ( SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS Region,Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
                           " Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                     Case 5, 7
-                        ls_1stQuery = "SELECT Region,Sum(CountOfenqID) AS [Value],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS Region,Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
+                        ls_1stQuery = "SELECT Region,Sum(CountOfenqID) AS [Value],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS Region,Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON" & _
                           " Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 End Select
 
@@ -634,7 +634,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lcls_Conditions.BaseQuery = ls_2ndQuery
                 lcls_Conditions.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
                 ls_2ndQuery = lcls_Conditions.GetQuery
-                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) GROUP BY Region"
+                ls_2ndQuery = ls_2ndQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY Region"
                 ls_SQL = ls_1stQuery & ls_2ndQuery
             End If
             clsDataStore.Access.FillStatement(ls_SQL, ldt_GridRegion)
