@@ -211,12 +211,16 @@ Partial Public Class frmDash_OpenEnquiryDetail
 
                 End If
 
-                ' Replaces the amount set from enqAmount above with the sum of the product lines.
+                ' When the sum is not null, replaces the amount set from enqAmount above with the
+                ' sum of the product lines.
                 ' The inner join with Product limits it to the same rows the product grid shows.
                 ls_HdrSQLStr = " SELECT sum( EnquiryProduct.epAmount) as amount " _
                                & "FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID " _
                                & "WHERE EnquiryProduct.enqID =" & wl_EnqID
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_HdrSQLStr).ToString
+                Dim lo_ProdSum As Object = clsDataStore.Access.GetSingleValue(ls_HdrSQLStr)
+                If lo_ProdSum IsNot Nothing AndAlso Not IsDBNull(lo_ProdSum) Then
+                    txtAmount.Text = lo_ProdSum.ToString
+                End If
 
                 Select Case lg_Edition
                     Case 1, 3, 4, 6
