@@ -125,7 +125,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     Case 5, 7
                         ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Source Name]" & _
                                  ", Count(Enquiry.enqID) AS [Count]" & _
-                                 ",0 AS [%]" & _
+                                 ",cast(0 AS float) AS [%]" & _
                                  " FROM Enquiry" & _
                                  " LEFT JOIN usrChild" & _
                                  " ON Enquiry.enqSource_usrcID = usrChild.usrcID" & _
@@ -196,7 +196,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 'Product count grid
                 ls_SQL = "SELECT  Product.prodName AS [Product Name]" & _
                          ", Count(EnquiryProduct.enqID) AS [Count]" & _
-                         ",0 AS [%]" & _
+                         ",0.0 AS [%]" & _
                          " FROM (EnquiryProduct" & _
                          " LEFT JOIN Enquiry" & _
                          " ON EnquiryProduct.enqID = Enquiry.enqID) " & _
@@ -258,7 +258,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 'product value grid
                 ls_SQL = "SELECT Product.prodName AS [Product Name]" & _
                          ", Sum(EnquiryProduct.epAmount) AS [Value]" & _
-                         ", 0 AS [%]" & _
+                         ", 0.0 AS [%]" & _
                          " FROM (EnquiryProduct" & _
                          " LEFT JOIN Enquiry" & _
                          " ON EnquiryProduct.enqID = Enquiry.enqID) " & _
@@ -313,7 +313,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                  " WHERE Enquiry.enqStatus_syscID = 0" & _
                                  " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
                                  " GROUP BY Enquiry.enqDate,Enquiry.EmpID)" & _
-                                 " GROUP BY Enquiry1,Date"
+                                 " GROUP BY Date"
                     Case 5, 7
                         ls_SQL = " SELECT SUM(Enquiry1) AS [Enquiry],Date FROM ( SELECT Count(Enquiry.enqID) AS [Enquiry1]" & _
                                  ", convert(varchar,Enquiry.enqDate,111) AS [Date]" & _
@@ -327,8 +327,8 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                  " FROM Enquiry" & _
                                  " WHERE Enquiry.enqStatus_syscID = 0" & _
                                  " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                 " GROUP BY Enquiry.enqDate,Enquiry.EmpID)" & _
-                                 " GROUP BY Enquiry1,Date"
+                                 " GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS T" & _
+                                 " GROUP BY Date"
 
                 End Select
                 clsDataStore.Access.FillStatement(ls_SQL, dt_LineChart)
@@ -394,7 +394,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                  " WHERE Enquiry.enqStatus_syscID = 0" & _
                                  " And " & _
                                  " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                 " GROUP BY usrChild.usrcName)" & _
+                                 " GROUP BY usrChild.usrcName) AS T" & _
                                  " GROUP BY Source"
 
                 End Select
@@ -433,7 +433,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                          " GROUP BY usrChild.usrcName)" & _
                          " GROUP BY SourceName"
                     Case 5, 7
-                        ls_SQL = "SELECT SourceName AS [Source Name],SUM(Count1) AS [Count],0 AS [%]" & _
+                        ls_SQL = "SELECT SourceName AS [Source Name],SUM(Count1) AS [Count],0.0 AS [%]" & _
                         " FROM ( SELECT isnull(usrChild.usrcName,' ') AS [SourceName]" & _
                         ", Count(Enquiry.enqID) AS [Count1],0.0 AS [%]" & _
                         " FROM Enquiry" & _
@@ -450,7 +450,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                         " ON Enquiry.enqSource_usrcID = usrChild.usrcID" & _
                         " WHERE Enquiry.enqStatus_syscID = 0" & _
                         " And Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                        " GROUP BY usrChild.usrcName)" & _
+                        " GROUP BY usrChild.usrcName) AS T" & _
                         " GROUP BY SourceName"
 
                 End Select
@@ -498,7 +498,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                          " LEFT JOIN Product" & _
                          " ON EnquiryProduct.prodID = Product.prodID" & _
                          " WHERE Enquiry.enqStatus_syscID = 0" & _
-                         " And  Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                         " And  Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 clsDataStore.Access.FillStatement(ls_SQL, dt_Prod)
                 If dt_Prod.Rows.Count > 0 Then
                     ultraProdCountChart.DataSource = dt_Prod
@@ -507,7 +507,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     ultraProdCountChart.DataSource = Nothing
                 End If
 
-                ls_SQL = "SELECT ProductName AS [Product Name],SUM(count1) AS [Count],0 AS [%]" & _
+                ls_SQL = "SELECT ProductName AS [Product Name],SUM(count1) AS [Count],0.0 AS [%]" & _
                          " FROM ( SELECT  Product.prodName AS [ProductName]" & _
                          ",  Count(EnquiryProduct.enqID) AS [Count1],0 AS [%]" & _
                          " FROM (EnquiryProduct" & _
@@ -528,7 +528,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                          " ON EnquiryProduct.prodID = Product.prodID" & _
                          " WHERE Enquiry.enqStatus_syscID = 0" & _
                          " And  Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") " & _
-                         " GROUP BY Product.prodName) GROUP BY ProductName"
+                         " GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 ' This grid is filled after the product count chart and uses the same union shape,
                 ' so the grid and the chart show the same per-product totals.
                 clsDataStore.Access.FillStatement(ls_SQL, dt_ProdCount)
@@ -572,7 +572,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                          " LEFT JOIN Product" & _
                          " ON EnquiryProduct.prodID = Product.prodID" & _
                          " WHERE Enquiry.enqStatus_syscID=0" & _
-                         " AND  Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                         " AND  Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 clsDataStore.Access.FillStatement(ls_SQL, dt_ProductValue1)
 
                 ultraProductValueChart.ChartType = Infragistics.UltraChart.Shared.Styles.ChartType.PieChart
@@ -584,7 +584,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 End If
 
                 'product value grid
-                ls_SQL = "SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0 AS [%]" & _
+                ls_SQL = "SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0.0 AS [%]" & _
                          " FROM ( SELECT Product.prodName AS [ProductName]" & _
                          ", Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%]" & _
                          " FROM (EnquiryProduct" & _
@@ -604,7 +604,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                          " ON EnquiryProduct.prodID = Product.prodID" & _
                          " WHERE Enquiry.enqStatus_syscID=0" & _
                          " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                         " GROUP BY Product.prodName) GROUP BY ProductName"
+                         " GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 clsDataStore.Access.FillStatement(ls_SQL, dt_ProductValue)
                 If dt_ProductValue.Rows.Count > 0 Then
                     grdProductValue.DataSource = dt_ProductValue
