@@ -455,9 +455,9 @@ Partial Public Class frmDash_Org
             lo_CC.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDt, ld_ToDt)
             ls_SQL = lo_CC.GetQuery
 
-            ' With no ORDER BY the row order is left to the server, and the check below looks at
+            ' ORDER BY puts the NULL group first, so the check below looks at
             ' row 0 only.
-            ls_SQL &= " GROUP BY usrChild.usrcName"
+            ls_SQL &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             lo_Dt = clsDataStore.Access.FillStatement(ls_SQL)
 
             If lo_Dt.Rows.Count > 0 Then
@@ -541,9 +541,9 @@ Partial Public Class frmDash_Org
             lo_CC.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDt, ld_ToDt)
             ls_SQL = lo_CC.GetQuery
 
-            ' With no ORDER BY the row order is left to the server, and the check below looks at
+            ' ORDER BY puts the NULL group first, so the check below looks at
             ' row 0 only.
-            ls_SQL &= " GROUP BY usrChild.usrcName"
+            ls_SQL &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             lo_Dt = clsDataStore.Access.FillStatement(ls_SQL)
 
             If lo_Dt.Rows.Count > 0 Then
@@ -586,9 +586,9 @@ Partial Public Class frmDash_Org
             lo_CC.Add("fupDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDt, ld_ToDt)
             ls_SQL = lo_CC.GetQuery
 
-            ' With no ORDER BY the row order is left to the server, and the check below looks at
+            ' ORDER BY puts the NULL group first, so the check below looks at
             ' row 0 only.
-            ls_SQL &= " GROUP BY usrChild.usrcName"
+            ls_SQL &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             lo_Dt = clsDataStore.Access.FillStatement(ls_SQL)
 
             If lo_Dt.Rows.Count > 0 Then
@@ -682,7 +682,7 @@ Partial Public Class frmDash_Org
             lo_CC.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDt, ld_ToDt)
             ls_SQL = lo_CC.GetQuery
 
-            ls_SQL &= " GROUP BY usrChild.usrcName"
+            ls_SQL &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             lo_Dt = clsDataStore.Access.FillStatement(ls_SQL)
 
             If lo_Dt.Rows.Count > 0 Then
