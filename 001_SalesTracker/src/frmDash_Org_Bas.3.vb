@@ -54,11 +54,11 @@ Partial Public Class frmDash_Org_Bas
             ls_Sql = cls.GetQuery
             ' GROUP BY is appended after GetQuery, so it follows the date condition the builder
             ' adds to the base query.
-            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName"
+            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             Dim dt As DataTable
             dt = clsDataStore.Access.FillStatement(ls_Sql)
             If dt.Rows.Count > 0 Then
-                ' Only the first row is checked. A null name in any other row is left as it is.
+                ' Only the first row is checked; the ORDER BY puts the null name first.
                 If dt.Rows(0).IsNull("Lead Type") Then
                     dt.Rows(0).Item("Lead Type") = " - No-Lead-Type - "
                 End If
@@ -93,7 +93,7 @@ Partial Public Class frmDash_Org_Bas
             cls.BaseQuery = ls_Sql
             cls.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
-            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName"
+            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             Dim dt As DataTable
             dt = clsDataStore.Access.FillStatement(ls_Sql)
             If dt.Rows.Count > 0 Then
@@ -129,7 +129,7 @@ Partial Public Class frmDash_Org_Bas
             cls.BaseQuery = ls_Sql
             cls.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
-            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName"
+            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             Dim dt As DataTable
             dt = clsDataStore.Access.FillStatement(ls_Sql)
             If dt.Rows.Count > 0 Then
@@ -165,7 +165,7 @@ Partial Public Class frmDash_Org_Bas
             cls.BaseQuery = ls_Sql
             cls.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
-            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName"
+            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             Dim dt As DataTable
             dt = clsDataStore.Access.FillStatement(ls_Sql)
             If dt.Rows.Count > 0 Then
@@ -202,7 +202,7 @@ Partial Public Class frmDash_Org_Bas
             cls.BaseQuery = ls_Sql
             cls.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtsfrom, dtsto, True)
             ls_Sql = cls.GetQuery
-            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName"
+            ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             Dim dt As DataTable
             dt = clsDataStore.Access.FillStatement(ls_Sql)
             If dt.Rows.Count > 0 Then
@@ -255,10 +255,10 @@ Partial Public Class frmDash_Org_Bas
             lamt = clsDataStore.Access.GetSingleValue(ls_Sql)
             '======================================================================
             Me.lblNewLeads.Text = lcnt
-            ' Every digit placeholder in this pattern is "#", so an amount of 0 prints as an empty
-            ' label, not "0". The commas only switch on grouping, and the group sizes come from
+            ' The last digit placeholder is "0", so an amount of 0 prints as "0", not an empty
+            ' label. The commas only switch on grouping, and the group sizes come from
             ' the current culture, so 1234567 shows as "1,234,567" under en-US.
-            Me.lblNewAmount.Text = Format(lamt, "##,##,##,###")
+            Me.lblNewAmount.Text = Format(lamt, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -287,7 +287,7 @@ Partial Public Class frmDash_Org_Bas
             Dim lamt As Long = clsDataStore.Access.GetSingleValue(ls_Sql)
             '======================================================================
             Me.lblOpenLeads.Text = lcnt
-            Me.lblOpenAmount.Text = Format(lamt, "##,##,##,###")
+            Me.lblOpenAmount.Text = Format(lamt, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -329,7 +329,7 @@ Partial Public Class frmDash_Org_Bas
             lamt = clsDataStore.Access.GetSingleValue(ls_Sql)
             '======================================================================
             Me.lblWonLeads.Text = lcnt
-            Me.lblWonAmount.Text = Format(lamt, "##,##,##,###")
+            Me.lblWonAmount.Text = Format(lamt, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -366,7 +366,7 @@ Partial Public Class frmDash_Org_Bas
             lamt = clsDataStore.Access.GetSingleValue(ls_Sql)
             '======================================================================
             Me.lblLostLeads.Text = lcnt
-            Me.lblLostAmount.Text = Format(lamt, "##,##,##,###")
+            Me.lblLostAmount.Text = Format(lamt, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -403,7 +403,7 @@ Partial Public Class frmDash_Org_Bas
             lamt = clsDataStore.Access.GetSingleValue(ls_Sql)
             '======================================================================
             Me.lblCancelLeads.Text = lcnt
-            Me.lblCancelAmount.Text = Format(lamt, "##,##,##,###")
+            Me.lblCancelAmount.Text = Format(lamt, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
