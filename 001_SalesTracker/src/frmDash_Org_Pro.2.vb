@@ -334,9 +334,9 @@ Partial Public Class frmDash_Org_Pro
             ll_Amt_Cancel = clsDataStore.Access.GetSingleValue(ls_Query)
 
             lblCancelLeads.Text = ll_Lead_Cancel
-            ' This format has only # placeholders, so an amount of zero is shown as an empty
+            ' The last placeholder is 0, so an amount of zero is shown as "0", not an empty
             ' label.
-            lblCancelAmount.Text = Format(ll_Amt_Cancel, "##,##,##,###")
+            lblCancelAmount.Text = Format(ll_Amt_Cancel, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -411,11 +411,13 @@ Partial Public Class frmDash_Org_Pro
             ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
             ldt_LeadData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_LeadData.Rows.Count > 0 Then
-                ' Only the first row is checked, so the null-name group is relabelled only when it
-                ' comes back first.
-                If ldt_LeadData.Rows(0).IsNull("Lead Type") = True Then
-                    ldt_LeadData.Rows(0)("Lead Type") = " - No-Lead-Type - "
-                End If
+                ' Every row is checked, so the null-name group is relabelled wherever it comes
+                ' back.
+                For Each ldr_Row As DataRow In ldt_LeadData.Rows
+                    If ldr_Row.IsNull("Lead Type") = True Then
+                        ldr_Row("Lead Type") = " - No-Lead-Type - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_LeadData
             ldt_LeadData = Nothing
@@ -455,10 +457,12 @@ Partial Public Class frmDash_Org_Pro
             ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
             ldt_RegionData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_RegionData.Rows.Count > 0 Then
-                ' Only the first returned row is checked for a null name.
-                If ldt_RegionData.Rows(0).IsNull("Region") = True Then
-                    ldt_RegionData.Rows(0)("Region") = " - No-Region - "
-                End If
+                ' Every returned row is checked for a null name.
+                For Each ldr_Row As DataRow In ldt_RegionData.Rows
+                    If ldr_Row.IsNull("Region") = True Then
+                        ldr_Row("Region") = " - No-Region - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_RegionData
             ldt_RegionData = Nothing
@@ -499,10 +503,12 @@ Partial Public Class frmDash_Org_Pro
             ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
             ldt_SourceData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_SourceData.Rows.Count > 0 Then
-                ' Only the first returned row is checked for a null name.
-                If ldt_SourceData.Rows(0).IsNull("Source") = True Then
-                    ldt_SourceData.Rows(0)("Source") = " - No-Source - "
-                End If
+                ' Every returned row is checked for a null name.
+                For Each ldr_Row As DataRow In ldt_SourceData.Rows
+                    If ldr_Row.IsNull("Source") = True Then
+                        ldr_Row("Source") = " - No-Source - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_SourceData
             ldt_SourceData = Nothing
@@ -543,10 +549,12 @@ Partial Public Class frmDash_Org_Pro
             ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
             ldt_PriorityData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_PriorityData.Rows.Count > 0 Then
-                ' Only the first returned row is checked for a null name.
-                If ldt_PriorityData.Rows(0).IsNull("Priority") = True Then
-                    ldt_PriorityData.Rows(0)("Priority") = " - No-Priority - "
-                End If
+                ' Every returned row is checked for a null name.
+                For Each ldr_Row As DataRow In ldt_PriorityData.Rows
+                    If ldr_Row.IsNull("Priority") = True Then
+                        ldr_Row("Priority") = " - No-Priority - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_PriorityData
             ldt_PriorityData = Nothing
