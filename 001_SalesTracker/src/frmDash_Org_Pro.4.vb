@@ -101,6 +101,7 @@ Partial Public Class frmDash_Org_Pro
             lTable = CType(ucPieChartLead.DataSource, DataTable)
             lForm.pDataTable = lTable
             lForm.ShowDialog()
+            lForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -121,6 +122,7 @@ Partial Public Class frmDash_Org_Pro
             lTable = CType(ucPieChartFollowUp.DataSource, DataTable)
             lForm.pDataTable = lTable
             lForm.ShowDialog()
+            lForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -262,12 +264,12 @@ Partial Public Class frmDash_Org_Pro
             lCmdString = lConditionBuilder.GetQuery
             ' GROUP BY must come after the date condition that GetQuery adds, so it is appended
             ' only after the builder has produced its text.
-            lCmdString += " GROUP BY prod.prodName"
+            lCmdString += " GROUP BY prod.prodName order by prod.prodName"
 
             iDataTable = clsDataStore.Access.FillStatement(lCmdString)
             If iDataTable.Rows.Count > 0 Then
-                ' Only the first row is checked. A null product name in any later row keeps its
-                ' null label.
+                ' Only the first row is checked; the ORDER BY puts the null product name
+                ' first.
                 If iDataTable.Rows(0).IsNull("Product") Then
                     iDataTable.Rows(0).Item("Product") = " - NONE - "
                 End If
