@@ -157,7 +157,7 @@ Partial Public Class frmDash_PendingFollowup
                     Case 5, 7 'Corporate
 
                         l_strSQLQuery = "SELECT isnull(usrChild.usrcName,' ')AS [Source Name], Count(Enquiry.enqID)" &
-                               " AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID" &
+                               " AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID" &
                                " WHERE Enquiry.enqStatus_syscID = 0"
 
                 End Select
@@ -245,7 +245,7 @@ Partial Public Class frmDash_PendingFollowup
                 cnd = New ClsConditionBuilder
 
                 l_strSQLQuery = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID)" &
-                                " AS [Count],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID) " &
+                                " AS [Count],0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID) " &
                                 " LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" &
                                 " WHERE Enquiry.enqStatus_syscID = 0"
 
@@ -322,7 +322,7 @@ Partial Public Class frmDash_PendingFollowup
 
                 cnd = New ClsConditionBuilder
 
-                l_strSQLQuery = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0 AS [%]" &
+                l_strSQLQuery = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0.0 AS [%]" &
                                 " FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID) " &
                                 " LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" &
                                 " WHERE Enquiry.enqStatus_syscID=0"
@@ -420,7 +420,7 @@ Partial Public Class frmDash_PendingFollowup
 
                     Case 5, 7
 
-                        l_strSQLQuery = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Count],0 AS [%]" &
+                        l_strSQLQuery = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Count],0.0 AS [%]" &
                                         " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID" &
                                         " WHERE Enquiry.enqStatus_syscID=0"
 
@@ -524,7 +524,7 @@ Partial Public Class frmDash_PendingFollowup
                     ' closing bracket ends the derived table opened by the first half.
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries &
                                                 " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                                                " GROUP BY Enquiry.enqDate,Enquiry.EmpID)" & " GROUP BY Date"
+                                                " GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS TeamData" & " GROUP BY Date"
 
                     ' The first string opens a derived table with "FROM (" and ends with UNION
                     ' ALL. The second string supplies the other half, closes the bracket and adds
@@ -599,7 +599,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                               " GROUP BY usrChild.usrcName)" & " GROUP BY Source"
+                               " GROUP BY usrChild.usrcName) AS TeamData" & " GROUP BY Source"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
@@ -628,7 +628,7 @@ Partial Public Class frmDash_PendingFollowup
                                                     " WHERE Enquiry.enqStatus_syscID = 0"
                         Case 5, 7 'Corporate
                             TotalEmployeeEnquiries = "SELECT SourceName AS [Source Name],Sum(Count1)" &
-                                                    " AS [Count],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ')AS [SourceName], Count(Enquiry.enqID)" &
+                                                    " AS [Count],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ')AS [SourceName], Count(Enquiry.enqID)" &
                                                     " AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID" &
                                                     " WHERE Enquiry.enqStatus_syscID = 0"
                     End Select
@@ -661,7 +661,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                                          " GROUP BY usrChild.usrcName)" & " GROUP BY SourceName"
+                                          " GROUP BY usrChild.usrcName) AS TeamData" & " GROUP BY SourceName"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
@@ -731,7 +731,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                               " GROUP BY Product.prodName)" & " GROUP BY ProductName"
+                               " GROUP BY Product.prodName) AS TeamData" & " GROUP BY ProductName"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
                     clsDataStore.Access.FillStatement(l_strSQLQuery, dtProducts)
@@ -747,7 +747,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = String.Empty
 
                     cnd = New ClsConditionBuilder
-                    TotalEmployeeEnquiries = "SELECT ProductName AS [Product Name],SUM(Count1) AS [Count],0 AS [%] FROM ( SELECT " &
+                    TotalEmployeeEnquiries = "SELECT ProductName AS [Product Name],SUM(Count1) AS [Count],0.0 AS [%] FROM ( SELECT " &
                                             " Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry" &
                                             " ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" &
                                             " WHERE Enquiry.enqStatus_syscID = 0"
@@ -774,7 +774,7 @@ Partial Public Class frmDash_PendingFollowup
 
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                                               " GROUP BY Product.prodName)" & " GROUP BY ProductName"
+                                               " GROUP BY Product.prodName) AS TeamData" & " GROUP BY ProductName"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
@@ -844,7 +844,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = cnd.GetQuery()
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") " &
-                                                " GROUP BY Product.prodName)" & " GROUP BY ProductName"
+                                                " GROUP BY Product.prodName) AS TeamData" & " GROUP BY ProductName"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
@@ -867,7 +867,7 @@ Partial Public Class frmDash_PendingFollowup
                     cnd = New ClsConditionBuilder
 
                     ' The outer [Value] alias is the column the percentage total sums below.
-                    TotalEmployeeEnquiries = " SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0 AS [%] FROM( " &
+                    TotalEmployeeEnquiries = " SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0.0 AS [%] FROM( " &
                                              " SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%]" &
                                              " FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID) " &
                                              " LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" &
@@ -880,7 +880,7 @@ Partial Public Class frmDash_PendingFollowup
 
 
                     TotalEmployeeEnquiries = cnd.GetQuery & " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" &
-                                             " GROUP BY Product.prodName" & " UNION "
+                                             " GROUP BY Product.prodName" & " UNION ALL"
 
                     cnd = New ClsConditionBuilder
 
@@ -896,7 +896,7 @@ Partial Public Class frmDash_PendingFollowup
 
 
                     TotalCreatedTeamEnquiries = cnd.GetQuery & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                                                " GROUP BY Product.prodName)" & " GROUP BY ProductName"
+                                                " GROUP BY Product.prodName) AS TeamData" & " GROUP BY ProductName"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
@@ -953,7 +953,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalEmployeeEnquiries = cnd.GetQuery
 
                     TotalEmployeeEnquiries = TotalEmployeeEnquiries & " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" &
-                                              " GROUP BY usrChild.usrcName" & " UNION "
+                                              " GROUP BY usrChild.usrcName" & " UNION ALL"
 
                     cnd = New ClsConditionBuilder
                     Select Case lg_Edition
@@ -977,7 +977,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                                            " GROUP BY usrChild.usrcName)" & " GROUP BY Region"
+                                            " GROUP BY usrChild.usrcName) AS TeamData" & " GROUP BY Region"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
@@ -1004,7 +1004,7 @@ Partial Public Class frmDash_PendingFollowup
                                                     " AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID" &
                                                     " WHERE Enquiry.enqStatus_syscID=0"
                         Case 5, 7 'Corporate
-                            TotalEmployeeEnquiries = "SELECT  Region,SUM(CountOfenqID)AS [Value],0 AS [%] FROM (" &
+                            TotalEmployeeEnquiries = "SELECT  Region,SUM(CountOfenqID)AS [Value],0.0 AS [%] FROM (" &
                                                      " SELECT isnull(usrChild.usrcName,' ') AS [Region], Count(Enquiry.enqID)" &
                                                      " AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID" &
                                                      " WHERE Enquiry.enqStatus_syscID=0"
@@ -1018,7 +1018,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalEmployeeEnquiries = cnd.GetQuery
 
                     TotalEmployeeEnquiries = TotalEmployeeEnquiries & " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" &
-                                              " GROUP BY usrChild.usrcName" & " UNION "
+                                              " GROUP BY usrChild.usrcName" & " UNION ALL"
 
                     cnd = New ClsConditionBuilder
                     Select Case lg_Edition
@@ -1040,7 +1040,7 @@ Partial Public Class frmDash_PendingFollowup
                     TotalCreatedTeamEnquiries = cnd.GetQuery
 
                     TotalCreatedTeamEnquiries = TotalCreatedTeamEnquiries & " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" &
-                                                " GROUP BY usrChild.usrcName)" & "  GROUP BY Region"
+                                                " GROUP BY usrChild.usrcName) AS TeamData" & "  GROUP BY Region"
 
                     l_strSQLQuery = TotalEmployeeEnquiries & TotalCreatedTeamEnquiries
 
