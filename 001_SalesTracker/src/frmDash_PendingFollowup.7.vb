@@ -172,9 +172,10 @@ Partial Public Class frmDash_PendingFollowup
 
                 wl_SqlStr = " SELECT sum( EnquiryProduct.epAmount) as amount " & _
                             " FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID WHERE EnquiryProduct.enqID =" & wl_enqID
-                ' This replaces the text set from enqAmount above. The amount shown is the sum of
-                ' the product lines, not the value stored on the enquiry.
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(wl_SqlStr).ToString
+                ' When the enquiry has product lines, this replaces the text set from enqAmount
+                ' above. The amount shown is then the sum of the product lines, not the stored value.
+                Dim wl_ProdTotal As Object = clsDataStore.Access.GetSingleValue(wl_SqlStr)
+                If Not IsDBNull(wl_ProdTotal) Then txtAmount.Text = wl_ProdTotal.ToString
 
                 'Select Follow up Detail
                 Select Case lg_Edition
