@@ -207,6 +207,7 @@ Partial Public Class frmDash_Team
 
             End If
 
+            wobj_SetTitleTeam.Dispose()
             wobj_SetTitleTeam = Nothing
 
         Catch ex As Exception
@@ -293,9 +294,9 @@ Partial Public Class frmDash_Team
             ' unlike the amount.
             lblNewLeads.Text = ll_Count
             ' In .NET the commas in this pattern only switch on grouping, and the group sizes come
-            ' from the current culture. Under en-US, 1234567 shows as "1,234,567". Every
-            ' placeholder is #, so an amount of 0 shows as an empty label.
-            lblNewAmount.Text = Format(ll_Amount, "##,##,##,###")
+            ' from the current culture. Under en-US, 1234567 shows as "1,234,567". The
+            ' last placeholder is 0, so an amount of 0 shows as "0", not an empty label.
+            lblNewAmount.Text = Format(ll_Amount, "##,##,##,##0")
 
         Catch ex As Exception
 
@@ -368,7 +369,7 @@ Partial Public Class frmDash_Team
             ' Open count and amount use the same status and team conditions, so they describe the
             ' same set of leads.
             lblOpenLeads.Text = ll_Count
-            lblOpenAmount.Text = Format(ll_Amount, "##,##,##,###")
+            lblOpenAmount.Text = Format(ll_Amount, "##,##,##,##0")
 
         Catch ex As Exception
 
@@ -450,7 +451,7 @@ Partial Public Class frmDash_Team
 
 
             lblWonLeads.Text = ll_Count
-            lblWonAmount.Text = Format(ll_Amount, "##,##,##,###")
+            lblWonAmount.Text = Format(ll_Amount, "##,##,##,##0")
 
         Catch ex As Exception
 
@@ -531,7 +532,7 @@ Partial Public Class frmDash_Team
 
 
             lblLostLeads.Text = ll_Count
-            lblLostAmount.Text = Format(ll_Amount, "##,##,##,###")
+            lblLostAmount.Text = Format(ll_Amount, "##,##,##,##0")
 
         Catch ex As Exception
 
@@ -786,7 +787,7 @@ Partial Public Class frmDash_Team
 
 
             lblQuotLeads.Text = ll_Count
-            lblQuotAmount.Text = Format(ll_Amount, "##,##,##,###")
+            lblQuotAmount.Text = Format(ll_Amount, "##,##,##,##0")
 
         Catch ex As Exception
 
