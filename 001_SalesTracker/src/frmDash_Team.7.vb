@@ -93,7 +93,7 @@ Partial Public Class frmDash_Team
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ldt_DataTable As New DataTable
-            Dim lfrm_Zoom As New frmMISZoom
+            Using lfrm_Zoom As New frmMISZoom
 
             With lfrm_Zoom
                 .pTitle = ws_PieChartTitle_Closure
@@ -106,6 +106,7 @@ Partial Public Class frmDash_Team
                 .ShowDialog()
 
             End With
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
