@@ -370,7 +370,7 @@ Public Class frmDash_TypeOfEnquiry
                                  " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ")" & _
                                  " Group by usrChild.usrcName ORDER BY usrChild.usrcName"
                     Case 5, 7
-                        ls_SQL = "SELECT isnull(usrChild.usrcName,' ') as [Enquiry Type], count(Enquiry.enqID) As Enquiry,0 AS [%]" & _
+                        ls_SQL = "SELECT isnull(usrChild.usrcName,' ') as [Enquiry Type], count(Enquiry.enqID) As Enquiry,convert(float,0) AS [%]" & _
                                  " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ")" & _
                                  " Group by usrChild.usrcName ORDER BY usrChild.usrcName"
                 End Select
@@ -444,7 +444,7 @@ Public Class frmDash_TypeOfEnquiry
                                 " Enquiry.enqTelephone AS [Telephone], Enquiry.enqMoblie AS [MobileNo], " & _
                                 " Enquiry.enqWebsite AS [Website], Enquiry.enqRemarks AS [Remarks], usrChild.usrcName AS [EnquiryType]" & _
                                 " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE " & _
-                                " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) ORDER BY EnquiryType"
+                                " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) AS T ORDER BY EnquiryType"
                 End Select
 
                 clsDataStore.Access.FillStatement(ls_SQL, dtaTable)
@@ -472,14 +472,14 @@ Public Class frmDash_TypeOfEnquiry
                                 " Group by usrChild.usrcName)" & _
                                 " Group BY EnquiryType ORDER BY EnquiryType"
                     Case 5, 7
-                        ls_SQL = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS Enquiry,0 AS [%]" & _
+                        ls_SQL = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS Enquiry,convert(float,0) AS [%]" & _
                                 " FROM( SELECT isnull(usrChild.usrcName,' ') as [EnquiryType], COUNT(Enquiry.enqID) As Enquiry1,0.0 AS [%]" & _
                                 " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
                                 " Group by usrChild.usrcName UNION ALL " & _
                                 " SELECT isnull(usrChild.usrcName,' ') as [EnquiryType], COUNT(Enquiry.enqID) As Enquiry1,0.0 AS [%]" & _
                                 " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE Enquiry.empID IN" & _
                                 "(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                " Group by usrChild.usrcName)" & _
+                                " Group by usrChild.usrcName) AS T" & _
                                 " Group BY EnquiryType ORDER BY EnquiryType"
                 End Select
                 clsDataStore.Access.FillStatement(ls_SQL, dtaTableType)
@@ -558,7 +558,7 @@ Public Class frmDash_TypeOfEnquiry
                                      " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ") AND Enquiry.enqType_usrcID <> 0 " & _
                                      " Group by usrChild.usrcName ORDER BY usrChild.usrcName"
                         Case 5, 7
-                            ls_SQL = "SELECT isnull(usrChild.usrcName,' ') as [Enquiry Type], count(Enquiry.enqID) As Enquiry,0 AS [%]" & _
+                            ls_SQL = "SELECT isnull(usrChild.usrcName,' ') as [Enquiry Type], count(Enquiry.enqID) As Enquiry,convert(float,0) AS [%]" & _
                                      " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ") AND Enquiry.enqType_usrcID <> 0 " & _
                                      " Group by usrChild.usrcName ORDER BY usrChild.usrcName"
                     End Select
@@ -604,7 +604,8 @@ Public Class frmDash_TypeOfEnquiry
                     clsDataStore.Access.FillStatement(ls_SQL, dtaTable)
                     If dtaTable.Rows.Count > 0 Then
                         grdEnquiry.DataSource = dtaTable
-
+                    Else
+                        grdEnquiry.DataSource = Nothing
                     End If
 
                     ls_SQL = String.Empty
@@ -615,7 +616,7 @@ Public Class frmDash_TypeOfEnquiry
                                      " AND usrChild.usrcID=" & cboEnquiryType.SelectedValue & _
                                      " Group by usrChild.usrcName ORDER BY usrChild.usrcName"
                         Case 5, 7
-                            ls_SQL = "SELECT isnull(usrChild.usrcName,' ') as [Enquiry Type], count(Enquiry.enqID) As Enquiry,0 AS [%]" & _
+                            ls_SQL = "SELECT isnull(usrChild.usrcName,' ') as [Enquiry Type], count(Enquiry.enqID) As Enquiry,convert(float,0) AS [%]" & _
                                      " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & wl_EmpID & ") AND Enquiry.enqType_usrcID <> 0 " & _
                                      " AND usrChild.usrcID=" & cboEnquiryType.SelectedValue & _
                                      " Group by usrChild.usrcName ORDER BY usrChild.usrcName"
@@ -641,6 +642,9 @@ Public Class frmDash_TypeOfEnquiry
                             Next
                         End If
 
+                    Else
+                        ultraPieEnquiryType.DataSource = Nothing
+                        grdTypeOfEnquiry.DataSource = Nothing
                     End If
                 End If
             End If
@@ -676,7 +680,7 @@ Public Class frmDash_TypeOfEnquiry
                                     " Enquiry.enqTelephone AS [Telephone], Enquiry.enqMoblie AS [MobileNo], " & _
                                     " Enquiry.enqWebsite AS [Website], Enquiry.enqRemarks AS [Remarks], usrChild.usrcName AS [EnquiryType]" & _
                                     " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE " & _
-                                    " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) ORDER BY EnquiryType"
+                                    " Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) AS T ORDER BY EnquiryType"
 
                     End Select
 
@@ -701,14 +705,14 @@ Public Class frmDash_TypeOfEnquiry
                                     " Group by usrChild.usrcName)" & _
                                     " Group BY EnquiryType ORDER BY EnquiryType"
                         Case 5, 7
-                            ls_SQL = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS Enquiry,0 AS [%]" & _
+                            ls_SQL = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS Enquiry,convert(float,0) AS [%]" & _
                                     " FROM( SELECT isnull(usrChild.usrcName,' ') as [EnquiryType], COUNT(Enquiry.enqID) As Enquiry1,0.0 AS [%]" & _
                                     " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
                                     " Group by usrChild.usrcName UNION ALL " & _
                                     " SELECT isnull(usrChild.usrcName,' ') as [EnquiryType], COUNT(Enquiry.enqID) As Enquiry1,0.0 AS [%]" & _
                                     " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE Enquiry.empID IN" & _
                                     "(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                    " Group by usrChild.usrcName)" & _
+                                    " Group by usrChild.usrcName) AS T" & _
                                     " Group BY EnquiryType ORDER BY EnquiryType"
                     End Select
 
@@ -778,7 +782,7 @@ Public Class frmDash_TypeOfEnquiry
                                      " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID" & _
                                      " WHERE  Enquiry.empID IN " & _
                                      "(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                     " AND usrChild.usrcID=" & cboEnquiryType.SelectedValue & ") ORDER BY EnquiryType"
+                                     " AND usrChild.usrcID=" & cboEnquiryType.SelectedValue & ") AS T ORDER BY EnquiryType"
                     End Select
 
                     clsDataStore.Access.FillStatement(ls_SQL, dtaTable)
@@ -807,7 +811,7 @@ Public Class frmDash_TypeOfEnquiry
                                     " Group by usrChild.usrcName)" & _
                                     " Group BY EnquiryType ORDER BY EnquiryType"
                         Case 5, 7
-                            ls_SQL = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS Enquiry,0 AS [%]" & _
+                            ls_SQL = "SELECT EnquiryType AS [Enquiry Type],Sum(Enquiry1) AS Enquiry,convert(float,0) AS [%]" & _
                                     " FROM( SELECT isnull(usrChild.usrcName,' ') as [EnquiryType]," & _
                                     " COUNT(Enquiry.enqID) As Enquiry1,0.0 AS [%]" & _
                                     " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqType_usrcID = usrChild.usrcID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
@@ -820,7 +824,7 @@ Public Class frmDash_TypeOfEnquiry
                                     " WHERE Enquiry.empID IN" & _
                                     "(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
                                     " AND usrChild.usrcID=" & cboEnquiryType.SelectedValue & _
-                                    " Group by usrChild.usrcName)" & _
+                                    " Group by usrChild.usrcName) AS T" & _
                                     " Group BY EnquiryType ORDER BY EnquiryType"
                     End Select
                     clsDataStore.Access.FillStatement(ls_SQL, dtaTableType)
