@@ -154,8 +154,8 @@ Partial Public Class frmEmployee
                                         & "empShowCustomer_syscID,empMonthlyTarget,empSMSLead, empEmailLead,empDesignation_usrcID, empCoordinator_empID,empAssignLeads,empShowNoTeam,empDefaultTeam_tid) " _
                                         & "VALUES('" & ls_empName & "', '" & ls_empAddress & "', '" & ls_empTelNo & "'," _
                                         & " '" & ls_empMobileNo & "', '" & ls_empEmail & "', " & ls_empJoindate & ", " & ls_empleavedate & "," _
-                                        & " '" & ls_empReason & "', '" & ls_empRemarks & "','" & txtLogin.Text.Replace("'", "''") & " ','" & txtPassword.Text.Replace("'", "''") & "'," & cboProfile.SelectedValue & "," _
-                                         & "'" & chkIsActive.CheckState & "'," & ll_Showcustomer & "," & ldb_Target & "," & " " _
+                                        & " '" & ls_empReason & "', '" & ls_empRemarks & "','" & Trim(txtLogin.Text.Replace("'", "''")) & "','" & txtPassword.Text.Replace("'", "''") & "'," & cboProfile.SelectedValue & "," _
+                                         & "'" & chkIsActive.CheckState & "'," & ll_Showcustomer & "," & ldb_Target.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & " " _
                                          & ClsValueParser.BooleanValue(lb_Sms) & "," & ClsValueParser.BooleanValue(lb_email) & "," & "" _
                                          & ll_DesignationID & "," & ll_Coordinator & "," & ClsValueParser.BooleanValue(lb_AssignLead) & "," & ClsValueParser.BooleanValue(lb_AllowNoTeam) & "," & ll_DefaultTeam & ")")
 
