@@ -178,7 +178,7 @@ Partial Public Class frmEmployee
             " profID     = " & cboProfile.SelectedValue & "," & _
             " empIsActive = '" & chkIsActive.CheckState & "'," & _
             " empShowCustomer_syscID = " & wl_CustomerID & "," & _
-            " empMonthlyTarget = " & wd_MonthlyTarget & "," & _
+            " empMonthlyTarget = " & wd_MonthlyTarget.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
             " empSMSLead = " & ClsValueParser.BooleanValue(wb_SMS) & "," & _
             " empEmailLead = " & ClsValueParser.BooleanValue(wb_Email) & "," & _
             " empDesignation_usrcID=" & wl_DesignationID & "," & _
