@@ -45,6 +45,7 @@ Partial Public Class frmEmployee
                 If BasCommon.HasSpecialChr(txtSearchValue.Text) Then
                     errProvider.SetError(txtSearchValue, "A search string cannot contain any of the following characters:" & Chr(13) & Chr(10) & _
                                                         "',*,[,]")
+                    Cursor = Cursors.Arrow
                     Exit Sub
                 Else
                     errProvider.SetError(txtSearchValue, "")
@@ -479,6 +480,7 @@ StandardPart:
                                                       " Kindly deactivate current employee.", MsgBoxStyle.Information, Me.Text)
 
                         End If
+                        Cursor = Cursors.Arrow
                         Exit Sub
                     End If
                 Else
@@ -561,6 +563,7 @@ StandardPart:
             End If
 
         Catch ex As Exception
+            btnAddProfile.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -573,7 +576,7 @@ StandardPart:
             ls_Sql = "SELECT usrcID,usrcName FROM usrChild" & _
                      " WHERE usrpID=" & 20 & _
                      "" & _
-                     "AND usrcIsActive =" & ClsValueParser.BooleanValue(True) & _
+                     " AND usrcIsActive =" & ClsValueParser.BooleanValue(True) & _
                       " ORDER BY usrcName"
 
             ' The list holds only active entries under parent 20, and no item is preselected after
