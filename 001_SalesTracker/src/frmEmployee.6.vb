@@ -477,6 +477,7 @@ Partial Public Class frmEmployee
         Try
             objfrmActivateEmployee = New frmActivateEmployee
             objfrmActivateEmployee.ShowDialog()
+            objfrmActivateEmployee.Dispose()
             ' Reloads after the dialog closes, however it was closed, so any activations made in
             ' the dialog show on this form.
             wp_Fill()
