@@ -123,9 +123,8 @@ Public Class frmEnqAttachment
                     dr("eaType_UsrcID") = cboAttachmentType.SelectedValue
                     dr("Document Type") = cboAttachmentType.Text
                 End If
-                ' Notes are stored with single quotes already doubled, so readers of eaRemarks see
-                ' the doubled form.
-                dr("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                ' Notes are stored as typed; the lead's save doubles their single quotes.
+                dr("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
                 odt_EnqAttachment.Rows.Add(dr)
                 Me.Close()
             Else
@@ -133,8 +132,7 @@ Public Class frmEnqAttachment
                     Dim wsFileName As String = System.IO.Path.GetFileName(txtFileName.Text)
                     If odt_EnqFTP.Rows.Count > 0 Then
                         ' The FTP list uses the same rule as the local list: same file name, not
-                        ' deleted. efFileName is stored below with single quotes doubled, so it is
-                        ' compared in that form.
+                        ' deleted. efFileName is stored below as typed, as the lead's saved names are.
                         odr = odt_EnqFTP.Select("effileName = '" & wsFileName.Replace("'", "''") & "' AND IsDeleted = FALSE")
                         If odr.Length > 0 Then
                             MsgBox(txtFileName.Text & " is already added.", MsgBoxStyle.Information, "SalesTracker")
@@ -144,9 +142,9 @@ Public Class frmEnqAttachment
                     Dim drFTP As DataRow = odt_EnqFTP.NewRow()
                     wsFileName = System.IO.Path.GetFileName(txtFileName.Text)
                     drFTP("efFilePath") = Trim(txtFileName.Text)
-                    drFTP("efFileName") = wsFileName.Replace("'", "''")
+                    drFTP("efFileName") = wsFileName
                     drFTP("efDate") = dtpAttchement.Value.Date
-                    drFTP("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                    drFTP("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
                     drFTP("efFileSize") = wd_FileSize
                     If IsNothing(cboAttachmentType.SelectedValue) Then
                         drFTP("efType_UsrcID") = 0
@@ -349,6 +347,7 @@ Public Class frmEnqAttachment
                 strMsg = ""
                 strFTPMsg = ""
                 csfilename = opf.FileName.ToString
+                opf.Dispose()
                 ' A cancelled dialog leaves FileName empty, so the current selection stays as it
                 ' is.
                 If csfilename <> "" Then
