@@ -163,12 +163,13 @@ Public Class frmEnqLink
     Private Sub btnOpenDialogBox_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOpenDialogBox.Click
         Cursor = Cursors.WaitCursor
         Try
-            Dim lo_Dialog As New OpenFileDialog
-            lo_Dialog.Filter = "All files(*.*)|*.*"
-            lo_Dialog.ShowDialog()
-            If lo_Dialog.FileName <> "" Then
-                txtFileName.Text = lo_Dialog.FileName.ToString
-            End If
+            Using lo_Dialog As New OpenFileDialog
+                lo_Dialog.Filter = "All files(*.*)|*.*"
+                lo_Dialog.ShowDialog()
+                If lo_Dialog.FileName <> "" Then
+                    txtFileName.Text = lo_Dialog.FileName.ToString
+                End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
