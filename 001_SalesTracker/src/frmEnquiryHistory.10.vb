@@ -532,6 +532,7 @@ Partial Public Class frmEnquiryHistory
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
 
 End Class
