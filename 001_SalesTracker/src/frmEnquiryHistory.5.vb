@@ -411,8 +411,9 @@ Partial Public Class frmEnquiryHistory
                 End Select
             Else
 
-                ' Here only -1 skips the employee filter. An empID of 0 is applied as a value.
-                If wl_Title_empID <> -1 Then
+                ' As in wp_Search, only a positive employee ID filters. Zero or -1 lists every
+                ' employee's leads.
+                If wl_Title_empID > 0 Then
                     sSQL = sSQL & " WHERE Enquiry.empID=" & wl_Title_empID & " "
                 End If
             End If
