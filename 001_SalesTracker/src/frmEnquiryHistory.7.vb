@@ -64,7 +64,7 @@ Partial Public Class frmEnquiryHistory
                     End If
                     ' A null or zero cusID both mean the lead is not tied to a customer. In that
                     ' case the customer picture is hidden and its Tag is emptied.
-                    If IsDBNull(dtEnquiry.Rows(0)("cusID")) = True Or dtEnquiry.Rows(0)("cusID") = 0 Then
+                    If IsDBNull(dtEnquiry.Rows(0)("cusID")) = True OrElse dtEnquiry.Rows(0)("cusID") = 0 Then
                         wl_CustID = 0
                         picCustomer.Visible = False
                         picCustomer.Tag = ""
@@ -188,7 +188,6 @@ Partial Public Class frmEnquiryHistory
                         txtTentClosureDate.Text = dtEnquiry.Rows(0)("enqClosureDate")
                     End If
                 Next
-            End If
             If dtEnquiry.Rows(0).IsNull("enqNextFupDate") = True Then
                 txtNextFollowupDate.Text = ""
             Else
@@ -221,6 +220,7 @@ Partial Public Class frmEnquiryHistory
                 txtAssignedTo.Text = ""
             Else
                 txtAssignedTo.Text = dtEnquiry.Rows(0)("empName")
+            End If
             End If
 
             ''****************************************
