@@ -325,7 +325,7 @@ Partial Public Class frmEnquiryHistory
     Private Sub wp_GetReport_Quotation_View()
         Me.Cursor = Cursors.WaitCursor
         ' Starts as False. Only wp_Set_ReportTitle_Team sets it to True, when the team has no
-        ' title row.
+        ' title row or the title lookup fails.
         Dim misCheckCpReportTitle As Boolean
         Using mXRpt As New frmReport
             With mXRpt
@@ -387,7 +387,7 @@ Partial Public Class frmEnquiryHistory
     ''' the four ByRef strings. A DBNull field comes back as "". When the team has no row, only
     ''' isCheckCpReportTitle is set (to True) and the strings keep whatever the caller passed. The
     ''' caller must therefore pre-set the strings to "" and the flag to False. If an exception is
-    ''' caught, the flag also stays as passed in.
+    ''' caught, the flag is also set to True.
     ''' </summary>
     Private Sub wp_Set_ReportTitle_Team(ByRef rtName As String, ByRef rtAddress As String, ByRef rtContact As String, ByRef rtTaxNo As String, ByRef isCheckCpReportTitle As Boolean)
         Dim mvDRow As DataRow
@@ -413,6 +413,7 @@ Partial Public Class frmEnquiryHistory
                 End If
             End If
         Catch ex As Exception
+            isCheckCpReportTitle = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
         Me.Cursor = Cursors.Arrow
