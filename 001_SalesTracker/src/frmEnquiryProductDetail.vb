@@ -145,7 +145,7 @@ Public Class frmEnquiryProductDetail
             If txtModel.Text = "" Then
                 ldr_Row("epModel") = ""
             Else
-                ldr_Row("epModel") = Trim(txtModel.Text.Replace("'", "''"))
+                ldr_Row("epModel") = Trim(txtModel.Text)
             End If
             If txtQty.Text = "" Then
                 ldr_Row("Qty") = 0
@@ -172,7 +172,7 @@ Public Class frmEnquiryProductDetail
             If txtDescription.Text = "" Then
                 ldr_Row("epDescription") = ""
             Else
-                ldr_Row("epDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                ldr_Row("epDescription") = Trim(txtDescription.Text)
             End If
             ' If the table rejects the row, the catch shows the message and the form stays open.
             ' Close runs only after a successful add.
@@ -232,7 +232,7 @@ Public Class frmEnquiryProductDetail
                 If txtModel.Text = "" Then
                     ldr_ProductDetail("epModel") = ""
                 Else
-                    ldr_ProductDetail("epModel") = Trim(txtModel.Text.Replace("'", "''"))
+                    ldr_ProductDetail("epModel") = Trim(txtModel.Text)
                 End If
                 .Rows(ll_Row).Item("Qty") = Math.Round(IIf(txtQty.Text = "", 0, Val(txtQty.Text)), 4)
                 ' In edit mode Amount comes from txtAmount, as last set by the TextChanged
@@ -242,7 +242,7 @@ Public Class frmEnquiryProductDetail
                 If txtDescription.Text = "" Then
                     ldr_ProductDetail("epDescription") = ""
                 Else
-                    ldr_ProductDetail("epDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                    ldr_ProductDetail("epDescription") = Trim(txtDescription.Text)
                 End If
             End With
 
@@ -1061,7 +1061,7 @@ Public Class frmEnquiryProductDetail
             ' With no type chosen SelectedValue is Nothing, which compares as zero, so only the
             ' name condition applies.
             If cboType.SelectedValue > 0 Then
-                lo_SQL.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, cboType.SelectedValue, Nothing, True)
+                lo_SQL.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboType.SelectedValue, Nothing, True)
             End If
 
             ls_Query = lo_SQL.GetQuery()
