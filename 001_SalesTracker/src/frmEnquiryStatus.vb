@@ -556,6 +556,7 @@ Public Class frmEnquiryStatus
             ' front and floats over the grid when shown.
             uegbEC.BringToFront()
             wp_set_Title_onLoad()
+            wl_ModID = If(CallingFrm = "My", 39, If(CallingFrm = "Team", 46, If(CallingFrm = "Organization", 11, 0)))
             wp_SetIcon()
 
             wp_CheckRightsOnLoad()
@@ -568,8 +569,7 @@ Public Class frmEnquiryStatus
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
-            ' The helpers called above set the wait cursor and some never restore it. This Finally
-            ' is what returns the cursor to the arrow.
+            ' In Finally so the cursor is restored even if a load step fails.
             Me.Cursor = Cursors.Arrow
         End Try
     End Sub
@@ -854,6 +854,7 @@ Public Class frmEnquiryStatus
             ' The dialog is modal, so the grid is reloaded only after it is dismissed. This shows
             ' whatever the dialog changed, and the stale selection is dropped.
             objfrm.ShowDialog()
+            objfrm.Dispose()
 
             wp_Fill()
             wl_enqID = 0
@@ -1576,6 +1577,7 @@ Cm_End:
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        frmMy.Dispose()
                         frmMy = Nothing
                     Case "Team"
                         Dim frmTeam As New frmSetTitleTeam
@@ -1590,6 +1592,7 @@ Cm_End:
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        frmTeam.Dispose()
                         frmTeam = Nothing
                     Case "Coordinator"
                         Dim frmCoord As New frmSetTitleCoordinator
@@ -1605,6 +1608,7 @@ Cm_End:
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        frmCoord.Dispose()
                         frmCoord = Nothing
                     Case "Organization"
                         Dim frmOrg As New frmSetTitleOrganization
@@ -1620,6 +1624,7 @@ Cm_End:
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        frmOrg.Dispose()
                         frmOrg = Nothing
                 End Select
 
@@ -1638,6 +1643,7 @@ Cm_End:
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        frmOrg.Dispose()
                         frmOrg = Nothing
                 End Select
             End If
@@ -1722,6 +1728,8 @@ Cm_End:
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
     ''' <summary>
@@ -1882,7 +1890,7 @@ Cm_End:
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.MsgBoxHelp, "SalesTracker")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
 
 
