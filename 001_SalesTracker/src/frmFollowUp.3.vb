@@ -324,13 +324,13 @@ Partial Public Class frmFollowUp
                 End Select
             Else
                 ' In other editions, My uses ObjectForm.gl_EmpID rather than the title employee.
-                ' Organization filters on any employee ID of zero or more, so only a negative
+                ' Organization filters on a chosen employee ID above zero, so a zero or negative
                 ' wl_Title_empID lists every employee.
                 Select Case CallingFrm
                     Case "My"
                         ls_Sql = ls_Sql & " and Enquiry.Empid = " & ObjectForm.gl_EmpID
                     Case "Organization"
-                        If wl_Title_empID >= 0 Then ls_Sql = ls_Sql & " AND Enquiry.empID=" & wl_Title_empID
+                        If wl_Title_empID > 0 Then ls_Sql = ls_Sql & " AND Enquiry.empID=" & wl_Title_empID
                 End Select
             End If
             ' Newest enquiries come first.
