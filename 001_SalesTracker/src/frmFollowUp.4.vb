@@ -279,8 +279,9 @@ Partial Public Class frmFollowUp
             grdEnquiry.ClearSelection()
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
-        Me.Cursor = Cursors.Arrow
     End Sub
 #End Region
 
