@@ -38,8 +38,8 @@ Partial Public Class frmFollowUp
 
     ''' <summary>
     ''' Returns True when saving may go ahead, and False when a new attachment's file name already
-    ''' exists in the lead's store folder. Each row overwrites the flag, so the result is the one
-    ''' set by the last row that hit a branch. An empty table returns True. An exception falls
+    ''' exists in the lead's store folder. The check stops at the first such row and returns
+    ''' False. An empty table returns True. An exception falls
     ''' through with the Boolean default, False.
     ''' </summary>
     Private Function wf_IsFileExists() As Boolean
@@ -68,6 +68,7 @@ Partial Public Class frmFollowUp
 
                                 MsgBox("The target file " & arr(upperbound) & " already exists.", MsgBoxStyle.Critical, "SalesTracker")
                                 lb_FileExist = False
+                                Exit For
                             Else
                                 lb_FileExist = True
                             End If
@@ -252,7 +253,8 @@ Partial Public Class frmFollowUp
                 ' Linked files live outside the document store and can be moved. Checking first
                 ' gives a message instead of a start failure.
                 If System.IO.File.Exists(ls_linkfileName) = True Then
-                    Process.Start(ls_linkfileName)
+                    Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(ls_linkfileName)
+                    If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
                 Else
                     MsgBox("Please Check the File Path. File is Moved or Deleted.", MsgBoxStyle.Information, "SalesTracker")
                 End If
