@@ -644,9 +644,9 @@ Partial Public Class frmFollowUp
             ' Edition 7 and unlisted values have no case here.
             Select Case lg_Edition
                 Case 1, 6
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUQuotation").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUQuotation").Visible = False
                     ' The FTP attachment item is hidden for editions 1 to 4 only. Editions 5 and 7
                     ' keep its designer state.
                     Me.contextFollowupMenu.Items("AddAttachmentToolStripMenuItem").Visible = False
@@ -654,20 +654,20 @@ Partial Public Class frmFollowUp
                     Me.contextFollowupMenu.Items("tsmAddFTPFile_contextmenu").Visible = False
 
                 Case 2
-                    Me.utcFollowup.VisibleTabs("FULink").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUQuotation").Visible = False
+                    Me.utcFollowup.Tabs("FULink").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUQuotation").Visible = False
                     Me.contextFollowupMenu.Items("AddAttachmentToolStripMenuItem").Visible = False
                     Me.contextFollowupMenu.Items("AddLinkToolStripMenuItem").Visible = False
                     'newly added attachment button for FTP
                     Me.contextFollowupMenu.Items("tsmAddFTPFile_contextmenu").Visible = False
 
                 Case 3
-                    Me.utcFollowup.VisibleTabs("FULink").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUQuotation").Visible = True
+                    Me.utcFollowup.Tabs("FULink").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUQuotation").Visible = True
                     Me.contextFollowupMenu.Items("AddAttachmentToolStripMenuItem").Visible = False
                     Me.contextFollowupMenu.Items("AddLinkToolStripMenuItem").Visible = False
                     'newly added attachment button for FTP
@@ -675,8 +675,8 @@ Partial Public Class frmFollowUp
 
                 Case 4
                     Me.utcFollowup.VisibleTabs("FULink").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
                     Me.utcFollowup.VisibleTabs("FUQuotation").Visible = True
                     Me.contextFollowupMenu.Items("AddAttachmentToolStripMenuItem").Visible = False
                     Me.contextFollowupMenu.Items("AddLinkToolStripMenuItem").Visible = False
@@ -711,7 +711,7 @@ Partial Public Class frmFollowUp
             ' This runs for every edition, including values that no case matches, so FULink always
             ' ends hidden whatever the Selects set. It is skipped only when an earlier step
             ' failed.
-            Me.utcFollowup.VisibleTabs("FULink").Visible = False
+            Me.utcFollowup.Tabs("FULink").Visible = False
         Catch ex As Exception
             ' The error is shown, not rethrown. The form stays open with whatever part of the
             ' layout was applied before the failing step.
