@@ -190,59 +190,59 @@ Public Class frmFollowUpContacts
             If txtConName.Text = "" Then
                 ldr_NewRow.Item("lConName") = ""
             Else
-                ldr_NewRow.Item("lConName") = Trim(txtConName.Text.Replace("'", "''"))
+                ldr_NewRow.Item("lConName") = Trim(txtConName.Text)
             End If
 
             If txtConDesignation.Text = "" Then
                 ldr_NewRow.Item("lConDesignation") = ""
             Else
-                ldr_NewRow.Item("lConDesignation") = Trim(txtConDesignation.Text.Replace("'", "''"))
+                ldr_NewRow.Item("lConDesignation") = Trim(txtConDesignation.Text)
             End If
 
             If txtConMobile.Text = "" Then
                 ldr_NewRow.Item("lConMobile") = ""
             Else
-                ldr_NewRow.Item("lConMobile") = Trim(txtConMobile.Text.Replace("'", "''"))
+                ldr_NewRow.Item("lConMobile") = Trim(txtConMobile.Text)
             End If
 
             If txtConTelephone.Text = "" Then
                 ldr_NewRow.Item("lConTelephone") = ""
             Else
-                ldr_NewRow.Item("lConTelephone") = Trim(txtConTelephone.Text.Replace("'", "''"))
+                ldr_NewRow.Item("lConTelephone") = Trim(txtConTelephone.Text)
             End If
 
             If txtConEmailID.Text = "" Then
                 ldr_NewRow.Item("lConEmailID") = ""
             Else
-                ldr_NewRow.Item("lConEmailID") = Trim(txtConEmailID.Text.Replace("'", "''"))
+                ldr_NewRow.Item("lConEmailID") = Trim(txtConEmailID.Text)
             End If
 
             If txtConAddress.Text = "" Then
                 ldr_NewRow.Item("lConAddress") = ""
             Else
-                ldr_NewRow.Item("lConAddress") = Trim(txtConAddress.Text.Replace("'", "''"))
+                ldr_NewRow.Item("lConAddress") = Trim(txtConAddress.Text)
             End If
 
             ldr_NewRow.Item("enqID") = wl_enqID
         
 
-            wodt_ContactDetail.Rows.Add(ldr_NewRow)
-
             ltran_objTran.BeginTransaction()
 
             lstr_Query = "INSERT INTO LeadContact(enqID, lConName, lConDesignation, lConMobile, lConTelephone, " & _
-                         "lConEmailID, lConAddress) VALUES (" & wl_enqID & ",'" & ldr_NewRow("lConName") & "','" & _
-                         ldr_NewRow("lConDesignation") & "','" & ldr_NewRow("lConMobile") & "', " & _
-                         "'" & ldr_NewRow("lConTelephone") & "','" & ldr_NewRow("lConEmailID") & "','" & _
-                         ldr_NewRow("lConAddress") & "' )"
+                         "lConEmailID, lConAddress) VALUES (" & wl_enqID & ",'" & ldr_NewRow("lConName").ToString.Replace("'", "''") & "','" & _
+                         ldr_NewRow("lConDesignation").ToString.Replace("'", "''") & "','" & ldr_NewRow("lConMobile").ToString.Replace("'", "''") & "', " & _
+                         "'" & ldr_NewRow("lConTelephone").ToString.Replace("'", "''") & "','" & ldr_NewRow("lConEmailID").ToString.Replace("'", "''") & "','" & _
+                         ldr_NewRow("lConAddress").ToString.Replace("'", "''") & "' )"
 
             ll_lConID = ltran_objTran.InsertStatement(lstr_Query)
 
             ldr_NewRow.Item("lConID") = ll_lConID
 
-            Me.Close()
-
             ltran_objTran.CommitTransaction()
+
+            wodt_ContactDetail.Rows.Add(ldr_NewRow)
+
+            Me.Close()
         Catch ex As Exception
             ltran_objTran.RollbackTransaction()
             MsgBox(ex.Message, vbCritical, "SalesTracker")
@@ -278,43 +278,44 @@ Public Class frmFollowUpContacts
         Try
             ldr_NewRow = wodt_ContactDetail.Rows.Find(wl_conID)
             ll_Pos = wodt_ContactDetail.Rows.IndexOf(ldr_NewRow)
+            ldr_NewRow.BeginEdit()
 
             With wodt_ContactDetail
 
                 If txtConName.Text = "" Then
                     .Rows(ll_Pos).Item("lConName") = ""
                 Else
-                    .Rows(ll_Pos).Item("lConName") = Trim(txtConName.Text.Replace("'", "''"))
+                    .Rows(ll_Pos).Item("lConName") = Trim(txtConName.Text)
                 End If
 
                 If txtConDesignation.Text = "" Then
                     .Rows(ll_Pos).Item("lConDesignation") = ""
                 Else
-                    .Rows(ll_Pos).Item("lConDesignation") = Trim(txtConDesignation.Text.Replace("'", "''"))
+                    .Rows(ll_Pos).Item("lConDesignation") = Trim(txtConDesignation.Text)
                 End If
 
                 If txtConMobile.Text = "" Then
                     .Rows(ll_Pos).Item("lConMobile") = ""
                 Else
-                    .Rows(ll_Pos).Item("lConMobile") = Trim(txtConMobile.Text.Replace("'", "''"))
+                    .Rows(ll_Pos).Item("lConMobile") = Trim(txtConMobile.Text)
                 End If
 
                 If txtConTelephone.Text = "" Then
                     .Rows(ll_Pos).Item("lConTelephone") = ""
                 Else
-                    .Rows(ll_Pos).Item("lConTelephone") = Trim(txtConTelephone.Text.Replace("'", "''"))
+                    .Rows(ll_Pos).Item("lConTelephone") = Trim(txtConTelephone.Text)
                 End If
 
                 If txtConEmailID.Text = "" Then
                     .Rows(ll_Pos).Item("lConEmailID") = ""
                 Else
-                    .Rows(ll_Pos).Item("lConEmailID") = Trim(txtConEmailID.Text.Replace("'", "''"))
+                    .Rows(ll_Pos).Item("lConEmailID") = Trim(txtConEmailID.Text)
                 End If
 
                 If txtConAddress.Text = "" Then
                     .Rows(ll_Pos).Item("lConAddress") = ""
                 Else
-                    .Rows(ll_Pos).Item("lConAddress") = Trim(txtConAddress.Text.Replace("'", "''"))
+                    .Rows(ll_Pos).Item("lConAddress") = Trim(txtConAddress.Text)
                 End If
 
                 .Rows(ll_Pos).Item("enqID") = wl_enqID
@@ -323,18 +324,20 @@ Public Class frmFollowUpContacts
             ltran_objTran.BeginTransaction()
 
             lstr_Query = "UPDATE LeadContact SET enqID=" & wl_enqID & ", " & _
-                        "lConName='" & ldr_NewRow("lConName") & "', " & "lConDesignation='" & ldr_NewRow("lConDesignation") & "', " & _
-                        "lConMobile='" & ldr_NewRow("lConMobile") & "', " & "lConTelephone='" & ldr_NewRow("lConTelephone") & "', " & _
-                        "lConEmailID='" & ldr_NewRow("lConEmailID") & "', " & "lConAddress='" & ldr_NewRow("lConAddress") & "' " & _
+                        "lConName='" & ldr_NewRow("lConName").ToString.Replace("'", "''") & "', " & "lConDesignation='" & ldr_NewRow("lConDesignation").ToString.Replace("'", "''") & "', " & _
+                        "lConMobile='" & ldr_NewRow("lConMobile").ToString.Replace("'", "''") & "', " & "lConTelephone='" & ldr_NewRow("lConTelephone").ToString.Replace("'", "''") & "', " & _
+                        "lConEmailID='" & ldr_NewRow("lConEmailID").ToString.Replace("'", "''") & "', " & "lConAddress='" & ldr_NewRow("lConAddress").ToString.Replace("'", "''") & "' " & _
                         "WHERE lConID=" & ldr_NewRow("lConID")
 
             ltran_objTran.UpdateStatement(lstr_Query)
 
-            Me.Close()
-
             ltran_objTran.CommitTransaction()
+            ldr_NewRow.EndEdit()
+
+            Me.Close()
         Catch ex As Exception
             ltran_objTran.RollbackTransaction()
+            If ldr_NewRow IsNot Nothing Then ldr_NewRow.CancelEdit()
             MsgBox(ex.Message, vbCritical, "SalesTracker")
 
         Finally
