@@ -1,3 +1,5 @@
+Imports System.Globalization
+
 Public Class frmFollowUpProductDetail : Implements ITransaction
 #Region "Variables"
     Private wl_epID As Long
@@ -219,7 +221,7 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
             If txtModel.Text = "" Then
                 lo_Row("Model") = ""
             Else
-                lo_Row("Model") = Trim(txtModel.Text.Replace("'", "''"))
+                lo_Row("Model") = Trim(txtModel.Text)
             End If
 
             If txtQty.Text = "" Then
@@ -242,22 +244,22 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
             If txtDescription.Text = "" Then
                 lo_Row("epDescription") = ""
             Else
-                lo_Row("epDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                lo_Row("epDescription") = Trim(txtDescription.Text)
             End If
             lo_Row("enqID") = wl_enqID
-            wodt_ProductDetail.Rows.Add(lo_Row)
             lo_Trans.BeginTransaction()
             Dim ls_sql As String = "INSERT INTO EnquiryProduct(enqID, prodID, bndID, epModel, epRate, epQuantity, epAmount,epDescription" & ") " & _
-                                   "VALUES (" & wl_enqID & "," & lo_Row("prodID") & "," & lo_Row("bndID") & ",'" & lo_Row("Model") & "', " & "" & lo_Row("Rate") & "," & lo_Row("Quantity") & "," & lo_Row("Amount") & ",'" & lo_Row("epDescription") & "' )"
+                                   "VALUES (" & wl_enqID & "," & lo_Row("prodID") & "," & lo_Row("bndID") & ",'" & lo_Row("Model").ToString().Replace("'", "''") & "', " & "" & Convert.ToString(lo_Row("Rate"), CultureInfo.InvariantCulture) & "," & Convert.ToString(lo_Row("Quantity"), CultureInfo.InvariantCulture) & "," & Convert.ToString(lo_Row("Amount"), CultureInfo.InvariantCulture) & ",'" & lo_Row("epDescription").ToString().Replace("'", "''") & "' )"
 
             ll_prdtID = lo_Trans.InsertStatement(ls_sql)
             lo_Row("epID") = ll_prdtID
-            ld_TotalAmount = ld_TotalAmount + lo_Row("Amount")
-            ls_sql = "UPDATE Enquiry SET enqAmount= " & ld_TotalAmount & " WHERE enqID=" & wl_enqID
+            ls_sql = "UPDATE Enquiry SET enqAmount= " & Convert.ToString(ld_TotalAmount + lo_Row("Amount"), CultureInfo.InvariantCulture) & " WHERE enqID=" & wl_enqID
             lo_Trans.UpdateStatement(ls_sql)
 
-            Close()
             lo_Trans.CommitTransaction()
+            wodt_ProductDetail.Rows.Add(lo_Row)
+            ld_TotalAmount = ld_TotalAmount + lo_Row("Amount")
+            Close()
         Catch ex As Exception
             lo_Trans.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -287,9 +289,11 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
     Sub wp_Edit() Implements ITransaction.wp_Edit
         Dim ll_row As Long
         Dim lo_Trans As New clsDataStore.Access.Transaction
+        Dim lo_Row As DataRow = Nothing
         Try
-            Dim lo_Row As DataRow = wodt_ProductDetail.Rows.Find(wl_epID)
+            lo_Row = wodt_ProductDetail.Rows.Find(wl_epID)
             ll_row = wodt_ProductDetail.Rows.IndexOf(lo_Row)
+            lo_Row.BeginEdit()
             With wodt_ProductDetail
                 .Rows(ll_row)("ProdID") = cboProduct.SelectedValue
                 .Rows(ll_row)("Product Name") = cboProduct.Text
@@ -303,7 +307,7 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
                 If txtModel.Text = "" Then
                     .Rows(ll_row)("Model") = ""
                 Else
-                    .Rows(ll_row)("Model") = Trim(txtModel.Text.Replace("'", "''"))
+                    .Rows(ll_row)("Model") = Trim(txtModel.Text)
                 End If
                 .Rows(ll_row)("Quantity") = Math.Round(IIf(txtQty.Text = "", 0, Val(txtQty.Text)), 4)
                 .Rows(ll_row)("Amount") = Math.Round(IIf(txtAmount.Text = "", 0, Val(txtAmount.Text)), 2)
@@ -311,7 +315,7 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
                 If txtDescription.Text = "" Then
                     .Rows(ll_row)("epDescription") = ""
                 Else
-                    .Rows(ll_row)("epDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                    .Rows(ll_row)("epDescription") = Trim(txtDescription.Text)
                 End If
 
                 .Rows(ll_row)("epID") = wl_epID
@@ -322,22 +326,23 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
             "enqID=" & wl_enqID & ", " & _
             "prodID=" & lo_Row("prodID") & ", " & _
             "bndID=" & lo_Row("bndID") & ", " & _
-            "epModel='" & lo_Row("Model") & "', " & _
-            "epRate=" & lo_Row("Rate") & ", " & _
-            "epQuantity=" & lo_Row("Quantity") & ", " & _
-            "epAmount=" & lo_Row("Amount") & "," & _
-            "epDescription='" & lo_Row("epDescription") & "'" & _
+            "epModel='" & lo_Row("Model").ToString().Replace("'", "''") & "', " & _
+            "epRate=" & Convert.ToString(lo_Row("Rate"), CultureInfo.InvariantCulture) & ", " & _
+            "epQuantity=" & Convert.ToString(lo_Row("Quantity"), CultureInfo.InvariantCulture) & ", " & _
+            "epAmount=" & Convert.ToString(lo_Row("Amount"), CultureInfo.InvariantCulture) & "," & _
+            "epDescription='" & lo_Row("epDescription").ToString().Replace("'", "''") & "'" & _
             " WHERE epID=" & lo_Row("epID")
             lo_Trans.UpdateStatement(ls_sql)
-            ld_TotalAmount = ld_TotalAmount - ld_CurrentAmount
-            ld_TotalAmount = ld_TotalAmount + lo_Row("Amount")
-            ls_sql = "UPDATE Enquiry SET enqAmount= " & ld_TotalAmount & " WHERE enqID=" & wl_enqID
+            ls_sql = "UPDATE Enquiry SET enqAmount= " & Convert.ToString(ld_TotalAmount - ld_CurrentAmount + lo_Row("Amount"), CultureInfo.InvariantCulture) & " WHERE enqID=" & wl_enqID
             lo_Trans.UpdateStatement(ls_sql)
 
-            Close()
             lo_Trans.CommitTransaction()
+            lo_Row.EndEdit()
+            ld_TotalAmount = ld_TotalAmount - ld_CurrentAmount + lo_Row("Amount")
+            Close()
         Catch ex As Exception
             lo_Trans.RollbackTransaction()
+            If lo_Row IsNot Nothing Then lo_Row.CancelEdit()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
             ll_row = Nothing
@@ -772,8 +777,8 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
             lo_cb.Add("prodName", ClsConditionBuilder.ComparisionOperator.Contains, _
             ClsConditionBuilder.DataType.StringType, ls_Name, Nothing, True)
             If cboType.SelectedValue > 0 Then
-                lo_cb.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Contains, _
-                ClsConditionBuilder.DataType.StringType, cboType.SelectedValue, Nothing, True)
+                lo_cb.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
+                ClsConditionBuilder.DataType.NumericType, cboType.SelectedValue, Nothing, True)
             End If
             ls_sql = lo_cb.GetQuery
             ls_sql = ls_sql & "  ORDER BY prodName "
