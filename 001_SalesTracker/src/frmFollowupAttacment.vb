@@ -296,25 +296,28 @@ Public Class frmFollowupAttacment
             Dim ws_Msg As String = ""
             Dim ws_Msg_S As String = ""
             Dim ws_FileName As String = ofd.FileName.ToString
+            ofd.Dispose()
             ' A cancelled dialog leaves FileName empty, so nothing changes.
             If ws_FileName <> "" Then
                 ' The size is kept in wd_FileSize and saved with the row, so it always belongs to
-                ' the last file browsed.
-                wd_FileSize = wf_GetFileSizeInMB(ws_FileName)
+                ' the last file accepted.
+                Dim wd_NewSize As Double = wf_GetFileSizeInMB(ws_FileName)
                 If wb_IsFTP = False Then
                     ws_Msg = "Cannot Attach File." & vbNewLine & "Your selected file has exceeded the maximum limit of " & wo_cpAttachment.pFileSize & " MB." & vbNewLine & "For more details contact your system admin or Galbetia."
                     ' The check is strictly greater than, so a file exactly at the limit is
                     ' allowed.
-                    If wd_FileSize > wo_cpAttachment.pFileSize Then
+                    If wd_NewSize > wo_cpAttachment.pFileSize Then
                         MsgBox(ws_Msg, MsgBoxStyle.Critical, gc_ProductName)
                     Else
+                        wd_FileSize = wd_NewSize
                         txtFileName.Text = ws_FileName
                     End If
                 Else
                     ws_Msg_S = "Cannot Attach File." & vbNewLine & "Your selected file has exceeded the maximum limit of " & wo_cpAttachmentS.pFileSize & " MB." & vbNewLine & "For more details contact your system admin or Galbetia."
-                    If wd_FileSize > wo_cpAttachmentS.pFileSize Then
+                    If wd_NewSize > wo_cpAttachmentS.pFileSize Then
                         MsgBox(ws_Msg_S, MsgBoxStyle.Critical, gc_ProductName)
                     Else
+                        wd_FileSize = wd_NewSize
                         txtFileName.Text = ws_FileName
                     End If
                 End If
@@ -476,12 +479,12 @@ Public Class frmFollowupAttacment
                                       Format(dr_UpdateWriter!eadate, "yyyy-MM-dd") & "'," & _
                                       dr_UpdateWriter!eatype_usrcid & ",'" & _
                                       dr_UpdateWriter!eaRemarks & "'," & _
-                                      dr_UpdateWriter!eaFileSize & ")")
+                                      Convert.ToString(dr_UpdateWriter!eaFileSize, System.Globalization.CultureInfo.InvariantCulture) & ")")
                         ' Copying the new key into the in-memory row ties the row to the database
                         ' record.
                         dr_UpdateWriter!eaID = wl_WriterID
-                        ' wp_Attachment shows its own errors and does not rethrow, so the commit
-                        ' below still runs.
+                        ' wp_Attachment shows its own errors and rethrows them, so the Catch below
+                        ' rolls the insert back.
                         wp_Attachment()
                         trans.CommitTransaction()
                     End If
@@ -495,7 +498,7 @@ Public Class frmFollowupAttacment
                                     Format(dr_UpdateWriter!efdate, "yyyy-MM-dd") & "'," & _
                                     dr_UpdateWriter!eftype_usrcid & ",'" & _
                                     dr_UpdateWriter!efRemarks & "'," & _
-                                    dr_UpdateWriter!efFileSize & ")")
+                                    Convert.ToString(dr_UpdateWriter!efFileSize, System.Globalization.CultureInfo.InvariantCulture) & ")")
                         dr_UpdateWriter!efID = wl_WriterID
                         ' wp_Attachment_S rethrows network, IO and URI errors, so the Catch below
                         ' rolls the insert back.
@@ -513,6 +516,9 @@ Public Class frmFollowupAttacment
             ' This rollback runs for any failure in this Try, including the duplicate lookup
             ' before BeginTransaction.
             trans.RollbackTransaction()
+            If dr_UpdateWriter IsNot Nothing AndAlso dr_UpdateWriter.RowState <> DataRowState.Detached Then
+                dt_FollowUpAttachment.Rows.Remove(dr_UpdateWriter)
+            End If
             ' Err.Number 5 (invalid procedure call or argument) is treated as an attachment
             ' storage setting problem, and the form closes.
             If Err.Number = 5 Then
@@ -533,6 +539,7 @@ Public Class frmFollowupAttacment
             wo_cpAttachment.AddFile(ws_FileFrom, clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqId)
         Catch myException As Exception
             MsgBox(myException.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, gc_ProductName)
+            Throw
         End Try
     End Sub
 
