@@ -122,6 +122,7 @@ Public Class frmFollowupLink
             If oDialog.FileName <> "" Then
                 txtFileName.Text = oDialog.FileName.ToString
             End If
+            oDialog.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -198,7 +199,7 @@ Public Class frmFollowupLink
                         Exit Sub
                     End If
                 End If
-                row("elFilePath") = Trim(txtFileName.Text.Replace("'", "''"))
+                row("elFilePath") = Trim(txtFileName.Text)
                 row("elFileName") = arrSplit(RowNum)
                 row("elDate") = dtpAttchement.Value.ToShortDateString
                 If IsNothing(cboAttachmentType.SelectedValue) Then
@@ -206,14 +207,14 @@ Public Class frmFollowupLink
                 Else
                     row("elType_UsrcID") = cboAttachmentType.SelectedValue
                 End If
-                row("elRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                row("elRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
                 dt_FollowUpLink.Rows.Add(row)
 
                 For Each ldr As DataRow In dt_FollowUpLink.Rows
-                    If ldr("elID") = 0 Then
+                    If ldr("elID") = 0 AndAlso ldr Is row Then
                         If Not IsDBNull(ldr("elfilename")) Then
                             ls_FileFrom = ldr("elfilename").ToString
-                            ll_FollowUpID = clsDataStore.Access.InsertStatement(" INSERT INTO EnquiryLink(enqID,elFileName,elDate,elType_usrcID,elRemarks,elFilePath) VALUES (" & wl_enqId & ",'" & arrSplit(RowNum).Replace("'", "''") & "','" & Format(ldr("eldate"), "yyyy-MM-dd") & "'," & ldr("eltype_usrcid") & ",'" & ldr("elRemarks") & "','" & ldr("elFilePath") & "')")
+                            ll_FollowUpID = clsDataStore.Access.InsertStatement(" INSERT INTO EnquiryLink(enqID,elFileName,elDate,elType_usrcID,elRemarks,elFilePath) VALUES (" & wl_enqId & ",'" & ls_FileFrom.Replace("'", "''") & "','" & Format(ldr("eldate"), "yyyy-MM-dd") & "'," & ldr("eltype_usrcid") & ",'" & ldr("elRemarks").ToString.Replace("'", "''") & "','" & ldr("elFilePath").ToString.Replace("'", "''") & "')")
                         End If
                     End If
                 Next
@@ -224,6 +225,7 @@ Public Class frmFollowupLink
                 Me.Close()
             End If
         Catch ex As Exception
+            If row IsNot Nothing AndAlso row.RowState <> DataRowState.Detached Then dt_FollowUpLink.Rows.Remove(row)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
