@@ -117,12 +117,13 @@ Partial Public Class frmLeadDetails
     Private Sub btnEnquiryType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnquiryType.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim obj As New frmChangeEnquiryType()
+            Using obj As New frmChangeEnquiryType()
             obj.EnquiryID = wl_enqID
             obj.ShowDialog()
             ' Read after the modal dialog closes. The box shows whatever TypeName holds at that
             ' point.
             Me.txtEnqType.Text = obj.TypeName
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -132,12 +133,13 @@ Partial Public Class frmLeadDetails
     Private Sub btnPriority_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPriority.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim obj As New frmPriority()
+            Using obj As New frmPriority()
             obj.EnquiryID = wl_enqID
             obj.ShowDialog()
             ' Read after the modal dialog closes. The box shows whatever PriorityName holds at
             ' that point.
             Me.txtPriority.Text = obj.PriorityName
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -147,12 +149,13 @@ Partial Public Class frmLeadDetails
     Private Sub btnEnqStage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnqStage.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim obj As New frmLeadStage()
+            Using obj As New frmLeadStage()
             obj.EnquiryID = wl_enqID
             obj.ShowDialog()
             ' Read after the modal dialog closes. The box shows whatever StageName holds at that
             ' point.
             Me.txtEnqStage.Text = obj.StageName
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -162,7 +165,7 @@ Partial Public Class frmLeadDetails
     Private Sub btnTentClosureDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTentClosureDate.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim obj As New frmChangeClosureDate()
+            Using obj As New frmChangeClosureDate()
             obj.EnquiryID = wl_enqID
             ' CDate parses with the current culture. If the text is not a date it throws, the
             ' catch shows the message, and the dialog never opens.
@@ -171,6 +174,7 @@ Partial Public Class frmLeadDetails
             ' the user is done with it.
             obj.ShowDialog()
             Me.TxtTentClosureDate.Text = obj.ClosureDate
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
