@@ -144,7 +144,7 @@ Partial Public Class frmLeadDetails
             ' A null or zero cusID means no linked customer: the customer picture is hidden and
             ' its Tag is cleared. Otherwise the Tag carries the customer name.
             If IsDBNull(ldt_slectCustomer.Rows(0).Item("cusID")) _
-                Or (ldt_slectCustomer.Rows(0).Item("cusID") = 0) Then
+                OrElse (ldt_slectCustomer.Rows(0).Item("cusID") = 0) Then
                 ll_CusID = 0
                 picCustomer.Visible = False
                 picCustomer.Tag = ""
