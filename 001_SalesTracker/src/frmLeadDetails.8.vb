@@ -226,7 +226,7 @@ Partial Public Class frmLeadDetails
             Dim ls_SQL As String
             ' This runs after every close of the dialog, so enqAmount always matches the summed
             ' product rows.
-            ls_SQL = "UPDATE Enquiry set enqAmount= " & ldbl_TotalAmount & " WHERE enqID= " & wl_enqID & ""
+            ls_SQL = "UPDATE Enquiry set enqAmount= " & ldbl_TotalAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE enqID= " & wl_enqID & ""
             clsDataStore.Access.UpdateStatement(ls_SQL)
 
             ' Tab counts are refreshed only in edition 5; other editions keep the captions they
@@ -240,6 +240,7 @@ Partial Public Class frmLeadDetails
         Finally
             ldbl_CurrentAmount = 0
             lodr_ProductDetails = Nothing
+            lfrm_ProductDetails.Dispose()
             lfrm_ProductDetails = Nothing
         End Try
 
@@ -281,6 +282,7 @@ Partial Public Class frmLeadDetails
         Finally
             ldbl_CurrentAmount = 0
             lodr_ProductDetails = Nothing
+            If lfrm_ProductDetails IsNot Nothing Then lfrm_ProductDetails.Dispose()
         End Try
     End Sub
 
@@ -313,21 +315,22 @@ Partial Public Class frmLeadDetails
             ' is not stored without the matching delete.
             lTrans_EnquiryProduct.BeginTransaction()
             lTrans_EnquiryProduct.DeleteStatement("DELETE FROM EnquiryProduct WHERE epID = " & lodr_EpDetailsRow("epID"))
-            ' The row is removed from the table before summing so the new total excludes it.
-            wodt_ProductDetail.Rows.Remove(lodr_EpDetailsRow)
+            ' The row being deleted is skipped when summing so the new total excludes it; it is
+            ' removed from the table only after the commit.
 
             ldbl_CurrentAmount = 0
-            ' The row variable is reused as the loop variable; the deleted row is not needed after
-            ' this point.
-            For Each lodr_EpDetailsRow In wodt_ProductDetail.Rows
-                ldbl_CurrentAmount = lodr_EpDetailsRow.Item("amount") + ldbl_CurrentAmount
+            For Each lodr_ProductRow As DataRow In wodt_ProductDetail.Rows
+                If lodr_ProductRow IsNot lodr_EpDetailsRow Then
+                    ldbl_CurrentAmount = lodr_ProductRow.Item("amount") + ldbl_CurrentAmount
+                End If
             Next
 
-            txtAmount.Text = Math.Round(ldbl_CurrentAmount, 2)
-            ' This uses the rounded text box value, the same figure the add path stores.
-            ls_UpdateEnquiry_SQL = "UPDATE Enquiry SET enqAmount= " & txtAmount.Text & " WHERE enqID=" & wl_enqID & ""
+            ' This uses the rounded total, the same figure the add path stores.
+            ls_UpdateEnquiry_SQL = "UPDATE Enquiry SET enqAmount= " & Math.Round(ldbl_CurrentAmount, 2).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE enqID=" & wl_enqID & ""
             lTrans_EnquiryProduct.UpdateStatement(ls_UpdateEnquiry_SQL)
             lTrans_EnquiryProduct.CommitTransaction()
+            wodt_ProductDetail.Rows.Remove(lodr_EpDetailsRow)
+            txtAmount.Text = Math.Round(ldbl_CurrentAmount, 2)
 
             If lg_Edition = 5 Then
                 wp_TotalCount()
