@@ -156,6 +156,7 @@ Public Class frmLeadStage
                 btnAddStage.Enabled = False
             End If
         Catch ex As Exception
+            btnAddStage.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
         Me.Cursor = Cursors.Arrow
@@ -276,7 +277,7 @@ Public Class frmLeadStage
             Dim _Lead_stage As Long = CType(cboStage.SelectedValue, Long)
             clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET enqStage_usrcID" & "=" & _
                                 _Lead_stage & " WHERE Enqid =" & wl_EnqID)
-            ls_stageName = cboStage.SelectedText
+            ls_stageName = cboStage.GetItemText(cboStage.SelectedItem)
             errProvider.SetError(Me.cboStage, "")
             Me.Close()
         Catch ex As Exception
