@@ -193,11 +193,12 @@ Public Class frmMISZoom
             If sfd_MIS.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' Works on a clone so that MakeTransparent changes only the exported copy, not the
                 ' Image object the chart holds.
-                Dim localBitmap As System.Drawing.Bitmap = CType(ucMIS.Image.Clone, Bitmap)
+                Using localBitmap As System.Drawing.Bitmap = CType(ucMIS.Image.Clone, Bitmap)
                 ' Every pure white pixel becomes transparent, including any inside slices, labels
                 ' or the legend, not just the background.
                 localBitmap.MakeTransparent(System.Drawing.Color.White)
                 localBitmap.Save(sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
                 MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information, "SalesTracker")
                 wp_openimage(sfd_MIS.FileName)
             End If
@@ -237,7 +238,8 @@ Public Class frmMISZoom
             S.WindowStyle = ProcessWindowStyle.Maximized
             P.StartInfo = S
             ' The file is opened by the process started from S here; P is never started.
-            System.Diagnostics.Process.Start(S)
+            Dim started As System.Diagnostics.Process = System.Diagnostics.Process.Start(S)
+            If started IsNot Nothing Then started.Dispose()
 
             'now clean up
             P.Dispose()
