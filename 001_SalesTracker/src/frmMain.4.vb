@@ -321,7 +321,8 @@ Partial Public Class frmMain
             newProcess.StartInfo = newProcessStartInfo
 
 
-            Process.Start(newProcessStartInfo)
+            Dim newStartedProcess As Process = Process.Start(newProcessStartInfo)
+            If newStartedProcess IsNot Nothing Then newStartedProcess.Dispose()
 
 
             newProcess.Dispose()
@@ -479,13 +480,19 @@ Partial Public Class frmMain
             Dim objZip As New KellermanSoftware.SharpZipWrapper.ZipHelper
             Dim SourceName As String
             SourceName = obj_OpenFile.FileName
-            ' The folder is removed first, so the restore replaces it and does not merge. Files
-            ' not in the archive are lost.
+            ' The archive is extracted to a separate folder first. The old folder is removed only
+            ' after that succeeds, so the restore replaces it and does not merge. Files not in the
+            ' archive are lost.
+            Dim l_sTempPath As String = ws_AttachmentPath & "\" & "ST_DMS_Restore"
+            If Directory.Exists(l_sTempPath) Then
+                Directory.Delete(l_sTempPath, True)
+            End If
+            Directory.CreateDirectory(l_sTempPath)
+            objZip.ExtractFilesFromZip(SourceName, l_sTempPath, "")
             If Directory.Exists(ws_AttachmentPath & "\" & "ST_DMS") Then
                 Directory.Delete(ws_AttachmentPath & "\" & "ST_DMS", True)
             End If
-            Directory.CreateDirectory(ws_AttachmentPath & "\" & "ST_DMS")
-            objZip.ExtractFilesFromZip(SourceName, ws_AttachmentPath & "\" & "ST_DMS", "")
+            Directory.Move(l_sTempPath, ws_AttachmentPath & "\" & "ST_DMS")
             MsgBox("File restoration successful. ", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "SalesTracker")
             Try
                 objZip = Nothing
