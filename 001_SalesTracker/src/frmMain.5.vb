@@ -58,9 +58,6 @@ Partial Public Class frmMain
             utmMenu.Tools("mnuTeamUtility").SharedProps.Enabled = True
             utmMenu.Tools("mnuCoordinator").SharedProps.Enabled = True
             utmMenu.Tools("mnuCoordinatorReports").SharedProps.Enabled = True
-            utmMenu.Tools("mnuUpgradeDatabaseVersion").SharedProps.Enabled = True
-            utmMenu.Tools("mnuSysadminRunScript").SharedProps.Enabled = True
-            utmMenu.Tools("mnuSysadminEncrypt").SharedProps.Enabled = True
             l_strSql = "SELECT modID, prCanView from ProfileRights WHERE profID = " & ObjectForm.gl_ProfileID
             l_dtProfileRights = SalesTracker.clsDataStore.Access.FillStatement(l_strSql)
             For Each l_drProfileRA In l_dtProfileRights.Rows
@@ -189,7 +186,11 @@ Partial Public Class frmMain
                     Case g_enmModule.CREATEDATABASE
                         If l_blnCanView Then utmMenu.Tools("mnuCreatedatabase").SharedProps.Enabled = True
                     Case g_enmModule.UPGRADEDATABASE
-                        If l_blnCanView Then utmMenu.Tools("mnuUpgradeDatabaseVersion").SharedProps.Enabled = True
+                        If l_blnCanView Then
+                            utmMenu.Tools("mnuUpgradeDatabaseVersion").SharedProps.Enabled = True
+                            utmMenu.Tools("mnuSysadminRunScript").SharedProps.Enabled = True
+                            utmMenu.Tools("mnuSysadminEncrypt").SharedProps.Enabled = True
+                        End If
                     Case g_enmModule.TEAMLEAD_DASHBOARD
                         If l_blnCanView Then utmMenu.Tools("mnuTeamDashboard").SharedProps.Enabled = True
                     Case g_enmModule.MYENQUIRYLEAD_UPLOADENQUIRY
