@@ -30,6 +30,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -55,6 +56,7 @@ Partial Public Class frmMain
                 MsgBox("Data version is already updated.", MsgBoxStyle.Exclamation, "SalesTracker")
             End If
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -184,6 +186,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -223,6 +226,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
