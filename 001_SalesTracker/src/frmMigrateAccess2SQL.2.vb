@@ -3,11 +3,14 @@ Partial Public Class frmMigrateAccess2SQL
 
     Private Sub btnMigrate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMigrate.Click
         Try
+            btnMigrate.Enabled = False
             Call wp_Migrate()
         Catch ex As Exception
             ' wp_Migrate handles its own errors, so only an error raised while rolling back or
             ' reporting reaches this box.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            btnMigrate.Enabled = True
         End Try
     End Sub
 
@@ -135,14 +138,14 @@ Partial Public Class frmMigrateAccess2SQL
                     If objtableAccess.Rows(loop1).IsNull("AuditCreatedDate") = True Then
                         AuditCreatedDate = "NULL"
                     Else
-                        ' Only the date part is kept, and any time of day is dropped. In a .NET
-                        ' format string the slash stands for the current culture's date separator.
-                        AuditCreatedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        ' The date and time of day are written in ISO 8601 form with escaped
+                        ' separators, which SQL Server reads the same way under any date setting.
+                        AuditCreatedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If objtableAccess.Rows(loop1).IsNull("AuditModifiedDate") = True Then
                         AuditModifiedDate = "NULL"
                     Else
-                        AuditModifiedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        AuditModifiedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     sql = "INSERT INTO AdhocEmployee(ateID,ateReportingTo_EmpID,empID,AuditUserID, AuditCreatedDate,AuditModifiedDate) VALUES(" & mlngateID & ",'" & mlngateReportingTo_EmpID & "','" & mlngempID & "','" & AuditUserID & "', " & AuditCreatedDate & "," & AuditModifiedDate & ")"
                     ow_SQL.UpdateStatement(sql)
@@ -197,12 +200,12 @@ Partial Public Class frmMigrateAccess2SQL
                     If objtableAccess.Rows(loop1).IsNull("AuditCreatedDate") = True Then
                         AuditCreatedDate = "NULL"
                     Else
-                        AuditCreatedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        AuditCreatedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If objtableAccess.Rows(loop1).IsNull("AuditModifiedDate") = True Then
                         AuditModifiedDate = "NULL"
                     Else
-                        AuditModifiedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        AuditModifiedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     sql = "INSERT INTO AdhocTeam(attID,attReportingTo_EmpID,tID,AuditUserID, AuditCreatedDate,AuditModifiedDate) VALUES(" & mlngattID & ",'" & mlngattReportingTo_EmpID & "','" & mlngtID & "','" & AuditUserID & "', " & AuditCreatedDate & "," & AuditModifiedDate & ")"
                     ow_SQL.UpdateStatement(sql)
@@ -344,12 +347,12 @@ Partial Public Class frmMigrateAccess2SQL
                     If objtableAccess.Rows(loop1).IsNull("AuditCreatedDate") = True Then
                         AuditCreatedDate = "NULL"
                     Else
-                        AuditCreatedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        AuditCreatedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If objtableAccess.Rows(loop1).IsNull("AuditModifiedDate") = True Then
                         AuditModifiedDate = "NULL"
                     Else
-                        AuditModifiedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        AuditModifiedDate = "'" & Format(objtableAccess.Rows(loop1)("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     ' A null cusIsActive cannot be converted to Boolean and stops the migration.
                     If objtableAccess.Rows(loop1)("cusIsActive") Then
