@@ -53,7 +53,7 @@ Partial Public Class frmMigrateAccess2SQL
         Dim Col_enqPaymentType_usrcID As Long
         Dim Col_enqBankName As String
         Dim Col_enqChequeNo As String
-        Dim Col_enqAmountPaid As Long
+        Dim Col_enqAmountPaid As Double
         Dim Col_enqPaymentDate As String
         Dim Col_enqPaymentRemark As String
         Dim Col_enqBookedAmount As Double
@@ -102,7 +102,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("enqDate") Then
                         Col_enqDate = "NULL"
                     Else
-                        Col_enqDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqDate"), "yyyy/MM/dd") & "'"
+                        Col_enqDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqDate"), "yyyyMMdd") & "'"
                     End If
 
                     If rsAccess.Rows(rowIndex).IsNull("enqTime") Then
@@ -162,7 +162,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("enqNextFupDate") Then
                         Col_enqNextFupDate = "NULL"
                     Else
-                        Col_enqNextFupDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqNextFupDate"), "yyyy/MM/dd") & "'"
+                        Col_enqNextFupDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqNextFupDate"), "yyyyMMdd") & "'"
                     End If
 
                     If rsAccess.Rows(rowIndex).IsNull("enqNextFupTime") Then
@@ -188,7 +188,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("enqRemindOn") Then
                         Col_enqRemindOn = "NULL"
                     Else
-                        Col_enqRemindOn = "'" & Format(rsAccess.Rows(rowIndex).Item("enqRemindOn"), "yyyy/MM/dd") & "'"
+                        Col_enqRemindOn = "'" & Format(rsAccess.Rows(rowIndex).Item("enqRemindOn"), "yyyyMMdd") & "'"
                     End If
 
                     Col_enqStatus_syscID = rsAccess.Rows(rowIndex).Item("enqStatus_syscID")
@@ -196,7 +196,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("enqStatusDate") Then
                         Col_enqStatusDate = "NULL"
                     Else
-                        Col_enqStatusDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqStatusDate"), "yyyy/MM/dd") & "'"
+                        Col_enqStatusDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqStatusDate"), "yyyyMMdd") & "'"
                     End If
 
                     Col_enqReason_usrcID = rsAccess.Rows(rowIndex).Item("enqReason_usrcID")
@@ -216,14 +216,14 @@ Partial Public Class frmMigrateAccess2SQL
                     Col_enqChequeNo = rsAccess.Rows(rowIndex).Item("enqChequeNo") & ""
                     Col_enqChequeNo = Col_enqChequeNo.Replace("'", "''")
 
-                    ' This value is held as a Long, so a fractional source value is rounded when
-                    ' assigned. VB rounds halves to even, so 12.5 becomes 12 and 13.5 becomes 14.
+                    ' This value is held as a Double, so a fractional source value keeps its
+                    ' fraction, and 12.5 stays 12.5.
                     Col_enqAmountPaid = rsAccess.Rows(rowIndex).Item("enqAmountPaid")
 
                     If rsAccess.Rows(rowIndex).IsNull("enqPaymentDate") Then
                         Col_enqPaymentDate = "NULL"
                     Else
-                        Col_enqPaymentDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqPaymentDate"), "yyyy/MM/dd") & "'"
+                        Col_enqPaymentDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqPaymentDate"), "yyyyMMdd") & "'"
                     End If
 
                     Col_enqPaymentRemark = rsAccess.Rows(rowIndex).Item("enqPaymentRemark") & ""
@@ -238,7 +238,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("enqClosureDate") Then
                         Col_enqClosureDate = "NULL"
                     Else
-                        Col_enqClosureDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqClosureDate"), "yyyy/MM/dd") & "'"
+                        Col_enqClosureDate = "'" & Format(rsAccess.Rows(rowIndex).Item("enqClosureDate"), "yyyyMMdd") & "'"
                     End If
 
                     Col_AuditUserID = rsAccess.Rows(rowIndex).Item("AuditUserID") & ""
@@ -247,13 +247,13 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("AuditCreatedDate") Then
                         Col_AuditCreatedDate = "NULL"
                     Else
-                        Col_AuditCreatedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        Col_AuditCreatedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If rsAccess.Rows(rowIndex).IsNull("AuditModifiedDate") Then
                         Col_AuditModifiedDate = "NULL"
                     Else
-                        Col_AuditModifiedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        Col_AuditModifiedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     ' enqStage_usrcID and tID are the only ID columns given a default, and a null
@@ -283,12 +283,12 @@ Partial Public Class frmMigrateAccess2SQL
                             Col_enqContactPerson & "','" & Col_enqAddress & "','" & Col_enqTelephone & "', '" & Col_enqMoblie & "','" &
                             Col_enqEmail & "','" & Col_enqWebsite & "'," & Col_enqCustType_usrcID & ", " & Col_enqRegion_usrcID & "," &
                             Col_enqSource_usrcID & "," & Col_enqPriority_usrcID & ", '" & Col_enqRefferredBy & "','" & Col_enqAttendedBy & "'," &
-                            Col_enqAmount & "," & Col_enqNextFupDate & ", " & Col_enqNextFupTime & ",'" & Col_enqNextFupRemarks & "'," &
+                            Col_enqAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Col_enqNextFupDate & ", " & Col_enqNextFupTime & ",'" & Col_enqNextFupRemarks & "'," &
                             Col_enqIsReminderNeeded & "," & Col_enqRemindBefore_syscID & ", " & Col_enqRemindOn & "," &
                             Col_enqStatus_syscID & "," & Col_enqStatusDate & "," & Col_enqReason_usrcID & ", '" & Col_enqStatusRemarks & "','" &
                             Col_enqRemarks & "'," & Col_enqPaymentType_usrcID & ",'" & Col_enqBankName & "', '" & Col_enqChequeNo & "'," &
-                            Col_enqAmountPaid & "," & Col_enqPaymentDate & ",'" & Col_enqPaymentRemark & "', " & Col_enqBookedAmount & "," &
-                            Col_enqincentive & "," & Col_empID & "," & Col_enqType_usrcID & ", " & Col_enqClosureDate & ",'" &
+                            Col_enqAmountPaid.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Col_enqPaymentDate & ",'" & Col_enqPaymentRemark & "', " & Col_enqBookedAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," &
+                            Col_enqincentive.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Col_empID & "," & Col_enqType_usrcID & ", " & Col_enqClosureDate & ",'" &
                             Col_AuditUserID & "'," & Col_AuditCreatedDate & "," & Col_AuditModifiedDate & "," & Col_enqStage_usrcID & ")"
                     ow_SQL.UpdateStatement(_SQL)
 
@@ -365,7 +365,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("eaDate") Then
                         Col_eaDate = "NULL"
                     Else
-                        Col_eaDate = "'" & Format(rsAccess.Rows(rowIndex).Item("eaDate"), "yyyy/MM/dd") & "'"
+                        Col_eaDate = "'" & Format(rsAccess.Rows(rowIndex).Item("eaDate"), "yyyyMMdd") & "'"
                     End If
 
                     Col_eaType_usrcID = rsAccess.Rows(rowIndex).Item("eaType_usrcID")
@@ -382,13 +382,13 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("AuditCreatedDate") Then
                         Col_AuditCreatedDate = "NULL"
                     Else
-                        Col_AuditCreatedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        Col_AuditCreatedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If rsAccess.Rows(rowIndex).IsNull("AuditModifiedDate") Then
                         Col_AuditModifiedDate = "NULL"
                     Else
-                        Col_AuditModifiedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        Col_AuditModifiedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     _SQL = "INSERT INTO EnquiryAttachment(eaID,enqID,eaFileName, " &
@@ -466,7 +466,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("efDate") Then
                         Col_efDate = "NULL"
                     Else
-                        Col_efDate = "'" & Format(rsAccess.Rows(rowIndex).Item("efDate"), "yyyy/MM/dd") & "'"
+                        Col_efDate = "'" & Format(rsAccess.Rows(rowIndex).Item("efDate"), "yyyyMMdd") & "'"
                     End If
 
                     Col_efType_usrcID = rsAccess.Rows(rowIndex).Item("efType_usrcID")
@@ -483,13 +483,13 @@ Partial Public Class frmMigrateAccess2SQL
                     If rsAccess.Rows(rowIndex).IsNull("AuditCreatedDate") Then
                         Col_AuditCreatedDate = "NULL"
                     Else
-                        Col_AuditCreatedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        Col_AuditCreatedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If rsAccess.Rows(rowIndex).IsNull("AuditModifiedDate") Then
                         Col_AuditModifiedDate = "NULL"
                     Else
-                        Col_AuditModifiedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        Col_AuditModifiedDate = "'" & Format(rsAccess.Rows(rowIndex).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     _SQL = "INSERT INTO EnquiryFTP(efID,enqID,efFileName, " &
