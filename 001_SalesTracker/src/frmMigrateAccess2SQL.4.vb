@@ -131,18 +131,18 @@ Partial Public Class frmMigrateAccess2SQL
                     vl_AuditUserID = vl_DT.Rows(vl_i).Item("AuditUserID") & ""
                     vl_AuditUserID = vl_AuditUserID.Replace("'", "''")
 
-                    ' A null date becomes the bare NULL keyword without quotes. Otherwise only
-                    ' year, month and day are kept, and the time of day is dropped.
+                    ' A null date becomes the bare NULL keyword without quotes. Otherwise the date
+                    ' and time of day are written in ISO 8601 form, read alike under any date setting.
                     If vl_DT.Rows(vl_i).IsNull("AuditCreatedDate") = True Then
                         vl_AuditCreatedDate = "NULL"
                     Else
-                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If vl_DT.Rows(vl_i).IsNull("AuditModifiedDate") = True Then
                         vl_AuditModifiedDate = "NULL"
                     Else
-                        vl_AuditModifiedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditModifiedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     ' A null bndID is written as 0, not NULL.
@@ -159,8 +159,8 @@ Partial Public Class frmMigrateAccess2SQL
                     vl_opDescription = vl_opDescription.Replace("'", "''")
 
                     vl_ChrStr = "INSERT INTO OrderProduct(opID,enqID,prodID,bndID, opRate,opQuantity,opAmount,opModel, AuditUserID,AuditCreatedDate,AuditModifiedDate,opDescription) VALUES(" & vl_Temp & "," _
-                     & vl_enqID & "," & vl_prodID & "," & vl_bndID & ", " & vl_opRate & "," & vl_opQuantity & ",'" _
-                     & vl_opAmount & "','" & vl_opModel & "', '" & vl_AuditUserID & "'," & vl_AuditCreatedDate & "," _
+                     & vl_enqID & "," & vl_prodID & "," & vl_bndID & ", " & vl_opRate.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & vl_opQuantity & ",'" _
+                     & CDbl(vl_opAmount).ToString(System.Globalization.CultureInfo.InvariantCulture) & "','" & vl_opModel & "', '" & vl_AuditUserID & "'," & vl_AuditCreatedDate & "," _
                      & vl_AuditModifiedDate & ",'" & vl_opDescription & "')"
 
                     ow_SQL.UpdateStatement(vl_ChrStr)
@@ -230,7 +230,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If vl_DT.Rows(vl_i).IsNull("AuditCreatedDate") = True Then
                         vl_AuditCreatedDate = "NULL"
                     Else
-                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     ' The column is spelled AuditModifiedDte here and in the INSERT column list.
@@ -238,7 +238,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If vl_DT.Rows(vl_i).IsNull("AuditModifiedDte") = True Then
                         vl_AuditModifiedDte = "NULL"
                     Else
-                        vl_AuditModifiedDte = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDte"), "yyyy/MM/dd") & "'"
+                        vl_AuditModifiedDte = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDte"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     ' The Yes/No value is mapped to 1 or 0 because concatenating a Boolean would
@@ -270,7 +270,7 @@ Partial Public Class frmMigrateAccess2SQL
 
                     ''Insert Records
                     vl_Chrstr = "INSERT INTO Product(prodID,prodName,prodCode,prodDescription,prodUnit, prodPrice,AuditUserID,AuditCreatedDate,AuditModifiedDte, prodIsActive,prodHSNCode,prodType_usrcID) VALUES(" _
-                     & vl_Temp & ",'" & vl_prodName & "','" & vl_prodCode & "','" & vl_prodDescription & "','" & vl_prodUnit & "', " & vl_prodPrice & ",'" & vl_AuditUserID & "'," _
+                     & vl_Temp & ",'" & vl_prodName & "','" & vl_prodCode & "','" & vl_prodDescription & "','" & vl_prodUnit & "', " & vl_prodPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & vl_AuditUserID & "'," _
                      & vl_AuditCreatedDate & "," & vl_AuditModifiedDte & ", " & vl_prodIsActive & ",'" _
                      & vl_prodHSNCode & "'," & vl_prodType_usrcID & ")"
 
@@ -333,13 +333,13 @@ Partial Public Class frmMigrateAccess2SQL
                     If vl_DT.Rows(vl_i).IsNull("AuditCreatedDate") = True Then
                         vl_AuditCreatedDate = "NULL"
                     Else
-                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If vl_DT.Rows(vl_i).IsNull("AuditModifiedDate") = True Then
                         vl_AuditModifiedDate = "NULL"
                     Else
-                        vl_AuditModifiedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditModifiedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     'Insert Records
@@ -475,13 +475,13 @@ Partial Public Class frmMigrateAccess2SQL
                     If vl_DT.Rows(vl_i).IsNull("AuditCreatedDate") = True Then
                         vl_AuditCreatedDate = "NULL"
                     Else
-                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditCreatedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If vl_DT.Rows(vl_i).IsNull("AuditModifiedDate") = True Then
                         vl_AuditModifiedDate = "NULL"
                     Else
-                        vl_AuditModifiedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        vl_AuditModifiedDate = "'" & Format(vl_DT.Rows(vl_i).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
 
