@@ -92,14 +92,14 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldt_SQL.Rows(dr).IsNull("AuditCreatedDate") Then
                         ldt_CreatedDate = "NULL"
                     Else
-                        ' Only the date part is written, so any time of day is dropped. The "/" in
-                        ' this pattern is the current culture's date separator, not a fixed slash.
-                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        ' The date and time of day are written in ISO 8601 form with escaped
+                        ' separators, which SQL Server reads the same way under any date setting.
+                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If ldt_SQL.Rows(dr).IsNull("AuditModifiedDate") Then
                         ldt_ModifiedDate = "NULL"
                     Else
-                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     ls_Model = ldt_SQL.Rows(dr).Item("qdModel") & ""
                     ls_Model = ls_Model.Replace("'", "''") 'Adding ' in SQL
@@ -108,8 +108,8 @@ Partial Public Class frmMigrateAccess2SQL
 
                     ls_SQL = "INSERT INTO QuotationDetails(qdID,qhID,prodID,bndID, qdQty,qdRate,qdAmount, qdUnit,qdDescription,qdModel,qdDiscountPercentage,qdDiscountAmount, " & _
                               "AuditUserID,AuditCreatedDate,AuditModifiedDate) VALUES(" & _
-                              ll_QuotationDetailID & "," & ll_QuotationHeaderID & "," & ll_ProductID & "," & ll_BrandID & ", " & ll_Quantity & "," & ldbl_Rate & "," & ldbl_Amount & _
-                              ", '" & ls_Unit & "','" & ls_Description & "','" & ls_Model & "'," & ldbl_DiscountPercentage & "," & ldbl_DiscountAmount & _
+                              ll_QuotationDetailID & "," & ll_QuotationHeaderID & "," & ll_ProductID & "," & ll_BrandID & ", " & ll_Quantity & "," & ldbl_Rate.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                              ", '" & ls_Unit & "','" & ls_Description & "','" & ls_Model & "'," & ldbl_DiscountPercentage.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_DiscountAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                               ", '" & ls_UserID & "'," & ldt_CreatedDate & "," & ldt_ModifiedDate & ")"
                     'Insert into Local Database
                     ow_SQL.UpdateStatement(ls_SQL)
@@ -196,7 +196,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldt_SQL.Rows(dr).IsNull("qhDate") Then
                         ldt_Date = "NULL"
                     Else
-                        ldt_Date = "'" & Format(ldt_SQL.Rows(dr).Item("qhDate"), "yyyy/MM/dd") & "'"
+                        ldt_Date = "'" & Format(ldt_SQL.Rows(dr).Item("qhDate"), "yyyyMMdd") & "'"
                     End If
                     ll_EnquiryID = ldt_SQL.Rows(dr).Item("enqID")
                     ll_CustomerID = ldt_SQL.Rows(dr).Item("cusID")
@@ -232,18 +232,18 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldt_SQL.Rows(dr).IsNull("AuditCreatedDate") Then
                         ldt_CreatedDate = "NULL"
                     Else
-                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If ldt_SQL.Rows(dr).IsNull("AuditModifiedDate") Then
                         ldt_ModifiedDate = "NULL"
                     Else
-                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     ls_SQL = "INSERT INTO QuotationHeader(qhID,qhNo,qhDate, enqID,cusID,empID,tcID,tID,qhName,qhContactPerson,qhAddress, qhTaxNo,qhType_usrcID,qhDescription,qhDescriptionThankyou,qhRounding, qhGrossAmount,qhTaxAmount,qhNetAmount, " & _
                               "AuditUserID,AuditCreatedDate,AuditModifiedDate) VALUES(" & _
                               ll_QuotationHeaderID & "," & ll_QuotationNumber & "," & ldt_Date & ", " & ll_EnquiryID & "," & ll_CustomerID & "," & ll_EmployeeID & "," & ll_TermConditionID & "," & ll_TID & _
-                              ",'" & ls_Name & "','" & ls_ContactPerson & "','" & ls_Address & "','" & ls_TaxNo & "'," & ll_TypeID & ",'" & ls_TypeDescription & "','" & ls_DescriptionThankyou & "'," & ldbl_Rounding & ", " & ldbl_GrossAmount & "," & ldbl_TaxAmount & "," & ldbl_Amount & _
+                              ",'" & ls_Name & "','" & ls_ContactPerson & "','" & ls_Address & "','" & ls_TaxNo & "'," & ll_TypeID & ",'" & ls_TypeDescription & "','" & ls_DescriptionThankyou & "'," & ldbl_Rounding.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & ldbl_GrossAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_TaxAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                               ", '" & ls_UserID & "'," & ldt_CreatedDate & "," & ldt_ModifiedDate & ")"
                     'Insert into Local Database
                     ow_SQL.UpdateStatement(ls_SQL)
@@ -324,16 +324,16 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldt_SQL.Rows(dr).IsNull("AuditCreatedDate") Then
                         ldt_CreatedDate = "NULL"
                     Else
-                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If ldt_SQL.Rows(dr).IsNull("AuditModifiedDate") Then
                         ldt_ModifiedDate = "NULL"
                     Else
-                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     ls_SQL = "INSERT INTO QuotationTax(qtaxID,qhID,taxID, qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage, qtaxAmount, " & _
                               "AuditUserID,AuditCreatedDate,AuditModifiedDate) VALUES(" & _
-                              ll_QuotationTaxID & "," & ll_QuotationHeaderID & "," & ll_TaxID & ", '" & ls_TaxableItem & "'," & ldbl_Rounding & "," & ldbl_TaxPercentage & ", " & ldbl_TaxAmount & _
+                              ll_QuotationTaxID & "," & ll_QuotationHeaderID & "," & ll_TaxID & ", '" & ls_TaxableItem & "'," & ldbl_Rounding.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ldbl_TaxPercentage.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & ldbl_TaxAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                               ", '" & ls_UserID & "'," & ldt_CreatedDate & "," & ldt_ModifiedDate & ")"
                     'Insert into Local Database
                     ow_SQL.UpdateStatement(ls_SQL)
@@ -409,12 +409,12 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldt_SQL.Rows(dr).IsNull("AuditCreatedDate") Then
                         ldt_CreatedDate = "NULL"
                     Else
-                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        ldt_CreatedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     If ldt_SQL.Rows(dr).IsNull("AuditModifiedDate") Then
                         ldt_ModifiedDate = "NULL"
                     Else
-                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        ldt_ModifiedDate = "'" & Format(ldt_SQL.Rows(dr).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
                     ls_SQL = "INSERT INTO QuotationTerms(qtID,qhID,qtTerms, AuditUserID,AuditCreatedDate,AuditModifiedDate) VALUES(" & _
                               ll_QuotationTermID & "," & ll_QuotationHeaderID & ",'" & ls_Term & "', " & _
