@@ -1,5 +1,6 @@
 Imports ZipHelper
 Imports System.Data.SqlClient
+Imports System.Globalization
 Imports System.Runtime.InteropServices
 Imports Infragistics.Win.AppStyling.Runtime
 Imports SalesTracker.frmMain.ClsEnum
@@ -94,16 +95,16 @@ Partial Public Class frmMigrateAccess2SQL
 
                     ' A null date becomes an unquoted NULL. Any other date is quoted and keeps
                     ' only its day part, so the time of day is not carried over.
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate1") Then sdate1 = "NULL" Else sdate1 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate1"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate2") Then sdate2 = "NULL" Else sdate2 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate2"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate3") Then sdate3 = "NULL" Else sdate3 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate3"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate4") Then sdate4 = "NULL" Else sdate4 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate4"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate5") Then sdate5 = "NULL" Else sdate5 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate5"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate6") Then sdate6 = "NULL" Else sdate6 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate6"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate7") Then sdate7 = "NULL" Else sdate7 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate7"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate8") Then sdate8 = "NULL" Else sdate8 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate8"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate9") Then sdate9 = "NULL" Else sdate9 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate9"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("sscDate10") Then sdate10 = "NULL" Else sdate10 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate10"), "yyyy/MM/dd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate1") Then sdate1 = "NULL" Else sdate1 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate1"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate2") Then sdate2 = "NULL" Else sdate2 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate2"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate3") Then sdate3 = "NULL" Else sdate3 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate3"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate4") Then sdate4 = "NULL" Else sdate4 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate4"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate5") Then sdate5 = "NULL" Else sdate5 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate5"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate6") Then sdate6 = "NULL" Else sdate6 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate6"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate7") Then sdate7 = "NULL" Else sdate7 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate7"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate8") Then sdate8 = "NULL" Else sdate8 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate8"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate9") Then sdate9 = "NULL" Else sdate9 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate9"), "yyyyMMdd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("sscDate10") Then sdate10 = "NULL" Else sdate10 = "'" & Format(ldtb_olddata.Rows(li_i).Item("sscDate10"), "yyyyMMdd") & "'"
 
                     ' Yes/no values are written as 1 or 0. There is no null check here, so a null
                     ' value cannot convert to Boolean and raises an error.
@@ -142,11 +143,11 @@ Partial Public Class frmMigrateAccess2SQL
                      "'" & lstr4 & "','" & lstr5 & "','" & lstr6 & "', " & _
                      "'" & lstr7 & "','" & lstr8 & "','" & lstr9 & "', " & _
                      "'" & lstr10 & "', " & _
-                     "" & ldec1 & "," & ldec2 & "," & ldec3 & ",  " & _
-                     "" & ldec4 & "," & _
-                     "" & ldec5 & "," & ldec6 & ", " & _
-                     "" & ldec7 & "," & ldec8 & "," & ldec9 & ", " & _
-                     "" & ldec10 & ", " & _
+                     "" & ldec1.ToString(CultureInfo.InvariantCulture) & "," & ldec2.ToString(CultureInfo.InvariantCulture) & "," & ldec3.ToString(CultureInfo.InvariantCulture) & ",  " & _
+                     "" & ldec4.ToString(CultureInfo.InvariantCulture) & "," & _
+                     "" & ldec5.ToString(CultureInfo.InvariantCulture) & "," & ldec6.ToString(CultureInfo.InvariantCulture) & ", " & _
+                     "" & ldec7.ToString(CultureInfo.InvariantCulture) & "," & ldec8.ToString(CultureInfo.InvariantCulture) & "," & ldec9.ToString(CultureInfo.InvariantCulture) & ", " & _
+                     "" & ldec10.ToString(CultureInfo.InvariantCulture) & ", " & _
                      "" & sdate1 & "," & sdate2 & "," & sdate3 & ", " & _
                      "" & sdate4 & "," & sdate5 & "," & sdate6 & ",  " & _
                      "" & sdate7 & "," & sdate8 & "," & sdate9 & ", " & _
@@ -225,16 +226,16 @@ Partial Public Class frmMigrateAccess2SQL
 
                     ' dtfrom holds the created date and dtto the modified date. Either one becomes
                     ' NULL when empty.
-                    If ldtb_olddata.Rows(li_i).IsNull("AuditCreatedDate") Then dtfrom = "NULL" Else dtfrom = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("AuditModifiedDate") Then dtto = "NULL" Else dtto = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("AuditCreatedDate") Then dtfrom = "NULL" Else dtfrom = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("AuditModifiedDate") Then dtto = "NULL" Else dtto = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     If ldtb_olddata.Rows(li_i).Item("taxIsActive") Then lintIsActive = 1 Else lintIsActive = 0
 
 
                     lstr = "INSERT INTO Tax(taxID,taxName,taxPercentage, " & _
                         "taxAmount,taxAddDeduct, " & _
                         "AuditUserID,AuditCreatedDate,AuditModifiedDate,taxIsActive) " & _
-                        "VALUES(" & ltaxID & ",'" & lstr1 & "'," & ldecTax & ", " & _
-                        "" & ldecAmount & "," & lintAddDeduct & ", " & _
+                        "VALUES(" & ltaxID & ",'" & lstr1 & "'," & ldecTax.ToString(CultureInfo.InvariantCulture) & ", " & _
+                        "" & ldecAmount.ToString(CultureInfo.InvariantCulture) & "," & lintAddDeduct & ", " & _
                         "'" & lstr5 & "'," & dtfrom & "," & dtto & "," & lintIsActive & ")"
 
                     ow_SQL.UpdateStatement(lstr)
@@ -293,15 +294,15 @@ Partial Public Class frmMigrateAccess2SQL
 
                     ' tCreatedDate goes into dtfrom, while AuditCreatedDate goes into dtcreated
                     ' below. Both keep only the day part.
-                    If ldtb_olddata.Rows(li_i).IsNull("tCreatedDate") Then dtfrom = "NULL" Else dtfrom = "'" & Format(ldtb_olddata.Rows(li_i).Item("tCreatedDate"), "yyyy/MM/dd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("tCreatedDate") Then dtfrom = "NULL" Else dtfrom = "'" & Format(ldtb_olddata.Rows(li_i).Item("tCreatedDate"), "yyyyMMdd") & "'"
 
                     lstr14 = ldtb_olddata.Rows(li_i).Item("tRemarks") & ""
                     lstr14 = lstr14.Replace("'", "''")
 
                     llng6 = ldtb_olddata.Rows(li_i).Item("AuditUserID")
 
-                    If ldtb_olddata.Rows(li_i).IsNull("AuditCreatedDate") Then dtcreated = "NULL" Else dtcreated = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
-                    If ldtb_olddata.Rows(li_i).IsNull("AuditModifiedDate") Then dtto = "NULL" Else dtto = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("AuditCreatedDate") Then dtcreated = "NULL" Else dtcreated = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
+                    If ldtb_olddata.Rows(li_i).IsNull("AuditModifiedDate") Then dtto = "NULL" Else dtto = "'" & Format(ldtb_olddata.Rows(li_i).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
 
                     If ldtb_olddata.Rows(li_i).Item("tIsActive") Then lintIsActive = 1 Else lintIsActive = 0
 
