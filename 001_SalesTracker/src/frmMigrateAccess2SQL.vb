@@ -383,9 +383,7 @@ Partial Public Class frmMigrateAccess2SQL
             End If
 
             ' Reached with True only when all four checks passed.
-            If lb_verified Then
-                Me.btnMigrate.Enabled = True
-            End If
+            Me.btnMigrate.Enabled = lb_verified
 
             MsgBox(ls_result, MsgBoxStyle.Information, "SalesTracker")
 
