@@ -322,8 +322,8 @@ Public Class frmMonthlyReport
             ' the rest, so this outer GROUP BY with SUM merges them into one row per month.
             ' Example: a month with 4 new and 2 won enquiries arrives as two rows, (4, x, 0, 0, …)
             ' and (0, 0, 2, y, …), and leaves as one row (4, x, 2, y, …). Rows are ordered by year
-            ' only.
-            Result = Result & " )a GROUP BY yr,[Month],date ORDER BY yr"
+            ' and then by month number.
+            Result = Result & " )a GROUP BY yr,[Month],date ORDER BY yr, a.[Month]"
 
 
             ' InitializeLayout looks up the aliases New Count, New Amount and the rest by column
@@ -729,7 +729,8 @@ Public Class frmMonthlyReport
             procinfo.UseShellExecute = True
             procinfo.WindowStyle = ProcessWindowStyle.Maximized
             Proc.StartInfo = procinfo
-            Process.Start(procinfo)
+            Dim started As Process = Process.Start(procinfo)
+            If started IsNot Nothing Then started.Dispose()
             Proc.Dispose()
             procinfo = Nothing
             GC.Collect()
@@ -1191,6 +1192,7 @@ Public Class frmMonthlyReport
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
+        Cursor = Cursors.Arrow
     End Sub
     Private Sub wp_set_My_FirstTeam()
         Dim ll_firstTeamID As Long
