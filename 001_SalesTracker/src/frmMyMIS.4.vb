@@ -92,7 +92,7 @@ Partial Public Class frmMyMIS
     End Sub
     Private Sub wp_CalculatePercentage()
         Me.Cursor = Cursors.WaitCursor
-        Dim i As Long
+        Dim i As Double
         Dim dt As New DataTable
         Dim dr_Row As DataGridViewRow
         Try
@@ -176,12 +176,13 @@ Partial Public Class frmMyMIS
             ' its own and is skipped. If no node is selected, the Tag read throws and the catch
             ' reports it.
             If ls_Tag <> "M0" Then
-                Dim frm As New frmMISZoom
-                ' The zoom form gets this form's odt_Table plus the tag, so both must belong to
-                ' the same report.
-                frm.pDataTable = Me.odt_Table
-                frm.LoadByTag = ls_Tag
-                frm.ShowDialog()
+                Using frm As New frmMISZoom
+                    ' The zoom form gets this form's odt_Table plus the tag, so both must belong to
+                    ' the same report.
+                    frm.pDataTable = Me.odt_Table
+                    frm.LoadByTag = ls_Tag
+                    frm.ShowDialog()
+                End Using
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
