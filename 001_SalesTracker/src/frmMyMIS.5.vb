@@ -276,7 +276,8 @@ Partial Public Class frmMyMIS
             Parameter.WindowStyle = ProcessWindowStyle.Maximized
 
             fil.StartInfo = Parameter
-            Process.Start(Parameter)
+            Dim started As Process = Process.Start(Parameter)
+            If started IsNot Nothing Then started.Dispose()
             fil.Dispose()
             Parameter = Nothing
 
