@@ -466,6 +466,7 @@ Partial Public Class frmMyMIS
                 ' ShowDialog blocks until the zoom window closes, so the cursor below is restored
                 ' only after that.
                 .ShowDialog()
+                .Dispose()
 
             End With
 
