@@ -16,6 +16,8 @@ Partial Public Class frmNewEnquiry
         Dim ls_model As String
 
         Dim ls_Query As String
+        Dim lo_DeletedAttachments As New System.Collections.Generic.List(Of Object)
+        Dim lo_DeletedFTP As New System.Collections.Generic.List(Of Object)
         Dim ll_pos As Long
         Dim ll_lConID As Long
         Dim ls_lConName, ls_lConDesignation, ls_lConMobile, ls_lConTelephone, ls_lConEmailID, ls_lConAddress As String
@@ -133,7 +135,7 @@ Partial Public Class frmNewEnquiry
             objTransaction.BeginTransaction()
 
             'Enquiry
-            ll_Rows = objTransaction.UpdateStatement("UPDATE Enquiry set enqDate = '" & ld_EnqDate & "' , enqTime = '" & Format(ld_EnqTime, "hh:mm tt") & "' , enqSource_usrcID = " & ll_source & " , enqPriority_usrcID = " & ll_priority & " , enqRefferredBy = '" & ls_RefferedBy & "' , enqRemarks = '" & ls_Remarks & "', enqName='" & ls_EnqName & "', enqContactPerson='" & ls_ContactPerson & "', enqAddress='" & ls_Address & "', enqTelephone='" & ls_Telephone & "', enqMoblie='" & ls_Mobile & "', enqEmail='" & ls_Email & "', enqWebsite='" & ls_Website & "', enqAmount=" & ll_amount & ",cusID=" & wl_cusID & " ,enqCustType_usrcID =" & ll_custType & ",enqRegion_usrcID=" & ll_Region & ",enqAttendedBy='" & ls_AttendedBy & "', enqStage_usrcID=" & ll_Stage & ", enqType_usrcID=" & ll_SrNo & ", enqClosureDate=" & ls_ClosureDate & " WHERE enqID = " & wl_enqID)
+            ll_Rows = objTransaction.UpdateStatement("UPDATE Enquiry set enqDate = '" & ld_EnqDate & "' , enqTime = '" & Format(ld_EnqTime, "hh:mm tt") & "' , enqSource_usrcID = " & ll_source & " , enqPriority_usrcID = " & ll_priority & " , enqRefferredBy = '" & ls_RefferedBy & "' , enqRemarks = '" & ls_Remarks & "', enqName='" & ls_EnqName & "', enqContactPerson='" & ls_ContactPerson & "', enqAddress='" & ls_Address & "', enqTelephone='" & ls_Telephone & "', enqMoblie='" & ls_Mobile & "', enqEmail='" & ls_Email & "', enqWebsite='" & ls_Website & "', enqAmount=" & ll_amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",cusID=" & wl_cusID & " ,enqCustType_usrcID =" & ll_custType & ",enqRegion_usrcID=" & ll_Region & ",enqAttendedBy='" & ls_AttendedBy & "', enqStage_usrcID=" & ll_Stage & ", enqType_usrcID=" & ll_SrNo & ", enqClosureDate=" & ls_ClosureDate & " WHERE enqID = " & wl_enqID)
 
             'Product
             ls_model = ""
@@ -144,14 +146,14 @@ Partial Public Class frmNewEnquiry
                     End If
                 ElseIf dr.Item("epID") = 0 Then
                     ll_Rows = objTransaction.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,bndID,epModel,epQuantity,epRate,epAmount,epDescription) " _
-                        & "VALUES(" & wl_enqID & "," & dr.Item("ProdID") & "," & dr.Item("bndID") & ", " & " '" & CStr(dr.Item("epModel") & "").Replace("'", "''") & "'," & dr.Item("Qty") & "," & dr.Item("Rate") & "," & dr.Item("Amount") & ",'" & CStr(dr.Item("epDescription") & "").Replace("'", "''") & "')")
+                        & "VALUES(" & wl_enqID & "," & dr.Item("ProdID") & "," & dr.Item("bndID") & ", " & " '" & CStr(dr.Item("epModel") & "").Replace("'", "''") & "'," & Convert.ToString(dr.Item("Qty"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(dr.Item("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(dr.Item("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & CStr(dr.Item("epDescription") & "").Replace("'", "''") & "')")
                 ElseIf dr.Item("epID") > 0 Then
                     ls_model = dr.Item("epModel")
                     ls_model = ls_model.Replace("'", "''")
                     objTransaction.UpdateStatement(" UPDATE EnquiryProduct SET enqID = " & wl_enqID & "," _
                     & " ProdID = " & dr.Item("ProdID") & ",bndID=" & dr.Item("bndID") & ", " _
-                    & " epModel='" & ls_model & "', epQuantity=" & dr.Item("Qty") & ", " _
-                    & " epRate=" & dr.Item("Rate") & ",epAmount =" & dr.Item("Amount") & ",epDescription='" & CStr(dr.Item("epDescription") & "").Replace("'", "''") & "'" _
+                    & " epModel='" & ls_model & "', epQuantity=" & Convert.ToString(dr.Item("Qty"), System.Globalization.CultureInfo.InvariantCulture) & ", " _
+                    & " epRate=" & Convert.ToString(dr.Item("Rate"), System.Globalization.CultureInfo.InvariantCulture) & ",epAmount =" & Convert.ToString(dr.Item("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ",epDescription='" & CStr(dr.Item("epDescription") & "").Replace("'", "''") & "'" _
                     & " WHERE epID = " & dr.Item("epID") & " ")
                 End If
             Next
@@ -162,7 +164,7 @@ Partial Public Class frmNewEnquiry
                     If dr.Item("eaID") > 0 Then
                         ls_Query = "DELETE FROM EnquiryAttachment WHERE eaID = " & dr.Item("eaID")
                         objTransaction.DeleteStatement(ls_Query)
-                        wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, dr.Item("eaFileName"))
+                        lo_DeletedAttachments.Add(dr.Item("eaFileName"))
                     End If
                 ElseIf dr.Item("eaID") = 0 Then
                     ws_FileName = dr.Item("eaFileName")
@@ -233,7 +235,7 @@ Partial Public Class frmNewEnquiry
                 If dr.Item("IsDeleted") = True Then
                     ls_Query = "DELETE FROM EnquiryFTP WHERE efID = " & dr.Item("efID")
                     objTransaction.DeleteStatement(ls_Query)
-                    wo_cpAttachmentS.DeleteFile(dr.Item("efFileName"), clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                    lo_DeletedFTP.Add(dr.Item("efFileName"))
                 ElseIf dr.Item("efID") = 0 Then
                     ls_Query = "INSERT INTO EnquiryFTP(enqID,efFileName,efDate,efType_usrcID,efRemarks,efFilesize) " _
                         & "VALUES(" & wl_enqID & ",'" & CStr(dr.Item("efFileName") & "").Replace("'", "''") & "'," _
@@ -268,18 +270,24 @@ Partial Public Class frmNewEnquiry
                         .Rows(ll_pos).Item("Expr1002") = FormatDateTime(ld_EnqTime, DateFormat.ShortTime)
                     End If
                     .Rows(ll_pos).Item("CusId") = wl_cusID
-                    .Rows(ll_pos).Item("enqname") = ls_EnqName
-                    .Rows(ll_pos).Item("enqcontactperson") = ls_ContactPerson
+                    .Rows(ll_pos).Item("enqname") = Trim(txtName.Text)
+                    .Rows(ll_pos).Item("enqcontactperson") = Trim(txtContactPerson.Text)
                     .Rows(ll_pos).Item("enqAmount") = ll_amount
-                    .Rows(ll_pos).Item("enqaddress") = ls_Address
-                    .Rows(ll_pos).Item("enqMoblie") = ls_Mobile
-                    .Rows(ll_pos).Item("enqemail") = ls_Email
+                    .Rows(ll_pos).Item("enqaddress") = Trim(txtAddress.Text)
+                    .Rows(ll_pos).Item("enqMoblie") = Trim(txtMobileNo.Text)
+                    .Rows(ll_pos).Item("enqemail") = Trim(txtEmailId.Text)
                 End If
             End With
 
             odt_enquiry.DefaultView.Sort = "enqID Desc"
             grdNewEnquiry.DataSource = odt_enquiry
             objTransaction.CommitTransaction()
+            For Each lo_FileName As Object In lo_DeletedAttachments
+                wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, lo_FileName)
+            Next
+            For Each lo_FileName As Object In lo_DeletedFTP
+                wo_cpAttachmentS.DeleteFile(lo_FileName, clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+            Next
             MsgBox("Lead Saved.", MsgBoxStyle.Information, "SalesTracker")
 
         Catch ex As Exception
