@@ -275,9 +275,12 @@ Partial Public Class frmNewEnquiry
             End If
             Me.cboTeam.Enabled = False
 
-            ' There is no count check here. On an empty staff list this line throws, the Catch
-            ' shows the message, and the combo stays enabled.
-            Me.cboEmpAssignedTo.SelectedIndex = 0
+            ' Selects the first employee when there is one; otherwise the selection is cleared.
+            If Me.cboEmpAssignedTo.Items.Count > 0 Then
+                Me.cboEmpAssignedTo.SelectedIndex = 0
+            Else
+                Me.cboEmpAssignedTo.SelectedIndex = -1
+            End If
             Me.cboEmpAssignedTo.Enabled = False
 
         Catch ex As Exception
