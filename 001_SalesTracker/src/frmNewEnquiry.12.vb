@@ -214,7 +214,7 @@ Partial Public Class frmNewEnquiry
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
                             Case 4
                                 l_ConBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
-                                                 ClsConditionBuilder.datatype.StringType, cboSearchValue.SelectedValue)
+                                                 ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
                             Case 5
                                 l_ConBuilder.Add("Enquiry.enqSource_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
