@@ -401,6 +401,12 @@ Partial Public Class frmNewEnquiry
                     End If
                 Else
                     wp_Set_ReportTitle_Team(lp_rtName, lp_rtAddress, lp_rtContact, lp_rtTaxNo, lp_isCheckCp)
+                    If lp_isCheckCp = True Then
+                        lp_rtName = pRtName
+                        lp_rtAddress = pRtAddress
+                        lp_rtContact = pRtContact
+                        lp_rtTaxNo = pRtTaxNo
+                    End If
                     If IsPlanePaper = True Then
                         frmObj.pRtName = lp_rtName
                         frmObj.pRtAddress = lp_rtAddress
@@ -438,6 +444,7 @@ Partial Public Class frmNewEnquiry
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
+        frmObj.Dispose()
 
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -625,6 +632,12 @@ Partial Public Class frmNewEnquiry
                     End If
                 Else
                     wp_Set_ReportTitle_Team(lp_rtName, lp_rtAddress, lp_rtContact, lp_rtTaxNo, lp_isCheckCp)
+                    If lp_isCheckCp = True Then
+                        lp_rtName = pRtName
+                        lp_rtAddress = pRtAddress
+                        lp_rtContact = pRtContact
+                        lp_rtTaxNo = pRtTaxNo
+                    End If
                     If IsPlanePaper = True Then
                         frmObj.pRtName = lp_rtName
                         frmObj.pRtAddress = lp_rtAddress
@@ -648,6 +661,7 @@ Partial Public Class frmNewEnquiry
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
+        frmObj.Dispose()
 
         Me.Cursor = Cursors.Arrow
     End Sub
