@@ -30,8 +30,9 @@ Partial Public Class frmNewEnquiry
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
-        Me.Cursor = Cursors.Arrow
     End Function
 
     ''' <summary>
@@ -409,7 +410,6 @@ Partial Public Class frmNewEnquiry
 
                     Else
                         'Add rows to datagrid
-                        l_noUploadedProducts += 1
                         dr_Product = dt_EnqProdDetail.NewRow
                         Try
                             dr_Product("ProdID") = cboSysProductUpload.SelectedValue
@@ -442,10 +442,9 @@ Partial Public Class frmNewEnquiry
                             If (a_Product(2) = "") Then
                                 sMainString1 = ""
                             Else
-                                ' Single quotes are doubled before the cut, so the 50-character
-                                ' limit counts the escaped length. Example: 30 apostrophes become
-                                ' 60 characters and are cut to 50.
-                                sMainString1 = Trim(a_Product(2).Replace("'", "''"))
+                                ' The text is kept as typed and cut to the 50-character column;
+                                ' the save doubles single quotes when it writes the SQL.
+                                sMainString1 = Trim(a_Product(2))
                                 l_length = sMainString1.Length
                                 If (l_length > 50) Then
                                     l_length = 50
@@ -494,7 +493,7 @@ Partial Public Class frmNewEnquiry
                             Else
                                 ' Same quoting and trimming as Model, with a limit of 255
                                 ' characters.
-                                sMainString = Trim(a_Product(5).Replace("'", "''"))
+                                sMainString = Trim(a_Product(5))
                                 l_length1 = sMainString.Length
                                 If (l_length1 > 255) Then
                                     l_length1 = 255
@@ -506,6 +505,7 @@ Partial Public Class frmNewEnquiry
                             ' If any column assignment above throws, the Catch shows the message
                             ' and this row is never added.
                             dt_EnqProdDetail.Rows.Add(dr_Product)
+                            l_noUploadedProducts += 1
                             dr_Product = Nothing
 
                         Catch ex As Exception
