@@ -202,7 +202,7 @@ Partial Class frmNewEnquiry
         Me.tooltipNewEnq.SetToolTip(Me.txtMobileNo, "Enter Mobile Number")
         Me.dtpEnqTime.CalendarForeColor = System.Drawing.Color.Black
         Me.dtpEnqTime.CalendarMonthBackground = System.Drawing.Color.White
-        Me.dtpEnqTime.CustomFormat = "HH:mm tt"
+        Me.dtpEnqTime.CustomFormat = "hh:mm tt"
         Me.dtpEnqTime.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpEnqTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpEnqTime.Location = New System.Drawing.Point(778, 31)
