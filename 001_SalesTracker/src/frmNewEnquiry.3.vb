@@ -85,7 +85,7 @@ Partial Public Class frmNewEnquiry
 
             ' The LEFT JOINs still return the lead when it has no source or priority. Source and
             ' Priority then come back as DBNull, which the checks below turn into empty text.
-            ls_sql = "SELECT Enquiry.enqID, Enquiry.enqDate, Enquiry.enqTime, Source.usrcName AS Source, Priority.usrcName AS Priority, Enquiry.enqRefferredBy, Enquiry.enqRemarks, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail, Enquiry.enqWebsite, Enquiry.enqAmount, Enquiry.CusID,Enquiry.enqCustType_usrcID,Enquiry.enqRegion_usrcID FROM (Enquiry LEFT JOIN usrChild AS Source ON  Enquiry.enqSource_usrcID = Source.usrcID) LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID  WHERE (((Enquiry.enqID)=" & Me.wl_enqNumber & "))"
+            ls_sql = "SELECT Enquiry.enqID, Enquiry.enqDate, Enquiry.enqTime, Source.usrcName AS Source, Priority.usrcName AS Priority, CustType.usrcName AS CustType, Enquiry.enqRefferredBy, Enquiry.enqRemarks, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail, Enquiry.enqWebsite, Enquiry.enqAmount, Enquiry.CusID,Enquiry.enqCustType_usrcID,Enquiry.enqRegion_usrcID FROM ((Enquiry LEFT JOIN usrChild AS Source ON  Enquiry.enqSource_usrcID = Source.usrcID) LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID) LEFT JOIN usrChild AS CustType ON Enquiry.enqCustType_usrcID = CustType.usrcID  WHERE (((Enquiry.enqID)=" & Me.wl_enqNumber & "))"
             odt_LeadDetails = clsDataStore.Access.FillStatement(ls_sql)
 
 
@@ -131,10 +131,10 @@ Partial Public Class frmNewEnquiry
             Else
                 txtWebsite.Text = odt_LeadDetails.Rows(0).Item("enqWebsite")
             End If
-            If IsDBNull(odt_LeadDetails.Rows(0).Item("enqCustType_usrcID")) = True Then
+            If IsDBNull(odt_LeadDetails.Rows(0).Item("CustType")) = True Then
                 cboCustType.Text = ""
             Else
-                cboCustType.Text = odt_LeadDetails.Rows(0).Item("enqCustType_usrcID")
+                cboCustType.Text = odt_LeadDetails.Rows(0).Item("CustType")
             End If
             If IsDBNull(odt_LeadDetails.Rows(0).Item("Source")) = True Then
                 cboSource.Text = ""
