@@ -63,7 +63,7 @@ Partial Class frmNewEnquiry
         Me.txtRemarks.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtRemarks.ForeColor = System.Drawing.Color.Black
         Me.txtRemarks.Location = New System.Drawing.Point(25, 55)
-        Me.txtRemarks.MaxLength = 100
+        Me.txtRemarks.MaxLength = 1000
         Me.txtRemarks.Multiline = True
         Me.txtRemarks.Name = "txtRemarks"
         Me.txtRemarks.ScrollBars = System.Windows.Forms.ScrollBars.Both
