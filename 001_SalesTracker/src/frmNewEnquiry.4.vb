@@ -146,7 +146,7 @@ Partial Public Class frmNewEnquiry
 
             odt_EnqLink.Columns.Add().ColumnName = "elFilePath"
             odt_EnqLink.Columns("elFilePath").DataType = GetType(String)
-            odt_EnqLink.Columns("elFilePath").DefaultValue = 0
+            odt_EnqLink.Columns("elFilePath").DefaultValue = ""
 
             odt_EnqLink.Columns.Add().ColumnName = "elFileName"
             odt_EnqLink.Columns("elFileName").DataType = GetType(String)
@@ -447,6 +447,7 @@ Partial Public Class frmNewEnquiry
             ' The dialog reference is dropped whether the dialog succeeded or failed.
             ld_Price = 0
             lr_Dr = Nothing
+            o_EnqProductDetail.Dispose()
             o_EnqProductDetail = Nothing
         End Try
     End Sub
@@ -492,6 +493,7 @@ Partial Public Class frmNewEnquiry
         Finally
             ld_Price = 0
             lr_Dr = Nothing
+            o_EnqProductDetail.Dispose()
             o_EnqProductDetail = Nothing
         End Try
     End Sub
