@@ -109,8 +109,11 @@ Partial Public Class frmNewEnquiry
                 End If
             ElseIf wb_IsFTP = False Then
                 If wb_EnableAttachment = True Then
-                    ' There is no zero-quota check on this path. A quota of 0 gives a limit of 0,
-                    ' so only usage of 0 lets the dialog open.
+                    ' A zero quota with space in use gets its own message, not the 90% one.
+                    If wo_cpAttachment.pDiskQuota = 0 AndAlso wo_cpAttachment.pDiskUsed > 0 Then
+                        MsgBox("Cannot Attach File." & vbCrLf & "Disk quota limit is not set. " & vbCrLf & "For more details contact your system admin.", MsgBoxStyle.Critical, "SalesTracker")
+                        Exit Sub
+                    End If
                     Dim wd_Quota As Double = wo_cpAttachment.pDiskQuota
                     wd_Quota = wd_Quota * 0.9
                     If wo_cpAttachment.pDiskUsed > wd_Quota Then
@@ -126,6 +129,7 @@ Partial Public Class frmNewEnquiry
             ' The dialog still opens when the matching enable flag is off. In that case it gets
             ' only StaticID and IsFTP, with no table or control-panel object.
             ofrmAttachment.ShowDialog()
+            ofrmAttachment.Dispose()
             'Changing condition for CRM & CRM Pack  
             If lg_Edition = 5 Then
                 wp_TotalCount()
