@@ -252,7 +252,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         tnTeam.Tag = "T" & drTeams("tid")
 
                         'Query to get the names of employees in a team
-                        Query = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & drTeams("tid")
+                        Query = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & drTeams("tid")
                         'find the crator of the the team as owner
                         tnOtherEmployee = tnTeam.Nodes.Add(ObjectForm.gl_EmpID)
                         ' Teams here were chosen by Team.empID = gl_EmpID, so the owner shown is
