@@ -102,7 +102,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                         ltn_Tree_Dash_Myteam.Tag = "T" & ldr_Teams("tid")
 
                         'Getting the Owner of the current Team.
-                        ls_SQLString = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID " & "WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & ldr_Teams("tid")
+                        ls_SQLString = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID " & "WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & ldr_Teams("tid")
 
                         'Add the Owner of current Team as the child node of Selected Team 
                         ltn_Tree_Dash_Myteam_Owner = ltn_Tree_Dash_Myteam.Nodes.Add(ObjectForm.gl_EmpID)
