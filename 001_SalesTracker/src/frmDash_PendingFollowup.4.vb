@@ -60,7 +60,7 @@ Partial Public Class frmDash_PendingFollowup
                         nd2.Tag = "T" & _rowTeam("tid")
 
                         'SALES OWNER
-                        lstr_sql = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & _rowTeam("tid")
+                        lstr_sql = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & _rowTeam("tid")
                         ' The text given to Add is replaced on the next line. The Tag holds the
                         ' owner's empID.
                         ndown = nd2.Nodes.Add(ObjectForm.gl_EmpID)
