@@ -376,56 +376,56 @@ Partial Public Class frmLeadDetails
                 ' Repeats the tab hiding from the first pass for editions 1 and 6, so this pass
                 ' alone also leaves those tabs hidden.
                 Case 1, 6
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUQuotation").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUQuotation").Visible = False
                 Case 2
-                    Me.utcFollowup.VisibleTabs("FULink").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUQuotation").Visible = False
+                    Me.utcFollowup.Tabs("FULink").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUQuotation").Visible = False
                 ' Edition 4 reads the attachment flags in wp_CP_Settings, but this pass hides both
                 ' of its attachment tabs whatever those flags say. Only editions 5 and 7 act on
                 ' the flags.
                 Case 3, 4
-                    Me.utcFollowup.VisibleTabs("FULink").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
-                    Me.utcFollowup.VisibleTabs("FUQuotation").Visible = True
+                    Me.utcFollowup.Tabs("FULink").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachments").Visible = False
+                    Me.utcFollowup.Tabs("FUAttachment").Visible = False
+                    Me.utcFollowup.Tabs("FUQuotation").Visible = True
                 Case 7
-                    Me.utcFollowup.VisibleTabs("FULink").Visible = False
+                    Me.utcFollowup.Tabs("FULink").Visible = False
                     If wb_EnableAttachment = True Then
-                        Me.utcFollowup.VisibleTabs("FUAttachment").Visible = True
+                        Me.utcFollowup.Tabs("FUAttachment").Visible = True
                     Else
-                        Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
+                        Me.utcFollowup.Tabs("FUAttachment").Visible = False
                     End If
 
                     ' The two attachment tabs are controlled separately: FUAttachment by
                     ' wb_EnableAttachment and FUAttachments by wb_EnableAttachment_S.
                     If wb_EnableAttachment_S = True Then
-                        Me.utcFollowup.VisibleTabs("FUAttachments").Visible = True
+                        Me.utcFollowup.Tabs("FUAttachments").Visible = True
                     Else
-                        Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
+                        Me.utcFollowup.Tabs("FUAttachments").Visible = False
                     End If
                 ' For edition 5, both attachment tabs follow the flags read in wp_CP_Settings.
                 ' That method has to run before this one, or the flags keep whatever values they
                 ' held before.
                 Case 5
                     If wb_EnableAttachment = True Then
-                        Me.utcFollowup.VisibleTabs("FUAttachment").Visible = True
+                        Me.utcFollowup.Tabs("FUAttachment").Visible = True
                     Else
-                        Me.utcFollowup.VisibleTabs("FUAttachment").Visible = False
+                        Me.utcFollowup.Tabs("FUAttachment").Visible = False
                     End If
 
                     If wb_EnableAttachment_S = True Then
-                        Me.utcFollowup.VisibleTabs("FUAttachments").Visible = True
+                        Me.utcFollowup.Tabs("FUAttachments").Visible = True
                     Else
-                        Me.utcFollowup.VisibleTabs("FUAttachments").Visible = False
+                        Me.utcFollowup.Tabs("FUAttachments").Visible = False
                     End If
             End Select
             ' Runs after both passes for every edition value, so FULink stays hidden even for
             ' editions 5 and 7, which never hide it in the first pass.
-            Me.utcFollowup.VisibleTabs("FULink").Visible = False
+            Me.utcFollowup.Tabs("FULink").Visible = False
 
         Catch ex As Exception
             ' An exception ends the remaining steps, so the form keeps whatever visibility and
