@@ -198,26 +198,30 @@ Partial Public Class frmFollowUp
                 Exit Sub
             End If
             If sender Is btnEnquiryType OrElse sender Is tsmiChangeEnquiryType Then
-                Dim obj As New frmChangeEnquiryType()
+                Using obj As New frmChangeEnquiryType()
                 obj.EnquiryID = wl_enqID
                 obj.ShowDialog()
                 txtEnqType.Text = obj.TypeName
+                End Using
             ElseIf sender Is btnPriority Then
-                Dim obj As New frmPriority()
+                Using obj As New frmPriority()
                 obj.EnquiryID = wl_enqID
                 obj.ShowDialog()
                 txtPriority.Text = obj.PriorityName
+                End Using
             ElseIf sender Is btnEnqStage Then
-                Dim obj As New frmLeadStage()
+                Using obj As New frmLeadStage()
                 obj.EnquiryID = wl_enqID
                 obj.ShowDialog()
                 txtEnqStage.Text = obj.StageName
+                End Using
             Else
-                Dim obj As New frmChangeClosureDate()
+                Using obj As New frmChangeClosureDate()
                 obj.EnquiryID = wl_enqID
                 obj.pLeadDate = CDate(grdEnquiry.Item("Lead Date", grdEnquiry.CurrentRow.Index).Value)
                 obj.ShowDialog()
                 TxtTentClosureDate.Text = obj.ClosureDate
+                End Using
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
