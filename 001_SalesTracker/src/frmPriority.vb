@@ -217,7 +217,7 @@ Public Class frmPriority
             clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET enqPriority_usrcID=" _
                                      & ll_EmpID _
                                      & " WHERE Enqid =" & wl_EnqID)
-            ls_PriorityName = cboPriority.SelectedText
+            ls_PriorityName = cboPriority.GetItemText(cboPriority.SelectedItem)
             errPriority.SetError(cboPriority, "")
             ' The dialog closes only after the update returns. On an error it stays open with the
             ' message shown.
