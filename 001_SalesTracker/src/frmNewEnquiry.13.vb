@@ -66,7 +66,8 @@ Partial Public Class frmNewEnquiry
 
     Private Sub btnWww_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWww.Click
         Try
-            Dim ls_Target As String = "http://" & Trim(txtWebsite.Text)
+            Dim ls_Target As String = Trim(txtWebsite.Text)
+            If Not ls_Target.StartsWith("http://", StringComparison.OrdinalIgnoreCase) AndAlso Not ls_Target.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then ls_Target = "http://" & ls_Target
             Cursor = Cursors.WaitCursor
             wp_ProcessInfo(ls_Target)
             Cursor = Cursors.Arrow
