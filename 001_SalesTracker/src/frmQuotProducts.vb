@@ -747,10 +747,12 @@ Public Class frmQuotProducts
     Private Sub wp_CheckRightsOnLoad()
         Try
             ' The add buttons follow the enabled state of the matching main-menu tools. If the
-            ' lookup throws, they keep their designer state.
+            ' lookup throws, they are switched off.
             btnAddProduct.Enabled = ow_Main.utmMenu.Tools("mnuProduct").SharedProps.Enabled
             btnAddBrand.Enabled = ow_Main.utmMenu.Tools("mnuBrand").SharedProps.Enabled
         Catch ex As Exception
+            btnAddProduct.Enabled = False
+            btnAddBrand.Enabled = False
         End Try
     End Sub
     ''' <summary>
