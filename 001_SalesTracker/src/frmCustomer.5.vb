@@ -375,18 +375,18 @@ Partial Public Class frmCustomer
                 ' Team is joined only in this edition. It matches wp_AddTableStyles, which shows
                 ' column 13 only for OnlineCRM.
                 ls_SQL = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, " &
-                         "cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo," &
+                         "cusMobileNo,usrType.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo," &
                          "cusRemarks,cusIsActive, Team.tName " &
-                         " FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN " &
+                         " FROM ((Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN usrChild AS usrType ON Customer.cusType_usrcID = usrType.usrcID) LEFT JOIN " &
                          "Team ON Team.tID=Customer.tID"
             Else
                 ' Team is selected as an empty literal so this branch also returns 14 columns.
                 ' wp_AddTableStyles addresses columns by index up to 13, and a shorter result
                 ' would make Columns(13) fail.
                 ls_SQL = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, " &
-                         "cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo," &
+                         "cusMobileNo,usrType.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo," &
                          "cusRemarks,cusIsActive, '' AS Team " &
-                         " FROM Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID"
+                         " FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN usrChild AS usrType ON Customer.cusType_usrcID = usrType.usrcID"
             End If
             lo_Builder.BaseQuery = ls_SQL
             ' With showAll, no filter is added and no error icons are cleared, so icons from an
