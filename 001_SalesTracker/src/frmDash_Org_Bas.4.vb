@@ -13,7 +13,7 @@ Partial Public Class frmDash_Org_Bas
                   " FROM (EnquiryProduct as ep  LEFT JOIN Product as prod ON ep.prodID = prod.prodID) " & _
                   " LEFT JOIN Enquiry as enq ON enq.enqID=ep.enqID "
             cons.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, datStart, datEnd, True)
-            Dim dt As DataTable = clsDataStore.Access.FillStatement(cons.GetQuery & " GROUP BY prod.prodName")
+            Dim dt As DataTable = clsDataStore.Access.FillStatement(cons.GetQuery & " GROUP BY prod.prodName order by prod.prodName")
             If dt.Rows.Count > 0 AndAlso dt.Rows(0).IsNull("Product") Then dt.Rows(0)("Product") = " - NONE - "
             ucPieChartLead.DataSource = dt
         Catch Exp As Exception
