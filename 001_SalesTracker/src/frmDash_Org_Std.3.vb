@@ -216,10 +216,10 @@ Partial Public Class frmDash_Org_Std
             ln_Amount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             lblQuotLeads.Text = ln_Count
-            ' With only # placeholders, zero formats as an empty string, so a month with no
-            ' quotations leaves this label blank. With three-digit group sizes, 1234567 shows as
+            ' The last placeholder is 0, so a month with no quotations shows "0", not an
+            ' empty label. With three-digit group sizes, 1234567 shows as
             ' "1,234,567".
-            lblQuotAmount.Text = Format(ln_Amount, "##,##,##,###")
+            lblQuotAmount.Text = Format(ln_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsAlert.Caption)
@@ -277,10 +277,10 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsEnquiry.Co.Date, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
-            ' Enquiries with no matching usrChild row group under a NULL name. Only row 0 is
-            ' checked and relabelled here; later rows are left as they come.
+            ' Enquiries with no matching usrChild row group under a NULL name. ORDER BY puts
+            ' that group first, so only row 0 is checked and relabelled here.
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Lead Type") Then
                     ldt_Temp.Rows(0)("Lead Type") = " - No-Lead-Type - "
@@ -315,7 +315,7 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsEnquiry.Co.Date, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Region") Then
@@ -351,7 +351,7 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsEnquiry.Co.Date, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Source") Then
@@ -387,7 +387,7 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsEnquiry.Co.Date, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Priority") Then
@@ -423,7 +423,7 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsEnquiry.Co.Date, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Stage") Then
@@ -459,7 +459,7 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsFollowup.Co.Date, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Follow Up Type") Then
@@ -542,7 +542,7 @@ Partial Public Class frmDash_Org_Std
 
             lo_Condition.Add(ClsEnquiry.Co.StatusDate, ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_From, ld_To, True)
             ls_Query = lo_Condition.GetQuery()
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_Temp = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_Temp.Rows.Count > 0 Then
                 If ldt_Temp.Rows(0).IsNull("Won Reason") Then
@@ -597,7 +597,7 @@ Partial Public Class frmDash_Org_Std
             ln_Amount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             lblNewLeads.Text = ln_Count
-            lblNewAmount.Text = Format(ln_Amount, "##,##,##,###")
+            lblNewAmount.Text = Format(ln_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsAlert.Caption)
@@ -633,7 +633,7 @@ Partial Public Class frmDash_Org_Std
             ln_Amount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             lblOpenLeads.Text = ln_Count
-            lblOpenAmount.Text = Format(ln_Amount, "##,##,##,###")
+            lblOpenAmount.Text = Format(ln_Amount, "##,##,##,##0")
 
 
         Catch ex As Exception
@@ -681,7 +681,7 @@ Partial Public Class frmDash_Org_Std
             ln_Amount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             lblWonLeads.Text = ln_Count
-            lblWonAmount.Text = Format(ln_Amount, "##,##,##,###")
+            lblWonAmount.Text = Format(ln_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ClsAlert.Caption)
