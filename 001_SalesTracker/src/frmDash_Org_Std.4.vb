@@ -51,8 +51,8 @@ Partial Public Class frmDash_Org_Std
             lngLostAmount = clsDataStore.Access.GetSingleValue(Sql)
 
             lblLostLeads.Text = lngLostLeads
-            ' Every placeholder is #, so a zero amount shows as an empty label, not "0".
-            lblLostAmount.Text = Format(lngLostAmount, "##,##,##,###")
+            ' The last placeholder is 0, so a zero amount shows as "0", not an empty label.
+            lblLostAmount.Text = Format(lngLostAmount, "##,##,##,##0")
 
         Catch Exp As Exception
             MsgBox(Exp.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -291,13 +291,12 @@ Partial Public Class frmDash_Org_Std
             sql = cons.GetQuery
             ' GROUP BY must follow the WHERE text that GetQuery produces, so it is appended only
             ' after the conditions are built.
-            sql = sql & " GROUP BY prod.prodName"
+            sql = sql & " GROUP BY prod.prodName order by prod.prodName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If dt.Rows.Count > 0 Then
-                ' Product lines with no matching Product row are grouped under a NULL name. Only
-                ' the first row is checked, so the label is applied only when that group comes
-                ' first.
+                ' Product lines with no matching Product row are grouped under a NULL name. ORDER
+                ' BY puts that group first, so only the first row is checked.
                 If dt.Rows(0).IsNull("Product") = True Then
                     dt.Rows(0)("Product") = " - NONE - "
                 End If
@@ -371,9 +370,9 @@ Partial Public Class frmDash_Org_Std
             lngCancelAmount = clsDataStore.Access.GetSingleValue(Sql)
 
             lblCancelLeads.Text = lngCancelLeads
-            ' As with the lost amount, a zero total gives an empty label because the pattern has
-            ' no 0 placeholder.
-            lblCancelAmount.Text = Format(lngCancelAmount, "##,##,##,###")
+            ' As with the lost amount, a zero total shows as "0" because the pattern ends in a 0
+            ' placeholder.
+            lblCancelAmount.Text = Format(lngCancelAmount, "##,##,##,##0")
 
         Catch Exp As Exception
             MsgBox(Exp.Message, MsgBoxStyle.Critical, "SalesTracker")
