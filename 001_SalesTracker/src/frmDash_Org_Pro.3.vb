@@ -34,15 +34,15 @@ Partial Public Class frmDash_Org_Pro
             pQuery = pWhereCls.GetQuery
             ' GROUP BY is appended after GetQuery so it follows the date condition the builder
             ' adds. Adding it to the base query would put it before the WHERE.
-            pQuery &= " GROUP BY usrChild.usrcName"
+            pQuery &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
 
             Dim pTable As DataTable
 
             pTable = clsDataStore.Access.FillStatement(pQuery)
 
-            ' The LEFT JOIN gives a null name to enquiries whose stage has no match. Only the
-            ' first row is checked and relabelled.
+            ' The LEFT JOIN gives a null name to enquiries whose stage has no match. ORDER BY
+            ' puts that group first, so only the first row is checked and relabelled.
             If pTable.Rows.Count > 0 Then
                 If pTable.Rows(0).IsNull("Stage") = True Then
                     pTable.Rows(0).Item("Stage") = " - No-Stage - "
@@ -82,7 +82,7 @@ Partial Public Class frmDash_Org_Pro
             pWhereCls.BaseQuery = pQuery
             pWhereCls.Add("fupDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, pDateFirst, pDateLast, True)
             pQuery = pWhereCls.GetQuery
-            pQuery &= " GROUP BY usrChild.usrcName"
+            pQuery &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
             Dim pTable As DataTable
             pTable = clsDataStore.Access.FillStatement(pQuery)
@@ -90,7 +90,7 @@ Partial Public Class frmDash_Org_Pro
             If pTable.Rows.Count > 0 Then
                 If pTable.Rows(0).IsNull("Follow Up Type") = True Then
                     ' A follow-up whose type has no match in usrChild is grouped under a null
-                    ' name, which is shown as NONE when it is the first row.
+                    ' name, which ORDER BY puts in the first row, shown as NONE.
                     pTable.Rows(0).Item("Follow Up Type") = " - NONE - "
                 End If
             End If
@@ -178,7 +178,7 @@ Partial Public Class frmDash_Org_Pro
             pWhereCls.BaseQuery = pQuery
             pWhereCls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, pDateFirst, pDateLast, True)
             pQuery = pWhereCls.GetQuery
-            pQuery &= " GROUP BY usrChild.usrcName"
+            pQuery &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
             Dim pTable As DataTable
             pTable = clsDataStore.Access.FillStatement(pQuery)
@@ -225,7 +225,7 @@ Partial Public Class frmDash_Org_Pro
             pWhereCls.BaseQuery = pQuery
             pWhereCls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, pDateFirst, pDateLast, True)
             pQuery = pWhereCls.GetQuery
-            pQuery &= " GROUP BY usrChild.usrcName"
+            pQuery &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
             Dim pTable As DataTable
             pTable = clsDataStore.Access.FillStatement(pQuery)
@@ -272,7 +272,7 @@ Partial Public Class frmDash_Org_Pro
             pWhereCls.BaseQuery = pQuery
             pWhereCls.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, pDateFirst, pDateLast, True)
             pQuery = pWhereCls.GetQuery
-            pQuery &= " GROUP BY usrChild.usrcName"
+            pQuery &= " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
             Dim pTable As DataTable
             pTable = clsDataStore.Access.FillStatement(pQuery)
@@ -377,7 +377,7 @@ Partial Public Class frmDash_Org_Pro
             ' The commas between placeholders only switch grouping on, and the group sizes come
             ' from the current culture. For example, 1234567 shows as 1,234,567 under three-digit
             ' grouping.
-            Me.lblNewAmount.Text = Format(pTotalAmount, "##,##,##,###")
+            Me.lblNewAmount.Text = Format(pTotalAmount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -414,7 +414,7 @@ Partial Public Class frmDash_Org_Pro
             pTotalAmount = clsDataStore.Access.GetSingleValue(pQuery)
 
             Me.lblOpenLeads.Text = pNoOfEnquiries
-            Me.lblOpenAmount.Text = Format(pTotalAmount, "##,##,##,###")
+            Me.lblOpenAmount.Text = Format(pTotalAmount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -456,7 +456,7 @@ Partial Public Class frmDash_Org_Pro
             pTotalAmount = clsDataStore.Access.GetSingleValue(pQuery)
 
             Me.lblWonLeads.Text = pNoOfEnquiries
-            Me.lblWonAmount.Text = Format(pTotalAmount, "##,##,##,###")
+            Me.lblWonAmount.Text = Format(pTotalAmount, "##,##,##,##0")
 
 
         Catch ex As Exception
@@ -498,7 +498,7 @@ Partial Public Class frmDash_Org_Pro
             pTotalAmount = clsDataStore.Access.GetSingleValue(pQuery)
 
             Me.lblLostLeads.Text = pNoOfEnquiries
-            Me.lblLostAmount.Text = Format(pTotalAmount, "##,##,##,###")
+            Me.lblLostAmount.Text = Format(pTotalAmount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -610,7 +610,7 @@ Partial Public Class frmDash_Org_Pro
             pTotalAmount = clsDataStore.Access.GetSingleValue(pQuery)
 
             Me.lblQuotLeads.Text = pNoOfQuotations
-            Me.lblQuotAmount.Text = Format(pTotalAmount, "##,##,##,###")
+            Me.lblQuotAmount.Text = Format(pTotalAmount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
