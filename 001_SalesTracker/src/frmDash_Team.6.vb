@@ -185,7 +185,7 @@ Partial Public Class frmDash_Team
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_DataTable As New DataTable
-            Dim lo_frmMISZoom As New frmMISZoom
+            Using lo_frmMISZoom As New frmMISZoom
             With lo_frmMISZoom
                 ' The title is whatever the last fill method stored, so it stays in step with the
                 ' data the chart currently shows.
@@ -200,6 +200,7 @@ Partial Public Class frmDash_Team
                 ' open.
                 .ShowDialog()
             End With
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -211,7 +212,7 @@ Partial Public Class frmDash_Team
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_DataTable As New DataTable
-            Dim lo_frmMISZoom As New frmMISZoom
+            Using lo_frmMISZoom As New frmMISZoom
             With lo_frmMISZoom
                 .pTitle = ws_PieChartTitle_FollowUp
                 .pCanExportToPng = wb_CanExportToExcel
@@ -219,6 +220,7 @@ Partial Public Class frmDash_Team
                 .pDataTable = ls_DataTable
                 .ShowDialog()
             End With
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -499,9 +501,9 @@ Partial Public Class frmDash_Team
 
             lblCancelLeads.Text = ll_Count
             ' Grouping follows the current culture's group sizes, not the comma positions in the
-            ' pattern: 1234567 shows as 1,234,567 under en-US. Because every placeholder is #, an
-            ' amount of 0 shows as an empty label.
-            lblCancelAmount.Text = Format(ll_Amount, "##,##,##,###")
+            ' pattern: 1234567 shows as 1,234,567 under en-US. The last placeholder is 0, so an
+            ' amount of 0 shows as "0", not an empty label.
+            lblCancelAmount.Text = Format(ll_Amount, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
