@@ -92,9 +92,9 @@ Partial Public Class frmDash_BookedEnquiry
                     ' DayOfWeek counts Sunday as 0, so this steps back to the latest Sunday and
                     ' the range runs from the Monday six days before it to that Sunday. For
                     ' example, on a Wednesday it goes back 3 days to Sunday, and the range starts
-                    ' the Monday before. On a Sunday nothing is subtracted, so the range ends
-                    ' today.
-                    Dim ld_DayPrev As Date = ld_Tdy.AddDays(0 - Now.DayOfWeek)
+                    ' the Monday before. On a Sunday seven days are subtracted, so the range ends
+                    ' a week back.
+                    Dim ld_DayPrev As Date = ld_Tdy.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek)))
                     Dim ld_WeekBeg As Date = ld_DayPrev.AddDays(-6)
                     dtpFromDate.Value = ld_WeekBeg
                     dtpToDate.Value = ld_DayPrev
@@ -102,11 +102,10 @@ Partial Public Class frmDash_BookedEnquiry
                 Case "This Month"
 
                     ls_EndMonth = Now.Month
-                    ' The string is built as day/month/year and converted with the current
-                    ' culture. This preset therefore assumes a day-first short date format, as
-                    ' does "Last Month".
+                    ' The first of the month is built from its parts, whatever the culture's
+                    ' short date format, as in "Last Month".
                     ls_StartMonth = "01/" & ls_EndMonth & "/" & Now.Year
-                    ld_StartMonth = ls_StartMonth
+                    ld_StartMonth = New Date(Now.Year, Now.Month, 1)
                     ls_EndMonth = Now.Date
 
                     dtpFromDate.Value = ld_StartMonth
@@ -121,11 +120,11 @@ Partial Public Class frmDash_BookedEnquiry
                     ld_StartMonth = ld_CurrentDate.AddMonths(-1)
                     ls_StartMonth = "01" & "/" & ld_StartMonth.Month & "/" & ld_StartMonth.Year
 
-                    dtpFromDate.Value = CDate(ls_StartMonth)
+                    dtpFromDate.Value = New Date(ld_StartMonth.Year, ld_StartMonth.Month, 1)
                     ' DaysInMonth gives the last day of the month, for example 29 for February
                     ' 2024.
                     ls_EndMonth = DateTime.DaysInMonth(ld_StartMonth.Year, ld_StartMonth.Month) & "/" & ld_StartMonth.Month & "/" & ld_StartMonth.Year
-                    dtpToDate.Value = CDate(ls_EndMonth)
+                    dtpToDate.Value = New Date(ld_StartMonth.Year, ld_StartMonth.Month, DateTime.DaysInMonth(ld_StartMonth.Year, ld_StartMonth.Month))
 
                 Case "Today"
                     ls_StartMonth = CStr(Now.Date)
@@ -353,7 +352,7 @@ Partial Public Class frmDash_BookedEnquiry
                         lTreeNode_tmpLvL_2_2.Tag = "T" & ldrow_Team("tid")
 
 
-                        ls_SQl = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & ldrow_Team("tid")
+                        ls_SQl = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & ldrow_Team("tid")
                         ' Add uses the ID as the node's first text; the next line replaces it with
                         ' the owner's name and " (Owner)".
                         lTreeNode_tmpLvL_2_3 = lTreeNode_tmpLvL_2_2.Nodes.Add(ObjectForm.gl_EmpID)
