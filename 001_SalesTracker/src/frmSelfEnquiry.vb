@@ -992,7 +992,10 @@ Public Class frmSelfEnquiry
 
                 ls_SQLString = " SELECT sum( EnquiryProduct.epAmount) as amount FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" & _
                 " WHERE EnquiryProduct.enqID =" & wl_enqID
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_SQLString).ToString
+                Dim lo_ProdSum As Object = clsDataStore.Access.GetSingleValue(ls_SQLString)
+                If lo_ProdSum IsNot Nothing AndAlso Not IsDBNull(lo_ProdSum) Then
+                    txtAmount.Text = lo_ProdSum.ToString
+                End If
 
             Else
                 MsgBox("Enquiry No. Does not Exist!", MsgBoxStyle.Information, "Invalid Enquiry No.")
@@ -1194,6 +1197,7 @@ Public Class frmSelfEnquiry
         Finally
             ldb_Amount = Nothing
             ldt_DataRow = Nothing
+            frmEnquiryProductDetail.Dispose()
             frmEnquiryProductDetail = Nothing
         End Try
     End Sub
@@ -1220,6 +1224,7 @@ Public Class frmSelfEnquiry
         Finally
             ldb_Amount = Nothing
             ldt_DataRow = Nothing
+            frmEnquiryProductDetail.Dispose()
             frmEnquiryProductDetail = Nothing
         End Try
     End Sub
