@@ -184,7 +184,8 @@ Public Class frmAMCExpired
             myProcessStartInfo.UseShellExecute = True
             myProcessStartInfo.WindowStyle = ProcessWindowStyle.Maximized
             myProcess.StartInfo = myProcessStartInfo
-            System.Diagnostics.Process.Start(myProcessStartInfo)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(myProcessStartInfo)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
             myProcess.Dispose()
             myProcessStartInfo = Nothing
         Catch ex As Exception
