@@ -43,7 +43,8 @@ Public Class frmLiteCError
             processInfo.UseShellExecute = True
             processInfo.WindowStyle = ProcessWindowStyle.Maximized
             Process.StartInfo = processInfo
-            System.Diagnostics.Process.Start(processInfo)
+            Dim StartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(processInfo)
+            If StartedProcess IsNot Nothing Then StartedProcess.Dispose()
             Process.Dispose()
             processInfo = Nothing
 
