@@ -43,7 +43,8 @@ Public Class frmInvalidDb
 
             End With
             ProcessInfo.StartInfo = p
-            Process.Start(p)
+            Dim StartedProcess As Process = Process.Start(p)
+            If StartedProcess IsNot Nothing Then StartedProcess.Dispose()
             ProcessInfo.Dispose()
             p = Nothing
         Catch ex As Exception
