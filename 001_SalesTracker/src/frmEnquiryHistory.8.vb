@@ -328,7 +328,8 @@ Partial Public Class frmEnquiryHistory
                 ' an exception from Process.Start.
                 If IO.File.Exists(ls_str) = True Then
                     ' The file opens in whatever program the system has registered for its type.
-                    System.Diagnostics.Process.Start(ls_str)
+                    Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start(ls_str)
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                 Else
                     MsgBox("Please Check the File Path. File is Moved or Deleted.", MsgBoxStyle.Critical, "SalesTracker")
                 End If
