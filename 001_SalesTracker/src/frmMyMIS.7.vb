@@ -251,9 +251,10 @@ Partial Public Class frmMyMIS
         Try
             sfd_MIS.Filter = "PNG (*.png)|*.png"
             If sfd_MIS.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Dim lo_Bitmap As Bitmap = CType(ucMIS.Image.Clone, Bitmap)
+                Using lo_Bitmap As Bitmap = CType(ucMIS.Image.Clone, Bitmap)
                 lo_Bitmap.MakeTransparent(Color.White)
                 lo_Bitmap.Save(sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
                 MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information, "SalesTracker")
                 wp_OpenExcelDoc(sfd_MIS.FileName)
             End If
