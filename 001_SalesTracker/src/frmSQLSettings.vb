@@ -308,7 +308,7 @@ Partial Public Class frmSQLSettings
                     If Mobileno <> "" Then
                         ' All parameters, the password included, travel in the query string of the
                         ' link.
-                        ToBeAttached = Link & "?username=" & Username & "&password=" & Password & "&sendername=" & Sendername & "&mobileno=" & Mobileno & "&message=" & msg
+                        ToBeAttached = Link & "?username=" & Uri.EscapeDataString(Username) & "&password=" & Uri.EscapeDataString(Password) & "&sendername=" & Uri.EscapeDataString(Sendername) & "&mobileno=" & Uri.EscapeDataString(Mobileno) & "&message=" & Uri.EscapeDataString(msg)
                         client.UploadString(ToBeAttached, "POST")
                         ' Success is reported whenever the upload returns without an exception;
                         ' the reply is not read.
@@ -321,6 +321,8 @@ Partial Public Class frmSQLSettings
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            client.Dispose()
         End Try
     End Sub
     Private Sub wp_ReadINISettings()
