@@ -65,7 +65,8 @@ Partial Public Class frmMain
             ' The file is checked first so a missing help document gives a plain message.
             ' Process.Start opens the .doc with whatever program the shell associates with it.
             If IO.File.Exists(lsPath) Then
-                Diagnostics.Process.Start(lsPath)
+                Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(lsPath)
+                If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
             Else
                 MsgBox("Specified file not found", MsgBoxStyle.Critical, "SalesTracker")
             End If
@@ -375,6 +376,7 @@ Partial Public Class frmMain
                 Exit Sub
             End If
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -477,6 +479,7 @@ Partial Public Class frmMain
             End If
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
