@@ -165,6 +165,7 @@ Partial Public Class frmMain
                 MsgBox("Please first migrate From " & l_Version & " To " & l_Version + 1, MsgBoxStyle.Exclamation, "SalesTracker")
             End If
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
