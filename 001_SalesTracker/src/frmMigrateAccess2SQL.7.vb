@@ -100,17 +100,17 @@ Partial Public Class frmMigrateAccess2SQL
                     auditUserID = auditUserID.Replace("'", "''")
 
                     ' Null dates are written as the bare SQL NULL keyword without quotes. Other
-                    ' dates become quoted yyyy/MM/dd literals, so any time-of-day part is dropped.
+                    ' dates keep their time of day in ISO 8601 form, read alike under any date setting.
                     If ldtab.Rows(recno).IsNull("AuditCreatedDate") Then
                         auditCreatedDate = "NULL"
                     Else
-                        auditCreatedDate = "'" & Format(ldtab.Rows(recno).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        auditCreatedDate = "'" & Format(ldtab.Rows(recno).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If ldtab.Rows(recno).IsNull("AuditModifiedDate") Then
                         auditModifiedDate = "NULL"
                     Else
-                        auditModifiedDate = "'" & Format(ldtab.Rows(recno).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        auditModifiedDate = "'" & Format(ldtab.Rows(recno).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     ' tID was read into a String, so CLng turns it back into a number here. A
@@ -308,7 +308,7 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldtab.Rows(recno).IsNull("usetDate") Then
                         usetDate = "NULL"
                     Else
-                        usetDate = "'" & Format(ldtab.Rows(recno).Item("usetDate"), "yyyy/MM/dd") & "'"
+                        usetDate = "'" & Format(ldtab.Rows(recno).Item("usetDate"), "yyyyMMdd") & "'"
                     End If
 
                     If (ldtab.Rows(recno).Item("usetYesNo")) Then
@@ -380,13 +380,13 @@ Partial Public Class frmMigrateAccess2SQL
                     If ldtab.Rows(recno).IsNull("AuditCreatedDate") Then
                         auditCreatedDate = "NULL"
                     Else
-                        auditCreatedDate = "'" & Format(ldtab.Rows(recno).Item("AuditCreatedDate"), "yyyy/MM/dd") & "'"
+                        auditCreatedDate = "'" & Format(ldtab.Rows(recno).Item("AuditCreatedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If ldtab.Rows(recno).IsNull("AuditModifiedDate") Then
                         auditModifiedDate = "NULL"
                     Else
-                        auditModifiedDate = "'" & Format(ldtab.Rows(recno).Item("AuditModifiedDate"), "yyyy/MM/dd") & "'"
+                        auditModifiedDate = "'" & Format(ldtab.Rows(recno).Item("AuditModifiedDate"), "yyyy-MM-dd\THH\:mm\:ss") & "'"
                     End If
 
                     If (ldtab.Rows(recno).Item("usrcIsActive")) Then
