@@ -175,10 +175,12 @@ Public Class clsControlPanel
                     ' The local copy is keyed by file name only. An existing copy is opened as is,
                     ' without copying again, whatever lead it came from.
                     If System.IO.File.Exists("C:\Temp\ST_DMS\" & FileName) Then
-                        System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                        Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                        If lo_Process IsNot Nothing Then lo_Process.Dispose()
                     Else
                         System.IO.File.Copy(ls_SourceFilePath, "C:\Temp\ST_DMS\" & FileName)
-                        System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                        Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                        If lo_Process IsNot Nothing Then lo_Process.Dispose()
                     End If
 
                 Else
@@ -215,11 +217,11 @@ Public Class clsControlPanel
 
                 ls_SourceFilePath = SourceFile_FullName
                 ' File.Copy does not overwrite. Attaching a name that already exists for the lead
-                ' raises an IOException, which is shown below, and the existing file stays.
+                ' raises an IOException, which goes to the caller to roll its insert back, and the existing file stays.
                 System.IO.File.Copy(ls_SourceFilePath, ls_DestinationFilePath)
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+                Throw
             End Try
         End Sub
 
@@ -581,7 +583,8 @@ Public Class clsControlPanel
                 ls_DestinationFilePath = "C:\Temp\ST_DMS\" & FileName
 
                 If System.IO.File.Exists(ls_DestinationFilePath) Then
-                    System.Diagnostics.Process.Start(ls_DestinationFilePath)
+                    Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start(ls_DestinationFilePath)
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                 Else
                     wp_Download_File_From_FTP(FileName, ModuleName, ID)
                 End If
@@ -618,7 +621,8 @@ Public Class clsControlPanel
 
                     'IF File exists in local drive then 
                     If System.IO.File.Exists("C:\Temp\ST_DMS\" & ViewFileName) Then
-                        System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                        Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                        If lo_Process IsNot Nothing Then lo_Process.Dispose()
                     Else
                         Select Case ModuleName
                             Case eAttachmentModule.Lead
@@ -657,7 +661,8 @@ Public Class clsControlPanel
                         ' Process.Start hands it to the associated program.
                         fstream.Flush()
                         fstream.Close()
-                        System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                        Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                        If lo_Process IsNot Nothing Then lo_Process.Dispose()
                     End If
                     'End Viewing File
                 Else
@@ -715,6 +720,8 @@ Public Class clsControlPanel
                     ftp.Method = "MKD"
                     ftp.Credentials = New System.Net.NetworkCredential(ws_UserID, ws_Password)
                     response = CType(ftp.GetResponse, System.Net.FtpWebResponse)
+                    response.Close()
+                    response = Nothing
                 End If
 
                 Select Case ModuleName
@@ -729,6 +736,8 @@ Public Class clsControlPanel
                     ftp.Method = "MKD"
                     ftp.Credentials = New System.Net.NetworkCredential(ws_UserID, ws_Password)
                     response = CType(ftp.GetResponse, System.Net.FtpWebResponse)
+                    response.Close()
+                    response = Nothing
                 End If
 
                 'Add file to ftp address
@@ -1001,6 +1010,8 @@ Public Class clsControlPanel
                         ftp.Method = "MKD"
                         ftp.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Password)
                         responseFTP = CType(ftp.GetResponse, System.Net.FtpWebResponse)
+                        responseFTP.Close()
+                        responseFTP = Nothing
                     End If
 
                     'Add file to ftp address
