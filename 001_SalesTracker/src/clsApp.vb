@@ -778,15 +778,15 @@ Partial Public Class clsApp
                 Message_tag = "@msg@"
 
                 Try
-                    Dim CP_Webclient As New WebClient
+                    Using CP_Webclient As New WebClient
                     Dim s As String
                     SMS_Url = URL
                     ' The template URL marks where each value goes with @un@, @pwd@, @sID@, @mno@
-                    ' and @msg@. A tag the template lacks leaves that value unsent. The number and
-                    ' the message are escaped, so a "&" or "#" in them stays in the value.
-                    SMS_Url = SMS_Url.Replace(UserName_tag, UserName)
-                    SMS_Url = SMS_Url.Replace(Pwd_tag, Password)
-                    SMS_Url = SMS_Url.Replace(SenderID_tag, SenderName)
+                    ' and @msg@. A tag the template lacks leaves that value unsent. Each value is
+                    ' escaped, so a "&" or "#" in it stays in the value.
+                    SMS_Url = SMS_Url.Replace(UserName_tag, Uri.EscapeDataString(UserName))
+                    SMS_Url = SMS_Url.Replace(Pwd_tag, Uri.EscapeDataString(Password))
+                    SMS_Url = SMS_Url.Replace(SenderID_tag, Uri.EscapeDataString(SenderName))
                     SMS_Url = SMS_Url.Replace(MobileNo_tag, Uri.EscapeDataString(ToMobileNo))
                     SMS_Url = SMS_Url.Replace(Message_tag, Uri.EscapeDataString(ToSMSMessage))
                     'Final URL to Send SMS
@@ -794,6 +794,7 @@ Partial Public Class clsApp
                     Dim CP_URL As String
                     CP_URL = SMS_Url
                     s = CP_Webclient.UploadString(CP_URL, "POST")
+                    End Using
 
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -819,7 +820,7 @@ Partial Public Class clsApp
                     Try
                         ' When SMS is disabled in settings this returns without any message.
                         If Not wb_CP_SmsEnabled Then Exit Sub
-                        Dim CP_Webclient As New WebClient
+                        Using CP_Webclient As New WebClient
                         Dim s As String
                         SMS_Url = ws_CP_url
                         ' Replace returns a new string, so ws_CP_url keeps its tags for the next
@@ -831,6 +832,7 @@ Partial Public Class clsApp
                         Dim CP_URL As String
                         CP_URL = SMS_Url
                         s = CP_Webclient.UploadString(CP_URL, "POST")
+                        End Using
 
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -893,9 +895,9 @@ Partial Public Class clsApp
 
                     ' Account, password and sender ID are filled once here. @mno@ and @msg@ are
                     ' left in ws_CP_url for SendSMS to fill on each message.
-                    CP_API_Url = CP_API_Url.Replace(UserName_tag, CP_UN)
-                    CP_API_Url = CP_API_Url.Replace(Pwd_tag, CP_pwd)
-                    CP_API_Url = CP_API_Url.Replace(SenderID_tag, CP_SID)
+                    CP_API_Url = CP_API_Url.Replace(UserName_tag, Uri.EscapeDataString(CP_UN))
+                    CP_API_Url = CP_API_Url.Replace(Pwd_tag, Uri.EscapeDataString(CP_pwd))
+                    CP_API_Url = CP_API_Url.Replace(SenderID_tag, Uri.EscapeDataString(CP_SID))
                     ws_CP_url = CP_API_Url
                 End Sub
             End Class
@@ -917,7 +919,7 @@ Partial Public Class clsApp
 
                     Try
                         If Not wb_CP_SmsEnabled Then Exit Sub
-                        Dim CP_Webclient As New WebClient
+                        Using CP_Webclient As New WebClient
                         Dim s As String
                         SMS_Url = ws_CP_url
                         SMS_Url = SMS_Url.Replace(MobileNo_tag, Uri.EscapeDataString(MobileNo))
@@ -927,6 +929,7 @@ Partial Public Class clsApp
                         Dim CP_URL As String
                         CP_URL = SMS_Url
                         s = CP_Webclient.UploadString(CP_URL, "POST")
+                        End Using
 
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -985,9 +988,9 @@ Partial Public Class clsApp
                         wb_CP_SmsEnabled = lo_Table.Rows(0).Item("sscYesNo1")
                     End If
 
-                    CP_API_Url = CP_API_Url.Replace(UserName_tag, CP_UN)
-                    CP_API_Url = CP_API_Url.Replace(Pwd_tag, CP_pwd)
-                    CP_API_Url = CP_API_Url.Replace(SenderID_tag, CP_SID)
+                    CP_API_Url = CP_API_Url.Replace(UserName_tag, Uri.EscapeDataString(CP_UN))
+                    CP_API_Url = CP_API_Url.Replace(Pwd_tag, Uri.EscapeDataString(CP_pwd))
+                    CP_API_Url = CP_API_Url.Replace(SenderID_tag, Uri.EscapeDataString(CP_SID))
                     ws_CP_url = CP_API_Url
                 End Sub
             End Class
@@ -1008,13 +1011,15 @@ Partial Public Class clsApp
                     ProcessStartInfo.WindowStyle = ProcessWindowStyle.Maximized
 
                     ProcessObj.StartInfo = ProcessStartInfo
+                    Dim lo_Process As System.Diagnostics.Process = Nothing
                     Try
-                        System.Diagnostics.Process.Start(ProcessStartInfo)
+                        lo_Process = System.Diagnostics.Process.Start(ProcessStartInfo)
                     Catch ex As System.ComponentModel.Win32Exception When Environment.OSVersion.Platform = PlatformID.Unix
                         ' Mono's shell execute fails even where the desktop's opener is installed, so the URL
                         ' goes to xdg-open itself.
-                        System.Diagnostics.Process.Start("xdg-open", """" & ProcessName & """")
+                        lo_Process = System.Diagnostics.Process.Start("xdg-open", """" & ProcessName & """")
                     End Try
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                     ProcessObj.Dispose()
                     ProcessStartInfo = Nothing
                 Catch ex As Exception
@@ -1399,10 +1404,12 @@ Partial Public Class clsApp
                 End If
                 ' A file already in the view folder is opened as it stands and not copied again.
                 If System.IO.File.Exists("C:\Temp\ST_DMS\" & FileName) Then
-                    System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                    Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                 Else
                     System.IO.File.Copy(FilePath, "C:\Temp\ST_DMS\" & FileName)
-                    System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                    Dim lo_Process As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Temp\ST_DMS\" & FileName)
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -1682,6 +1689,8 @@ Partial Public Class clsApp
                     outRequest.Method = "MKD"
                     outRequest.Credentials = New NetworkCredential(ws_UserID, ws_Password)
                     outResponse = CType(outRequest.GetResponse(), FtpWebResponse)
+                    outResponse.Close()
+                    outResponse = Nothing
                 End If
                 Select Case ModuleName
                     Case eAttachmentModule.Lead
@@ -1692,6 +1701,8 @@ Partial Public Class clsApp
                     outRequest.Method = "MKD"
                     outRequest.Credentials = New NetworkCredential(ws_UserID, ws_Password)
                     outResponse = CType(outRequest.GetResponse(), FtpWebResponse)
+                    outResponse.Close()
+                    outResponse = Nothing
                 End If
                 Dim path As String = DirPath & "/" & System.IO.Path.GetFileName(FileFullName)
                 outRequest = CType(FtpWebRequest.Create(path), FtpWebRequest)
@@ -1794,7 +1805,8 @@ Partial Public Class clsApp
                 ' fetched. The folder is keyed only by file name, not by lead ID.
                 Dim Path As String = "C:\Temp\ST_DMS\" & FileName
                 If System.IO.File.Exists(Path) Then
-                    Process.Start(Path)
+                    Dim lo_Process As Process = Process.Start(Path)
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                 Else
                     wp_Download_File_From_FTP(FileName, ModuleName, ID)
                 End If
@@ -1824,7 +1836,8 @@ Partial Public Class clsApp
                     System.IO.Directory.CreateDirectory("C:\Temp\ST_DMS")
                 End If
                 If System.IO.File.Exists("C:\Temp\ST_DMS\" & ViewFileName) Then
-                    Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                    Dim lo_Process As Process = Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                    If lo_Process IsNot Nothing Then lo_Process.Dispose()
                     Exit Sub
                 End If
                 Select Case ModuleName
@@ -1849,7 +1862,8 @@ Partial Public Class clsApp
                 Loop While True
                 outStream.Flush()
                 outStream.Close()
-                Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                Dim lo_Started As Process = Process.Start("C:\Temp\ST_DMS\" & ViewFileName)
+                If lo_Started IsNot Nothing Then lo_Started.Dispose()
             Catch ex As UriFormatException
                 Throw ex
             Catch ex As WebException
@@ -1944,6 +1958,8 @@ Partial Public Class clsApp
                         outRequest.Method = "MKD"
                         outRequest.Credentials = New NetworkCredential(ld_UName, ld_PWD)
                         outResponse = CType(outRequest.GetResponse(), FtpWebResponse)
+                        outResponse.Close()
+                        outResponse = Nothing
                     End If
 
                     ' The test upload always goes to DMSTemp/ST.txt, the name the download and
