@@ -47,14 +47,14 @@ Partial Public Class frmDash_Org
 
             ls_query = lc_cond.GetQuery
 
-            ls_query = ls_query + " GROUP BY usrChild.usrcName"
+            ls_query = ls_query + " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
             ldt_CategoryNamePie = clsDataStore.Access.FillStatement(ls_query)
 
             If ldt_CategoryNamePie.Rows.Count > 0 Then
                 ' The LEFT JOIN leaves usrcName null for enquiries whose reason has no usrChild
                 ' row, and GROUP BY gathers all of them into one null group. Only the first row is
-                ' checked, so that group is relabelled " - NONE - " only when it comes back first.
+                ' checked; the ORDER BY puts that group first, so it is relabelled " - NONE - ".
                 If ldt_CategoryNamePie.Rows(0).IsNull("Lost Reason") Then
                     ldt_CategoryNamePie.Rows(0).Item("Lost Reason") = " - NONE - "
                 End If
@@ -112,7 +112,7 @@ Partial Public Class frmDash_Org
 
             ls_query = lc_cond.GetQuery
 
-            ls_query = ls_query + " GROUP BY usrChild.usrcName"
+            ls_query = ls_query + " GROUP BY usrChild.usrcName order by usrChild.usrcName"
 
             ldt_CategoryNamePie = clsDataStore.Access.FillStatement(ls_query)
 
@@ -250,8 +250,8 @@ Partial Public Class frmDash_Org
             ls_query = lc_cond.GetQuery
             ll_Amount = clsDataStore.Access.GetSingleValue(ls_query)
             lblNewLeads.Text = ll_Leads
-            ' Every placeholder is #, so an amount of 0 prints as an empty label rather than "0".
-            lblNewAmount.Text = Format$(ll_Amount, "##,##,##,###")
+            ' The last placeholder is 0, so an amount of 0 prints as "0" rather than an empty label.
+            lblNewAmount.Text = Format$(ll_Amount, "##,##,##,##0")
         Catch ex As Exception
             ' On failure the labels keep whatever they showed before; only the message box reports
             ' it.
@@ -280,7 +280,7 @@ Partial Public Class frmDash_Org
             ls_query = lc_cond.GetQuery
             ll_Amount = clsDataStore.Access.GetSingleValue(ls_query)
             lblOpenLeads.Text = ll_Leads
-            lblOpenAmount.Text = Format$(ll_Amount, "##,##,##,###")
+            lblOpenAmount.Text = Format$(ll_Amount, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -316,7 +316,7 @@ Partial Public Class frmDash_Org
             ls_query = lc_cond.GetQuery
             ll_Amount = clsDataStore.Access.GetSingleValue(ls_query)
             lblWonLeads.Text = ll_Leads
-            lblWonAmount.Text = Format$(ll_Amount, "##,##,##,###")
+            lblWonAmount.Text = Format$(ll_Amount, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -351,7 +351,7 @@ Partial Public Class frmDash_Org
             ls_query = lc_cond.GetQuery
             ll_Amount = clsDataStore.Access.GetSingleValue(ls_query)
             lblLostLeads.Text = ll_Leads
-            lblLostAmount.Text = Format$(ll_Amount, "##,##,##,###")
+            lblLostAmount.Text = Format$(ll_Amount, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -446,7 +446,7 @@ Partial Public Class frmDash_Org
             ls_query = lc_cond.GetQuery
             ll_QuotAmount = clsDataStore.Access.GetSingleValue(ls_query)
             lblQuotLeads.Text = ll_QuotNo
-            lblQuotAmount.Text = Format$(ll_QuotAmount, "##,##,##,###")
+            lblQuotAmount.Text = Format$(ll_QuotAmount, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
