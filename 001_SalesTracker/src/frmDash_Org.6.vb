@@ -173,6 +173,7 @@ Partial Public Class frmDash_Org
             wobjDt = CType(ucPieChartLead.DataSource, DataTable)
             wobjfrm.pDataTable = wobjdt
             wobjfrm.ShowDialog()
+            wobjfrm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -188,6 +189,7 @@ Partial Public Class frmDash_Org
             wobjDt = CType(ucPieChartFollowUp.DataSource, DataTable)
             wobjfrm.pDataTable = wobjdt
             wobjfrm.ShowDialog()
+            wobjfrm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -375,10 +377,10 @@ Partial Public Class frmDash_Org
             ' shows as 1234 and 1235.5 as 1236.
             li_AmountCount = CLng(clsDataStore.Access.GetSingleValue(ws_SQL))
             Me.lblCancelLeads.Text = CStr(li_LeadCount)
-            ' Every placeholder here is #, so a zero amount formats to an empty string rather than
-            ' "0". Grouping follows the culture's group sizes, not where the commas sit, so under
+            ' The last placeholder is 0, so a zero amount formats to "0" rather than an empty
+            ' string. Grouping follows the culture's group sizes, not where the commas sit, so under
             ' a culture grouping by threes 12345678 shows as "12,345,678".
-            Me.lblCancelAmount.Text = Format(li_AmountCount, "##,##,##,###")
+            Me.lblCancelAmount.Text = Format(li_AmountCount, "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -411,7 +413,7 @@ Partial Public Class frmDash_Org
             ws_Sql = wobjClsFr.GetQuery
             ' GROUP BY is appended only after GetQuery, so it follows the date condition instead
             ' of preceding it.
-            ws_Sql = ws_Sql & " GROUP BY prod.prodName"
+            ws_Sql = ws_Sql & " GROUP BY prod.prodName order by prod.prodName"
             Dim wobjDt As DataTable
             wobjDt = clsDataStore.Access.FillStatement(ws_Sql)
             If wobjDt.Rows.Count > 0 Then
