@@ -55,11 +55,11 @@ Partial Public Class frmDash_My
             lo_Amount = Access.GetSingleValue(ls_Query)
 
             lblNewLeads.Text = lo_Leads
-            ' With "#" placeholders a zero value formats as an empty string, so a month with no
-            ' amount shows a blank label. Any comma between digit placeholders turns on grouping,
+            ' The last placeholder is "0", so a month with no amount shows "0", not a blank
+            ' label. Any comma between digit placeholders turns on grouping,
             ' so the group sizes come from the current culture rather than the spacing of this
             ' pattern.
-            lblNewAmount.Text = Format(lo_Amount, "##,##,##,###")
+            lblNewAmount.Text = Format(lo_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -102,7 +102,7 @@ Partial Public Class frmDash_My
 
 
             lblOpenLeads.Text = lo_Leads
-            lblOpenAmount.Text = Format(lo_Amount, "##,##,##,###")
+            lblOpenAmount.Text = Format(lo_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -148,7 +148,7 @@ Partial Public Class frmDash_My
             lo_Amount = Access.GetSingleValue(ls_Query)
 
             lblWonLeads.Text = lo_Leads
-            lblWonAmount.Text = Format(lo_Amount, "##,##,##,###")
+            lblWonAmount.Text = Format(lo_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -193,7 +193,7 @@ Partial Public Class frmDash_My
             lo_Amount = Access.GetSingleValue(ls_Query)
 
             lblLostLeads.Text = lo_Leads
-            lblLostAmount.Text = Format(lo_Amount, "##,##,##,###")
+            lblLostAmount.Text = Format(lo_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -318,7 +318,7 @@ Partial Public Class frmDash_My
             lo_Amount = Access.GetSingleValue(ls_Query)
 
             lblQuotLeads.Text = lo_Leads
-            lblQuotAmount.Text = Format(lo_Amount, "##,##,##,###")
+            lblQuotAmount.Text = Format(lo_Amount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
