@@ -200,8 +200,8 @@ Partial Public Class frmDash_My_Pro
             lCancelAmount = clsDataStore.Access.GetSingleValue(strQuery)
             lblCancelLeads.Text = CStr(lNumberOfLeads)
             ' Repeated commas just turn on the culture's grouping, e.g. 1234567 gives "1,234,567".
-            ' With only # placeholders, a zero amount shows as an empty label.
-            lblCancelAmount.Text = Format(lCancelAmount, "##,##,##,###")
+            ' The last placeholder is 0, so a zero amount shows as "0", not an empty label.
+            lblCancelAmount.Text = Format(lCancelAmount, "##,##,##,##0")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
