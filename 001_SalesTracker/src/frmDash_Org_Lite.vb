@@ -89,7 +89,7 @@ Partial Public Class frmDash_Org_Lite
                 la_Value(li_Idx) = clsDataStore.Access.GetSingleValue(lo_CB.GetQuery)
             Next
             lo_Count.Text = la_Value(0)
-            lo_Amount.Text = Format(la_Value(1), "##,##,##,###")
+            lo_Amount.Text = Format(la_Value(1), "##,##,##,##0")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
