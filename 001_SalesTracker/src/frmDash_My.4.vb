@@ -434,6 +434,7 @@ Partial Public Class frmDash_My
             ldt_Table = ucPieChartLead.DataSource
             obj.pDataTable = ldt_Table
             obj.ShowDialog()
+            obj.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -458,6 +459,7 @@ Partial Public Class frmDash_My
             ldt_Table = ucPieChartFollowUp.DataSource
             obj.pDataTable = ldt_Table
             obj.ShowDialog()
+            obj.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
