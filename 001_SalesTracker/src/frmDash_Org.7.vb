@@ -51,6 +51,7 @@ Partial Public Class frmDash_Org
             ' ShowDialog blocks until the zoom window closes, so the wait cursor stays on this
             ' form until then.
             frm.ShowDialog()
+            frm.Dispose()
         Catch myEx As Exception
             MsgBox(myEx.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
