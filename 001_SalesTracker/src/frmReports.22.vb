@@ -24,7 +24,8 @@ Partial Public Class frmReports
             Parameter.FileName = File
             Parameter.UseShellExecute = True
             Parameter.WindowStyle = ProcessWindowStyle.Maximized
-            Process.Start(Parameter)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(Parameter)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
