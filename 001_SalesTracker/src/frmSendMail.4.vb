@@ -293,7 +293,8 @@ Partial Public Class frmSendMail
             ExcelStartInfo.WindowStyle = ProcessWindowStyle.Maximized
 
             Proc.StartInfo = ExcelStartInfo
-            System.Diagnostics.Process.Start(ExcelStartInfo)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(ExcelStartInfo)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
 
             Proc.Dispose()
             ExcelStartInfo = Nothing
