@@ -495,7 +495,8 @@ Partial Public Class frmSendSMS
             myProcessStartInfo.UseShellExecute = True
             myProcessStartInfo.WindowStyle = ProcessWindowStyle.Maximized
             myProcess.StartInfo = myProcessStartInfo
-            Process.Start(myProcessStartInfo)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(myProcessStartInfo)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
             myProcess.Dispose()
             myProcessStartInfo = Nothing
             GC.Collect()
