@@ -129,7 +129,8 @@ Public Class frmSplash
             _processStartInfo.UseShellExecute = True
             _processStartInfo.WindowStyle = ProcessWindowStyle.Maximized
             _process.StartInfo = _processStartInfo
-            Process.Start(_processStartInfo)
+            Dim myStartedProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start(_processStartInfo)
+            If myStartedProcess IsNot Nothing Then myStartedProcess.Dispose()
             _process.Dispose()
             _processStartInfo = Nothing
         Catch ex As Exception
