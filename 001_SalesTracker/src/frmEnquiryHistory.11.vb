@@ -215,7 +215,7 @@ Partial Public Class frmEnquiryHistory
                 enq.BaseQuery = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime, " & _
                                 "CusID,enqName,enqContactPerson,enqAmount, '' AS Team, Employee.empName,enqAddress,enqmoblie,enqemail " & _
                                 "FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID "
-                If wl_Title_empID <> -1 Then enq.Add("Enquiry.empid", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, wl_Title_empID, Nothing, True)
+                If wl_Title_empID > 0 Then enq.Add("Enquiry.empid", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, wl_Title_empID, Nothing, True)
             End If
             If txtDateFilterName.Text <> "" Then
                 If HasSpecialChr(txtDateFilterName.Text) Then
