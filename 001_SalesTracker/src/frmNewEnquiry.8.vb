@@ -172,12 +172,12 @@ Partial Public Class frmNewEnquiry
                 ls_teamName = ""
             End If
 
-            wl_enqID = lo_Tran.InsertStatement("INSERT INTO Enquiry(enqDate,enqTime,CusId,enqSource_usrcID,enqPriority_usrcID,enqRefferredBy,enqRemarks,enqname,enqcontactperson,enqaddress,enqtelephone,enqMoblie,enqemail,enqwebsite,enqamount,enqCustType_usrcID,enqRegion_usrcID, enqAttendedBy,empID,enqStage_usrcID,enqType_usrcID,enqClosureDate,tID) values('" & ls_enqDate & "','" & FormatDateTime(ls_enqTime, DateFormat.ShortTime) & "'," & wl_cusID & "," & ll_SourceID & "," & ll_priorityID & ",'" & ls_enqReferredBy & "','" & ls_enqRemark & "','" & ls_enqName & "','" & ls_enqcontactperson & "','" & ls_enqaddress & "','" & ls_enqTel & "','" & ls_enqMoblie & "','" & ls_enqemail & "','" & ls_enqWebsite & "'," & ld_EnqAmount & "," & ll_cusTypeID & "," & ll_regionID & ",'" & ls_txtAttendedBy & "'," & li_LeadID & "," & ll_enqstageID & "," & ll_EnqTypeID & "," & ls_ClosureDate & "," & ll_TeamID & ")")
+            wl_enqID = lo_Tran.InsertStatement("INSERT INTO Enquiry(enqDate,enqTime,CusId,enqSource_usrcID,enqPriority_usrcID,enqRefferredBy,enqRemarks,enqname,enqcontactperson,enqaddress,enqtelephone,enqMoblie,enqemail,enqwebsite,enqamount,enqCustType_usrcID,enqRegion_usrcID, enqAttendedBy,empID,enqStage_usrcID,enqType_usrcID,enqClosureDate,tID) values('" & ls_enqDate & "','" & FormatDateTime(ls_enqTime, DateFormat.ShortTime) & "'," & wl_cusID & "," & ll_SourceID & "," & ll_priorityID & ",'" & ls_enqReferredBy & "','" & ls_enqRemark & "','" & ls_enqName & "','" & ls_enqcontactperson & "','" & ls_enqaddress & "','" & ls_enqTel & "','" & ls_enqMoblie & "','" & ls_enqemail & "','" & ls_enqWebsite & "'," & ld_EnqAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ll_cusTypeID & "," & ll_regionID & ",'" & ls_txtAttendedBy & "'," & li_LeadID & "," & ll_enqstageID & "," & ll_EnqTypeID & "," & ls_ClosureDate & "," & ll_TeamID & ")")
 
             'Product detail
             For Each lo_ProductList In dt_EnqProdDetail.Rows
                 If lo_ProductList.Item("IsDeleted") = False Then
-                    ll_EnqProdID = lo_Tran.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,bndID,epModel,epQuantity,epRate,epAmount,epDescription) " & " VALUES(" & wl_enqID & "," & lo_ProductList.Item("ProdID") & "," & lo_ProductList.Item("bndID") & "," & " '" & lo_ProductList.Item("epModel").ToString().Replace("'", "''") & "'," & lo_ProductList.Item("Qty") & "," & lo_ProductList.Item("Rate") & " ," & lo_ProductList.Item("Amount") & ", '" & lo_ProductList.Item("epDescription").ToString().Replace("'", "''") & "')")
+                    ll_EnqProdID = lo_Tran.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,bndID,epModel,epQuantity,epRate,epAmount,epDescription) " & " VALUES(" & wl_enqID & "," & lo_ProductList.Item("ProdID") & "," & lo_ProductList.Item("bndID") & "," & " '" & lo_ProductList.Item("epModel").ToString().Replace("'", "''") & "'," & Convert.ToString(lo_ProductList.Item("Qty"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(lo_ProductList.Item("Rate"), System.Globalization.CultureInfo.InvariantCulture) & " ," & Convert.ToString(lo_ProductList.Item("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ", '" & lo_ProductList.Item("epDescription").ToString().Replace("'", "''") & "')")
                 End If
             Next
 
@@ -244,11 +244,11 @@ Partial Public Class frmNewEnquiry
             End If
 
             lo_Enq("CusId") = wl_cusID
-            lo_Enq("enqname") = ls_enqName
-            lo_Enq("enqcontactperson") = ls_enqcontactperson
-            lo_Enq("enqaddress") = ls_enqaddress
-            lo_Enq("enqMoblie") = ls_enqMoblie
-            lo_Enq("enqemail") = ls_enqemail
+            lo_Enq("enqname") = Trim(txtName.Text)
+            lo_Enq("enqcontactperson") = Trim(txtContactPerson.Text)
+            lo_Enq("enqaddress") = Trim(txtAddress.Text)
+            lo_Enq("enqMoblie") = Trim(txtMobileNo.Text)
+            lo_Enq("enqemail") = Trim(txtEmailId.Text)
             lo_Enq("enqAmount") = ld_EnqAmount
             lo_Enq("empName") = ls_EmpName
             If ll_TeamID = 0 Then
