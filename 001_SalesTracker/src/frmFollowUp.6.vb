@@ -518,7 +518,7 @@ Partial Public Class frmFollowUp
 
             dt_FollowupLink.Columns.Add().ColumnName = "elFilePath"
             dt_FollowupLink.Columns("elFilePath").DataType = System.Type.GetType("System.String")
-            dt_FollowupLink.Columns("elFilePath").DefaultValue = 0
+            dt_FollowupLink.Columns("elFilePath").DefaultValue = ""
 
             dt_FollowupLink.Columns.Add().ColumnName = "elFileName"
             dt_FollowupLink.Columns("elFileName").DataType = System.Type.GetType("System.String")
