@@ -366,6 +366,11 @@ Partial Public Class frmLeadDetails
                 End If
             ElseIf Not wb_IsFTP Then
                 If wb_EnableAttachment Then
+                    ' A zero quota with space in use gets its own message, not the 90% one.
+                    If wo_cpAttachment.pDiskQuota = 0 AndAlso wo_cpAttachment.pDiskUsed > 0 Then
+                        MsgBox("Cannot Attach File." & vbCrLf & "Disk quota limit is not set. " & vbCrLf & "For more details contact your system admin.", MsgBoxStyle.Critical, "SalesTracker")
+                        Exit Sub
+                    End If
                     Dim diskQuota90Percent As Double = wo_cpAttachment.pDiskQuota
                     diskQuota90Percent = diskQuota90Percent * 0.9
                     If wo_cpAttachment.pDiskUsed > (diskQuota90Percent) Then
