@@ -158,7 +158,7 @@ Partial Class frmFollowupDetails
         '
         Me.dtpFupTime.CalendarForeColor = System.Drawing.Color.Black
         Me.dtpFupTime.CalendarMonthBackground = System.Drawing.Color.White
-        Me.dtpFupTime.CustomFormat = "HH:mm tt"
+        Me.dtpFupTime.CustomFormat = "hh:mm tt"
         Me.dtpFupTime.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpFupTime.Location = New System.Drawing.Point(256, 33)
@@ -356,7 +356,7 @@ Partial Class frmFollowupDetails
         '
         Me.dtpNextFupTime.CalendarForeColor = System.Drawing.Color.Black
         Me.dtpNextFupTime.CalendarMonthBackground = System.Drawing.Color.White
-        Me.dtpNextFupTime.CustomFormat = "HH:mm tt"
+        Me.dtpNextFupTime.CustomFormat = "hh:mm tt"
         Me.dtpNextFupTime.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpNextFupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpNextFupTime.Location = New System.Drawing.Point(274, 251)
