@@ -185,6 +185,7 @@ Partial Public Class frmDash_Team
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
 
     End Sub
 
