@@ -446,6 +446,7 @@ Partial Public Class frmQuotation
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub wp_set_My_FirstTeam()
