@@ -1144,6 +1144,7 @@ Public Class frmReAssignEnquiry
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
     Private Sub wp_set_My_FirstTeam()
         Dim ls_SQL As String
