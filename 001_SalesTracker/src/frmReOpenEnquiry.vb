@@ -1460,6 +1460,7 @@ Public Class frmReOpenEnquiry
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>
     ''' Both branches scope to all teams (-1). Only the title text differs, showing " - NO TEAM - "
