@@ -435,6 +435,7 @@ Partial Public Class frmReports
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     ''' <summary>
