@@ -537,6 +537,11 @@ Public Class AdminTests
             Assert.Equal("File restoration successful. ", BehindLicence.Messages.Last())
             Assert.Equal("offer 1", File.ReadAllText(Path.Combine(ls_DMS, "Lead1", "offer.txt")))
             Assert.False(File.Exists(Path.Combine(ls_DMS, "later.txt")))
+            ' A damaged archive restores nothing and leaves the attachments in place.
+            File.WriteAllText(Path.Combine(ls_Root, "broken.bup"), "not a zip")
+            wp_PickNext(Path.Combine(ls_Root, "broken.bup"))
+            wp_Click("Admin", "Attachment", "Restore")
+            Assert.Equal("offer 1", File.ReadAllText(Path.Combine(ls_DMS, "Lead1", "offer.txt")))
         Finally
             BehindLicence.OnDialog = Nothing
             SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial

@@ -82,6 +82,11 @@ Public Class LeadTests
         lo_Leads.txtName.Text = "LeadTestsMine2"
         lo_Leads.btnSave.PerformClick()
         Assert.Equal("LeadTestsMine2|" & ll_Type & "|1", wf_Value("SELECT enqName + '|' + CAST(enqCustType_usrcID AS varchar) + '|' + CAST(empID AS varchar) FROM Enquiry WHERE enqID = " & lo_Row(0)))
+        ' A name with an apostrophe is listed as it was typed.
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0))
+        lo_Leads.txtName.Text = "LeadTests O'Mine"
+        lo_Leads.btnSave.PerformClick()
+        Assert.True(BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqName", "LeadTests O'Mine") >= 0)
         ' The date filter: today's lead is listed for Today, not for the previous week.
         lo_Leads.tsmiPreWeek.PerformClick()
         Assert.Equal(-1, BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", lo_Row(0)))
@@ -102,13 +107,15 @@ Public Class LeadTests
         BehindLicence.AnswerDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
                                                                 BehindLicence.Pick(d.cboProduct, "LeadTestsProduct")
                                                                 d.txtQty.Text = "3"
+                                                                d.txtModel.Text = "LeadTests' model"
                                                             End Sub, Function(d) d.btnSave)
         lo_Leads.tsmAdd.PerformClick()
         lo_Leads.btnSave.PerformClick()
         Dim ll_ID = CLng(wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsProducts'"))
-        Dim ls_Line = "SELECT ep.epQuantity, e.enqAmount FROM EnquiryProduct ep JOIN Enquiry e ON e.enqID = ep.enqID WHERE e.enqID = " & ll_ID
+        Dim ls_Line = "SELECT ep.epQuantity, e.enqAmount, ep.epModel FROM EnquiryProduct ep JOIN Enquiry e ON e.enqID = ep.enqID WHERE e.enqID = " & ll_ID
         Dim lo_Line = SalesTracker.clsDataStore.Access.FillStatement(ls_Line).Rows(0)
         Assert.Equal({3D, 37.5D}, {CDec(lo_Line(0)), CDec(lo_Line(1))})
+        Assert.Equal("LeadTests' model", CStr(lo_Line(2)))
         ' The line comes back with the lead, and its edit dialog shows the product.
         BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
         Dim ls_Shown As String = Nothing
@@ -122,6 +129,48 @@ Public Class LeadTests
         lo_Leads.btnSave.PerformClick()
         Assert.Equal("LeadTestsProduct", ls_Shown)
         Assert.Equal(50D, CDec(SalesTracker.clsDataStore.Access.FillStatement(ls_Line).Rows(0)(1)))
+        Assert.Equal("LeadTests' model", CStr(SalesTracker.clsDataStore.Access.FillStatement(ls_Line).Rows(0)(2)))
+        ' Saved again under a culture with a decimal comma, the line keeps its rate of 12.5; a new lead
+        ' saved there keeps its total of 37.5 and lists its contact as typed.
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
+        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            BehindLicence.Messages.Clear()
+            lo_Leads.btnSave.PerformClick()
+            lo_Leads.btnNew.PerformClick()
+            lo_Leads.txtName.Text = "LeadTestsProducts2"
+            lo_Leads.txtContactPerson.Text = "LeadTests O'Contact"
+            BehindLicence.Pick(lo_Leads.cboTeam, "- NO TEAM -")
+            BehindLicence.AnswerDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
+                                                                    BehindLicence.Pick(d.cboProduct, "LeadTestsProduct")
+                                                                    d.txtQty.Text = "3"
+                                                                End Sub, Function(d) d.btnSave)
+            lo_Leads.tsmAdd.PerformClick()
+            BehindLicence.OnDialog = Nothing
+            lo_Leads.btnSave.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+        Dim ls_New = wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsProducts2'")
+        Assert.Equal({"Lead Saved.", "New Lead no. " & ls_New & " is generated."}, BehindLicence.Messages.ToArray())
+        Assert.Equal(12.5D, CDec(wf_Value("SELECT epRate FROM EnquiryProduct WHERE enqID = " & ll_ID)))
+        Assert.Equal(37.5D, CDec(wf_Value("SELECT enqAmount FROM Enquiry WHERE enqID = " & ls_New)))
+        Assert.Equal("LeadTests O'Contact", lo_Leads.grdNewEnquiry.Rows(BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ls_New)).Cells("enqContactPerson").Value)
+        ' The filter panel's type lists that type's products, not those of a type whose number holds its digits.
+        Dim ll_Kind = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(18, 'LeadTestsKind', 1)")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsTypedA', 1, 1, " & ll_Kind & ")")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsTypedB', 1, 1, " & ll_Kind & "9)")
+        Dim ls_Typed As String = Nothing
+        BehindLicence.AnswerDialog(Of SalesTracker.frmEnquiryProductDetail)(Sub(d)
+                                                                d.tsbFilter.PerformClick()
+                                                                BehindLicence.Pick(d.cboType, "LeadTestsKind")
+                                                                d.btnFilter.PerformClick()
+                                                                ls_Typed = String.Join("|", d.cboProduct.Items.Cast(Of Object)().Select(Function(i) d.cboProduct.GetItemText(i)).Where(Function(n) n.StartsWith("LeadTestsTyped")))
+                                                            End Sub, Function(d) d.btnClose)
+        lo_Leads.tsmAdd.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal("LeadTestsTypedA", ls_Typed)
     End Sub
 
     ''' <summary>A lead of no team, left unassigned, saved on Organization › Leads; that screen.</summary>
@@ -184,20 +233,52 @@ Public Class LeadTests
         Dim ll_ID = wo_App.NewLead("LeadTestsChanged")
         Dim ll_Type = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(14, 'LeadTestsKind', 1)")
         Dim ll_Priority = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(3, 'LeadTestsHot', 1)")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(16, 'LeadTestsStage', 1)")
         Dim lo_FollowUp = wf_Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
         BehindLicence.ClickRow(lo_FollowUp.grdEnquiry, "Lead No", ll_ID, True)
-        BehindLicence.AnswerDialog(Of SalesTracker.frmChangeEnquiryType)(Sub(d) BehindLicence.Pick(d.cboEnquiryType, "LeadTestsKind"), Function(d) d.btnSave)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmChangeEnquiryType)(Sub(d)
+                                                                             BehindLicence.Pick(d.cboEnquiryType, "LeadTestsKind")
+                                                                             d.cboEnquiryType.Select(d.cboEnquiryType.Text.Length, 0)
+                                                                         End Sub, Function(d) d.btnSave)
         lo_FollowUp.tsmiChangeEnquiryType.PerformClick()
         Assert.Equal(CStr(ll_Type), wf_Value("SELECT enqType_usrcID FROM Enquiry WHERE enqID = " & ll_ID))
+        Assert.Equal("LeadTestsKind", lo_FollowUp.txtEnqType.Text)
         lo_FollowUp.tsmiMoreDetails.PerformClick()
         Dim lo_Detail = SalesTracker.go_frmLeadDetails
         lo_Detail.utcFollowup.Tabs("FUMoreDetails").Selected = True
         Assert.Equal("LeadTestsKind", lo_Detail.txtEnqType.Text)
-        BehindLicence.AnswerDialog(Of SalesTracker.frmPriority)(Sub(d) BehindLicence.Pick(d.cboPriority, "LeadTestsHot"), Function(d) d.btnSave)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmPriority)(Sub(d)
+                                                                     BehindLicence.Pick(d.cboPriority, "LeadTestsHot")
+                                                                     d.cboPriority.Select(d.cboPriority.Text.Length, 0)
+                                                                 End Sub, Function(d) d.btnSave)
         lo_Detail.btnPriority.PerformClick()
+        BehindLicence.AnswerDialog(Of SalesTracker.frmLeadStage)(Sub(d)
+                                                                       BehindLicence.Pick(d.cboStage, "LeadTestsStage")
+                                                                       d.cboStage.Select(d.cboStage.Text.Length, 0)
+                                                                   End Sub, Function(d) d.btnSave)
+        lo_Detail.btnEnqStage.PerformClick()
         BehindLicence.OnDialog = Nothing
         Assert.Equal(CStr(ll_Priority), wf_Value("SELECT enqPriority_usrcID FROM Enquiry WHERE enqID = " & ll_ID))
         Assert.Equal("LeadTestsHot", lo_Detail.txtPriority.Text)
+        Assert.Equal("LeadTestsStage", lo_Detail.txtEnqStage.Text)
+        ' Under a culture with a decimal comma, a product line of 1.5 stores the lead's total without an error.
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsPart', 3, 1, 0)")
+        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowUpProductDetail)(Sub(d)
+                                                                     BehindLicence.Pick(d.cboProduct, "LeadTestsPart")
+                                                                     d.txtRate.Text = "3"
+                                                                     d.txtQty.Text = "0.5"
+                                                                 End Sub, Function(d) d.btnSave)
+            BehindLicence.Messages.Clear()
+            lo_Detail.tsmiProductAdd.PerformClick()
+            BehindLicence.OnDialog = Nothing
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+        Assert.Empty(BehindLicence.Messages)
+        Assert.Equal(1.5D, CDec(wf_Value("SELECT enqAmount FROM Enquiry WHERE enqID = " & ll_ID)))
     End Sub
 
     <Fact>
@@ -218,6 +299,8 @@ Public Class LeadTests
     <Fact>
     Public Sub LeadDetailViewShowsTheLeadAndTakesAFollowUp()
         Dim ll_ID = wo_App.NewLead("LeadTestsDetail")
+        ' A lead whose customer is NULL, not 0, is shown all the same.
+        SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET cusID = NULL WHERE enqID = " & ll_ID)
         ' As after a fresh start, no Follow Up screen has loaded its list yet.
         SalesTracker.ObjectForm.dt_followup = New DataTable
         Dim lo_Closure = wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_Org, "Organization", "Closure")
@@ -235,6 +318,37 @@ Public Class LeadTests
         BehindLicence.OnDialog = Nothing
         Assert.Equal("Seen in detail", wf_Value("SELECT fupRemarks FROM Followup WHERE enqID = " & ll_ID))
         Assert.Equal(1, lo_Detail.grdFollowUp.RowCount)
+        ' A contact and a product line keep their apostrophe through an edit saved as shown, and
+        ' the product filter by type lists that type's products only (not type 1 in type 11).
+        Dim ll_Kit = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(18, 'LeadTestsKit', 1)")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsKitA', 2, 1, " & ll_Kit & ")")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsKitB', 2, 1, " & ll_Kit & "1)")
+        Dim lo_Shown As New List(Of String)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowUpContacts)(Sub(d) d.txtConName.Text = "Pat O'Brien", Function(d) d.btnSave)
+        lo_Detail.tsmiContactAdd.PerformClick()
+        BehindLicence.ClickRow(lo_Detail.grdContact, lo_Detail.grdContact.Rows(0))
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowUpContacts)(Sub(d) lo_Shown.Add(d.txtConName.Text), Function(d) d.btnSave)
+        lo_Detail.tsmiContactEdit.PerformClick()
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowUpProductDetail)(Sub(d)
+                                                                   d.tsbFilter.PerformClick()
+                                                                   BehindLicence.Pick(d.cboType, "LeadTestsKit")
+                                                                   d.btnFilter.PerformClick()
+                                                                   lo_Shown.AddRange(CType(d.cboProduct.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("prodName"))))
+                                                                   BehindLicence.Pick(d.cboProduct, "LeadTestsKitA")
+                                                                   d.txtModel.Text = "Pat's"
+                                                               End Sub, Function(d) d.btnSave)
+        lo_Detail.tsmiProductAdd.PerformClick()
+        BehindLicence.ClickRow(lo_Detail.grdProductDetails, lo_Detail.grdProductDetails.Rows(0))
+        BehindLicence.AnswerDialog(Of SalesTracker.frmFollowUpProductDetail)(Sub(d) lo_Shown.Add(d.txtModel.Text), Function(d) d.btnSave)
+        lo_Detail.tsmiProductEdit.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal({"Pat O'Brien", "LeadTestsKitA", "Pat's"}, lo_Shown)
+        Assert.Equal({"Pat O'Brien", "Pat's"}, {wf_Value("SELECT lConName FROM LeadContact WHERE enqID = " & ll_ID), wf_Value("SELECT epModel FROM EnquiryProduct WHERE enqID = " & ll_ID)})
+        ' Lead History shows it as well.
+        Dim lo_History = wf_Open(Function() SalesTracker.ObjFrmEnquiryHistory_Org, "Organization", "Reports", "Lead History")
+        Assert.True(BehindLicence.ClickRow(lo_History.grdEnquiry, "enqID", ll_ID) >= 0)
+        Assert.Equal({"LeadTestsDetail", "Administrator"}, {lo_History.txtName.Text, lo_History.txtAssignedTo.Text})
+        lo_History.Close()
     End Sub
 
     <Fact>
@@ -270,12 +384,17 @@ Public Class LeadTests
         Dim ll_ID = wo_App.NewLead("LeadTestsAttached")
         Dim lo_Leads = SalesTracker.ObjFrmNewEnquiry_My
         BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
-        BehindLicence.AnswerDialog(Of SalesTracker.frmEnqAttachment)(Sub(d) d.txtFileName.Text = ls_File, Function(d) d.btnOK)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmEnqAttachment)(Sub(d)
+                                                                 d.txtFileName.Text = ls_File
+                                                                 d.txtAttachRemarks.Text = "Pat's quote"
+                                                             End Sub, Function(d) d.btnOK)
         lo_Leads.tsmiAttachmentAdd.PerformClick()
         BehindLicence.OnDialog = Nothing
         lo_Leads.btnSave.PerformClick()
         SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 0 WHERE sscID = 2")
         Assert.Equal("LeadTests quote", IO.File.ReadAllText(IO.Path.Combine(ls_Folder, "ST_DMS", "Enquiry", CStr(ll_ID), "quote.txt")))
+        ' The note is stored as typed.
+        Assert.Equal("Pat's quote", wf_Value("SELECT eaRemarks FROM EnquiryAttachment WHERE enqID = " & ll_ID))
     End Sub
 
     <Fact>
@@ -378,8 +497,14 @@ Public Class LeadTests
                                      d.BeginInvoke(Sub() d.Close())
                                  End Sub
         lo_Leads.tsmiWonPlainPaper.PerformClick()
-        BehindLicence.OnDialog = Nothing
         Assert.Equal("LeadTests Heading", ls_Heading)
+        ' A team made after the screen loaded has no cached heading: the company heading is printed.
+        Dim ll_Later = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Team(tName, empID, tIsActive, tReportName) VALUES('LeadTestsLaterTeam', 1, 1, 'LeadTests Later')")
+        SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET tID = " & ll_Later & " WHERE enqName = 'LeadTestsTeamLead'")
+        BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsTeamLead'"))
+        lo_Leads.tsmiWonPlainPaper.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal(wf_Value("SELECT sscText1 FROM SystemSettingsChild WHERE sscID = 11"), ls_Heading)
     End Sub
 
 End Class

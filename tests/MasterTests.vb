@@ -234,6 +234,17 @@ Public Class MasterTests
         Assert.False(wf_Shows(lo_Form.grdTerms, "rd Terms"))
     End Sub
 
+    ''' <summary>Clicks Save where the decimal separator is a comma.</summary>
+    Private Shared Sub wp_SaveInGerman(ByVal Save As ToolStripButton)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Save.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub EmployeeWithAdhocEmployeeAddEditDelete()
         wp_Menu("Master", "Employee (Users)")
@@ -242,6 +253,7 @@ Public Class MasterTests
         lo_Form.txtName.Text = "rd Employee"
         lo_Form.txtLogin.Text = "rdemp"
         lo_Form.txtPassword.Text = "rdpw"
+        lo_Form.txtMonthlyTarget.Text = "2,5"
         lo_Form.cboProfile.SelectedValue = 1
         lo_Form.cboDesignation.SelectedIndex = lo_Form.cboDesignation.FindStringExact("Manager")
         BehindLicence.OnDialog = Sub(f)
@@ -250,21 +262,36 @@ Public Class MasterTests
                                      lo_Adhoc.btnOk.PerformClick()
                                  End Sub
         lo_Form.tsmiAdhocEmpAdd.PerformClick()
+        SalesTracker.clsDataStore.Access.FillStatement_Param("INSERT INTO Team (tName, tIsActive) VALUES (@p0, 0)", "rd Inactive Team")
+        Dim lb_Listed As Boolean = True
+        BehindLicence.OnDialog = Sub(f)
+                                     Dim lo_Team As SalesTracker.frmAdhocTeam = f
+                                     lo_Team.btnTeamRefresh.PerformClick()
+                                     lb_Listed = lo_Team.cboTeam.FindStringExact("rd Inactive Team") >= 0
+                                     lo_Team.Close()
+                                 End Sub
+        lo_Form.tsmAdd.PerformClick()
+        Assert.False(lb_Listed)
+        SalesTracker.clsDataStore.Access.FillStatement_Param("DELETE FROM Team WHERE tName = @p0", "rd Inactive Team")
         BehindLicence.OnDialog = Nothing
-        lo_Form.btnSave.PerformClick()
+        wp_SaveInGerman(lo_Form.btnSave)
         Dim ll_ID As Long = wf_Value("SELECT empID FROM Employee WHERE empLoginID = @p0", "rdemp")
+        Assert.Equal(2.5, CDbl(wf_Value("SELECT empMonthlyTarget FROM Employee WHERE empID = @p0", ll_ID)))
         Assert.Equal(1L, CLng(wf_Value("SELECT empID FROM AdhocEmployee WHERE ateReportingTo_EmpID = @p0", ll_ID)))
         wp_Search(lo_Form, lo_Form.btnSearch, lo_Form.txtSearchName, "rd Employee")
         Assert.Equal(1, lo_Form.grdEmployee.RowCount)
         wp_ClickRow(lo_Form.grdEmployee, "rd Employee")
         Assert.Equal("Manager", lo_Form.cboDesignation.Text)
         Assert.Equal(1, lo_Form.cboProfile.SelectedValue)
+        Assert.Equal("rdemp", lo_Form.txtLogin.Text)
         Assert.True(wf_Shows(lo_Form.grdAdhocEmployee, "Administrator"))
         lo_Form.txtName.Text = "rd Employee 2"
+        lo_Form.txtMonthlyTarget.Text = "1,5"
         wp_SelectFirstRow(lo_Form.grdAdhocEmployee)
         lo_Form.tsmiAdhocEmpDelete.PerformClick()
-        lo_Form.btnSave.PerformClick()
+        wp_SaveInGerman(lo_Form.btnSave)
         Assert.Equal("rd Employee 2", wf_Value("SELECT empName FROM Employee WHERE empID = @p0", ll_ID))
+        Assert.Equal(1.5, CDbl(wf_Value("SELECT empMonthlyTarget FROM Employee WHERE empID = @p0", ll_ID)))
         Assert.Null(wf_Value("SELECT empID FROM AdhocEmployee WHERE ateReportingTo_EmpID = @p0", ll_ID))
         wp_Search(lo_Form, lo_Form.btnShowAll)
         wp_ClickRow(lo_Form.grdEmployee, "rd Employee 2")

@@ -329,7 +329,7 @@ Public Class MessagingTests
                 lo_Cp.chkEmpSms.Checked = True
                 lo_Cp.txtEmpURL.Text = ls_Url
                 lo_Cp.txtEmpUserName.Text = "rfuser"
-                lo_Cp.txtEmpPwd.Text = "rfpass"
+                lo_Cp.txtEmpPwd.Text = "rf#pass"
                 lo_Cp.txtEmpSenderName.Text = "RFSEND"
                 ' The two input boxes: the mobile number, then the OTP (first a wrong one, then the one the gateway got).
                 BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(Sub()
@@ -351,7 +351,7 @@ Public Class MessagingTests
             wp_Off(SalesTracker.clsApp.eSettings.EmployeeSms)
             Assert.Equal({"Invalid OTP", "Employee SMS settings saved!"}, BehindLicence.Messages.ToArray())
             Assert.Equal(ls_Url & "|True", lo_Row(0) & "|" & lo_Row(1))
-            Assert.All(wf_Sms(lo_Messaging), Sub(u) Assert.StartsWith("/send?user=rfuser&password=rfpass&sender=RFSEND&to=919100000006&", u))
+            Assert.All(wf_Sms(lo_Messaging), Sub(u) Assert.StartsWith("/send?user=rfuser&password=rf#pass&sender=RFSEND&to=919100000006&", u))
         End Using
     End Sub
 

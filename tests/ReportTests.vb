@@ -37,6 +37,11 @@ Public Class ReportTests
         Return CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COUNT(*) FROM Enquiry WHERE YEAR(" & Field & ")=@p0 AND MONTH(" & Field & ")=@p1 AND " & Where, Today.Year, Today.Month).Rows(0)(0))
     End Function
 
+    ''' <summary>This month's amount of the leads at Status (by status date) that match Where, as the dashboards show it.</summary>
+    Private Shared Function wf_Amount(ByVal Status As Integer, Optional ByVal Where As String = "1=1") As String
+        Return Format(CLng(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT COALESCE(SUM(enqAmount),0) FROM Enquiry WHERE enqStatus_syscID=" & Status & " AND YEAR(enqStatusDate)=@p0 AND MONTH(enqStatusDate)=@p1 AND " & Where, Today.Year, Today.Month).Rows(0)(0)), "#,##0")
+    End Function
+
     ''' <summary>Opens a screen from the menu at Path (captions), anew if it is open, as the user would.</summary>
     Private Function wf_Open(Of T As Form)(ByVal Screen As Func(Of T), ByVal ParamArray Path() As String) As T
         Dim lo_Screen As T = wo_App.Open(Screen, Path)
@@ -123,6 +128,8 @@ Public Class ReportTests
 
     <Fact>
     Public Sub MisTreeFillsAndCountsTheWonLeads()
+        Dim ll_ProdID As Long = wf_Insert("INSERT INTO Product(prodName,prodIsActive) VALUES('RC Product',1)")
+        wf_Insert("INSERT INTO EnquiryProduct(enqID,prodID,epQuantity,epRate,epAmount) VALUES(" & wl_OpenID & "," & ll_ProdID & ",1,0.4,0.4)")
         For Each lo_Scope In {New With {.Form = wf_Open(Function() SalesTracker.objfrmMyMIS_Org, "Organization", "Reports", "MIS"), .Where = "1=1"},
                               New With {.Form = wf_Open(Function() SalesTracker.objfrmMyMIS_Team, "Team Manager", "Reports", "MIS"), .Where = "tID=" & wl_TeamID}}
             Dim lo_MIS = lo_Scope.Form
@@ -143,6 +150,9 @@ Public Class ReportTests
                 BehindLicence.OnDialog = Nothing
             End Try
             Assert.Same(lo_MIS.grdMIS.DataSource, lo_Zoomed)
+            ' The value report totals the amounts with their fractions.
+            lo_MIS.tvMIS.SelectedNode = lo_MIS.tvMIS.Nodes.Find("1005", True)(0)
+            Assert.Equal(lo_MIS.grdMIS.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) CDec(r.Cells(1).Value)), CDec(lo_MIS.txtCount.Text))
         Next
         Assert.Empty(BehindLicence.Messages)
     End Sub
@@ -173,6 +183,21 @@ Public Class ReportTests
         Assert.Equal("{QuotationHeader.qhId}=" & wl_QuotationID, lo_Document.RecordSelectionFormula)
         Assert.EndsWith("ST_Ent_Quote_SQL.rpt", lo_Document.FileName)
         Assert.Empty(BehindLicence.Messages)
+        ' Outside edition 5, My › Lead History opens with the last 100 leads of every employee, as its search lists them.
+        SalesTracker.lg_Edition = 7
+        Try
+            Dim lo_My = wf_Open(Function() SalesTracker.ObjFrmEnquiryHistory_My, "My", "Reports", "Lead History")
+            Assert.Equal(Math.Min(100, CInt(SalesTracker.clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM Enquiry"))), CType(lo_My.grdEnquiry.DataSource, DataTable).Rows.Count)
+            ' Its date filter lists this year's leads of every employee too.
+            lo_My.tsmiCurYear.PerformClick()
+            Dim ll_Year = SalesTracker.clsDataStore.Access.FillStatement("SELECT enqDate FROM Enquiry").Rows.Cast(Of DataRow)().Count(Function(r) CDate(r(0)).Year = Today.Year)
+            Assert.NotEqual(0, ll_Year)
+            Assert.Equal(ll_Year, CType(lo_My.grdEnquiry.DataSource, DataTable).Rows.Count)
+            lo_My.Close()
+        Finally
+            SalesTracker.lg_Edition = SalesTracker.enumEdition.Enterprise
+        End Try
+        Assert.Empty(BehindLicence.Messages)
     End Sub
 
     <Fact>
@@ -188,13 +213,20 @@ Public Class ReportTests
     <Fact>
     Public Sub EachEditionsDashboardOpensWithTheMonthsNewLeads()
         Dim ls_New As String = CStr(wf_Count("enqDate"))
+        Dim ls_Cancelled As String = wf_Amount(3)
+        Dim ls_Lost As String = wf_Amount(2)
         ' Edition 5: the organisation's, the user's and the team's, recounted by Refresh.
         Dim lo_Org = wf_Open(Function() SalesTracker.objfrmDash_Org, "Organization", "Reports", "Dashboard")
         wp_Raise(lo_Org.picRefresh, "OnClick", EventArgs.Empty)
         Assert.Equal(ls_New, lo_Org.lblNewLeads.Text)
+        ' The month's lost and cancelled amounts, shown as "0" (not blank) where there are none.
+        Assert.Equal(ls_Lost, lo_Org.lblLostAmount.Text)
+        Assert.Equal(ls_Cancelled, lo_Org.lblCancelAmount.Text)
         wp_Raise(lo_Org.lblNewLeads, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal(ls_New, CStr(SalesTracker.go_frmZoomDetails.ultragrdZoomDetails.Rows.Count))
-        Assert.Equal(CStr(wf_Count("enqDate", "tID=" & wl_TeamID)), wf_Open(Function() SalesTracker.go_frmDash_Team, "Team Manager", "Reports", "Dashboard").lblNewLeads.Text)
+        Dim lo_Team = wf_Open(Function() SalesTracker.go_frmDash_Team, "Team Manager", "Reports", "Dashboard")
+        Assert.Equal(CStr(wf_Count("enqDate", "tID=" & wl_TeamID)), lo_Team.lblNewLeads.Text)
+        Assert.Equal(wf_Amount(3, "tID=" & wl_TeamID), lo_Team.lblCancelAmount.Text)
         Try
             ' The others run on SQL Server as licence type 3 (PLAN.md), each from the menu as at login.
             SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Online
@@ -206,6 +238,9 @@ Public Class ReportTests
                 SalesTracker.lg_Edition = lo_Edition.Edition
                 Dim lo_Dash As Form = wf_Open(lo_Edition.Screen, "Organization", "Reports", "Dashboard")
                 Assert.Equal(ls_New, lo_Dash.Controls.Find("lblNewLeads", True)(0).Text)
+                ' The month's cancelled and lost amounts, shown as "0" (not blank) where there is none.
+                If lo_Edition.Edition <> 1 Then Assert.Equal(ls_Cancelled, lo_Dash.Controls.Find("lblCancelAmount", True)(0).Text)
+                If lo_Edition.Edition <> 1 Then Assert.Equal(ls_Lost, lo_Dash.Controls.Find("lblLostAmount", True)(0).Text)
                 lo_Dash.Close()
             Next
             Assert.Empty(BehindLicence.Messages)
@@ -214,11 +249,24 @@ Public Class ReportTests
             SalesTracker.lg_Edition = SalesTracker.enumEdition.Enterprise
             SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Free_Trial
             wp_OrgDashboardRight(False)
+            ' Two leads won on the 1st at different times, for edition 5's daily revenue.
+            Dim ls_First As String = Format(New Date(Today.Year, Today.Month, 1), "yyyy-MM-dd")
+            For Each ls_Time In {"10:00:00", "15:00:00"}
+                wf_Insert("INSERT INTO Enquiry(enqDate,enqTime,enqName,enqAmount,empID,tID,enqStatus_syscID,enqStatusDate,enqBookedAmount) VALUES('" & ls_First & "','10:00 AM','RC Won On The 1st',100,1," & wl_TeamID & ",1,'" & ls_First & " " & ls_Time & "',200)")
+            Next
             For Each lo_Edition In {New With {.Edition = 5, .Screen = CType(Function() SalesTracker.objfrmDash_My, Func(Of Form))},
                                     New With {.Edition = 7, .Screen = CType(Function() SalesTracker.go_frmDash_My_Pro, Func(Of Form))}}
                 SalesTracker.lg_Edition = lo_Edition.Edition
                 wp_Relogin()
                 Assert.Equal(CStr(wf_Count("enqDate", "empID=1")), lo_Edition.Screen.Invoke().Controls.Find("lblNewLeads", True)(0).Text)
+                Assert.Equal(wf_Amount(2, "empID=1"), lo_Edition.Screen.Invoke().Controls.Find("lblLostAmount", True)(0).Text)
+                Assert.Equal(wf_Amount(3, "empID=1"), lo_Edition.Screen.Invoke().Controls.Find("lblCancelAmount", True)(0).Text)
+                If lo_Edition.Edition = 5 Then
+                    ' Daily revenue: the 1st's row holds all that day's won amounts in the range.
+                    SalesTracker.objfrmDash_My.tsmiDaily.PerformClick()
+                    Dim lo_Revenue = CType(CType(SalesTracker.objfrmDash_My.Controls.Find("chtRevenue", True)(0), Infragistics.Win.UltraWinChart.UltraChart).DataSource, DataTable)
+                    Assert.Equal(CDbl(SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT ISNULL(SUM(enqBookedAmount),0) FROM Enquiry WHERE empID=1 AND enqStatus_syscID=1 AND enqStatusDate BETWEEN '" & ls_First & "' AND '" & Format(Today, "yyyy-MM-dd") & "' AND DAY(enqStatusDate)=1").Rows(0)(0)), CDbl(lo_Revenue.Rows(0)("Revenue")))
+                End If
                 Assert.Empty(BehindLicence.Messages)
             Next
         Finally
