@@ -963,7 +963,6 @@ Public Class frmDash_Attachment
         Try
 
             Dim ls_toDate As String
-            Dim ls_fromDate As String
             Dim ld_fromDate As Date
             Dim ls_Date As String
             Dim li_Days As Integer
@@ -972,7 +971,6 @@ Public Class frmDash_Attachment
             Dim ld_WeekStart As Date
 
             ls_toDate = ""
-            ls_fromDate = ""
             li_Days = 0
             li_DayOfWeek = 0
 
@@ -1018,9 +1016,7 @@ Public Class frmDash_Attachment
 
                 Case "This Month"
 
-                    ls_Date = Now.Month
-                    ' The text is built day first, "01/month/year", and is read back day first.
-                    ld_fromDate = Date.ParseExact("01" & "/" & ls_Date & "/" & Now.Year, "d/M/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+                    ld_fromDate = New Date(Now.Year, Now.Month, 1)
                     ls_toDate = CStr(Now.Date)
 
                     dtpFromDate.Value = ld_fromDate
@@ -1032,10 +1028,8 @@ Public Class frmDash_Attachment
                     ' AddMonths(-1) also rolls the year back in January, so the previous December
                     ' is used. DaysInMonth gives the last day, for example 28 or 29 for February.
                     ld_fromDate = CDate(Now.Date.AddMonths(-1))
-                    ls_fromDate = "01" & "/" & CStr(ld_fromDate.Month) & "/" & CStr(ld_fromDate.Year)
-                    dtpFromDate.Value = Date.ParseExact(ls_fromDate, "d/M/yyyy", System.Globalization.CultureInfo.InvariantCulture)
-                    ls_toDate = CStr(DateTime.DaysInMonth(ld_fromDate.Year, ld_fromDate.Month)) & "/" & CStr(ld_fromDate.Month) & "/" & CStr(ld_fromDate.Year)
-                    dtpToDate.Value = Date.ParseExact(ls_toDate, "d/M/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+                    dtpFromDate.Value = New Date(ld_fromDate.Year, ld_fromDate.Month, 1)
+                    dtpToDate.Value = New Date(ld_fromDate.Year, ld_fromDate.Month, DateTime.DaysInMonth(ld_fromDate.Year, ld_fromDate.Month))
 
                 Case "Today"
 

@@ -58,7 +58,7 @@ Partial Public Class frmDash_CancelEnquiry
                     ' Sunday is counted as 7 here, so this is the most recent Sunday before
                     ' today. The range is the Monday six days earlier through that
                     ' Sunday. On a Wednesday it ends three days back.
-                    Dim monday As DateTime = (Now.Date.AddDays(0 - (((Now.DayOfWeek + 6) Mod 7) + 1)))
+                    Dim monday As DateTime = (Now.Date.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek))))
                     Dim sunday As DateTime = monday.AddDays(-6)
                     dtpFromDate.Value = sunday
                     dtpToDate.Value = monday

@@ -381,13 +381,13 @@ Partial Public Class frmDash_My_Pro
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt As New DataTable
-            Using frmZoom As New frmMISZoom
-                frmZoom.pTitle = ws_PieChartTitle_Lead
-                frmZoom.pCanExportToPng = wb_CanExportToExcel
-                dt = ucPieChartLead.DataSource
-                frmZoom.pDataTable = dt
-                frmZoom.ShowDialog()
-            End Using
+            Dim frmZoom As New frmMISZoom
+            frmZoom.pTitle = ws_PieChartTitle_Lead
+            frmZoom.pCanExportToPng = wb_CanExportToExcel
+            dt = ucPieChartLead.DataSource
+            frmZoom.pDataTable = dt
+            frmZoom.ShowDialog()
+            frmZoom.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
@@ -400,13 +400,13 @@ Partial Public Class frmDash_My_Pro
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt As New DataTable
-            Using frmZoom As New frmMISZoom
-                frmZoom.pTitle = ws_PieChartTitle_FollowUp
-                frmZoom.pCanExportToPng = wb_CanExportToExcel
-                dt = ucPieChartFollowUp.DataSource
-                frmZoom.pDataTable = dt
-                frmZoom.ShowDialog()
-            End Using
+            Dim frmZoom As New frmMISZoom
+            frmZoom.pTitle = ws_PieChartTitle_FollowUp
+            frmZoom.pCanExportToPng = wb_CanExportToExcel
+            dt = ucPieChartFollowUp.DataSource
+            frmZoom.pDataTable = dt
+            frmZoom.ShowDialog()
+            frmZoom.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try

@@ -408,16 +408,13 @@ Partial Public Class frmDash_Org_Pro
             lo_CB.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ldt_Current_StartDate, ldt_Current_EndDate, True)
 
             ls_Query = lo_CB.GetQuery
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_LeadData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_LeadData.Rows.Count > 0 Then
-                ' Every row is checked, so the null-name group is relabelled wherever it comes
-                ' back.
-                For Each ldr_Row As DataRow In ldt_LeadData.Rows
-                    If ldr_Row.IsNull("Lead Type") = True Then
-                        ldr_Row("Lead Type") = " - No-Lead-Type - "
-                    End If
-                Next
+                ' Only the first row is checked; the ORDER BY puts the null name first.
+                If ldt_LeadData.Rows(0).IsNull("Lead Type") = True Then
+                    ldt_LeadData.Rows(0)("Lead Type") = " - No-Lead-Type - "
+                End If
             End If
             ucPieChartLead.DataSource = ldt_LeadData
             ldt_LeadData = Nothing
@@ -454,15 +451,13 @@ Partial Public Class frmDash_Org_Pro
             lo_CB.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ldt_Current_StartDate, ldt_Current_EndDate, True)
 
             ls_Query = lo_CB.GetQuery
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_RegionData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_RegionData.Rows.Count > 0 Then
-                ' Every returned row is checked for a null name.
-                For Each ldr_Row As DataRow In ldt_RegionData.Rows
-                    If ldr_Row.IsNull("Region") = True Then
-                        ldr_Row("Region") = " - No-Region - "
-                    End If
-                Next
+                ' Only the first row is checked; the ORDER BY puts the null name first.
+                If ldt_RegionData.Rows(0).IsNull("Region") = True Then
+                    ldt_RegionData.Rows(0)("Region") = " - No-Region - "
+                End If
             End If
             ucPieChartLead.DataSource = ldt_RegionData
             ldt_RegionData = Nothing
@@ -500,15 +495,13 @@ Partial Public Class frmDash_Org_Pro
             lo_CB.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ldt_Current_StartDate, ldt_Current_EndDate, True)
 
             ls_Query = lo_CB.GetQuery
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_SourceData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_SourceData.Rows.Count > 0 Then
-                ' Every returned row is checked for a null name.
-                For Each ldr_Row As DataRow In ldt_SourceData.Rows
-                    If ldr_Row.IsNull("Source") = True Then
-                        ldr_Row("Source") = " - No-Source - "
-                    End If
-                Next
+                ' Only the first row is checked; the ORDER BY puts the null name first.
+                If ldt_SourceData.Rows(0).IsNull("Source") = True Then
+                    ldt_SourceData.Rows(0)("Source") = " - No-Source - "
+                End If
             End If
             ucPieChartLead.DataSource = ldt_SourceData
             ldt_SourceData = Nothing
@@ -546,15 +539,13 @@ Partial Public Class frmDash_Org_Pro
             lo_CB.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ldt_Current_StartDate, ldt_Current_EndDate, True)
 
             ls_Query = lo_CB.GetQuery
-            ls_Query = ls_Query & " GROUP BY usrChild.usrcName"
+            ls_Query = ls_Query & " GROUP BY usrChild.usrcName order by usrChild.usrcName"
             ldt_PriorityData = clsDataStore.Access.FillStatement(ls_Query)
             If ldt_PriorityData.Rows.Count > 0 Then
-                ' Every returned row is checked for a null name.
-                For Each ldr_Row As DataRow In ldt_PriorityData.Rows
-                    If ldr_Row.IsNull("Priority") = True Then
-                        ldr_Row("Priority") = " - No-Priority - "
-                    End If
-                Next
+                ' Only the first row is checked; the ORDER BY puts the null name first.
+                If ldt_PriorityData.Rows(0).IsNull("Priority") = True Then
+                    ldt_PriorityData.Rows(0)("Priority") = " - No-Priority - "
+                End If
             End If
             ucPieChartLead.DataSource = ldt_PriorityData
             ldt_PriorityData = Nothing
