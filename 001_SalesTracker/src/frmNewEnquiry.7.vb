@@ -44,7 +44,7 @@ Partial Public Class frmNewEnquiry
                 ls_SQL = "SELECT t.tID,t.tName " &
                          "from Employee emp LEFT JOIN Team t on emp.empDefaultTeam_tid = t.tID " &
                          "  LEFT JOIN TeamEmployee temp ON temp.tID=t.tID " &
-                         " WHERE temp.empID = " & gl_EmpID & " And t.tIsActive = " & ClsValueParser.BooleanValue(True)
+                         " WHERE emp.empID = " & gl_EmpID & " And temp.empID = " & gl_EmpID & " And t.tIsActive = " & ClsValueParser.BooleanValue(True)
 
                 ldt_Table = clsDataStore.Access.FillStatement(ls_SQL)
                 If ldt_Table.Rows.Count > 0 Then
@@ -90,8 +90,10 @@ Partial Public Class frmNewEnquiry
 
             'Team is set -- which are under this user
 
-            wl_Title_TeamID = ldt_Table.Rows(0)!tID
-            ws_Title_TeamName = ldt_Table.Rows(0)!tName
+            If ldt_Table.Rows.Count > 0 Then
+                wl_Title_TeamID = ldt_Table.Rows(0)!tID
+                ws_Title_TeamName = ldt_Table.Rows(0)!tName
+            End If
 
             'Leave Assigned to Unassigned
             wl_Title_empID = 0
@@ -199,8 +201,8 @@ Partial Public Class frmNewEnquiry
             Dim ldt_Table As New DataTable
             Dim ls_SQL As String
 
-            ls_SQL = "SELECT Top 1 t.tID, t.tName FROM (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID " &
-                     " WHERE te.empID = " & wl_Title_empID
+            ls_SQL = "SELECT t.tID, t.tName FROM (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID " &
+                     " WHERE te.empID = " & wl_Title_empID & " AND t.tIsActive= " & ClsValueParser.BooleanValue(True)
 
             ls_SQL &= " UNION "
 
