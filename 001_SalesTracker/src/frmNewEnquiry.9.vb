@@ -331,31 +331,11 @@ Partial Public Class frmNewEnquiry
             ' EnquiryAttachment rows are removed only when attachments are enabled. If the flag is
             ' off, those rows stay in the table.
             If wb_EnableAttachment Then
-                For Each odr_SelectedRecord In odt_EnqAttachment.Rows
-                    'Delete One Attachment Attanchment
-                    wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, odr_SelectedRecord.Item("eaFileName"))
-                Next
-                'Here we make sure whether all attanchments are deleted or not.
-                wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, "Thumbs.db")
-
-                'If we found that any files or sub-folders are still exits then delete.
-                wo_cpAttachment.DeleteFolder(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID)
-
                 ws_SQuery = "DELETE FROM EnquiryAttachment WHERE enqID=" & wl_enqID
                 wo_DBTran.DeleteStatement(ws_SQuery)
             End If
 
             If wb_EnableAttachment_S Then
-
-                For Each odr_SelectedRecord In odt_EnqFTP.Rows
-                    ' The argument order differs from Attachment.DeleteFile: here the file name
-                    ' comes first, then the module, then the lead ID.
-                    wo_cpAttachmentS.DeleteFile(odr_SelectedRecord.Item("efFileName"), clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
-                Next
-
-                wo_cpAttachmentS.DeleteFile("Thumbs.db", clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
-                wo_cpAttachmentS.DeleteFolder(clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
-
                 ws_SQuery = "DELETE FROM EnquiryFTP WHERE enqID=" & wl_enqID
                 wo_DBTran.DeleteStatement(ws_SQuery)
             End If
@@ -368,6 +348,37 @@ Partial Public Class frmNewEnquiry
             wo_DBTran.DeleteStatement(ws_SQuery)
 
             ws_SQuery = Nothing
+
+            wo_DBTran.CommitTransaction()
+
+            ' Files are removed only once the database delete has been committed.
+            Try
+                If wb_EnableAttachment Then
+                    For Each odr_SelectedRecord In odt_EnqAttachment.Rows
+                        'Delete One Attachment Attanchment
+                        wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, odr_SelectedRecord.Item("eaFileName"))
+                    Next
+                    'Here we make sure whether all attanchments are deleted or not.
+                    wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, "Thumbs.db")
+
+                    'If we found that any files or sub-folders are still exits then delete.
+                    wo_cpAttachment.DeleteFolder(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID)
+                End If
+
+                If wb_EnableAttachment_S Then
+
+                    For Each odr_SelectedRecord In odt_EnqFTP.Rows
+                        ' The argument order differs from Attachment.DeleteFile: here the file name
+                        ' comes first, then the module, then the lead ID.
+                        wo_cpAttachmentS.DeleteFile(odr_SelectedRecord.Item("efFileName"), clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                    Next
+
+                    wo_cpAttachmentS.DeleteFile("Thumbs.db", clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                    wo_cpAttachmentS.DeleteFolder(clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                End If
+            Catch exFile As Exception
+                MsgBox(exFile.Message, MsgBoxStyle.Critical, "SalesTracker")
+            End Try
 
             ' Rows.Find needs a primary key on the table. Find returns Nothing when no row
             ' matches, and IndexOf(Nothing) gives -1, so the Delete call is skipped for a lead
@@ -387,10 +398,8 @@ Partial Public Class frmNewEnquiry
             odt_enquiry.DefaultView.Sort = "enqID Desc"
             grdNewEnquiry.DataSource = odt_enquiry
 
-            ' The commit comes after the grid is updated, so the message and wp_New run only once
-            ' both have succeeded.
-            wo_DBTran.CommitTransaction()
-
+            ' The grid is updated only after the commit, so it keeps the lead if the delete is
+            ' rolled back.
             MsgBox("Lead Deleted.", MsgBoxStyle.Information, "SalesTracker")
 
             ' wp_New(0) resets the form after a successful delete.
