@@ -121,8 +121,7 @@ Public Class frmOrderProductDetails
             If txtModel.Text = "" Then
                 lr_NewRow.Item("opModel") = ""
             Else
-                ' Single quotes are doubled in the value held in the row, so it's becomes it''s.
-                lr_NewRow.Item("opModel") = Trim(txtModel.Text.Replace("'", "''"))
+                lr_NewRow.Item("opModel") = Trim(txtModel.Text)
             End If
             If txtQty.Text = "" Then
                 lr_NewRow.Item("Qty") = 0
@@ -150,7 +149,7 @@ Public Class frmOrderProductDetails
             If txtDescription.Text = "" Then
                 lr_NewRow.Item("opDescription") = ""
             Else
-                lr_NewRow.Item("opDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                lr_NewRow.Item("opDescription") = Trim(txtDescription.Text)
             End If
             ' All columns are set before the row joins the table, so anything bound to the table
             ' sees the row only once it is complete.
@@ -225,7 +224,7 @@ Public Class frmOrderProductDetails
                 If txtModel.Text = "" Then
                     lr_FoundRow.Item("opModel") = ""
                 Else
-                    lr_FoundRow.Item("opModel") = Trim(txtModel.Text.Replace("'", "''"))
+                    lr_FoundRow.Item("opModel") = Trim(txtModel.Text)
                 End If
                 ' IIf evaluates both arms. Val("") is 0, so an empty text still gives 0.
                 .Rows(ll_RowIndex).Item("Qty") = Math.Round(IIf(txtQty.Text = "", 0, Val(txtQty.Text)), 4)
@@ -236,7 +235,7 @@ Public Class frmOrderProductDetails
                 If txtDescription.Text = "" Then
                     lr_FoundRow.Item("opDescription") = ""
                 Else
-                    lr_FoundRow.Item("opDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                    lr_FoundRow.Item("opDescription") = Trim(txtDescription.Text)
                 End If
             End With
             lr_FoundRow = Nothing
@@ -1075,7 +1074,7 @@ Public Class frmOrderProductDetails
             ' With no type selected, SelectedValue is Nothing, which compares as 0, so the type
             ' condition is skipped.
             If cboType.SelectedValue > 0 Then
-                lo_ConditionBuilder.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, cboType.SelectedValue, Nothing, True)
+                lo_ConditionBuilder.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboType.SelectedValue, Nothing, True)
             End If
             ls_SQL = lo_ConditionBuilder.GetQuery()
             ls_SQL = ls_SQL & "  ORDER BY prodName "
