@@ -92,6 +92,7 @@ Partial Public Class frmProduct
 
             wf_Isvalid = True
         Catch ex As Exception
+            wf_Isvalid = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Function
@@ -635,6 +636,7 @@ Partial Public Class frmProduct
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
