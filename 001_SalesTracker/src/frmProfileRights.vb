@@ -69,6 +69,7 @@ Public Class frmProfileRights
 
         Catch err As Exception
             oSQLTrans.RollbackTransaction()
+            lw_profID = 0
             MsgBox(err.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -402,7 +403,7 @@ Public Class frmProfileRights
     ''' profiles.
     ''' </summary>
     Private Sub wp_FillGridProfileName()
-        Dim ls_Sql As String = ""
+        Dim ls_Sql As String = "SELECT profID,profName FROM Profile "
         Try
             Select Case modLogin.lg_Edition
                 Case 3
