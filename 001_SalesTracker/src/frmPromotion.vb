@@ -57,7 +57,7 @@ Public Class frmPromotion
             End If
 
             lTransac.BeginTransaction()
-            wl_PromoID = clsDataStore.Access.InsertStatement(" INSERT INTO Promotion (promFromDate,promNo,promtype_usrcid,promamount,promremarks) VALUES ('" & _
+            wl_PromoID = lTransac.InsertStatement(" INSERT INTO Promotion (promFromDate,promNo,promtype_usrcid,promamount,promremarks) VALUES ('" & _
                                                                                     dtpPromoDate.Value & "'," & ls_promNo & "," & cboPromoType.SelectedValue & "," & ls_PromoAmount & ",'" & _
                                                                                     ls_promRemark & "')")
 
@@ -103,9 +103,9 @@ Public Class frmPromotion
         Try
             lTransac.BeginTransaction()
             ls_SQL = " DELETE FROM Promotion WHERE promID=" & wl_PromoID
-            li_Row = clsDataStore.Access.DeleteStatement(ls_SQL)
+            li_Row = lTransac.DeleteStatement(ls_SQL)
             ls_SQL = " DELETE FROM PromotionProduct WHERE promID=" & wl_PromoID
-            li_Row = clsDataStore.Access.DeleteStatement(ls_SQL)
+            lTransac.DeleteStatement(ls_SQL)
             lTransac.CommitTransaction()
 
             If li_Row > 0 Then
@@ -353,7 +353,7 @@ Public Class frmPromotion
     End Sub
 
     Private Sub btnProdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProdAdd.Click
-        Dim lfrm_pg As New frmPromotionProduct
+        Using lfrm_pg As New frmPromotionProduct
         Try
             lfrm_pg.StaticID = 0
             lfrm_pg.dt_ProductDetail = dt_Product
@@ -361,6 +361,7 @@ Public Class frmPromotion
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "btnAdd_click")
         End Try
+        End Using
     End Sub
 
     Private Sub btnProdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProdDelete.Click
