@@ -15,6 +15,7 @@ Public Class frmQuotTax
     Private wl_TaxID As Long
     Private ll_CalledMenu As Long
     Private wb_AutoCalculate As Boolean = True
+    Private wb_EditFailed As Boolean
 
     ''' <summary>
     ''' Identifies which quotation screen opened the dialog. ItemCheck uses it to pick the form
@@ -108,7 +109,7 @@ Public Class frmQuotTax
             If e.Control = True Then
                 Select Case e.KeyData
                     Case Keys.Control + Keys.N
-                        If btnNew.Enabled = True And btnNew.Visible = True Then wp_Ok()
+                        If btnNew.Enabled = True And btnNew.Visible = True Then wp_New()
                     Case Keys.Control + Keys.O
                         If btnOk.Enabled = True And btnOk.Visible = True Then wp_Ok()
                 End Select
@@ -206,7 +207,7 @@ Public Class frmQuotTax
 
     ''' <summary>
     ''' Item positions follow the row order of dtProdDetail, and the stored item list ("1,3")
-    ''' depends on that order. Because ValueMember is qdAmount, SelectedValue is the line amount
+    ''' depends on that order. Each item is a row of dtProdDetail, whose qdAmount is the line amount
     ''' that ItemCheck adds or subtracts.
     ''' </summary>
     Private Sub wp_FillChkLstProduct()
@@ -374,7 +375,7 @@ Public Class frmQuotTax
             Me.chklstboxProduct.SetItemCheckState(li_index, CheckState.Unchecked)
         Next
 
-        Me.txtTDTaxAmount.Text = ObjectForm.ObjfrmOrg_Quotation.txtGrossTotal.Text
+        Me.txtTDTaxAmount.Text = wd_TotalAmt
 
         Me.errProvider.SetError(txtTDTaxAmount, "")
         Me.errProvider.SetError(cboTax, "")
@@ -395,6 +396,7 @@ Public Class frmQuotTax
         Dim ldr_TempTax As DataRow
 
         Try
+            wb_EditFailed = True
             If Me.txtTDItems.Text = "" Then
                 ls_TaxItems = ""
             Else
@@ -430,6 +432,7 @@ Public Class frmQuotTax
             wodt_TaxDetail.Rows(ll_Row).Item("IsDirty") = True
 
             Call wp_CalculateTaxDifference()
+            wb_EditFailed = False
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -495,6 +498,7 @@ Public Class frmQuotTax
             wb_AutoCalculate = True
 
         Catch ex As Exception
+            wb_AutoCalculate = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -666,17 +670,17 @@ Public Class frmQuotTax
             ' ItemCheck fires before the state changes, so this reads the old state. An old
             ' Checked state means the item is being unchecked and its amount is subtracted; an old
             ' Unchecked state means it is being checked and its amount is added.
-            If Me.chklstboxProduct.GetItemCheckState(Me.chklstboxProduct.SelectedIndex) = CheckState.Checked Then
+            If e.CurrentValue = CheckState.Checked Then
                 ' A taxable amount of 0 is left as it is.
                 If CDbl(Me.txtTDTaxAmount.Text) = 0 Then
                     Exit Sub
                 End If
-                ' Math.Round without a digit count rounds to whole units. For example, 1250.40 -
-                ' 300.25 = 950.15 becomes 950.
-                Me.txtTDTaxAmount.Text = Math.Round(CDbl(Me.txtTDTaxAmount.Text) - CDbl(Me.chklstboxProduct.SelectedValue))
+                ' Math.Round rounds to 2 places. For example, 1250.40 -
+                ' 300.25 = 950.15 stays 950.15.
+                Me.txtTDTaxAmount.Text = Math.Round(CDbl(Me.txtTDTaxAmount.Text) - CDbl(CType(Me.chklstboxProduct.Items(e.Index), DataRowView).Item("qdAmount")), 2)
 
-            ElseIf Me.chklstboxProduct.GetItemCheckState(Me.chklstboxProduct.SelectedIndex) = CheckState.Unchecked Then
-                Me.txtTDTaxAmount.Text = CDbl(Me.txtTDTaxAmount.Text) + CDbl(Me.chklstboxProduct.SelectedValue)
+            ElseIf e.CurrentValue = CheckState.Unchecked Then
+                Me.txtTDTaxAmount.Text = CDbl(Me.txtTDTaxAmount.Text) + CDbl(CType(Me.chklstboxProduct.Items(e.Index), DataRowView).Item("qdAmount"))
             End If
 
         Catch ex As Exception
@@ -1042,6 +1046,7 @@ Public Class frmQuotTax
                     wp_Add()
                 Else
                     wp_Edit()
+                    If wb_EditFailed Then Exit Sub
                 End If
 
                 Me.Close()
