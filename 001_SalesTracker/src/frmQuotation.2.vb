@@ -144,8 +144,8 @@ Partial Public Class frmQuotation
             Throw ex
         Finally
             ws_SqlStmt = Nothing
+            Me.Cursor = Cursors.Arrow
         End Try
-        Me.Cursor = Cursors.Arrow
     End Sub
 
 #End Region
