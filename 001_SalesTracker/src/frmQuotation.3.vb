@@ -136,7 +136,7 @@ Partial Public Class frmQuotation
         Try
             wo_Trans.BeginTransaction()
             wp_Get_QuotationNo()
-            wl_qhID = wo_Trans.InsertStatement("INSERT INTO QuotationHeader(qhNo,qhDate,cusID,qhGrossAmount,qhTaxAmount, qhNetAmount, qhName, qhAddress, qhType_usrcID, qhTaxNo,qhContactPerson, qhDescription, qhDescriptionThankyou, tcID,enqID,qhRounding,empID,tID) VALUES( " & wl_QuotationNumber & "," & ws_date & "," & wl_CustomerID & "," & wd_GTotal & "," & wd_TaxAmt & "," & wd_BilledAmt & ",'" & ws_Name & "','" & ws_Address & "'," & wl_typeID & ",'" & ws_taxnumber & "','" & ws_ContPerson & "','" & ws_headNote & "','" & ws_ThankYouNote & "'," & wl_termsID & "," & wl_enqID & "," & wd_Rounding & "," & wl_createdbyID & "," & wl_teamID & ")")
+            wl_qhID = wo_Trans.InsertStatement("INSERT INTO QuotationHeader(qhNo,qhDate,cusID,qhGrossAmount,qhTaxAmount, qhNetAmount, qhName, qhAddress, qhType_usrcID, qhTaxNo,qhContactPerson, qhDescription, qhDescriptionThankyou, tcID,enqID,qhRounding,empID,tID) VALUES( " & wl_QuotationNumber & "," & ws_date & "," & wl_CustomerID & "," & wd_GTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wd_TaxAmt.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wd_BilledAmt.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & ws_Name & "','" & ws_Address & "'," & wl_typeID & ",'" & ws_taxnumber & "','" & ws_ContPerson & "','" & ws_headNote & "','" & ws_ThankYouNote & "'," & wl_termsID & "," & wl_enqID & "," & wd_Rounding.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wl_createdbyID & "," & wl_teamID & ")")
             'update quotation no in LastNo
             wp_Update_QuotationNo()
             'Instert records into QuotationDetails
@@ -148,7 +148,7 @@ Partial Public Class frmQuotation
                         Dim wd_discountpercent As Double = 0
                         Dim ws_Description As String = ""
 
-                        ws_Description = wo_Data("qdDescription")
+                        ws_Description = wo_Data("qdDescription").ToString()
                         ws_Description = Trim(ws_Description.Replace("'", "''"))
 
                         If IsNumeric(wo_Data("qdDiscountPercentage")) Then
@@ -158,8 +158,8 @@ Partial Public Class frmQuotation
                             wd_discountamount = wo_Data("qdDiscountAmount")
                         End If
 
-                        ws_SQL = "INSERT INTO QuotationDetails(qhID,prodID,bndID,qdModel,qdQty, qdUnit, qdRate,qdAmount,qdDiscountPercentage,qdDiscountAmount,qdDescription)  VALUES(" & wl_qhID & "," & wo_Data("prodID") & "," & wo_Data("bndID") & ", '" & wo_Data("qdModel").ToString().Replace("'", "''") & "'," & "" & wo_Data("qdQty") & ", '" & wo_Data("qdUnit").ToString().Replace("'", "''") & "' ," & _
-                            wo_Data("qdRate") & " ," & wo_Data("qdAmount") & "," & " " & wd_discountpercent & "," & wd_discountamount & ",'" & ws_Description & "')"
+                        ws_SQL = "INSERT INTO QuotationDetails(qhID,prodID,bndID,qdModel,qdQty, qdUnit, qdRate,qdAmount,qdDiscountPercentage,qdDiscountAmount,qdDescription)  VALUES(" & wl_qhID & "," & wo_Data("prodID") & "," & wo_Data("bndID") & ", '" & wo_Data("qdModel").ToString().Replace("'", "''") & "'," & "" & Convert.ToString(wo_Data("qdQty"), System.Globalization.CultureInfo.InvariantCulture) & ", '" & wo_Data("qdUnit").ToString().Replace("'", "''") & "' ," & _
+                            Convert.ToString(wo_Data("qdRate"), System.Globalization.CultureInfo.InvariantCulture) & " ," & Convert.ToString(wo_Data("qdAmount"), System.Globalization.CultureInfo.InvariantCulture) & "," & " " & wd_discountpercent.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & wd_discountamount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & ws_Description & "')"
 
                         wl_New_ID = wo_Trans.InsertStatement(ws_SQL)
 
@@ -187,7 +187,7 @@ Partial Public Class frmQuotation
             For Each wo_Data In wodt_Qtax.Rows
                 If wo_Data("IsDirty") = True Then
                     If wo_Data("IsDeleted") = False Then
-                        WL_QtaxID = wo_Trans.InsertStatement("INSERT INTO QuotationTax (qhID,taxID,qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage,qtaxAmount) VALUES (" & wl_qhID & "," & wo_Data("taxID") & ",'" & wo_Data("qtaxTaxableItem").ToString().Replace("'", "''") & "'," & wo_Data("qtaxTaxableAmount") & "," & wo_Data("qtaxPercentage") & "," & wo_Data("qtaxAmount") & ")")
+                        WL_QtaxID = wo_Trans.InsertStatement("INSERT INTO QuotationTax (qhID,taxID,qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage,qtaxAmount) VALUES (" & wl_qhID & "," & wo_Data("taxID") & ",'" & wo_Data("qtaxTaxableItem").ToString().Replace("'", "''") & "'," & Convert.ToString(wo_Data("qtaxTaxableAmount"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(wo_Data("qtaxPercentage"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(wo_Data("qtaxAmount"), System.Globalization.CultureInfo.InvariantCulture) & ")")
                     End If
 
                 End If
@@ -199,6 +199,7 @@ Partial Public Class frmQuotation
             Exit Sub
         Catch ex As Exception
             wo_Trans.RollbackTransaction()
+            wl_qhID = 0
             Throw ex
         Finally
             wo_Trans = Nothing
@@ -218,7 +219,8 @@ Partial Public Class frmQuotation
 
             clsDataStore.Access.UpdateStatement(ws_SQL)
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            Me.Cursor = Cursors.Arrow
+            Throw
         Finally
             ws_SQL = Nothing
 
