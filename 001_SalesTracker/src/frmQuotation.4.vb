@@ -124,11 +124,11 @@ Partial Public Class frmQuotation
             wtra_Transaction.BeginTransaction()
             'Quotation header updating
             wtra_Transaction.UpdateStatement(" UPDATE QuotationHeader SET qhNo=" & wl_qhNo & ",qhDate=" & vl_qhDate & _
-            ",cusID =" & wl_cusID & " ,qhGrossAmount=" & wd_GrossTotal & _
-            ",qhTaxAmount=" & wd_TaxAmount & ",qhNetAmount=" & wd_BilledAmount & _
+            ",cusID =" & wl_cusID & " ,qhGrossAmount=" & wd_GrossTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+            ",qhTaxAmount=" & wd_TaxAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",qhNetAmount=" & wd_BilledAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
             " ,qhName='" & ws_qhName & "',qhAddress='" & ws_qhAddress & "', qhType_usrcID=" & wl_usrcID & "," & _
             " qhContactPerson='" & ws_qhContactPerson & "',qhDescription='" & ws_qhDescription & "',qhDescriptionThankyou='" & ws_qhDescriptionThankyou & "'," & _
-            " enqID=" & wl_Identity & ",qhRounding=" & rd_qtRounding & ", tcID=" & wl_tcID & ", qhTaxNo= '" & ws_Tax & "'," & _
+            " enqID=" & wl_Identity & ",qhRounding=" & rd_qtRounding.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", tcID=" & wl_tcID & ", qhTaxNo= '" & ws_Tax & "'," & _
             " tID=" & wl_tID & " " & _
             " WHERE qhID = " & wl_qhID)
             'grid Products
@@ -136,7 +136,7 @@ Partial Public Class frmQuotation
                 Dim ws_qdDescription As String
                 If wdr_Qproducts("IsDirty") = True Then
                     ws_qdDescription = ""
-                    ws_qdDescription = wdr_Qproducts("qdDescription")
+                    ws_qdDescription = wdr_Qproducts("qdDescription").ToString()
                     ws_qdDescription = Trim(ws_qdDescription.Replace("'", "''"))
 
                     If wdr_Qproducts("IsDeleted") = True Then
@@ -148,17 +148,17 @@ Partial Public Class frmQuotation
 
                             wl_Identity = wtra_Transaction.InsertStatement(" INSERT INTO QuotationDetails(qhID,prodID,bndID,qdModel,qdQty, qdUnit, qdRate,qdAmount,qdDiscountPercentage,qdDiscountAmount,qdDescription) " & _
                             "VALUES(" & wl_qhID & "," & wdr_Qproducts("prodID") & "," & wdr_Qproducts("bndID") & "," & _
-                            " '" & wdr_Qproducts("qdModel").ToString().Replace("'", "''") & "'," & wdr_Qproducts("qdQty") & ", '" & wdr_Qproducts("qdUnit").ToString().Replace("'", "''") & "'," & wdr_Qproducts("qdRate") & "," & wdr_Qproducts("qdAmount") & "," & _
-                            " " & wdr_Qproducts("qdDiscountPercentage") & "," & wdr_Qproducts("qdDiscountAmount") & ",'" & ws_qdDescription & "')")
+                            " '" & wdr_Qproducts("qdModel").ToString().Replace("'", "''") & "'," & Convert.ToString(wdr_Qproducts("qdQty"), System.Globalization.CultureInfo.InvariantCulture) & ", '" & wdr_Qproducts("qdUnit").ToString().Replace("'", "''") & "'," & Convert.ToString(wdr_Qproducts("qdRate"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(wdr_Qproducts("qdAmount"), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                            " " & Convert.ToString(If(IsDBNull(wdr_Qproducts("qdDiscountPercentage")), 0, wdr_Qproducts("qdDiscountPercentage")), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(If(IsDBNull(wdr_Qproducts("qdDiscountAmount")), 0, wdr_Qproducts("qdDiscountAmount")), System.Globalization.CultureInfo.InvariantCulture) & ",'" & ws_qdDescription & "')")
                         ElseIf wdr_Qproducts("qdID") > 0 Then
                             wtra_Transaction.UpdateStatement(" UPDATE QuotationDetails SET qhID = " & wl_qhID & "," & _
                                                              " prodID = " & wdr_Qproducts("prodID") & "," & _
                                                              " bndID = " & wdr_Qproducts("bndID") & "," & _
                                                              " qdModel = '" & wdr_Qproducts("qdModel").ToString().Replace("'", "''") & "'," & _
-                                                             " qdQty=" & wdr_Qproducts("qdQty") & ", qdUnit='" & wdr_Qproducts("qdUnit").ToString().Replace("'", "''") & "',qdRate=" & wdr_Qproducts("qdRate") & "," & _
-                                                             " qdAmount =" & wdr_Qproducts("qdAmount") & "," & _
-                                                             " qdDiscountPercentage =" & wdr_Qproducts("qdDiscountPercentage") & "," & _
-                                                             " qdDiscountAmount =" & wdr_Qproducts("qdDiscountAmount") & "," & _
+                                                             " qdQty=" & Convert.ToString(wdr_Qproducts("qdQty"), System.Globalization.CultureInfo.InvariantCulture) & ", qdUnit='" & wdr_Qproducts("qdUnit").ToString().Replace("'", "''") & "',qdRate=" & Convert.ToString(wdr_Qproducts("qdRate"), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                                                             " qdAmount =" & Convert.ToString(wdr_Qproducts("qdAmount"), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                                                             " qdDiscountPercentage =" & Convert.ToString(If(IsDBNull(wdr_Qproducts("qdDiscountPercentage")), 0, wdr_Qproducts("qdDiscountPercentage")), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                                                             " qdDiscountAmount =" & Convert.ToString(If(IsDBNull(wdr_Qproducts("qdDiscountAmount")), 0, wdr_Qproducts("qdDiscountAmount")), System.Globalization.CultureInfo.InvariantCulture) & "," & _
                                                              " qdDescription ='" & ws_qdDescription & "'" & _
                                                              " WHERE qdID = " & wdr_Qproducts("qdID") & " ")
                         End If
@@ -205,11 +205,11 @@ Partial Public Class frmQuotation
                         If wdr_QTax("qtaxID") = 0 Then
                             wl_Identity = wtra_Transaction.InsertStatement("INSERT INTO QuotationTax (qhID,taxID,qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage,qtaxAmount)" & _
                                                 " VALUES (" & wl_qhID & "," & wdr_QTax("taxID") & ",'" & wdr_QTax("qtaxTaxableItem").ToString().Replace("'", "''") & "'," & _
-                                                            " " & wdr_QTax("qtaxTaxableAmount") & "," & wdr_QTax("qtaxPercentage") & "," & wdr_QTax("qtaxAmount") & ")")
+                                                            " " & Convert.ToString(wdr_QTax("qtaxTaxableAmount"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(wdr_QTax("qtaxPercentage"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(wdr_QTax("qtaxAmount"), System.Globalization.CultureInfo.InvariantCulture) & ")")
 
                         ElseIf wdr_QTax("qtaxID") > 0 Then
-                            wtra_Transaction.UpdateStatement("UPDATE QuotationTax SET qhID = " & wl_qhID & ",taxid=" & wdr_QTax("taxid") & ",qtaxTaxableItem='" & wdr_QTax("qtaxTaxableItem").ToString().Replace("'", "''") & "',qtaxPercentage=" & wdr_QTax("qtaxPercentage") & "," & _
-                                             "qtaxAmount=" & wdr_QTax("qtaxAmount") & ",qtaxTaxableAmount=" & wdr_QTax("qtaxTaxableAmount") & " WHERE qtaxID=" & wdr_QTax("qtaxID"))
+                            wtra_Transaction.UpdateStatement("UPDATE QuotationTax SET qhID = " & wl_qhID & ",taxid=" & wdr_QTax("taxid") & ",qtaxTaxableItem='" & wdr_QTax("qtaxTaxableItem").ToString().Replace("'", "''") & "',qtaxPercentage=" & Convert.ToString(wdr_QTax("qtaxPercentage"), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                                             "qtaxAmount=" & Convert.ToString(wdr_QTax("qtaxAmount"), System.Globalization.CultureInfo.InvariantCulture) & ",qtaxTaxableAmount=" & Convert.ToString(wdr_QTax("qtaxTaxableAmount"), System.Globalization.CultureInfo.InvariantCulture) & " WHERE qtaxID=" & wdr_QTax("qtaxID"))
                         End If
 
 
