@@ -320,6 +320,8 @@ Partial Public Class frmQuotation
 
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            lfrm_Report.Dispose()
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
