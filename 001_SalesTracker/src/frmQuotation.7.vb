@@ -289,6 +289,8 @@ Partial Public Class frmQuotation
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, gc_ProductName)
+        Finally
+            lfrmQuotTax.Dispose()
         End Try
     End Sub
 #End Region
