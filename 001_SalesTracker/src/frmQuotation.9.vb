@@ -301,6 +301,8 @@ Partial Public Class frmQuotation
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            objfrmCustomer.Dispose()
         End Try
     End Sub
 
@@ -452,6 +454,8 @@ Partial Public Class frmQuotation
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            dform.Dispose()
         End Try
     End Sub
 
@@ -510,11 +514,13 @@ Partial Public Class frmQuotation
 
             Call wp_CalculateTax()
 
-            Me.errProvider.SetError(Me.grdProducts, "")
+            Me.errProvider.SetError(Me.grdTax, "")
             Me.errProvider.SetError(Me.txtGrossTotal, "")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        Finally
+            dform.Dispose()
         End Try
 
     End Sub
