@@ -38,6 +38,10 @@ Public Class frmReAssignEnquiry
     ''' </summary>
     Private ws_CP_MailSignature_Employee As String
     Private ws_CP_SMSSignature_Employee As String
+    ''' <summary>
+    ''' Cursor position inside the search panel when the left button was pressed.
+    ''' </summary>
+    Private ll_mloc As Point
 
 
     ''' <summary>
@@ -469,6 +473,7 @@ Public Class frmReAssignEnquiry
             dt_Enquiry = clsDataStore.Access.FillStatement(ls_SQL)
 
             grdEnquiry.DataSource = dt_Enquiry
+            Call wp_AddTableStyles()
             grdEnquiry.ClearSelection()
 
         Catch ex As Exception
@@ -1172,8 +1177,7 @@ Public Class frmReAssignEnquiry
     End Sub
     ''' <summary>
     ''' Takes the alphabetically first active team led by the logged-in employee, with employee ID 0
-    ''' meaning the whole team. If they lead none, Rows(0) throws, the message shows and the team ID
-    ''' keeps its earlier value.
+    ''' meaning the whole team. If they lead none, the team ID keeps its earlier value.
     ''' </summary>
     Private Sub wp_set_Team_FirstTeam()
         Dim ls_SQL As String
@@ -1184,8 +1188,10 @@ Public Class frmReAssignEnquiry
                      " AND tIsActive =" & ClsValueParser.BooleanValue(True) & _
                      " order by tName "
             dt_First = clsDataStore.Access.FillStatement(ls_SQL)
-            wl_Title_TeamID = dt_First.Rows(0)("tID")
-            ws_Title_TeamName = dt_First.Rows(0)("tName")
+            If dt_First.Rows.Count > 0 Then
+                wl_Title_TeamID = dt_First.Rows(0)("tID")
+                ws_Title_TeamName = dt_First.Rows(0)("tName")
+            End If
             wl_Title_empID = 0
             ws_Title_empName = ""
 
@@ -1479,6 +1485,7 @@ Public Class frmReAssignEnquiry
             Dim ContextMenuPosition As New Point
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ContextMenuPosition = e.Location
+                ll_mloc = e.Location
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -1486,13 +1493,13 @@ Public Class frmReAssignEnquiry
 
     End Sub
     ''' <summary>
-    ''' While the left button is held, each move shifts the box by the cursor position inside it, so
-    ''' the box follows a drag.
+    ''' While the left button is held, each move shifts the box by the cursor's offset from the point
+    ''' where it was pressed, so the box follows a drag.
     ''' </summary>
     Private Sub uegbReAssignSearch_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles uegbReAssignSearch.MouseMove
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
-                uegbReAssignSearch.Location += (e.Location - New Point())
+                uegbReAssignSearch.Location += (e.Location - ll_mloc)
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -1708,7 +1715,7 @@ Public Class frmReAssignEnquiry
     ''' <summary>
     ''' Rebuilds the same scope query as wp_FillGrdEnquiry and adds the search conditions through
     ''' ClsConditionBuilder. When showAll is True, the search boxes are ignored and only the scope
-    ''' applies. Outside edition 5, the employee filter is added only for an employee ID above 0.
+    ''' applies. Outside edition 5, as in wp_FillGrdEnquiry, every employee ID but -1 is filtered on.
     ''' </summary>
     Private Sub wp_Search(Optional ByVal showAll As Boolean = False)
         Dim lc_ConditionBuilder As ClsConditionBuilder = New ClsConditionBuilder()
@@ -1756,7 +1763,7 @@ Public Class frmReAssignEnquiry
                         End If
                 End Select
             Else
-                If wl_Title_empID > 0 Then
+                If wl_Title_empID <> -1 Then
                     ls_SQL += " and Enquiry.Empid = " & wl_Title_empID
                 End If
             End If
@@ -1818,7 +1825,7 @@ Public Class frmReAssignEnquiry
                         Case 6  '--Stage
                             lc_ConditionBuilder.Add("Enquiry.enqStage_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                         Case 7  '--Lead Type
-                            lc_ConditionBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, cboSearchValue.SelectedValue, Nothing, True)
+                            lc_ConditionBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                     End Select
                 End If
             End If
