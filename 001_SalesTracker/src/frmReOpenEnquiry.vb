@@ -205,6 +205,8 @@ Public Class frmReOpenEnquiry
             dt_Enquiry = clsDataStore.Access.FillStatement(ls_selectQuery)
             grdEnquiry.DataSource = dt_Enquiry
             grdEnquiry.ClearSelection()
+            ' Binding a new table creates the grid columns again, so the styles are set again.
+            wp_AddTableStyles()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
             ls_selectQuery = Nothing
@@ -587,9 +589,9 @@ Public Class frmReOpenEnquiry
                         End If
                 End Select
             Else
-                ' Only positive employee IDs narrow the search here, so both -1 and 0 list every
-                ' employee's leads.
-                If wl_Title_empID > 0 Then
+                ' As in wp_Fill, -1 lists every employee's leads, and any other ID, including 0,
+                ' narrows the search to that employee.
+                If wl_Title_empID <> -1 Then
                     ls_Query = ls_Query & " and Enquiry.Empid = " & wl_Title_empID
 
                 End If
@@ -987,8 +989,18 @@ Public Class frmReOpenEnquiry
         If Asc(e.KeyChar) = 13 Then
             Try
                 If txtEnquiryNo.Text <> "" Then
-                    ' Only Team and Organization build a query here.
+                    ' Each scope builds its own query here.
                     Select Case CallingFrm
+                        Case "My"
+                            ls_Query = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
+                               ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", " & _
+                               "Enquiry.enqName, sysChild.syscName, usrChild.usrcName,  " & _
+                               "Enquiry.enqStatusDate, Enquiry.enqRemarks, Employee.empName, " & _
+                               "Enquiry.enqBookedAmount,Enquiry.enqStatus_syscID " & _
+                               "FROM ((Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID) " & _
+                               "LEFT JOIN usrChild ON  Enquiry.enqReason_usrcID = usrChild.usrcID)" & _
+                               " LEFT JOIN Employee ON Enquiry.empID = Employee.empID " & _
+                               "WHERE Enquiry.enqID=@p0 AND Enquiry.enqStatus_syscID>0 AND Enquiry.empID=@p1"
                         Case "Team"
                             ' Two row sets are combined. One holds closed leads of employees on
                             ' teams whose Team.empID is the signed-in employee, the other holds
@@ -1034,7 +1046,7 @@ Public Class frmReOpenEnquiry
 
                     End Select
 
-                    dt_Enquiry = clsDataStore.Access.FillStatement(ls_Query)
+                    dt_Enquiry = If(CallingFrm = "My", clsDataStore.Access.FillStatement_Param(ls_Query, Val(txtEnquiryNo.Text), ObjectForm.gl_EmpID), clsDataStore.Access.FillStatement(ls_Query))
                     ' No rows means the lead does not exist, is already open, or is outside the
                     ' user's scope. The message lists all three because the query cannot tell them
                     ' apart.
@@ -1501,8 +1513,8 @@ Public Class frmReOpenEnquiry
 
     ''' <summary>
     ''' Picks the first active team, by name, whose Team.empID is the signed-in employee, and starts
-    ''' with all of its employees (empID 0). If there is no such team, Rows(0) throws. The catch
-    ''' shows the message, and the title IDs keep their earlier values.
+    ''' with all of its employees (empID 0). If there is no such team, the team ID keeps its earlier
+    ''' value.
     ''' </summary>
     Private Sub wp_set_Team_FirstTeam()
         Dim dtteam As New DataTable
@@ -1514,8 +1526,10 @@ Public Class frmReOpenEnquiry
                     " AND tIsActive =" & ClsValueParser.BooleanValue(True) & _
                     " order by tName "
             dtteam = clsDataStore.Access.FillStatement(ls_Qr)
-            wl_Title_TeamID = CLng(dtteam.Rows(0).Item("tID"))
-            ws_Title_TeamName = CStr(dtteam.Rows(0).Item("tName"))
+            If dtteam.Rows.Count > 0 Then
+                wl_Title_TeamID = CLng(dtteam.Rows(0).Item("tID"))
+                ws_Title_TeamName = CStr(dtteam.Rows(0).Item("tName"))
+            End If
             wl_Title_empID = 0
             ws_Title_empName = ""
 
