@@ -216,6 +216,8 @@ Public Class frmReminder
             ObjectForm.ObjFrmReminder = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            frmMain.tmrReminder.Enabled = True
+            ObjectForm.ObjFrmReminder = Nothing
         End Try
     End Sub
 
@@ -496,7 +498,9 @@ Public Class frmReminder
             ws_sql = "UPDATE Enquiry SET enqIsReminderNeeded=0 WHERE enqID=" & wl_enqno
             clsDataStore.Access.UpdateStatement(ws_sql)
             ' The grid row is removed locally, so the list does not have to be read again.
-            dt_Reminder.Rows.RemoveAt(grdReminder.CurrentRow.Index)
+            For Each wdr_Row As DataRow In dt_Reminder.Select("enqID=" & wl_enqno)
+                dt_Reminder.Rows.Remove(wdr_Row)
+            Next
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -547,21 +551,21 @@ Public Class frmReminder
                 Case 5
                     ' Going through the short time string drops the seconds before the minutes are
                     ' added.
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddMinutes(5)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 10
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddMinutes(10)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 30
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddMinutes(30)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 1
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddHours(1)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 ' For tomorrow, the date is rebuilt from Now.Date plus one day, not from
                 ' wdt_NextTime.
                 Case 0
@@ -573,7 +577,7 @@ Public Class frmReminder
             ws_sql = "UPDATE Enquiry SET enqRemindOn='" & wd_RemindDate & "' WHERE enqID=" & grdReminder.Item("enqID", grdReminder.CurrentRow.Index).Value()
             clsDataStore.Access.UpdateStatement(ws_sql)
             ' Removing the row from the bound table also removes it from the grid.
-            dt_Reminder.Rows.RemoveAt(grdReminder.CurrentRow.Index)
+            dt_Reminder.Rows.Remove(CType(grdReminder.CurrentRow.DataBoundItem, DataRowView).Row)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -594,21 +598,21 @@ Public Class frmReminder
             ' time.
             Select Case SnoozeValue
                 Case 5
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddMinutes(5)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 10
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddMinutes(10)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 30
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddMinutes(30)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 1
-                    wdt_NextTime = CType(Now.ToShortTimeString(), DateTime)
+                    wdt_NextTime = Now.Date.Add(CType(Now.ToShortTimeString(), DateTime).TimeOfDay)
                     wdt_NextTime = wdt_NextTime.AddHours(1)
-                    wd_RemindDate &= " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
+                    wd_RemindDate = Format(wdt_NextTime, "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
                 Case 0
                     wdt_NextTime = "08:00"
                     wd_RemindDate = Format(DateAdd(DateInterval.Day, 1, Now.Date), "yyyy-MM-dd") & " " & FormatDateTime(wdt_NextTime, DateFormat.ShortTime)
