@@ -344,7 +344,7 @@ Partial Public Class frmReports
             lstrColumnList = "SELECT Employee.empName AS Name, Employee.empAddress AS Address, " & _
                             " Employee.empTelNo AS Telephone,Employee.empMobileNo AS [Mobile No], Employee.empEmail AS Email, ucDesignation.usrcName AS [Designation], EmployeeCO.empName AS [Coordinator],  " & _
                             " Employee.empMonthlyTarget AS [Monthly Target], " & _
-                            " Employee.empJoinDate AS [Joining Date], Employee.empLeaveDate AS [Leaving Date], Employee.empLoginID as [Login Name], Profile.profName AS Profile,Employee.empRemarks AS [Notes], Employee.empIsActive AS [IsActive] FROM ((Employee LEFT JOIN Profile ON Employee.profID = Profile.profID) LEFT JOIN usrChild AS ucDesignation ON Employee.empDesignation_usrcID= ucDesignation.usrcID) LEFT JOIN Employee AS EmployeeCO ON Employee.empID = EmployeeCO.empCoordinator_empID ORDER BY Employee.empName"
+                            " Employee.empJoinDate AS [Joining Date], Employee.empLeaveDate AS [Leaving Date], Employee.empLoginID as [Login Name], Profile.profName AS Profile,Employee.empRemarks AS [Notes], Employee.empIsActive AS [IsActive] FROM ((Employee LEFT JOIN Profile ON Employee.profID = Profile.profID) LEFT JOIN usrChild AS ucDesignation ON Employee.empDesignation_usrcID= ucDesignation.usrcID) LEFT JOIN Employee AS EmployeeCO ON Employee.empCoordinator_empID = EmployeeCO.empID ORDER BY Employee.empName"
             Return lstrColumnList
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
