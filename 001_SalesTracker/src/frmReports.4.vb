@@ -126,11 +126,17 @@ Partial Public Class frmReports
 
                     lblCustomTitle.Text = "Tentative Closure Date"
 
-                ' These tags also disable the date controls above, so their caption is cleared.
-                ' Tags 0, 10, 11, 12, 13, 14, 15 and 1503 are disabled above but not listed here,
-                ' so unless an earlier case matches them the caption keeps the previous report's
-                ' text.
-                Case 1001, _
+                ' These tags also disable the date controls above, so their caption is cleared,
+                ' unless an earlier case matches them.
+                Case 0, _
+                     10, _
+                     11, _
+                     12, _
+                     13, _
+                     14, _
+                     15, _
+                     1503, _
+                     1001, _
                      1002, _
                      1003, _
                      1004, _
