@@ -71,7 +71,7 @@ Partial Class frmRunScript
         Me.txtRunScript.Font = New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtRunScript.ForeColor = System.Drawing.Color.Black
         Me.txtRunScript.Location = New System.Drawing.Point(21, 45)
-        Me.txtRunScript.MaxLength = 100
+        Me.txtRunScript.MaxLength = 0
         Me.txtRunScript.Multiline = True
         Me.txtRunScript.Name = "txtRunScript"
         Me.txtRunScript.ScrollBars = System.Windows.Forms.ScrollBars.Both
