@@ -65,7 +65,8 @@ Public Class frmRunScript
                 MsgBox("Error in Encrypted Script." & vbCrLf & "Please copy script and re-run it.", MsgBoxStyle.Critical, "SalesTracker")
             ElseIf WP_ErrNum = 5 Then
                 MsgBox("Error in SQL Script." & vbCrLf & "Kindly Contact Galbetia Tech to regenerate the script.", MsgBoxStyle.Critical, "SalesTracker")
-
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
             End If
 
 
