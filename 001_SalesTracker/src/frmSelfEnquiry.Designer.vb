@@ -797,7 +797,7 @@ Partial Class frmSelfEnquiry
         '
         'dtpNextFupTime
         '
-        Me.dtpNextFupTime.CustomFormat = "hh:mm"
+        Me.dtpNextFupTime.CustomFormat = "HH:mm"
         Me.dtpNextFupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpNextFupTime.Location = New System.Drawing.Point(148, 61)
         Me.dtpNextFupTime.Name = "dtpNextFupTime"
