@@ -13,7 +13,7 @@ Partial Public Class frmSendMail
         dt_CustomerGrid.Clear()
         Try
             For Each row As DataRow In dt_BackupDataTable.Rows
-                Dim arrMailOfCust() As String = Split(row("E-MailID"), ",")
+                Dim arrMailOfCust() As String = Split(row("E-MailID").ToString, ",")
                 For i As Integer = 0 To arrMailOfCust.Length - 1
                     Dim arrMails() As String = Split(arrMailOfCust(i), ";")
                     For j As Integer = 0 To arrMails.Length - 1
