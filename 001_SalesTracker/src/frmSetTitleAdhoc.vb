@@ -231,8 +231,8 @@ Public Class frmSetTitleAdhoc
         Me.Cursor = Cursors.WaitCursor
         Try
             If rbByTeam.Checked Then
-                ' The combos are editable, so typed text alone also passes.
-                If cboByTeam.SelectedIndex = -1 And cboByTeam.Text = "" Then
+                ' The combos are editable, so only an entry chosen from the list passes.
+                If cboByTeam.SelectedIndex = -1 Then
                     errSetAdhoc.SetError(cboByTeam, "Please select Team from the list")
                     cboByTeam.Focus()
                     Return False
@@ -240,7 +240,7 @@ Public Class frmSetTitleAdhoc
                     errSetAdhoc.SetError(cboByTeam, "")
                 End If
             Else
-                If cboByEmployee.SelectedIndex = -1 And cboByEmployee.Text = "" Then
+                If cboByEmployee.SelectedIndex = -1 Then
                     errSetAdhoc.SetError(cboByEmployee, "Please select Employee from the list")
                     cboByEmployee.Focus()
                     Return False
@@ -266,7 +266,7 @@ Public Class frmSetTitleAdhoc
                 pEmpName = cboByTeamEmployee.Text
                 pIsByTeam = True
                 ' Exit Try skips setting pIsOkAction and closing, so the dialog stays open.
-                If pTeamID = -1 And pEmpID > 0 Then
+                If pTeamID <= 0 Then
                     MsgBox("Please select the Team and then Employee.", MsgBoxStyle.Critical, "SalesTracker")
                     cboByTeamEmployee.DataSource = Nothing
                     Exit Try
