@@ -190,9 +190,11 @@ Partial Public Class frmTeam
         Try
             Dim li_Ret As Integer
             lo_Trans.BeginTransaction()
-            ' Member rows for the team are removed before the Team row, and both deletes share one
-            ' transaction.
+            ' Member, product and brand rows for the team are removed before the Team row, and all
+            ' deletes share one transaction.
             li_Ret = lo_Trans.DeleteStatement(" DELETE FROM TeamEmployee WHERE tID=" & wl_TeamID)
+            li_Ret = lo_Trans.DeleteStatement(" DELETE FROM TeamProducts WHERE tID=" & wl_TeamID)
+            li_Ret = lo_Trans.DeleteStatement(" DELETE FROM TeamBrands WHERE tID=" & wl_TeamID)
             li_Ret = lo_Trans.DeleteStatement("DELETE FROM Team WHERE tID=" & wl_TeamID)
             lo_Trans.CommitTransaction()
             ' li_Ret holds only the Team delete's count. When wl_TeamID matches no team, such as 0
