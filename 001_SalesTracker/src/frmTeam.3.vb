@@ -212,8 +212,8 @@ Partial Public Class frmTeam
          odt_TeamMembers.Columns.Item("empID").DefaultValue = 0
 
          odt_TeamMembers.Columns.Add().ColumnName = "empName"
-         odt_TeamMembers.Columns.Item("empID").DataType = Type.GetType("System.String")
-         odt_TeamMembers.Columns.Item("empID").DefaultValue = ""
+         odt_TeamMembers.Columns.Item("empName").DataType = Type.GetType("System.String")
+         odt_TeamMembers.Columns.Item("empName").DefaultValue = ""
 
          ' Removed members are flagged here and hidden by the view filter instead of being taken
          ' out of the table.
