@@ -202,6 +202,7 @@ Partial Public Class frmTeam
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
+        frmTeamEmp.Dispose()
     End Sub
 
 #End Region
@@ -464,6 +465,7 @@ Partial Public Class frmTeam
             grdTeam.ClearSelection()
             Cursor = Cursors.Arrow
         Catch ex As Exception
+            Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
