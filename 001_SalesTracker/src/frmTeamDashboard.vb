@@ -254,7 +254,7 @@ Public Class frmTeamDashboard
     End Sub
 
     ''' <summary>
-    ''' Each of these four grids gets a Total row in wp_Fill, so RowCount - 1 is always that row.
+    ''' Each of these four grids gets a Total row in wp_Fill, so RowCount - 1 is that row when the grid has rows.
     ''' grdRecentDocuments has no total and is left alone.
     ''' </summary>
     Private Sub frmTeamDashboard_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LostFocus
@@ -264,22 +264,22 @@ Public Class frmTeamDashboard
             CELLstyle = New DataGridViewCellStyle
             CELLstyle.Font = New Font(grdPFFollowup.Font, FontStyle.Bold)
             myTotalRow = grdPFFollowup.RowCount - 1
-            grdPFFollowup.Rows(myTotalRow).DefaultCellStyle = CELLstyle
+            If myTotalRow >= 0 Then grdPFFollowup.Rows(myTotalRow).DefaultCellStyle = CELLstyle
 
             CELLstyle = New DataGridViewCellStyle
             CELLstyle.Font = New Font(grdEmpWiseOpenEnq.Font, FontStyle.Bold)
             myTotalRow = grdEmpWiseOpenEnq.RowCount - 1
-            grdEmpWiseOpenEnq.Rows(myTotalRow).DefaultCellStyle = CELLstyle
+            If myTotalRow >= 0 Then grdEmpWiseOpenEnq.Rows(myTotalRow).DefaultCellStyle = CELLstyle
 
             CELLstyle = New DataGridViewCellStyle
             CELLstyle.Font = New Font(grdRecentEnquiry.Font, FontStyle.Bold)
             myTotalRow = grdRecentEnquiry.RowCount - 1
-            grdRecentEnquiry.Rows(myTotalRow).DefaultCellStyle = CELLstyle
+            If myTotalRow >= 0 Then grdRecentEnquiry.Rows(myTotalRow).DefaultCellStyle = CELLstyle
 
             CELLstyle = New DataGridViewCellStyle
             CELLstyle.Font = New Font(grdRBEnquiry.Font, FontStyle.Bold)
             myTotalRow = grdRBEnquiry.RowCount - 1
-            grdRBEnquiry.Rows(myTotalRow).DefaultCellStyle = CELLstyle
+            If myTotalRow >= 0 Then grdRBEnquiry.Rows(myTotalRow).DefaultCellStyle = CELLstyle
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
