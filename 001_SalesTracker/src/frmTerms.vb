@@ -143,8 +143,9 @@ Public Class frmTerms
                 Else
                     Select Case lo_Keys
                         Case Keys.Control + Keys.Add, Keys.Control + Keys.Oemplus
-                            btnMnuTerms.Enabled = True And btnMnuTerms.Visible
-                            cmsTerms.Show(btnMnuTerms, 10, 15)
+                            If btnMnuTerms.Enabled = True And btnMnuTerms.Visible = True Then
+                                cmsTerms.Show(btnMnuTerms, 10, 15)
+                            End If
                     End Select
 
                 End If
@@ -425,7 +426,8 @@ Public Class frmTerms
             MsgBox("Term Saved !", MsgBoxStyle.Information, "SalesTracker")
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            Throw
         End Try
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
@@ -611,7 +613,8 @@ Public Class frmTerms
             MsgBox("Terms Saved !", MsgBoxStyle.Information, "SalesTracker")
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
+            Throw
         End Try
 
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
@@ -1062,6 +1065,7 @@ Public Class frmTerms
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
+            frm_Terms.Dispose()
             frm_Terms = Nothing
         End Try
 
@@ -1156,6 +1160,7 @@ Public Class frmTerms
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
             lrow_TermsDetails = Nothing
+            frm_Terms.Dispose()
             frm_Terms = Nothing
         End Try
 
