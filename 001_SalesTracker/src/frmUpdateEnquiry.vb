@@ -69,7 +69,7 @@ Public Class frmUpdateEnquiry
                 ld_PaymentDate = "NULL"
             Else
                 ldb_bookedamount = Trim(txtTotalAmt.Text.Replace("'", "''"))
-                ld_PaymentDate = Format(Me.dtpPaymentDate.Value.Date, "yyyy-MM-dd")
+                ld_PaymentDate = "'" & Format(Me.dtpPaymentDate.Value.Date, "yyyy-MM-dd") & "'"
             End If
 
             Dim ll_ReasonID As Long
@@ -91,7 +91,7 @@ Public Class frmUpdateEnquiry
 
 
             If cboStatus.SelectedValue = 1 Then
-                If IsNumeric(Trim(txtIncentive.Text)) = True Then
+                If Trim(txtIncentive.Text) = "" Or IsNumeric(Trim(txtIncentive.Text)) = True Then
                     ErrEnquiryStatus.SetError(txtIncentive, "")
                     If Trim(txtIncentive.Text) = "" Then
                         ldb_Incentive = 0.0
@@ -134,7 +134,7 @@ Public Class frmUpdateEnquiry
 
             myTrans.BeginTransaction()
 
-            myTrans.UpdateStatement("UPDATE Enquiry set enqStatusDate = '" & ld_StatusDate & "', enqStatus_syscID =" & ll_StatusId & ", enqReason_usrcID =" & ll_ReasonID & ", enqBookedAmount =" & ldb_bookedamount & ", enqIncentive =" & ldb_Incentive & ", enqStatusRemarks ='" & ls_StatusRemarks & "', enqPaymentType_usrcID=" & ll_PaymentTypeID & ", enqBankName='" & ls_BankName & "', enqChequeNo='" & ls_ChequeNo & "', enqAmountPaid=" & ldb_amountpaid & ", enqPaymentDate=" & ld_PaymentDate & ", enqPaymentRemark='" & ls_PaymentRemarks & "' WHERE enqID = " & wl_enqID)
+            myTrans.UpdateStatement("UPDATE Enquiry set enqStatusDate = '" & ld_StatusDate & "', enqStatus_syscID =" & ll_StatusId & ", enqReason_usrcID =" & ll_ReasonID & ", enqBookedAmount =" & ldb_bookedamount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", enqIncentive =" & ldb_Incentive.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", enqStatusRemarks ='" & ls_StatusRemarks & "', enqPaymentType_usrcID=" & ll_PaymentTypeID & ", enqBankName='" & ls_BankName & "', enqChequeNo='" & ls_ChequeNo & "', enqAmountPaid=" & ldb_amountpaid.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", enqPaymentDate=" & ld_PaymentDate & ", enqPaymentRemark='" & ls_PaymentRemarks & "' WHERE enqID = " & wl_enqID)
 
             If cboStatus.Text = "Won" Then
                 For Each dr As DataRow In dt_EnqProdDetail.Rows
@@ -147,13 +147,13 @@ Public Class frmUpdateEnquiry
                         ls_opDescription = dr.Item("opDescription")
                         ls_opDescription = Trim(ls_opDescription.Replace("'", "''"))
                         Dim lOrderProductID = myTrans.InsertStatement("INSERT INTO OrderProduct(enqID,ProdID,bndID,opModel,opQuantity,opRate,opAmount,opDescription) " & _
-                         "VALUES(" & wl_enqID & "," & dr("ProdID") & "," & dr("bndID") & ",'" & dr("opModel").ToString().Replace("'", "''") & "'," & dr("Qty") & "," & dr("Rate") & "," & dr("Amount") & ",'" & ls_opDescription & "')")
+                         "VALUES(" & wl_enqID & "," & dr("ProdID") & "," & dr("bndID") & ",'" & dr("opModel").ToString().Replace("'", "''") & "'," & Convert.ToString(dr("Qty"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(dr("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(dr("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ",'" & ls_opDescription & "')")
                     ElseIf dr("opID") > 0 Then
                         ls_opDescription = dr.Item("opDescription")
                         ls_opDescription = Trim(ls_opDescription.Replace("'", "''"))
                         myTrans.UpdateStatement(" UPDATE OrderProduct SET enqID = " & wl_enqID & "," + " ProdID = " & dr("ProdID") & _
-                                               ",bndID=" & dr("bndID") & ",opModel='" & dr("opModel").ToString().Replace("'", "''") & "', opQuantity=" & dr("Qty") & "," & " opRate=" & dr("Rate") & _
-                                                ",opAmount =" & dr("Amount") & ",opDescription= '" & ls_opDescription & "'" & " WHERE opID = " & dr("opID") & " ")
+                                               ",bndID=" & dr("bndID") & ",opModel='" & dr("opModel").ToString().Replace("'", "''") & "', opQuantity=" & Convert.ToString(dr("Qty"), System.Globalization.CultureInfo.InvariantCulture) & "," & " opRate=" & Convert.ToString(dr("Rate"), System.Globalization.CultureInfo.InvariantCulture) & _
+                                                ",opAmount =" & Convert.ToString(dr("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ",opDescription= '" & ls_opDescription & "'" & " WHERE opID = " & dr("opID") & " ")
                     End If
 
                 Next
