@@ -102,9 +102,9 @@ Public Class frmUpdateLastNo
             ' Input that is not numeric changes nothing and opens no transaction.
             If IsNumeric(newLastNO) Then
                 trans.BeginTransaction()
-                ' The value passes through Val, so the statement gets a number rather than the
+                ' The value passes through CDbl, so the statement gets a number rather than the
                 ' typed text.
-                sql = "UPDATE LastNo SET lnoLastNumber=" & Val(newLastNO) & " WHERE lnoID=  " & lnoId
+                sql = "UPDATE LastNo SET lnoLastNumber=" & CDbl(newLastNO).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE lnoID=  " & lnoId
                 trans.UpdateStatement(sql)
                 trans.CommitTransaction()
                 ' The grid is reloaded only after a commit, so it shows the stored value.
