@@ -400,6 +400,8 @@ Public Class frmUploadBrand
                 wf_Application.Quit()
             End If
             wf_Application = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
         End Try
     End Function
 
@@ -613,8 +615,8 @@ Public Class frmUploadBrand
                         Exit For
                     End If
                 Next
-                wp_ds.AcceptChanges()
                 wp_Trans.CommitTransaction()
+                wp_ds.AcceptChanges()
 
                 wp_dsCount = wp_ds.Tables(0).Rows.Count
                 wp_Successcount = (Val(wl_totalCount) - Val(wp_dsCount))
@@ -640,6 +642,12 @@ Public Class frmUploadBrand
                 End If
             End If
         Catch ex As Exception
+            If wp_ds IsNot Nothing Then
+                wp_ds.RejectChanges()
+            End If
+            btnNew.Enabled = True
+            btnSave.Enabled = True
+            btnUpload.Enabled = True
             wp_Trans.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
