@@ -128,6 +128,8 @@ Public Class frmUploadCustomer
                 ExcelApp.Quit()
             End If
             ExcelApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
             XLSfile = Nothing
         End Try
     End Function
@@ -278,6 +280,7 @@ Public Class frmUploadCustomer
             btnImport.Focus()
             btnSave.Enabled = False
             wp_SetIcon()
+            wp_CheckRightsOnLoad()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
@@ -525,8 +528,8 @@ Public Class frmUploadCustomer
                     End If
 
                 Next
-                myDs.AcceptChanges()
                 myTransaction.CommitTransaction()
+                myDs.AcceptChanges()
                 Dim remainingRecords As Long = myDs.Tables(0).Rows.Count
                 Dim processedReocrds As Long = Val(Wl_totalCount) - Val(remainingRecords)
 
@@ -556,6 +559,10 @@ Public Class frmUploadCustomer
             End If
 
         Catch ex As Exception
+            If myDs IsNot Nothing Then myDs.RejectChanges()
+            btnNew.Enabled = True
+            btnSave.Enabled = True
+            btnUpload.Enabled = True
             myTransaction.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
@@ -725,6 +732,7 @@ Public Class frmUploadCustomer
 
                 If ds.Tables(0).Rows.Count = 0 Then
                     MsgBox("No data found", MsgBoxStyle.Exclamation, "SalesTracker")
+                    Cursor = Cursors.Arrow
                     Exit Sub
                 End If
             Catch ex As Exception
