@@ -133,6 +133,9 @@ Public Class frmUploadEnquiry
             ObjWB = Nothing
             If ObjApp IsNot Nothing Then ObjApp.Quit()
             ObjApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
+            GC.Collect()
             ls_filename = Nothing
         End Try
     End Function
@@ -565,6 +568,7 @@ Public Class frmUploadEnquiry
                             btnSave.Enabled = False
                             btnUpload.Enabled = False
                         End If
+                        ofrmUploadLeadDetails.Dispose()
                     End If
                 End If
             End If
@@ -1175,8 +1179,8 @@ Public Class frmUploadEnquiry
                         Exit For
                     End If
                 Next
-                oDs.AcceptChanges()
                 otrans.CommitTransaction()
+                oDs.AcceptChanges()
 
                 Dim Ln_Count As Long = CLng(oDs.Tables(0).Rows.Count)
                 Dim Ln_dif As Long = CLng(Val(Wl_totalCount) - Val(Ln_Count))
@@ -1203,6 +1207,9 @@ Public Class frmUploadEnquiry
             End If
 
         Catch ex As Exception
+            If oDs IsNot Nothing Then oDs.RejectChanges()
+            btnSave.Enabled = True
+            btnNew.Enabled = True
             otrans.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
