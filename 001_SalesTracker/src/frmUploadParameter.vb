@@ -59,6 +59,7 @@ Public Class frmUploadParameter
             btnImport.Focus()
             btnSave.Enabled = False
             wp_SetIcon()
+            wp_CheckRightsOnLoad()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
@@ -155,8 +156,8 @@ Public Class frmUploadParameter
                     i = i + 1
                     If i = 5 Then Exit For
                 Next
-                ds.AcceptChanges()
                 itrans.CommitTransaction()
+                ds.AcceptChanges()
                 Dim ds_TotalRowCount As Long = ds.Tables(0).Rows.Count
                 Dim ds_BalanceRecord As Long = Val(Wl_totalCount) - Val(ds_TotalRowCount)
                 If ds_TotalRowCount = 0 Then
@@ -185,6 +186,10 @@ Public Class frmUploadParameter
             End If
 
         Catch ex As Exception
+            If grdParameter.DataSource IsNot Nothing Then CType(grdParameter.DataSource, DataSet).RejectChanges()
+            btnNew.Enabled = True
+            btnSave.Enabled = True
+            btnUpload.Enabled = True
             itrans.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -237,7 +242,7 @@ Public Class frmUploadParameter
                 If bw_Add = False Then
                     btnNew.Enabled = False
                     btnImport.Enabled = False
-                    btnSave.Enabled = True
+                    btnSave.Enabled = False
                 ElseIf bw_Add = True Then
                     btnNew.Enabled = True
                     btnImport.Enabled = True
@@ -280,6 +285,8 @@ Public Class frmUploadParameter
             wb = Nothing
             If xlApp IsNot Nothing Then xlApp.Quit()
             xlApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
         End Try
     End Function
     Private Function wf_DataValidation() As Boolean
@@ -561,6 +568,7 @@ Public Class frmUploadParameter
             If txtSelectFileName.Text = "" Then
                 MsgBox("Please select the file", MsgBoxStyle.Exclamation, "SalesTracker")
                 errProvider.SetError(btnImport, "Please select the file")
+                Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
 
