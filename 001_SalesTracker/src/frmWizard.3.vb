@@ -109,14 +109,14 @@ Partial Public Class frmWizard
                 End If
             Next
 
-            lsSQL = "SELECT empID FROM Employee WHERE empName = '" & cboTM.Text.Replace("'", "''") & "'"
+            lsSQL = "SELECT empID FROM Employee WHERE empName = '" & Mid(cboTM.Text, 1, 50).Replace("'", "''") & "'"
             llTeamID = OTrans.GetSingleValue(lsSQL)
 
             If llTeamID <> 0 Then
                 lsSQL = "UPDATE Employee SET profID = 14 WHERE empID = " & llTeamID
                 OTrans.UpdateStatement(lsSQL)
-                lsTagDiv = Trim(txtTeam.Text.Replace("'", "''"))
-                lsTagDiv = Mid(lsTagDiv, 1, 50)
+                lsTagDiv = Trim(txtTeam.Text)
+                lsTagDiv = Mid(lsTagDiv, 1, 50).Replace("'", "''")
                 lsSQL = "INSERT INTO Team(tName,empID,tCreatedDate,tIsActive)VALUES('" & lsTagDiv & "'," & llTeamID & ",'" & Format(Today, "yyyy-MM-dd") & "'," & ClsValueParser.BooleanValue(True) & ")"
                 llTID = OTrans.InsertStatement(lsSQL)
                 For Each odr In odt_Employee.Rows
@@ -164,7 +164,7 @@ Partial Public Class frmWizard
                     End If
 
                     lsCompName = Mid(lsCompName, 1, 50)
-                    lsSQL = "INSERT INTO Product(ProdName,ProdPrice,ProdIsActive) VALUES('" & lsCompName.Replace("'", "''") & "'," & ldPrice & "," & ClsValueParser.BooleanValue(True) & ")"
+                    lsSQL = "INSERT INTO Product(ProdName,ProdPrice,ProdIsActive) VALUES('" & lsCompName.Replace("'", "''") & "'," & ldPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
             Next
@@ -173,11 +173,10 @@ Partial Public Class frmWizard
             For lnK = 0 To lsBrandy.Length - 1
                 lsBrand = lsBrandy(lnK).ToString
 
-                lsBrand = lsBrand.Replace("'", "''")
 
                 lblnYesNo = lsBrand <> ""
                 If lblnYesNo = True Then
-                    lsBrand = Mid(lsBrand, 1, 100)
+                    lsBrand = Mid(lsBrand, 1, 100).Replace("'", "''")
                     lsSQL = "INSERT INTO Brand(bndName,bndIsActive) VALUES('" & lsBrand & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lsSQL)
                 End If
