@@ -32,8 +32,16 @@ Partial Public Class frmWizard
 
     Private Sub btnNxtStatus_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnNxtStatus.MouseMove
         Try
-            btnNxtStatus.BackgroundImage = My.Resources.next_gray()
+            btnNxtStatus.BackgroundImage = My.Resources.next_magenta()
 
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+        End Try
+    End Sub
+
+    Private Sub btnNxtStatus_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNxtStatus.MouseLeave
+        Try
+            btnNxtStatus.BackgroundImage = My.Resources.next_gray()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
