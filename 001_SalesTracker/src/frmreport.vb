@@ -128,6 +128,15 @@ Public Class frmReport : Implements IMaster
         End Try
 
     End Sub
+    Private Sub frmReport_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        'purpose :   release the report shown in the viewer
+        Dim lo_Report As ReportDocument = TryCast(crvReport.ReportSource, ReportDocument)
+        crvReport.ReportSource = Nothing
+        If lo_Report IsNot Nothing Then
+            lo_Report.Close()
+            lo_Report.Dispose()
+        End If
+    End Sub
     Private Sub frmReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'purpose: *Event Occure due to load form:
         '               *Load
@@ -277,7 +286,12 @@ Public Class frmReport : Implements IMaster
             ' The report path is shown with the error so a missing or unreadable file can be
             ' identified.
             MsgBox(ex.Message + vbCrLf + lsRPTFileName, MsgBoxStyle.Critical, "SalesTracker")
+            If crvReport.ReportSource IsNot _Report Then
+                _Report.Dispose()
+            End If
         End Try
+
+        _XMLDoc.Dispose()
 
         ' The cursor is reset after the Try block so it is restored even when loading fails.
         Me.Cursor = Cursors.Arrow

@@ -32,6 +32,7 @@ End Namespace
 Namespace CrystalDecisions.CrystalReports.Engine
 
     Public Class ReportDocument
+        Inherits System.ComponentModel.Component
         Public Property FileName As String = ""
         Public Property RecordSelectionFormula As String = ""
         Public ReadOnly Property DataDefinition As New DataDefinition
@@ -39,6 +40,9 @@ Namespace CrystalDecisions.CrystalReports.Engine
         ''' <summary>Keeps the path; the layout inside the .rpt is not read.</summary>
         Public Sub Load(ByVal filename As String)
             Me.FileName = filename
+        End Sub
+        ''' <summary>No file is held open, so there is nothing to release.</summary>
+        Public Sub Close()
         End Sub
     End Class
 
