@@ -20,7 +20,7 @@ Public Class lblWarining
                 If bw_Add = False Then
                     Me.btnNew.Enabled = False
                     Me.btnImport.Enabled = False
-                    Me.btnSave.Enabled = True
+                    Me.btnSave.Enabled = False
                 ElseIf bw_Add = True Then
                     Me.btnNew.Enabled = True
                     Me.btnImport.Enabled = True
@@ -96,6 +96,8 @@ Public Class lblWarining
                 oXlapp.Quit()
             End If
             oXlapp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
         End Try
 
         Me.Cursor = Cursors.Arrow
@@ -276,6 +278,7 @@ Public Class lblWarining
             btnImport.Focus()
             btnSave.Enabled = False
             wp_SetIcon()
+            wp_CheckRightsOnLoad()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -461,7 +464,7 @@ Public Class lblWarining
                     End If
 
                     Wl_Val = ao_trn.InsertStatement("INSERT INTO Product (prodname,prodcode,proddescription,prodprice,prodIsActive) " & _
-                                  "VALUES ('" & sl_Name & "','" & sl_Code & "','" & sl_Description & "'," & dbl_Price & "," & ClsValueParser.BooleanValue(True) & ")")
+                                  "VALUES ('" & sl_Name & "','" & sl_Code & "','" & sl_Description & "'," & dbl_Price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ClsValueParser.BooleanValue(True) & ")")
 
                     ds.Tables(0).Rows(Wl_Count).Delete()
                     Wl_Count = Wl_Count + 1
@@ -473,8 +476,8 @@ Public Class lblWarining
 
                 Next
 
-                ds.AcceptChanges()
                 ao_trn.CommitTransaction()
+                ds.AcceptChanges()
                 lg_CustsCount = ds.Tables(0).Rows.Count
                 lg_rcount = Val(Wl_totalCount) - Val(lg_CustsCount)
                 If lg_CustsCount = 0 Then
@@ -498,6 +501,11 @@ Public Class lblWarining
                 End If
             End If
         Catch ex As Exception
+            Dim ds_Failed As DataSet = TryCast(grdProduct.DataSource, DataSet)
+            If ds_Failed IsNot Nothing Then ds_Failed.RejectChanges()
+            btnSave.Enabled = True
+            btnNew.Enabled = True
+            btnUpload.Enabled = True
             ao_trn.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         Finally
