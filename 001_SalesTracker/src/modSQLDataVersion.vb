@@ -139,10 +139,9 @@ Module modSQLDataVersion
             OSQLTrans.UpdateStatement_SQL_Temp("set identity_insert SystemSettingsChild off")
 
 
-            ' CDate reads DateApplied using the current culture, so this day-first text parses as
-            ' written only under a culture that puts the day before the month. The result goes
+            ' DateApplied is read as day-first text whatever the current culture. The result goes
             ' into the SQL text as yyyy-MM-dd.
-            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 8 & ",'" & Format(CDate(DateApplied), "yyyy-MM-dd") & "','" & Desciption & "')"
+            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 8 & ",'" & Format(DateTime.ParseExact(DateApplied, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), "yyyy-MM-dd") & "','" & Desciption & "')"
             ' The version row is written inside the same transaction as the changes. A rollback
             ' removes it as well, so the version is recorded only when the whole step commits.
             OSQLTrans.UpdateStatement(Strsql)
@@ -624,10 +623,10 @@ Module modSQLDataVersion
             OSQLTrans.InsertStatement("ALTER TABLE OrderProduct ADD CONSTRAINT [DF__OrderProd__opQuantity]DEFAULT 0 FOR opQuantity")
 
 
-            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 2 & ",'" & Format(CDate(DateApplied), "yyyy-MM-dd") & "','" & Desciption & "')"
+            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 2 & ",'" & Format(DateTime.ParseExact(DateApplied, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), "yyyy-MM-dd") & "','" & Desciption & "')"
             OSQLTrans.InsertStatement(Strsql)
-            MsgBox("Database Migrated!", vbInformation + vbOKOnly, "SalesTracker")
             OSQLTrans.CommitTransaction()
+            MsgBox("Database Migrated!", vbInformation + vbOKOnly, "SalesTracker")
         Catch ex As Exception
             OSQLTrans.RollbackTransaction()
             Throw ex
@@ -651,12 +650,12 @@ Module modSQLDataVersion
             OSQLTrans.InsertStatement("INSERT INTO ProfileRights (modID,profID,prCanAdd,prCanEdit, prCanDelete,prCanView,prCanPrint,prCanCancel,prCanExport)  VALUES (35,1," & isactive & "," & isactive & "," & isactive & "," & isactive & "," & isactive & "," & isactive & "," & isactive & ")")
             OSQLTrans.InsertStatement("INSERT INTO ProfileRights (modID,profID,prCanAdd,prCanEdit, prCanDelete,prCanView,prCanPrint,prCanCancel,prCanExport)  VALUES (36,1," & isactive & "," & isactive & "," & isactive & "," & isactive & "," & isactive & "," & isactive & "," & isactive & ")")
 
-            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 3 & ",'" & Format(CDate(DateApplied), "yyyy-MM-dd") & "','" & Desciption & "')"
+            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 3 & ",'" & Format(DateTime.ParseExact(DateApplied, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), "yyyy-MM-dd") & "','" & Desciption & "')"
             OSQLTrans.InsertStatement(Strsql)
 
-            MsgBox("Database Migrated!", vbInformation + vbOKOnly, "SalesTracker")
-
             OSQLTrans.CommitTransaction()
+
+            MsgBox("Database Migrated!", vbInformation + vbOKOnly, "SalesTracker")
         Catch ex As Exception
             OSQLTrans.RollbackTransaction()
             Throw ex
@@ -687,12 +686,12 @@ Module modSQLDataVersion
             OSQLTrans.UpdateStatement("UPDATE Modules SET modIsActive=" + isactive + " WHERE modID=15")
 
             OSQLTrans.UpdateStatement("CREATE TABLE [EnquiryFTP]([efID] [numeric](18, 0) IDENTITY(1,1) NOT NULL,[enqID] [numeric](18, 0) NULL,[efFileName] [varchar](255) NULL,[efDate] [datetime] NULL,[efType_usrcID] [numeric](18, 0) NULL,[efRemarks] [varchar](255)  NULL,[efFilesize] [decimal](18, 2) NULL,[AuditUserID] [varchar](50) NULL,[AuditCreatedDate] [datetime] NULL,[AuditModifiedDate] [datetime] NULL)")
-            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 4 & ",'" & Format(CDate(DateApplied), "yyyy-MM-dd") & "','" & Desciption & "')"
+            Strsql = "INSERT INTO DataVersion(davID,davDate,davDescription) VALUES (" & 4 & ",'" & Format(DateTime.ParseExact(DateApplied, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), "yyyy-MM-dd") & "','" & Desciption & "')"
             OSQLTrans.UpdateStatement(Strsql)
 
-            MsgBox("Database Migrated!", vbInformation + vbOKOnly, "SalesTracker")
-
             OSQLTrans.CommitTransaction()
+
+            MsgBox("Database Migrated!", vbInformation + vbOKOnly, "SalesTracker")
         Catch ex As Exception
             OSQLTrans.RollbackTransaction()
             Throw ex
