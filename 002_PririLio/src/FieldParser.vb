@@ -139,9 +139,9 @@ Public Class FieldParser
             ElseIf il_dbtype = edbtype.Sql Then
                 Select Case dateformat
                     Case edateformat.ddMMMyyyy
-                        SqlString = "Replace(Convert(varchar," & Fieldname & ",106),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar," & Fieldname & ",106),' ','" & seperator & "')"
                     Case edateformat.ddMMMyy
-                        SqlString = "Replace(Convert(varchar," & Fieldname & ",6),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar," & Fieldname & ",6),' ','" & seperator & "')"
                     Case edateformat.ddMMyyyy
                         SqlString = "Replace(Convert(varchar," & Fieldname & ",103),'/','" & seperator & "')"
                     Case edateformat.ddMMyy
@@ -188,17 +188,17 @@ Public Class FieldParser
             ElseIf il_dbtype = edbtype.Sql Then
                 Select Case dateformat
                     Case edateformat.ddMMMyyyy
-                        SqlString = "Replace(Convert(varchar,'" & Value & "',106),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar,Convert(datetime,'" & Value & "'),106),' ','" & seperator & "')"
                     Case edateformat.ddMMMyy
-                        SqlString = "Replace(Convert(varchar,'" & Value & "',6),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar,Convert(datetime,'" & Value & "'),6),' ','" & seperator & "')"
                     Case edateformat.ddMMyyyy
-                        SqlString = "Replace(Convert(varchar,'" & Value & "',103),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar,Convert(datetime,'" & Value & "'),103),'/','" & seperator & "')"
                     Case edateformat.ddMMyy
-                        SqlString = "Replace(Convert(varchar,'" & Value & "',3),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar,Convert(datetime,'" & Value & "'),3),'/','" & seperator & "')"
                     Case edateformat.yyyyMMdd
-                        SqlString = "Replace(Convert(varchar,'" & Value & "',111),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar,Convert(datetime,'" & Value & "'),111),'/','" & seperator & "')"
                     Case edateformat.yyMMdd
-                        SqlString = "Replace(Convert(varchar,'" & Value & "',11),'/','" & seperator & "')"
+                        SqlString = "Replace(Convert(varchar,Convert(datetime,'" & Value & "'),11),'/','" & seperator & "')"
                 End Select
             End If
             Return SqlString
@@ -267,9 +267,9 @@ Public Class FieldParser
 
             If il_dbtype = edbtype.Access Then
 
-                sqlstr = "DateAdd('" & ParseDateInterval(dateinterval) & "'," & number & "," & value & ")"
+                sqlstr = "DateAdd('" & ParseDateInterval(ToFieldInterval(dateinterval)) & "'," & number & "," & value & ")"
             Else
-                sqlstr = "DateAdd(" & ParseDateInterval(dateinterval) & "," & number & "," & value & ")"
+                sqlstr = "DateAdd(" & ParseDateInterval(ToFieldInterval(dateinterval)) & "," & number & "," & value & ")"
 
             End If
             Return sqlstr
@@ -298,9 +298,9 @@ Public Class FieldParser
             ' Access DatePart takes the interval as a quoted string, while SQL Server takes a bare
             ' keyword.
             If il_dbtype = edbtype.Access Then
-                sqlstr = "DatePart('" & ParseDateInterval(dateinterval) & "'," & value & ")"
+                sqlstr = "DatePart('" & ParseDateInterval(ToFieldInterval(dateinterval)) & "'," & value & ")"
             ElseIf il_dbtype = edbtype.Sql Then
-                sqlstr = "DatePart(" & ParseDateInterval(dateinterval) & "," & value & ")"
+                sqlstr = "DatePart(" & ParseDateInterval(ToFieldInterval(dateinterval)) & "," & value & ")"
             End If
             Return sqlstr
         Catch ex As Exception
@@ -331,6 +331,18 @@ Public Class FieldParser
         Catch ex As Exception
             Throw ex
         End Try
+    End Function
+
+    Private Function ToFieldInterval(ByVal dateinterval As Microsoft.VisualBasic.DateInterval) As eDateInterval
+        Select Case dateinterval
+            Case Microsoft.VisualBasic.DateInterval.Year
+                Return eDateInterval.year
+            Case Microsoft.VisualBasic.DateInterval.Month
+                Return eDateInterval.month
+            Case Microsoft.VisualBasic.DateInterval.Day
+                Return eDateInterval.day
+        End Select
+        Return CType(0, eDateInterval)
     End Function
 
     Public Function GetServerDate() As String
