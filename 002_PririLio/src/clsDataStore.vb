@@ -129,6 +129,10 @@ Public Class clsDataStore
             oTransaction = oConnection.BeginTransaction
 
         Catch ex As Exception
+            If Not IsNothing(oConnection) Then
+                oConnection.Dispose()
+                oConnection = Nothing
+            End If
             Throw ex
         End Try
     End Sub
@@ -140,6 +144,8 @@ Public Class clsDataStore
             oTransaction.Commit()
             oTransaction.Dispose()
             oConnection.Dispose()
+            oConnection = Nothing
+            oTransaction = Nothing
         Catch ex As Exception
             Throw ex
         End Try
@@ -179,6 +185,12 @@ Public Class clsDataStore
         Catch ex As Exception
             Return False
 
+        Finally
+            If Not IsNothing(oConnection) Then
+                oConnection.Close()
+                oConnection.Dispose()
+                oConnection = Nothing
+            End If
         End Try
     End Function
 
@@ -541,6 +553,14 @@ Public Class clsDataStore
             ' SpName, which must be set before calling.
             cmdFill.CommandText = ws_spname
             cmdFill.CommandType = CommandType.StoredProcedure
+            If Not IsNothing(tblParameters) Then
+                For Each drParam As DataRow In tblParameters.Rows
+                    Dim prmFill As DbParameter = cmdFill.CreateParameter
+                    prmFill.ParameterName = CStr(drParam.Item("ParameterName"))
+                    prmFill.Value = drParam.Item("ParameterValue")
+                    cmdFill.Parameters.Add(prmFill)
+                Next
+            End If
             cmdFill.Connection = oConnection
             dataAdapt.SelectCommand = cmdFill
             dataAdapt.Fill(fillTable)
@@ -555,6 +575,11 @@ Public Class clsDataStore
             Return fillTable
 
         Catch ex As Exception
+            If bConnectionStatus AndAlso Not IsNothing(oConnection) Then
+                oConnection.Close()
+                oConnection.Dispose()
+                oConnection = Nothing
+            End If
             Throw ex
 
         Finally
