@@ -177,9 +177,7 @@ Public Class frmQuotProducts
             If txtModel.Text = "" Then
                 ldr_row("qdModel") = ""
             Else
-                ' Single quotes are stored doubled, so a model typed as 2'6 is written to the row
-                ' as 2''6.
-                ldr_row("qdModel") = Trim(txtModel.Text.Replace("'", "''"))
+                ldr_row("qdModel") = Trim(txtModel.Text)
             End If
             If txtQty.Text = "" Then
                 ldr_row("qdQty") = 0
@@ -210,7 +208,7 @@ Public Class frmQuotProducts
             If txtDescription.Text = "" Then
                 ldr_row("qdDescription") = ""
             Else
-                ldr_row("qdDescription") = Trim(txtDescription.Text.Replace("'", "''"))
+                ldr_row("qdDescription") = Trim(txtDescription.Text)
             End If
             If txtUnit.Text = "" Then
                 ldr_row("qdUnit") = ""
@@ -261,7 +259,7 @@ Public Class frmQuotProducts
                     .Rows(ll_row).Item("bndID") = cboBrand.SelectedValue
                     .Rows(ll_row).Item("bndName") = cboBrand.Text
                 End If
-                .Rows(ll_row).Item("qdModel") = Trim(txtModel.Text.Replace("'", "''"))
+                .Rows(ll_row).Item("qdModel") = Trim(txtModel.Text)
                 ' IIf evaluates both branches. Val of an empty string is 0, so the unused branch
                 ' cannot throw here.
                 .Rows(ll_row).Item("qdQty") = IIf(txtQty.Text = "", 0, Math.Round(Val(txtQty.Text), 2))
@@ -269,8 +267,8 @@ Public Class frmQuotProducts
                 .Rows(ll_row).Item("qdRate") = IIf(txtRate.Text = "", 0, Math.Round(Val(txtRate.Text), 2))
                 .Rows(ll_row).Item("qdDiscountPercentage") = IIf(txtDiscountPercent.Text = "", 0, Math.Round(Val(txtDiscountPercent.Text), 2))
                 .Rows(ll_row).Item("qdDiscountAmount") = IIf(txtDiscountAmt.Text = "", 0, Math.Round(Val(txtDiscountAmt.Text), 2))
-                .Rows(ll_row).Item("qdDescription") = Trim(txtDescription.Text.Replace("'", "''"))
-                .Rows(ll_row).Item("qdUnit") = Trim(txtUnit.Text.Replace("'", "''"))
+                .Rows(ll_row).Item("qdDescription") = Trim(txtDescription.Text)
+                .Rows(ll_row).Item("qdUnit") = Trim(txtUnit.Text)
                 .Rows(ll_row).Item("IsDirty") = True
             End With
             ldr_row = Nothing
@@ -707,7 +705,7 @@ Public Class frmQuotProducts
             ' condition is added. ORDER BY is appended only after the builder has produced the
             ' query.
             If cboType.SelectedValue > 0 Then
-                ClsConditionBuilder1.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, cboType.SelectedValue, Nothing, True)
+                ClsConditionBuilder1.Add("prodType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboType.SelectedValue, Nothing, True)
             End If
 
 
