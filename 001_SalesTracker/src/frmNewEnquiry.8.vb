@@ -268,6 +268,9 @@ Partial Public Class frmNewEnquiry
             MsgBox("New Lead no. " & wl_enqID & " is generated.", MsgBoxStyle.Information, "SalesTracker")
 
         Catch lo_ex
+            If lo_Enq IsNot Nothing AndAlso lo_Enq.RowState <> DataRowState.Detached Then
+                odt_enquiry.Rows.Remove(lo_Enq)
+            End If
             lo_Tran.RollbackTransaction()
             MsgBox(lo_ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
