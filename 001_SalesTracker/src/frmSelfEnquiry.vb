@@ -150,13 +150,18 @@ Public Class frmSelfEnquiry
                     "Customer.cusMobileNo, " & _
                     "Customer.cusEmail, " & _
                     "Customer.cusWebsite, " & _
-                    "usrChild.usrcName AS cusType_usrcID,Source.usrcname as Source, Priority.usrcname as Priority, Enquiry.enqReferredBy, Enquiry.enqRemarks, Promotion.promNo " & _
+                    "usrChild.usrcName AS cusType_usrcID,Source.usrcname as Source, Priority.usrcname as Priority, Enquiry.enqRefferredBy AS enqReferredBy, Enquiry.enqRemarks, Promotion.promNo " & _
                 "FROM ((((Enquiry LEFT JOIN Customer ON Enquiry.cusID = Customer.cusID) " & _
                     " LEFT JOIN usrChild ON Customer.cusType_usrcID = usrChild.usrcID) " & _
                     " LEFT JOIN usrChild AS Source ON Enquiry.enqSource_usrcID = Source.usrcID) LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID) LEFT JOIN Promotion ON Enquiry.promID = Promotion.promID " & _
                 "WHERE enqId =  " & wl_enqNumber
 
             ldt_Enquiry = clsDataStore.Access.FillStatement(ls_sql)
+
+            If ldt_Enquiry.Rows.Count = 0 Then
+                MsgBox("Enquiry No. does not exits !", MsgBoxStyle.Exclamation, "Invalid Enquiry No.")
+                Exit Sub
+            End If
 
             If IsDBNull(ldt_Enquiry.Rows(0)("enqId")) Then
                 txtEnquiryNo.Text = "<<NEW>>"
@@ -239,10 +244,6 @@ Public Class frmSelfEnquiry
             Else
                 txtRemarks.Text = ldt_Enquiry.Rows(0)("enqRemarks")
             End If
-
-            If wl_enqID = 0 Then
-                MsgBox("Enquiry No. does not exits !", MsgBoxStyle.Exclamation, "Invalid Enquiry No.")
-            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -258,13 +259,14 @@ Public Class frmSelfEnquiry
             " LEFT JOIN usrChild ON Customer.cusType_usrcID = usrChild.usrcID WHERE cusID = " & cboName.SelectedValue
 
             ldt_Cus = clsDataStore.Access.FillStatement(ls_sql)
+            wl_cusID = cboName.SelectedValue
 
             txtName.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusName")), "", ldt_Cus.Rows(0)("CusName"))
-            txtAddress.Text = ldt_Cus.Rows(0)("CusAddress")
-            txtTelNo.Text = ldt_Cus.Rows(0)("CusTelNo")
-            txtMobileNo.Text = ldt_Cus.Rows(0)("CusMobileNo")
-            txtEmailId.Text = ldt_Cus.Rows(0)("CusEmail")
-            txtWebsite.Text = ldt_Cus.Rows(0)("CusWebsite")
+            txtAddress.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusAddress")), "", ldt_Cus.Rows(0)("CusAddress"))
+            txtTelNo.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusTelNo")), "", ldt_Cus.Rows(0)("CusTelNo"))
+            txtMobileNo.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusMobileNo")), "", ldt_Cus.Rows(0)("CusMobileNo"))
+            txtEmailId.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusEmail")), "", ldt_Cus.Rows(0)("CusEmail"))
+            txtWebsite.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusWebsite")), "", ldt_Cus.Rows(0)("CusWebsite"))
             cboCustType.Text = IIf(IsDBNull(ldt_Cus.Rows(0)("CusType_usrcID")), "", ldt_Cus.Rows(0)("CusType_usrcID"))
 
         Catch ex As Exception
@@ -454,7 +456,7 @@ Public Class frmSelfEnquiry
             End If
 
 
-            wl_enqID = clsDataStore.Access.InsertStatement( _
+            wl_enqID = Trans.InsertStatement( _
                 "INSERT INTO Enquiry(enqDate,enqTime,CusId,enqSource_usrcID,enqPriority_usrcID,promID,enqRefferredBy,enqRemarks,enqname,enqcontactperson,enqaddress,enqtelephone,enqMoblie,enqemail,enqwebsite,enqamount," & _
                 "enqCustType_usrcID,enqRegion_usrcID,enqNextFupDate,enqNextFupTime,enqNextFupRemarks) values('" & ldt_enqdate & "','" & FormatDateTime(ldt_enqtime, DateFormat.ShortTime) & "'," & _
                 wl_cusID & "," & ll_Source & "," & _
@@ -479,8 +481,8 @@ Public Class frmSelfEnquiry
                 End If
             Next
 
-            ll_InsertedID = clsDataStore.Access.InsertStatement("INSERT INTO Followup(enqID,empID,fupDate,fupTime,fupType_usrcID,fupRemarks,fupNextDate,fupNextTime,fupNextRemarks) VALUES (" & _
-                        wl_enqID & ",0,'" & ldt_fupdate & "','" & ldt_fuptime & "'," & cboFupType.SelectedValue & _
+            ll_InsertedID = Trans.InsertStatement("INSERT INTO Followup(enqID,empID,fupDate,fupTime,fupType_usrcID,fupRemarks,fupNextDate,fupNextTime,fupNextRemarks) VALUES (" & _
+                        wl_enqID & ",0,'" & ldt_fupdate & "','" & ldt_fuptime & "'," & IIf(IsNothing(cboFupType.SelectedValue), 0, cboFupType.SelectedValue) & _
                         ",'" & ls_FupRemarks & "','" & ldt_nextfupdate & "','" & ldt_nextfuptime & "','" & ls_NextFupRemarks & "')")
 
             Trans.CommitTransaction()
@@ -488,7 +490,8 @@ Public Class frmSelfEnquiry
 
         Catch ex As Exception
             Trans.RollbackTransaction()
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+            wl_enqID = 0
+            Throw
         End Try
     End Sub
 #End Region
