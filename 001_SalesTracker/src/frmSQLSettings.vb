@@ -89,6 +89,7 @@ Partial Public Class frmSQLSettings
             End If
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
@@ -371,7 +372,7 @@ Partial Public Class frmSQLSettings
             With sqlConn
                 ' Persist Security Info=False keeps the password out of the ConnectionString
                 ' property once the connection is open.
-                .ConnectionString = "Persist Security Info=False;" & "User ID=" & txtuserid.Text & ";" & "password=" & txtpwd.Text & ";" & "Initial Catalog=" & txtdbname.Text & ";" & "Data Source=" & txtServer.Text & ";" & ""
+                .ConnectionString = (New SqlClient.SqlConnectionStringBuilder With {.PersistSecurityInfo = False, .UserID = txtuserid.Text, .Password = txtpwd.Text, .InitialCatalog = txtdbname.Text, .DataSource = txtServer.Text}).ConnectionString
             End With
             sqlConn.Open()
 
@@ -556,6 +557,7 @@ Partial Public Class frmSQLSettings
             End If
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
     End Sub
