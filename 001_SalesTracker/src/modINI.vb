@@ -86,7 +86,13 @@ Public Module modINI
     End Function
 
     Private Function wf_SQLConnection(ByVal Server As String, ByVal DatabaseName As String, ByVal UserID As String, ByVal Password As String) As String
-        Return "Persist Security Info=False;User ID=" & UserID & ";password=" & Password & ";Initial Catalog=" & DatabaseName & ";Data Source=" & Server & ""
+        ' Each value is added as a connection string reads it: quoted where it holds a ; or a quote.
+        Dim lo_String As New Text.StringBuilder("Persist Security Info=False")
+        Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(lo_String, "User ID", UserID)
+        Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(lo_String, "password", Password)
+        Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(lo_String, "Initial Catalog", DatabaseName)
+        Data.Common.DbConnectionStringBuilder.AppendKeyValuePair(lo_String, "Data Source", Server)
+        Return lo_String.ToString()
     End Function
 
 End Module
