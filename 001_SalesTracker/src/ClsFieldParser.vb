@@ -126,9 +126,9 @@ Public Class ClsFieldParser
                     Case 3
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",111),'/','" & seperator & "')"
                     Case 5
-                        strDateFormat = "Replace(Convert(varchar," & Fieldname & ",6),'/','" & seperator & "')"
+                        strDateFormat = "Replace(Convert(varchar," & Fieldname & ",6),' ','" & seperator & "')"
                     Case 6
-                        strDateFormat = "Replace(Convert(varchar," & Fieldname & ",106),'/','" & seperator & "')"
+                        strDateFormat = "Replace(Convert(varchar," & Fieldname & ",106),' ','" & seperator & "')"
                     Case 7
                         ' Style 100 begins with the three-letter month name, so varchar(3) keeps
                         ' only that, for example Jan.
