@@ -248,6 +248,8 @@ Partial Public Class frmNewEnquiry
                 End If
             Next
 
+            objTransaction.CommitTransaction()
+
             Dim dcArr(0) As DataColumn
 
             'Update DataTable
@@ -281,7 +283,6 @@ Partial Public Class frmNewEnquiry
 
             odt_enquiry.DefaultView.Sort = "enqID Desc"
             grdNewEnquiry.DataSource = odt_enquiry
-            objTransaction.CommitTransaction()
             For Each lo_FileName As Object In lo_DeletedAttachments
                 wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, lo_FileName)
             Next
