@@ -343,7 +343,7 @@ Partial Public Class frmProduct
             wf_DuplicateName = ll_Result
 
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
+            Throw
         Finally
             ls_SQL = Nothing
         End Try
