@@ -82,7 +82,7 @@ Partial Public Class clsApp
                         EmpID = dt.Rows(0)("empID")
                         EmpName = dt.Rows(0)("empName")
                         ShowNoTeam = dt.Rows(0)("empShowNoTeam")
-                        dt = clsDataStore.Access.FillStatement_Param("SELECT t.tID, t.tName FROM  (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID WHERE te.empID = @p0", EmpID)
+                        dt = clsDataStore.Access.FillStatement_Param("SELECT t.tID, t.tName FROM  (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID WHERE te.empID = @p0 AND t.tIsActive = " & ClsValueParser.BooleanValue(True) & " order by t.tName ", EmpID)
                         If dt.Rows.Count > 0 Then
                             TeamID = dt.Rows(0)("tID")
                             TeamName = dt.Rows(0)("tName")
@@ -107,8 +107,10 @@ Partial Public Class clsApp
             Try
                 Dim dt As DataTable = clsDataStore.Access.FillStatement_Param("SELECT Top 1 tID,tName from Team WHERE empID=@p0" _
                                       & " AND tIsActive =" & ClsValueParser.BooleanValue(True) & " order by tName ", ObjectForm.gl_EmpID)
-                TeamID = dt.Rows(0)("tID")
-                TeamName = dt.Rows(0)("tName")
+                If dt.Rows.Count > 0 Then
+                    TeamID = dt.Rows(0)("tID")
+                    TeamName = dt.Rows(0)("tName")
+                End If
                 EmpID = 0
                 EmpName = ""
             Catch ex As Exception
