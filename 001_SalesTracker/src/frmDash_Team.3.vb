@@ -195,13 +195,15 @@ Partial Public Class frmDash_Team
 
         Try
 
-            ' Picks the employee's first active team by name. If the employee has none, Rows(0)
-            ' throws, the message box is shown, and wl_Title_TeamID stays 0.
+            ' Picks the employee's first active team by name. If the employee has none,
+            ' wl_Title_TeamID stays 0.
             Dim sql As String = "SELECT Top 1 tID,tName from Team WHERE empID=" & gl_EmpID & " AND tIsActive =" & ClsValueParser.BooleanValue(True) & " order by tName "
             dtb_Team_Name = clsDataStore.Access.FillStatement(sql)
 
-            wl_Title_TeamID = dtb_Team_Name.Rows(0)("tID")
-            ws_Title_TeamName = dtb_Team_Name.Rows(0)("tName")
+            If dtb_Team_Name.Rows.Count > 0 Then
+                wl_Title_TeamID = dtb_Team_Name.Rows(0)("tID")
+                ws_Title_TeamName = dtb_Team_Name.Rows(0)("tName")
+            End If
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
