@@ -1234,14 +1234,15 @@ Public Class frmMonthlyReport
 
         Try
             ' This picks the alphabetically first active team whose empID is gl_EmpID. If there is
-            ' none, Rows(0) throws and a message box shows, and the team and employee fields keep
-            ' their previous values.
+            ' none, the team fields keep their previous values.
             ls_SQL = "SELECT Top 1 tID,tName from Team WHERE empID=" & gl_EmpID
             ls_SQL = ls_SQL & " AND tIsActive =" & ClsValueParser.BooleanValue(True)
             ls_SQL = ls_SQL & " order by tName "
             lo_dt = clsDataStore.Access.FillStatement(ls_SQL)
-            wl_Title_TeamID = lo_dt.Rows(0).Item("tID")
-            ws_Title_TeamName = lo_dt.Rows(0).Item("tName")
+            If lo_dt.Rows.Count > 0 Then
+                wl_Title_TeamID = lo_dt.Rows(0).Item("tID")
+                ws_Title_TeamName = lo_dt.Rows(0).Item("tName")
+            End If
 
             ' An employee of 0 means the whole team in both wp_Fill and wp_SetIcon.
             wl_Title_empID = 0
