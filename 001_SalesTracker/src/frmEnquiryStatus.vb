@@ -1654,9 +1654,8 @@ Cm_End:
     End Sub
 
     ''' <summary>
-    ''' Takes the first team row found for wl_Title_empID. The query has no ORDER BY, so with
-    ''' several teams the pick depends on the database. With no team, the id becomes 0 and the name
-    ''' "- NO TEAM -".
+    ''' Takes the first active team, by name, of wl_Title_empID. With no team, the id becomes 0 and
+    ''' the name "- NO TEAM -".
     ''' </summary>
     Private Sub wp_Set_Team_by_EmployeeID()
         Me.Cursor = Cursors.WaitCursor
@@ -1665,7 +1664,9 @@ Cm_End:
             Dim ls_sql As String = "SELECT t.tID, t.tName FROM " _
                                 & " (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID)" _
                                 & " LEFT JOIN Employee AS emp ON Te.empID= emp.empID" _
-                                & " WHERE te.empID = " & wl_Title_empID
+                                & " WHERE te.empID = " & wl_Title_empID _
+                                & " AND t.tIsActive = " & ClsValueParser.BooleanValue(True) _
+                                & " order by t.tName "
 
             ldt_Team = clsDataStore.Access.FillStatement(ls_sql)
 
@@ -1783,8 +1784,7 @@ Cm_End:
     End Sub
     ''' <summary>
     ''' Picks the first active team, by name, led by the current user (Team.empID), with an employee
-    ''' id of 0, meaning all its employees. If there is none, Rows(0) throws and the message is
-    ''' shown.
+    ''' id of 0, meaning all its employees. If there is none, the team is left unset.
     ''' </summary>
     Private Sub wp_set_Team_FirstTeam()
         Dim ldt_Team As New DataTable
@@ -1796,8 +1796,10 @@ Cm_End:
                                  & " order by tName "
 
             ldt_Team = clsDataStore.Access.FillStatement(ls_sql)
-            wl_Title_TeamID = CLng(ldt_Team.Rows(0)("tID"))
-            ws_Title_TeamName = CStr(ldt_Team.Rows(0)("tName"))
+            If ldt_Team.Rows.Count > 0 Then
+                wl_Title_TeamID = CLng(ldt_Team.Rows(0)("tID"))
+                ws_Title_TeamName = CStr(ldt_Team.Rows(0)("tName"))
+            End If
             wl_Title_empID = 0
             ws_Title_empName = ""
         Catch ex As Exception
