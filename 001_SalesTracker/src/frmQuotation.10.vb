@@ -519,11 +519,11 @@ Partial Public Class frmQuotation
 
             Dim ls_SQL As String
 
-            ' Member teams are taken whether or not they are active; owned teams only if
-            ' tIsActive. A team the employee both belongs to and owns appears twice, because "
-            ' (Owner)" makes the names differ and UNION does not merge them.
+            ' Member and owned teams are taken only if tIsActive. A team the employee both belongs
+            ' to and owns appears twice, because " (Owner)" makes the names differ and UNION does
+            ' not merge them.
             ls_SQL = "SELECT t.tID, t.tName FROM (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID " & _
-                               "WHERE te.empID = " & wl_Title_empID
+                               "WHERE te.empID = " & wl_Title_empID & " AND t.tIsActive= " & ClsValueParser.BooleanValue(True)
 
             ls_SQL = ls_SQL & " UNION "
 
@@ -566,10 +566,12 @@ Partial Public Class frmQuotation
 
             lt_Team = clsDataStore.Access.FillStatement(ls_SQL)
 
-            ' First active team owned by the current user, by name. With none, Rows(0) throws and
-            ' the employee below is not cleared.
-            wl_Title_TeamID = lt_Team.Rows(0).Item("tID")
-            ws_Title_TeamName = lt_Team.Rows(0).Item("tName")
+            ' First active team owned by the current user, by name. With none, the team is left
+            ' unset.
+            If lt_Team.Rows.Count > 0 Then
+                wl_Title_TeamID = lt_Team.Rows(0).Item("tID")
+                ws_Title_TeamName = lt_Team.Rows(0).Item("tName")
+            End If
 
             ' From the Team menu the default is team-wide, so the employee is cleared.
             wl_Title_empID = 0
