@@ -585,10 +585,11 @@ Partial Public Class frmReports
 
             dt = clsDataStore.Access.FillStatement(sSQL)
 
-            ' An empty result throws here, leaving the previous team values in place after the
-            ' message box.
-            wl_Title_TeamID = dt.Rows(0)("tID")
-            ws_Title_TeamName = dt.Rows(0)("tName")
+            ' An empty result leaves the previous team values in place.
+            If dt.Rows.Count > 0 Then
+                wl_Title_TeamID = dt.Rows(0)("tID")
+                ws_Title_TeamName = dt.Rows(0)("tName")
+            End If
 
             wl_Title_empID = 0
             ws_Title_empName = ""
