@@ -31,15 +31,15 @@ Partial Public Class frmReports
             '-- Query --
             ls_SQLqry = "SELECT t.tID, t.tName " & _
                         "FROM  (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID " & _
-                        "WHERE te.empID = " & Me.wl_Title_empID
+                        "WHERE te.empID = " & Me.wl_Title_empID & " AND t.tIsActive = " & ClsValueParser.BooleanValue(True) & " order by t.tName "
 
             '-- Get Team By Employee --
             ldt_Team_ByEmp = clsDataStore.Access.FillStatement(ls_SQLqry)
 
             '-- Set the Team Id and Team Name --
             If ldt_Team_ByEmp.Rows.Count > 0 Then
-                ' An employee in several teams gets several rows, and only the first is kept. The
-                ' query has no ORDER BY, so which team wins is not fixed.
+                ' An employee in several active teams gets several rows, and the first by name is
+                ' kept.
                 Me.wl_Title_TeamID = ldt_Team_ByEmp.Rows(0)("tID")
                 Me.ws_Title_TeamName = ldt_Team_ByEmp.Rows(0)("tName")
 
