@@ -169,6 +169,67 @@ Public Class AdminTests
         End Using
     End Sub
 
+    ''' <summary>The first-run wizard on a new database, with a team name of 50 characters ending in an apostrophe, led
+    ''' by an employee whose name is longer than 50 characters: the team is made under that employee, with the other
+    ''' employee as its one member.</summary>
+    <Fact>
+    Public Sub FirstRunWizardMakesATeamWithLongNames()
+        wf_Admin()
+        Dim ls_Server As String = SalesTracker.wf_ReadINI_SQLServer()
+        Dim ls_Database As String = SalesTracker.wf_ReadINI_SQLDBName()
+        Dim ls_Manager As String = "Venkata Ramana Subrahmanya Lakshmi Narasimha Prasad Rao"
+        Dim ls_Team As String = "North and West Region Pumps and Motors Sales Reps'"
+        Using lo_Host As New SqlServerHost("WizardDb")
+            Using lo_Connection As New SqlConnection(lo_Host.ConnectionString)
+                lo_Connection.Open()
+                Dim ls_Statement As String = ""
+                For Each ls_Line As String In File.ReadAllLines(Path.Combine(Path.GetDirectoryName(GetType(SalesTracker.frmCreateDatabase).Assembly.Location), "Scripts", "SalesTracker_10.sql"))
+                    If ls_Line.StartsWith("--") Then Continue For
+                    ls_Statement &= ls_Line & vbCrLf
+                    If ls_Line.TrimEnd().EndsWith(";") Then
+                        Using lo_Command As New SqlCommand(ls_Statement.TrimEnd().TrimEnd(";"c), lo_Connection)
+                            lo_Command.ExecuteNonQuery()
+                        End Using
+                        ls_Statement = ""
+                    End If
+                Next
+            End Using
+            SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "Server", lo_Host.Server)
+            SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "DatabaseName", lo_Host.Database)
+            BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(
+                                     Sub()
+                                         With CType(f, SalesTracker.frmWizard)
+                                             .btnNextMain.PerformClick()
+                                             .txtLoginName.Text = "owner" : .txtPassword.Text = "pw1" : .txtReEnterPassword.Text = "pw1"
+                                             .btnNextMain.PerformClick()
+                                             .btnNextMain.PerformClick()
+                                             .txtEmployee.Lines = {"Asha Rao", ls_Manager}
+                                             .btnNextMain.PerformClick()
+                                             .rbTeam.Checked = True
+                                             .txtTeam.Text = ls_Team
+                                             .cboTM.SelectedItem = ls_Manager
+                                             For li_Page As Integer = 1 To 7
+                                                 .btnNextMain.PerformClick()
+                                             Next
+                                             .btnFinish.PerformClick()
+                                             If .Visible Then .Close()
+                                         End With
+                                     End Sub))
+            Try
+                Using lo_Wizard As New SalesTracker.frmWizard
+                    lo_Wizard.ShowDialog()
+                End Using
+                Dim lo_Team As Object = wf_Value("SELECT tID FROM Team WHERE tName = @p0 AND empID IN (SELECT empID FROM Employee WHERE empName = @p1 AND profID = 14)", ls_Team, ls_Manager.Substring(0, 50))
+                Assert.NotNull(lo_Team)
+                Assert.Equal({"Asha Rao"}, Access.FillStatement_Param("SELECT empName FROM TeamEmployee INNER JOIN Employee ON Employee.empID = TeamEmployee.empID WHERE tID = @p0", lo_Team).Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray())
+            Finally
+                BehindLicence.OnDialog = Nothing
+                SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "Server", ls_Server)
+                SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "DatabaseName", ls_Database)
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ProfileSavedWithRightsOffDisablesTheirMenuToolsForItsUsers()
         wf_Admin()
@@ -220,6 +281,30 @@ Public Class AdminTests
         Assert.Contains("This profile cannot be deleted since it has been mapped to User(s).", BehindLicence.Messages)
         Assert.Equal(1L, CLng(wf_Value("SELECT COUNT(*) FROM Profile WHERE profName = @p0", ls_Name)))
         lo_Form.Close()
+    End Sub
+
+    ''' <summary>A profile that may open the Customer, Parameter and Product uploads but not add: they open with New, Import and Save off.</summary>
+    <Fact>
+    Public Sub UploadScreensOpenWithNewImportAndSaveOffForAProfileWithoutTheirAddRight()
+        wf_Admin()
+        Dim ll_Profile As Long = SalesTracker.ObjectForm.gl_ProfileID
+        Access.FillStatement_Param("UPDATE ProfileRights SET prCanAdd = 0 WHERE profID = @p0 AND modID IN (18, 19, 33)", ll_Profile)
+        Try
+            Dim lo_Customer As SalesTracker.frmUploadCustomer = wo_App.Open(Function() SalesTracker.ObjFrmUploadCustomer, "Organization", "Upload", "Customer")
+            Assert.Equal({False, False, False}, {lo_Customer.btnNew.Enabled, lo_Customer.btnImport.Enabled, lo_Customer.btnSave.Enabled})
+            Dim lo_Parameter As SalesTracker.frmUploadParameter = wo_App.Open(Function() SalesTracker.ObjFrmUploadParameter, "Organization", "Upload", "Parameter")
+            Assert.Equal({False, False, False}, {lo_Parameter.btnNew.Enabled, lo_Parameter.btnImport.Enabled, lo_Parameter.btnSave.Enabled})
+            Dim lo_Product As SalesTracker.lblWarining = wo_App.Open(Function() SalesTracker.ObjFrmUploadProduct, "Organization", "Upload", "Product")
+            Assert.Equal({False, False, False}, {lo_Product.btnNew.Enabled, lo_Product.btnImport.Enabled, lo_Product.btnSave.Enabled})
+        Finally
+            Access.FillStatement_Param("UPDATE ProfileRights SET prCanAdd = 1 WHERE profID = @p0 AND modID IN (18, 19, 33)", ll_Profile)
+        End Try
+        ' With the right, the screen opens ready to import.
+        Dim lo_Form As SalesTracker.frmUploadCustomer = wo_App.Open(Function() SalesTracker.ObjFrmUploadCustomer, "Organization", "Upload", "Customer")
+        Assert.True(lo_Form.btnImport.Enabled)
+        For Each lo_Screen As Form In {CType(lo_Form, Form), SalesTracker.ObjFrmUploadParameter, SalesTracker.ObjFrmUploadProduct}
+            If lo_Screen IsNot Nothing Then lo_Screen.Close()
+        Next
     End Sub
 
     <Fact>
@@ -492,6 +577,52 @@ Public Class AdminTests
             Access.FillStatement_Param("UPDATE LastNo SET lnoLastNumber = @p0, lnoDescription = @p1 WHERE lnoID = 1", lo_Saved(0), lo_Saved(1))
         End Try
         SalesTracker.go_frmEncrypt.Close() : lo_Run.Close() : lo_Last.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LastNumberTypedWithAThousandsSeparatorIsStoredWhole()
+        Dim lo_Main As SalesTracker.frmMain = wf_Admin()
+        Dim lo_Saved As Object = wf_Value("SELECT lnoLastNumber FROM LastNo WHERE lnoID = 1")
+        Dim lo_Last As New SalesTracker.frmUpdateLastNo With {.MdiParent = lo_Main}
+        lo_Last.Show()
+        lo_Last.grdLastNo.CurrentCell = lo_Last.grdLastNo.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(r.Cells(0).Value) = 1).Cells(1)
+        BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(Sub()
+                                                                       f.Controls.OfType(Of TextBox)().First().Text = "4" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator & "711"
+                                                                       f.AcceptButton.PerformClick()
+                                                                   End Sub))
+        Try
+            lo_Last.btnOk.PerformClick()
+            Assert.Equal(4711L, CLng(wf_Value("SELECT lnoLastNumber FROM LastNo WHERE lnoID = 1")))
+        Finally
+            BehindLicence.OnDialog = Nothing
+            Access.FillStatement_Param("UPDATE LastNo SET lnoLastNumber = @p0 WHERE lnoID = 1", lo_Saved)
+            lo_Last.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RunScriptRunsATypedScriptOfMoreThanAHundredCharacters()
+        Dim lo_Main As SalesTracker.frmMain = wf_Admin()
+        Dim lo_Saved As Object = wf_Value("SELECT lnoDescription FROM LastNo WHERE lnoID = 1")
+        Dim ls_Script As String = SalesTracker.ClsEncryptDecrypt.Encrypt("UPDATE LastNo SET lnoDescription = 'Quotation number of the sales office' WHERE lnoID = 1")
+        Assert.True(ls_Script.Length > 100)
+        SalesTracker.go_frmRunScript = New SalesTracker.frmRunScript With {.MdiParent = lo_Main}
+        Dim lo_Run As SalesTracker.frmRunScript = SalesTracker.go_frmRunScript
+        lo_Run.Show()
+        lo_Run.txtRunScript.Focus()
+        ' Typed key by key into the script box, as the user types it.
+        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each lc_Key As Char In ls_Script
+            lo_WndProc.Invoke(lo_Run.txtRunScript, {Message.Create(lo_Run.txtRunScript.Handle, &H102, New IntPtr(AscW(lc_Key)), IntPtr.Zero)})
+        Next
+        Try
+            lo_Run.btnRunScript.PerformClick()
+            Assert.Contains("Script Successful", BehindLicence.Messages)
+            Assert.Equal("Quotation number of the sales office", wf_Value("SELECT lnoDescription FROM LastNo WHERE lnoID = 1"))
+        Finally
+            Access.FillStatement_Param("UPDATE LastNo SET lnoDescription = @p0 WHERE lnoID = 1", lo_Saved)
+            lo_Run.Close()
+        End Try
     End Sub
 
     <Fact>

@@ -194,6 +194,48 @@ Public Class LeadTests
     End Sub
 
     <Fact>
+    Public Sub ScopedLeadsOpenOnTheUsersOwnActiveTeams()
+        Dim ls_Login = "LeadTestsScope" & Format(Now, "HHmmssfff")
+        Dim lf_Insert As Func(Of String, Long) = Function(Sql) SalesTracker.clsDataStore.Access.InsertStatement(Sql)
+        Dim ll_User = lf_Insert("INSERT INTO Employee (empName, empLoginID, empPassword, profID, empIsActive, empAssignLeads) VALUES ('" & ls_Login & "', '" & ls_Login & "', 'pw', 1, 1, 1)")
+        ' The user is in a team that is another employee's default team, and owns none.
+        Dim ll_Other = lf_Insert("INSERT INTO Employee (empName, empLoginID, empPassword, profID, empIsActive) VALUES ('LeadTestsOther', '" & ls_Login & "o', 'pw', 1, 1)")
+        Dim ll_Team = lf_Insert("INSERT INTO Team(tName, empID, tIsActive) VALUES('LeadTestsTheirs', " & ll_Other & ", 1)")
+        lf_Insert("INSERT INTO TeamEmployee(tID, empID) VALUES(" & ll_Team & ", " & ll_User & ")")
+        SalesTracker.clsDataStore.Access.UpdateStatement("UPDATE Employee SET empDefaultTeam_tid = " & ll_Team & " WHERE empID = " & ll_Other)
+        ' The user coordinates an employee who is only in an inactive team.
+        Dim ll_Member = lf_Insert("INSERT INTO Employee (empName, empLoginID, empPassword, profID, empIsActive, empAssignLeads, empCoordinator_empID) VALUES ('LeadTestsCoordinated', '" & ls_Login & "c', 'pw', 1, 1, 1, " & ll_User & ")")
+        Dim ll_Closed = lf_Insert("INSERT INTO Team(tName, empID, tIsActive) VALUES('LeadTestsClosedTeam', " & ll_Other & ", 0)")
+        lf_Insert("INSERT INTO TeamEmployee(tID, empID) VALUES(" & ll_Closed & ", " & ll_Member & ")")
+        Try
+            wo_App.Login(ls_Login, "pw")
+            wo_App.AgreeToTerms()
+            Assert.EndsWith("( - ALL - )", wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_My, "My", "Leads").tsptitle.Text)
+            Assert.EndsWith("(- NO TEAM -)", wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_Coordinator, "Coordinator", "Leads").tsptitle.Text)
+            ' The other Coordinator screens take no inactive team either.
+            For Each lo_Title In {wf_Open(Function() SalesTracker.ObjFrmFollowUp_Coordinator, "Coordinator", "Follow Up").tsptitle,
+                                  wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_Coordinator, "Coordinator", "Closure").tsptitle,
+                                  wf_Open(Function() SalesTracker.go_FrmQuotation_Coordinator, "Coordinator", "Quotation").tsptitle,
+                                  wf_Open(Function() SalesTracker.ObjFrmReport_Coordinator, "Coordinator", "Reports", "Smart Report").tsptitle}
+                Assert.DoesNotContain("LeadTestsClosedTeam", lo_Title.Text)
+            Next
+            wf_Open(Function() SalesTracker.ObjFrmNewEnquiry_TeamManager, "Team Manager", "Leads")
+            ' The other Team Manager screens open without an error too.
+            wf_Open(Function() SalesTracker.ObjFrmFollowUp_Team, "Team Manager", "Follow Up")
+            wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_Team, "Team Manager", "Closure")
+            wf_Open(Function() SalesTracker.go_FrmQuotation_Team, "Team Manager", "Quotation")
+            wf_Open(Function() SalesTracker.ObjFrmReAssignEnquiry_Team, "Team Manager", "Utility", "Re-Assign")
+            wf_Open(Function() SalesTracker.ObjFrmReOpenEnquiry_Team, "Team Manager", "Utility", "Re-Open")
+            wf_Open(Function() SalesTracker.ObjFrmReport_Team, "Team Manager", "Reports", "Smart Report")
+            wf_Open(Function() SalesTracker.objfrmMonthlyReport_Team, "Team Manager", "Reports", "Monthly Report")
+            wf_Open(Function() SalesTracker.go_frmDash_Team, "Team Manager", "Reports", "Dashboard")
+        Finally
+            wo_App.Login("admin", "admin")
+            wo_App.AgreeToTerms()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FollowUpIsAddedEditedAndDeleted()
         Dim ll_ID = wo_App.NewLead("LeadTestsFollowUp")
         Dim ll_Type = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(4, 'LeadTestsCall', 1)")
@@ -294,6 +336,81 @@ Public Class LeadTests
             Assert.Equal(CStr(lo_Case.Item4), wf_Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = " & lo_Case.Item1))
             Assert.Equal(-1, BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", lo_Case.Item1))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub WonLeadsOrderLineFilteredByTypeKeepsItsModelAsTyped()
+        Dim ll_Lead = wo_App.NewLead("LeadTestsOrder")
+        Dim ll_Kind = SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(18, 'LeadTestsOrderKind', 1)")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsOrderA', 2, 1, " & ll_Kind & ")")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsOrderB', 2, 1, " & ll_Kind & "9)")
+        Dim lo_Closure = wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_My, "My", "Closure")
+        Assert.True(BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", ll_Lead) >= 0)
+        Dim ls_Typed As String = Nothing
+        ' Won, then a product line: the filter panel's type, its product, a model with an apostrophe.
+        BehindLicence.OnDialog = Sub(d) d.BeginInvoke(Sub()
+                                                          If TypeOf d Is SalesTracker.frmUpdateEnquiry Then
+                                                              Dim lo_Update = CType(d, SalesTracker.frmUpdateEnquiry)
+                                                              BehindLicence.Pick(lo_Update.cboStatus, "Won")
+                                                              lo_Update.tsmproAdd.PerformClick()
+                                                              lo_Update.btnSave.PerformClick()
+                                                          Else
+                                                              Dim lo_Line = CType(d, SalesTracker.frmOrderProductDetails)
+                                                              lo_Line.tsbFilter.PerformClick()
+                                                              BehindLicence.Pick(lo_Line.cboType, "LeadTestsOrderKind")
+                                                              lo_Line.btnFilter.PerformClick()
+                                                              ls_Typed = String.Join("|", lo_Line.cboProduct.Items.Cast(Of Object)().Select(Function(i) lo_Line.cboProduct.GetItemText(i)))
+                                                              BehindLicence.Pick(lo_Line.cboProduct, "LeadTestsOrderA")
+                                                              lo_Line.txtQty.Text = "1"
+                                                              lo_Line.txtModel.Text = "LeadTests' order"
+                                                              lo_Line.btnSave.PerformClick()
+                                                          End If
+                                                          If d.Visible Then d.Close()
+                                                      End Sub)
+        lo_Closure.btnUpdateEnquiry.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        Assert.Equal("LeadTestsOrderA", ls_Typed)
+        Assert.Equal("LeadTests' order", wf_Value("SELECT opModel FROM OrderProduct WHERE enqID = " & ll_Lead))
+    End Sub
+
+    <Fact>
+    Public Sub ClosureAsWonStoresThePaymentDateAndTakesAnEmptyIncentive()
+        Dim ll_Won = wo_App.NewLead("LeadTestsPaid")
+        Dim lo_Closure = wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_My, "My", "Closure")
+        BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", ll_Won)
+        BehindLicence.AnswerDialog(Of SalesTracker.frmUpdateEnquiry)(Sub(d)
+                                                                      BehindLicence.Pick(d.cboStatus, "Won")
+                                                                      d.txtIncentive.Text = ""
+                                                                      d.dtpPaymentDate.Value = New Date(2024, 3, 5)
+                                                                  End Sub, Function(d) d.btnSave)
+        lo_Closure.btnUpdateEnquiry.PerformClick()
+        BehindLicence.OnDialog = Nothing
+        lo_Closure.Close()
+        Assert.Equal("1", wf_Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = " & ll_Won))
+        Assert.Equal(New Date(2024, 3, 5), CDate(SalesTracker.clsDataStore.Access.GetSingleValue("SELECT enqPaymentDate FROM Enquiry WHERE enqID = " & ll_Won)))
+    End Sub
+
+    <Fact>
+    Public Sub ClosureAsWonUnderADecimalCommaStoresTheIncentiveAndTheProductLine()
+        Dim ll_Won = wo_App.NewLead("LeadTestsCommaWon")
+        SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO EnquiryProduct(enqID, prodID, bndID, epModel, epQuantity, epRate, epAmount, epDescription) VALUES(" & ll_Won & ", 0, 0, '', 1, 1.5, 1.5, '')")
+        Dim lo_Closure = wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_My, "My", "Closure")
+        BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", ll_Won)
+        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            BehindLicence.AnswerDialog(Of SalesTracker.frmUpdateEnquiry)(Sub(d)
+                                                                          BehindLicence.Pick(d.cboStatus, "Won")
+                                                                          d.txtIncentive.Text = "2,5"
+                                                                      End Sub, Function(d) d.btnSave)
+            lo_Closure.btnUpdateEnquiry.PerformClick()
+            BehindLicence.OnDialog = Nothing
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+        lo_Closure.Close()
+        Assert.Equal("1", wf_Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = " & ll_Won))
+        Assert.Equal({2.5D, 1.5D, 1.5D}, {CDec(wf_Value("SELECT enqIncentive FROM Enquiry WHERE enqID = " & ll_Won)), CDec(wf_Value("SELECT enqBookedAmount FROM Enquiry WHERE enqID = " & ll_Won)), CDec(wf_Value("SELECT opRate FROM OrderProduct WHERE enqID = " & ll_Won))})
     End Sub
 
     <Fact>

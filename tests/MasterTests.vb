@@ -148,6 +148,79 @@ Public Class MasterTests
         Assert.Equal({"Product Saved.", "Product Saved.", "Do you wish to delete selected Product ?", "Product Deleted."}, BehindLicence.Messages)
     End Sub
 
+    ''' <summary>
+    ''' The Upload Product screen with Sheet's rows in its grid and Save enabled, as its Upload leaves
+    ''' them from a valid sheet (Mono has no OleDb to read the file itself).
+    ''' </summary>
+    Private Function wf_UploadProduct(ByVal Sheet As DataTable) As SalesTracker.lblWarining
+        Dim lo_Form As SalesTracker.lblWarining = wo_App.Open(Function() SalesTracker.ObjFrmUploadProduct, "Organization", "Upload", "Product")
+        Dim lo_Data As New DataSet
+        Sheet.TableName = "sheet1"
+        lo_Data.Tables.Add(Sheet)
+        lo_Form.grdProduct.DataSource = lo_Data
+        lo_Form.grdProduct.DataMember = "sheet1"
+        GetType(SalesTracker.lblWarining).GetMethod("wp_AddTableStyles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Form, Nothing)
+        lo_Form.btnSave.Enabled = True
+        Return lo_Form
+    End Function
+
+    ''' <summary>Save clicked with a bought licence, and the upload's timer left to tick until it stops.</summary>
+    Private Shared Sub wp_SaveUpload(ByVal Screen As SalesTracker.lblWarining)
+        Dim ll_Type As Long = SalesTracker.lg_LicenseType
+        SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.BUY
+        Try
+            BehindLicence.Messages.Clear()
+            Screen.Tmruploadprod.Interval = 50
+            Screen.btnSave.PerformClick()
+            Dim ld_Until As Date = Now.AddSeconds(20)
+            Do While Screen.Tmruploadprod.Enabled AndAlso Now < ld_Until
+                Application.DoEvents()
+            Loop
+        Finally
+            SalesTracker.lg_LicenseType = ll_Type
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProductUploadSavesAFractionalPriceWhereTheDecimalSeparatorIsAComma()
+        Dim lo_Sheet As New DataTable
+        lo_Sheet.Columns.Add("Name") : lo_Sheet.Columns.Add("Code") : lo_Sheet.Columns.Add("Description") : lo_Sheet.Columns.Add("Price", GetType(Double))
+        lo_Sheet.Rows.Add("rd Uploaded Price", "RU1", "rd", 12.5)
+        Dim lo_Form As SalesTracker.lblWarining = wf_UploadProduct(lo_Sheet)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            wp_SaveUpload(lo_Form)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+            lo_Form.Close()
+        End Try
+        Try
+            Assert.Equal(12.5, CDbl(wf_Value("SELECT prodPrice FROM Product WHERE prodName = @p0", "rd Uploaded Price")))
+            Assert.Equal({"Product uploaded sucessfully"}, BehindLicence.Messages)
+        Finally
+            SalesTracker.clsDataStore.Access.FillStatement_Param("DELETE FROM Product WHERE prodName = @p0", "rd Uploaded Price")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProductUploadStoppedByAPriceThatIsNoNumberKeepsItsRowsAndLetsSaveAgain()
+        Dim lo_Sheet As New DataTable
+        lo_Sheet.Columns.Add("Name") : lo_Sheet.Columns.Add("Code") : lo_Sheet.Columns.Add("Description") : lo_Sheet.Columns.Add("Price")
+        lo_Sheet.Rows.Add("rd Upload Before", "RU2", "rd", "4")
+        lo_Sheet.Rows.Add("rd Upload Bad Price", "RU3", "rd", "n/a")
+        Dim lo_Form As SalesTracker.lblWarining = wf_UploadProduct(lo_Sheet)
+        Try
+            wp_SaveUpload(lo_Form)
+            Assert.Null(wf_Value("SELECT prodID FROM Product WHERE prodName = @p0", "rd Upload Before"))
+            Assert.Equal(2, lo_Form.grdProduct.RowCount)
+            Assert.Equal({True, True, True}, {lo_Form.btnSave.Enabled, lo_Form.btnNew.Enabled, lo_Form.btnUpload.Enabled})
+        Finally
+            SalesTracker.clsDataStore.Access.FillStatement_Param("DELETE FROM Product WHERE prodName = @p0", "rd Upload Before")
+            lo_Form.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub BrandAddEditDelete()
         wp_Menu("Master", "Brand")
@@ -378,6 +451,25 @@ Public Class MasterTests
         Assert.Null(wf_Value("SELECT tID FROM Team WHERE tID = @p0", ll_ID))
         Assert.False(wf_Shows(lo_Form.grdTeam, "rd Team 2"))
         Assert.Equal({"Team Saved.", "Team Saved.", "Team deactivated.", "Team activated.", "Do you wish to delete selected Team ?", "Team Deleted."}, BehindLicence.Messages)
+    End Sub
+
+    ''' <summary>Deleting a team takes its product and brand rows with it, so that brand can then be deleted.</summary>
+    <Fact>
+    Public Sub TeamDeletedWithItsProductsAndBrands()
+        Dim A As Func(Of String, Object(), Long) = Function(s, v) SalesTracker.clsDataStore.Access.FillStatement_Param(s & "; SELECT @@IDENTITY", v).Rows(0)(0)
+        Dim ll_Team As Long = A("INSERT INTO Team (tName, empID, tIsActive) VALUES (@p0, 1, 1)", {"rd Stocked Team"})
+        Dim ll_Product As Long = A("INSERT INTO Product (prodName, prodPrice, prodIsActive) VALUES (@p0, 1, 1)", {"rd Stocked Product"})
+        Dim ll_Brand As Long = A("INSERT INTO Brand (bndName, bndIsActive) VALUES (@p0, 1)", {"rd Stocked Brand"})
+        A("INSERT INTO TeamProducts (tID, prodID) VALUES (@p0, @p1)", {ll_Team, ll_Product})
+        A("INSERT INTO TeamBrands (tID, bndID) VALUES (@p0, @p1)", {ll_Team, ll_Brand})
+        If SalesTracker.ObjFrmTeam IsNot Nothing Then SalesTracker.ObjFrmTeam.Close()
+        wp_Menu("Master", "Team")
+        Dim lo_Team = SalesTracker.ObjFrmTeam
+        Assert.Equal("Team Deleted.", wf_DeleteUsed(lo_Team, lo_Team.grdTeam, lo_Team.btnSearchAll, lo_Team.btnDelete, "rd Stocked Team"))
+        Assert.Equal(0, CInt(wf_Value("SELECT (SELECT COUNT(*) FROM TeamProducts WHERE tID = @p0) + (SELECT COUNT(*) FROM TeamBrands WHERE tID = @p0)", ll_Team)))
+        wp_Menu("Master", "Brand")
+        Dim lo_Brand = SalesTracker.go_objfrmBrand
+        Assert.Equal("Brand Deleted", wf_DeleteUsed(lo_Brand, lo_Brand.grdBrand, lo_Brand.btnShowAll, lo_Brand.btnDelete, "rd Stocked Brand"))
     End Sub
 
     ''' <summary>A master row that another record uses is not deleted: Delete says where it is used. On a trial,

@@ -116,6 +116,68 @@ Public Class QuotationTests
         lo_Quot.Close()
     End Sub
 
+    <Fact>
+    Public Sub QuotationWithTaxIsSavedTwiceWhereTheDecimalSeparatorIsAComma()
+        wf_Insert("Product", "prodID", "INSERT INTO Product(prodName,prodCode,prodPrice,prodUnit,prodIsActive) VALUES(@p0,@p0,10,'Nos',1)", ws_Tag & " Widget")
+        wf_Insert("Tax", "taxID", "INSERT INTO Tax(taxName,taxPercentage,taxIsActive) VALUES(@p0,18,1)", ws_Tag & " VAT")
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Comma Lead", gl_EmpID)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Dim lo_Quot As frmQuotation = Nothing
+        Try
+            lo_Quot = wf_NewForLead(ll_Lead, "1")
+            wp_Dialog(Of frmQuotTax)(AddressOf lo_Quot.tsmiTaxAdd.PerformClick, Sub(t)
+                BehindLicence.Pick(t.cboTax, ws_Tag & " VAT")
+                t.btnOk.PerformClick()
+            End Sub)
+            lo_Quot.btnSave.PerformClick()
+            BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
+            lo_Quot.btnSave.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+            If lo_Quot IsNot Nothing Then lo_Quot.Close()
+        End Try
+        Assert.Equal({"Quotation Saved."}, BehindLicence.Messages.Where(Function(m) Not m.StartsWith("New Quotation no.")).ToArray())
+        Dim lo_Head As DataRow = clsDataStore.Access.FillStatement_Param("SELECT qhID, qhGrossAmount, qhTaxAmount, qhNetAmount FROM QuotationHeader WHERE enqID=@p0", ll_Lead).Rows(0)
+        Assert.Equal({10.0, 1.8, 11.8}, {CDbl(lo_Head("qhGrossAmount")), CDbl(lo_Head("qhTaxAmount")), CDbl(lo_Head("qhNetAmount"))})
+        Assert.Equal(1.8, CDbl(clsDataStore.Access.GetSingleValue("SELECT qtaxAmount FROM QuotationTax WHERE qhID=" & lo_Head("qhID"))))
+    End Sub
+
+    <Fact>
+    Public Sub QuotationForALeadWhoseProductHasNoDescriptionIsSaved()
+        Dim ll_ProdID As Long = wf_Product()
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Bare Lead", gl_EmpID)
+        ' A lead's product as the self enquiry screen writes it: no model and no description.
+        wf_Insert("EnquiryProduct", "epID", "INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(@p0,@p1,2,12.5,25)", ll_Lead, ll_ProdID)
+        Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "1")
+        lo_Quot.btnSave.PerformClick()
+        lo_Quot.Close()
+        Assert.Equal(New String() {}, BehindLicence.Messages.Where(Function(m) Not m.StartsWith("New Quotation no.")).ToArray())
+        Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
+    End Sub
+
+    <Fact>
+    Public Sub TaxOnSelectedItemsKeepsTheCentsOfTheTaxableAmount()
+        wf_Product()
+        wf_Insert("Tax", "taxID", "INSERT INTO Tax(taxName,taxPercentage,taxIsActive) VALUES(@p0,10,1)", ws_Tag & " VAT")
+        Dim lo_Quot As frmQuotation = wf_NewForLead(wf_Lead(ws_Tag & " Tax Lead", gl_EmpID), "1")
+        wp_AddProduct(lo_Quot, "2")
+        Dim ld_Taxable As Double
+        wp_Dialog(Of frmQuotTax)(AddressOf lo_Quot.tsmiTaxAdd.PerformClick, Sub(t)
+            BehindLicence.Pick(t.cboTax, ws_Tag & " VAT")
+            t.cboTaxOn.SelectedIndex = eTaxOn.SelectedItems
+            ' The lines of 12.50 and 25.00 ticked, each clicked first as the user does, then 25.00 unticked.
+            For Each li_Item As Integer In {0, 1, 1}
+                t.chklstboxProduct.SelectedIndex = li_Item
+                t.chklstboxProduct.SetItemChecked(li_Item, Not t.chklstboxProduct.GetItemChecked(li_Item))
+            Next
+            ld_Taxable = CDbl(t.txtTDTaxAmount.Text)
+            t.btnOk.PerformClick()
+        End Sub)
+        Assert.Equal({12.5, 1.25}, {ld_Taxable, CDbl(lo_Quot.txtTaxAmount.Text)})
+        lo_Quot.Close()
+    End Sub
+
     ''' <summary>Organization › Quotation, New, for "&lt;tag&gt; Buyer" of team "&lt;tag&gt; Sales" by its member "&lt;tag&gt; Seller", saved; the screen stays open.</summary>
     Private Function wf_TeamQuotation() As frmQuotation
         wf_Product()
@@ -181,6 +243,24 @@ Public Class QuotationTests
             BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
         Next
         Assert.Equal(20.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT qd.qdAmount FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
+        lo_Quot.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ALinesModelStaysAsTypedWhenTheSavedQuotationIsEdited()
+        wf_Product()
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Model Lead", gl_EmpID)
+        Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "1")
+        For Each ls_Step In {"model", "again"}
+            lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
+                If ls_Step = "model" Then p.txtModel.Text = "2'6"
+                p.btnOk.PerformClick()
+            End Sub)
+            lo_Quot.btnSave.PerformClick()
+            BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
+        Next
+        Assert.Equal("2'6", CStr(clsDataStore.Access.GetSingleValue("SELECT qd.qdModel FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
         lo_Quot.Close()
     End Sub
 
@@ -427,6 +507,23 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
+    Public Sub ReOpenFindsMyClosedLeadByItsNumberAndKeepsTheListLayout()
+        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Numbered Lead", gl_EmpID, 1)
+        wp_Click("My", "Utility", "Re-Open")
+        Dim lo_Form As frmReOpenEnquiry = go_frmReOpen_My
+        lo_Form.txtEnquiryNo.Text = CStr(ll_Lead)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lo_Form.txtEnquiryNo, {New KeyPressEventArgs(ChrW(Keys.Enter))})
+        Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())
+        Assert.Equal({CStr(ll_Lead)}, lo_Form.grdEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+        BehindLicence.ClickRow(lo_Form.grdEnquiry, lo_Form.grdEnquiry.Rows(0))
+        lo_Form.btnSave.PerformClick()
+        Assert.Equal({"Lead re-opened."}, BehindLicence.Messages.ToArray())
+        ' The list read again after the re-open keeps its captions and hidden columns.
+        Assert.Equal({"Lead No", "False", "False"}, {lo_Form.grdEnquiry.Columns(0).HeaderText, CStr(lo_Form.grdEnquiry.Columns(2).Visible), CStr(lo_Form.grdEnquiry.Columns(14).Visible)})
+        lo_Form.Close()
+    End Sub
+
+    <Fact>
     Public Sub ReminderListsTheDueFollowUpsAndSnoozesOrDismissesThem()
         Dim ll_Due As Long = wf_Lead(ws_Tag & " Due", gl_EmpID)
         Dim ll_Late As Long = wf_Lead(ws_Tag & " Late", gl_EmpID)
@@ -457,6 +554,28 @@ Public Class QuotationTests
         BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Late))
         lo_Form.tsmTomorrow.PerformClick()
         Assert.Equal(Today.AddDays(1).AddHours(8), CDate(clsDataStore.Access.GetSingleValue("SELECT enqRemindOn FROM Enquiry WHERE enqID=" & ll_Late)))
+        Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())
+        lo_Form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ReminderTakesOffTheListTheLeadItSnoozesOrDismisses()
+        Dim ll_Leads() As Long = {wf_Lead(ws_Tag & " First Due", gl_EmpID), wf_Lead(ws_Tag & " Second Due", gl_EmpID), wf_Lead(ws_Tag & " Third Due", gl_EmpID)}
+        clsDataStore.Access.FillStatement_Param("UPDATE Enquiry SET enqIsReminderNeeded=1, enqRemindOn=@p0, enqNextFupDate=@p0, enqNextFupRemarks='Call back' WHERE enqID IN (@p1, @p2, @p3)", Format(Now.AddMinutes(-1), "yyyy-MM-dd HH:mm"), ll_Leads(0), ll_Leads(1), ll_Leads(2))
+        wp_Click("My", "Reminder")
+        Dim lo_Form As frmReminder = ObjFrmReminder
+        Dim lf_Shown As Func(Of Long()) = Function() lo_Form.grdReminder.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CLng(r.Cells("enqID").Value)).Where(Function(l) ll_Leads.Contains(l)).OrderBy(Function(l) l).ToArray()
+        ' The first lead clicked, the arrow key moving on to the second, then Do not remind.
+        BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Leads(0)))
+        lo_Form.grdReminder.CurrentCell = wf_Row(lo_Form.grdReminder, "enqID", ll_Leads(1)).Cells(0)
+        lo_Form.tsmDonotRemind.PerformClick()
+        Assert.Equal(0L, CLng(clsDataStore.Access.GetSingleValue("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID=" & ll_Leads(0))))
+        Assert.Equal({ll_Leads(1), ll_Leads(2)}, lf_Shown())
+        ' Sorted newest first by a click on the Lead No header, the third lead snoozed.
+        lo_Form.grdReminder.Sort(lo_Form.grdReminder.Columns("enqID"), ComponentModel.ListSortDirection.Descending)
+        BehindLicence.ClickRow(lo_Form.grdReminder, wf_Row(lo_Form.grdReminder, "enqID", ll_Leads(2)))
+        lo_Form.tsm30Min.PerformClick()
+        Assert.Equal({ll_Leads(1)}, lf_Shown())
         Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())
         lo_Form.Close()
     End Sub

@@ -104,6 +104,20 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeListShowsEachEmployeeOnceWithTheCoordinatorReportedTo()
+        Dim ll_Coordinator As Long = wf_Insert("INSERT INTO Employee(empName,empIsActive,empCoordinator_empID) VALUES('RC Coordinator',0,0)")
+        For Each ls_Name In {"RC Member A", "RC Member B"}
+            wf_Insert("INSERT INTO Employee(empName,empIsActive,empCoordinator_empID) VALUES('" & ls_Name & "',0," & ll_Coordinator & ")")
+        Next
+        Dim lo_Report = wf_Open(Function() SalesTracker.ObjFrmReports, "Organization", "Reports", "Smart Report")
+        lo_Report.tvReports.SelectedNode = lo_Report.tvReports.Nodes.Find("1001", True)(0)
+        Dim lo_Names As List(Of String) = wf_Column(lo_Report.ultragrdReports, "Name")
+        Assert.Equal(1, lo_Names.Where(Function(n) n = "RC Coordinator").Count())
+        Assert.Equal("RC Coordinator", CStr(lo_Report.ultragrdReports.Rows(lo_Names.IndexOf("RC Member A")).Cells("Coordinator").Value))
+        Assert.Empty(BehindLicence.Messages)
+    End Sub
+
+    <Fact>
     Public Sub EachGridExportsToExcel()
         Dim lo_Report = wf_Open(Function() SalesTracker.ObjFrmReports, "Organization", "Reports", "Smart Report")
         lo_Report.tvReports.SelectedNode = lo_Report.tvReports.Nodes.Find("1101", True)(0)
