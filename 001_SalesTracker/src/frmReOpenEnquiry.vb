@@ -991,16 +991,6 @@ Public Class frmReOpenEnquiry
                 If txtEnquiryNo.Text <> "" Then
                     ' Each scope builds its own query here.
                     Select Case CallingFrm
-                        Case "My"
-                            ls_Query = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
-                               ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", " & _
-                               "Enquiry.enqName, sysChild.syscName, usrChild.usrcName,  " & _
-                               "Enquiry.enqStatusDate, Enquiry.enqRemarks, Employee.empName, " & _
-                               "Enquiry.enqBookedAmount,Enquiry.enqStatus_syscID " & _
-                               "FROM ((Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID) " & _
-                               "LEFT JOIN usrChild ON  Enquiry.enqReason_usrcID = usrChild.usrcID)" & _
-                               " LEFT JOIN Employee ON Enquiry.empID = Employee.empID " & _
-                               "WHERE Enquiry.enqID=@p0 AND Enquiry.enqStatus_syscID>0 AND Enquiry.empID=@p1"
                         Case "Team"
                             ' Two row sets are combined. One holds closed leads of employees on
                             ' teams whose Team.empID is the signed-in employee, the other holds
@@ -1033,7 +1023,7 @@ Public Class frmReOpenEnquiry
                                    "WHERE Enquiry.enqStatus_syscID <> 0 " & _
                                    " AND Enquiry.empID = " & ObjectForm.gl_EmpID & " AND Enquiry.enqID = " & Val(txtEnquiryNo.Text) & _
                                    " ORDER BY Enquiry.EnqId DESC"
-                        Case "Organization"
+                        Case "My", "Organization"
                             ls_Query = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                                ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", " & _
                                "Enquiry.enqName, sysChild.syscName, usrChild.usrcName,  " & _
@@ -1043,10 +1033,12 @@ Public Class frmReOpenEnquiry
                                "LEFT JOIN usrChild ON  Enquiry.enqReason_usrcID = usrChild.usrcID)" & _
                                " LEFT JOIN Employee ON Enquiry.empID = Employee.empID " & _
                                "WHERE Enquiry.enqID=" & Val(txtEnquiryNo.Text) & " AND Enquiry.enqStatus_syscID>0"
+                            ' My also keeps to the signed-in employee's own leads.
+                            If CallingFrm = "My" Then ls_Query = ls_Query & " AND Enquiry.empID=@p0"
 
                     End Select
 
-                    dt_Enquiry = If(CallingFrm = "My", clsDataStore.Access.FillStatement_Param(ls_Query, Val(txtEnquiryNo.Text), ObjectForm.gl_EmpID), clsDataStore.Access.FillStatement(ls_Query))
+                    dt_Enquiry = If(CallingFrm = "My", clsDataStore.Access.FillStatement_Param(ls_Query, ObjectForm.gl_EmpID), clsDataStore.Access.FillStatement(ls_Query))
                     ' No rows means the lead does not exist, is already open, or is outside the
                     ' user's scope. The message lists all three because the query cannot tell them
                     ' apart.
