@@ -91,6 +91,9 @@ Public Class AdminTests
         wf_Admin()
         Dim ls_Server As String = SalesTracker.wf_ReadINI_SQLServer()
         Dim ls_Database As String = SalesTracker.wf_ReadINI_SQLDBName()
+        ' A team name of 50 characters ending in an apostrophe, led by an employee whose name is longer than 50.
+        Dim ls_Manager As String = "Venkata Ramana Subrahmanya Lakshmi Narasimha Prasad Rao"
+        Dim ls_Team As String = "North and West Region Pumps and Motors Sales Reps'"
         Using lo_Host As New SqlServerHost("WizardDb")
             Using lo_Connection As New SqlConnection(lo_Host.ConnectionString)
                 lo_Connection.Open()
@@ -119,11 +122,11 @@ Public Class AdminTests
                                              .txtReEnterPassword.Text = "pw1"
                                              .btnNextMain.PerformClick()
                                              .btnNextMain.PerformClick()
-                                             .txtEmployee.Lines = {"Asha Rao", "Bina Das"}
+                                             .txtEmployee.Lines = {ls_Manager, "Bina Das"}
                                              .btnNextMain.PerformClick()
                                              .rbTeam.Checked = True
-                                             .txtTeam.Text = "North"
-                                             .cboTM.SelectedItem = "Asha Rao"
+                                             .txtTeam.Text = ls_Team
+                                             .cboTM.SelectedItem = ls_Manager
                                              .btnNextMain.PerformClick()
                                              .btnPreviousMain.PerformClick()
                                              lo_Pages.Add(.tcWizard.SelectedTab.Text)
@@ -152,9 +155,9 @@ Public Class AdminTests
                 Assert.Contains("Password does not match", BehindLicence.Messages)
                 Assert.True(SalesTracker.ow_Main.Visible)
                 Assert.Equal("pw1", wf_Value("SELECT empPassword FROM Employee WHERE empID = 1 AND empLoginID = 'owner'"))
-                Dim ll_Owner As Long = CLng(wf_Value("SELECT empID FROM Employee WHERE empName = 'Asha Rao' AND profID = 14"))
-                Dim ll_Team As Long = CLng(wf_Value("SELECT tID FROM Team WHERE tName = 'North' AND empID = @p0", ll_Owner))
-                Assert.Equal("Bina Das", wf_Value("SELECT empName FROM TeamEmployee INNER JOIN Employee ON Employee.empID = TeamEmployee.empID WHERE tID = @p0", ll_Team))
+                Dim ll_Owner As Long = CLng(wf_Value("SELECT empID FROM Employee WHERE empName = @p0 AND profID = 14", ls_Manager.Substring(0, 50)))
+                Dim ll_Team As Long = CLng(wf_Value("SELECT tID FROM Team WHERE tName = @p0 AND empID = @p1", ls_Team, ll_Owner))
+                Assert.Equal({"Bina Das"}, Access.FillStatement_Param("SELECT empName FROM TeamEmployee INNER JOIN Employee ON Employee.empID = TeamEmployee.empID WHERE tID = @p0", ll_Team).Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray())
                 Assert.Equal(1200.0, CDbl(wf_Value("SELECT ProdPrice FROM Product WHERE ProdName = 'Pump'")))
                 Assert.Equal(1L, CLng(wf_Value("SELECT COUNT(*) FROM Brand WHERE bndName = 'Aqua'")))
                 Assert.Equal(5L, CLng(wf_Value("SELECT COUNT(*) FROM UsrChild WHERE usrcName IN ('West', 'Visit', 'Price', 'Late', 'Budget')")))
@@ -165,67 +168,6 @@ Public Class AdminTests
                 SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "Server", ls_Server)
                 SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "DatabaseName", ls_Database)
                 wo_App.Login("admin", "admin")
-            End Try
-        End Using
-    End Sub
-
-    ''' <summary>The first-run wizard on a new database, with a team name of 50 characters ending in an apostrophe, led
-    ''' by an employee whose name is longer than 50 characters: the team is made under that employee, with the other
-    ''' employee as its one member.</summary>
-    <Fact>
-    Public Sub FirstRunWizardMakesATeamWithLongNames()
-        wf_Admin()
-        Dim ls_Server As String = SalesTracker.wf_ReadINI_SQLServer()
-        Dim ls_Database As String = SalesTracker.wf_ReadINI_SQLDBName()
-        Dim ls_Manager As String = "Venkata Ramana Subrahmanya Lakshmi Narasimha Prasad Rao"
-        Dim ls_Team As String = "North and West Region Pumps and Motors Sales Reps'"
-        Using lo_Host As New SqlServerHost("WizardDb")
-            Using lo_Connection As New SqlConnection(lo_Host.ConnectionString)
-                lo_Connection.Open()
-                Dim ls_Statement As String = ""
-                For Each ls_Line As String In File.ReadAllLines(Path.Combine(Path.GetDirectoryName(GetType(SalesTracker.frmCreateDatabase).Assembly.Location), "Scripts", "SalesTracker_10.sql"))
-                    If ls_Line.StartsWith("--") Then Continue For
-                    ls_Statement &= ls_Line & vbCrLf
-                    If ls_Line.TrimEnd().EndsWith(";") Then
-                        Using lo_Command As New SqlCommand(ls_Statement.TrimEnd().TrimEnd(";"c), lo_Connection)
-                            lo_Command.ExecuteNonQuery()
-                        End Using
-                        ls_Statement = ""
-                    End If
-                Next
-            End Using
-            SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "Server", lo_Host.Server)
-            SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "DatabaseName", lo_Host.Database)
-            BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(
-                                     Sub()
-                                         With CType(f, SalesTracker.frmWizard)
-                                             .btnNextMain.PerformClick()
-                                             .txtLoginName.Text = "owner" : .txtPassword.Text = "pw1" : .txtReEnterPassword.Text = "pw1"
-                                             .btnNextMain.PerformClick()
-                                             .btnNextMain.PerformClick()
-                                             .txtEmployee.Lines = {"Asha Rao", ls_Manager}
-                                             .btnNextMain.PerformClick()
-                                             .rbTeam.Checked = True
-                                             .txtTeam.Text = ls_Team
-                                             .cboTM.SelectedItem = ls_Manager
-                                             For li_Page As Integer = 1 To 7
-                                                 .btnNextMain.PerformClick()
-                                             Next
-                                             .btnFinish.PerformClick()
-                                             If .Visible Then .Close()
-                                         End With
-                                     End Sub))
-            Try
-                Using lo_Wizard As New SalesTracker.frmWizard
-                    lo_Wizard.ShowDialog()
-                End Using
-                Dim lo_Team As Object = wf_Value("SELECT tID FROM Team WHERE tName = @p0 AND empID IN (SELECT empID FROM Employee WHERE empName = @p1 AND profID = 14)", ls_Team, ls_Manager.Substring(0, 50))
-                Assert.NotNull(lo_Team)
-                Assert.Equal({"Asha Rao"}, Access.FillStatement_Param("SELECT empName FROM TeamEmployee INNER JOIN Employee ON Employee.empID = TeamEmployee.empID WHERE tID = @p0", lo_Team).Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray())
-            Finally
-                BehindLicence.OnDialog = Nothing
-                SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "Server", ls_Server)
-                SalesTracker.INIReadWrite.INIWrite(SalesTracker.sl_INIPath, "SqlServer", "DatabaseName", ls_Database)
             End Try
         End Using
     End Sub

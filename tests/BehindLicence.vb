@@ -139,6 +139,17 @@ Public Class BehindLicence
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Combo, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Runs Steps where the decimal separator is a comma (de-DE), then puts the culture back.</summary>
+    Friend Shared Sub UnderDecimalComma(ByVal Steps As Action)
+        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Steps()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+        End Try
+    End Sub
+
     ''' <summary>The row made current at its first shown cell and clicked there (on its content when Content), as the user clicks it.</summary>
     Friend Shared Sub ClickRow(ByVal Grid As DataGridView, ByVal Row As DataGridViewRow, Optional ByVal Content As Boolean = False)
         Grid.CurrentCell = Row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)

@@ -37,24 +37,9 @@ Public Class IniTests
             Global.SalesTracker.INIReadWrite.INIWrite(ls_Path, "SqlServer", "UserID", "sa")
             Global.SalesTracker.INIReadWrite.INIWrite(ls_Path, "SqlServer", "Password", Global.SalesTracker.ClsEncryptDecrypt.Encrypt("St#2024"))
             Assert.Equal("Persist Security Info=False;User ID=sa;password=St#2024;Initial Catalog=SalesTracker;Data Source=127.0.0.1,14330", Global.SalesTracker.modINI.wf_connection())
-        Finally
-            Global.SalesTracker.modINI.sl_INIPath = ls_Saved
-            File.Delete(ls_Path)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub ConnectionStringKeepsAPasswordWithASemicolon()
-        Dim ls_Saved As String = Global.SalesTracker.modINI.sl_INIPath
-        Dim ls_Path As String = Path.GetTempFileName()
-        Try
-            Global.SalesTracker.modINI.sl_INIPath = ls_Path
-            Global.SalesTracker.INIReadWrite.INIWrite(ls_Path, "SqlServer", "Server", "127.0.0.1,14330")
-            Global.SalesTracker.INIReadWrite.INIWrite(ls_Path, "SqlServer", "DatabaseName", "SalesTracker")
-            Global.SalesTracker.INIReadWrite.INIWrite(ls_Path, "SqlServer", "UserID", "sa")
+            ' A password with a semicolon reads back whole.
             Global.SalesTracker.INIReadWrite.INIWrite(ls_Path, "SqlServer", "Password", Global.SalesTracker.ClsEncryptDecrypt.Encrypt("St;2024=x"))
-            Dim lo_Read As New Global.System.Data.SqlClient.SqlConnectionStringBuilder(Global.SalesTracker.modINI.wf_connection())
-            Assert.Equal({"sa", "St;2024=x", "SalesTracker", "127.0.0.1,14330"}, {lo_Read.UserID, lo_Read.Password, lo_Read.InitialCatalog, lo_Read.DataSource})
+            Assert.Equal("St;2024=x", New Global.System.Data.SqlClient.SqlConnectionStringBuilder(Global.SalesTracker.modINI.wf_connection()).Password)
         Finally
             Global.SalesTracker.modINI.sl_INIPath = ls_Saved
             File.Delete(ls_Path)

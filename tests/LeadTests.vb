@@ -133,9 +133,7 @@ Public Class LeadTests
         ' Saved again under a culture with a decimal comma, the line keeps its rate of 12.5; a new lead
         ' saved there keeps its total of 37.5 and lists its contact as typed.
         BehindLicence.ClickRow(lo_Leads.grdNewEnquiry, "enqID", ll_ID)
-        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
+        BehindLicence.UnderDecimalComma(Sub()
             BehindLicence.Messages.Clear()
             lo_Leads.btnSave.PerformClick()
             lo_Leads.btnNew.PerformClick()
@@ -149,9 +147,7 @@ Public Class LeadTests
             lo_Leads.tsmAdd.PerformClick()
             BehindLicence.OnDialog = Nothing
             lo_Leads.btnSave.PerformClick()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
-        End Try
+        End Sub)
         Dim ls_New = wf_Value("SELECT enqID FROM Enquiry WHERE enqName = 'LeadTestsProducts2'")
         Assert.Equal({"Lead Saved.", "New Lead no. " & ls_New & " is generated."}, BehindLicence.Messages.ToArray())
         Assert.Equal(12.5D, CDec(wf_Value("SELECT epRate FROM EnquiryProduct WHERE enqID = " & ll_ID)))
@@ -305,9 +301,7 @@ Public Class LeadTests
         Assert.Equal("LeadTestsStage", lo_Detail.txtEnqStage.Text)
         ' Under a culture with a decimal comma, a product line of 1.5 stores the lead's total without an error.
         SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO Product(prodName, prodPrice, prodIsActive, prodType_usrcID) VALUES('LeadTestsPart', 3, 1, 0)")
-        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
+        BehindLicence.UnderDecimalComma(Sub()
             BehindLicence.AnswerDialog(Of SalesTracker.frmFollowUpProductDetail)(Sub(d)
                                                                      BehindLicence.Pick(d.cboProduct, "LeadTestsPart")
                                                                      d.txtRate.Text = "3"
@@ -316,9 +310,7 @@ Public Class LeadTests
             BehindLicence.Messages.Clear()
             lo_Detail.tsmiProductAdd.PerformClick()
             BehindLicence.OnDialog = Nothing
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
-        End Try
+        End Sub)
         Assert.Empty(BehindLicence.Messages)
         Assert.Equal(1.5D, CDec(wf_Value("SELECT enqAmount FROM Enquiry WHERE enqID = " & ll_ID)))
     End Sub
@@ -396,18 +388,14 @@ Public Class LeadTests
         SalesTracker.clsDataStore.Access.InsertStatement("INSERT INTO EnquiryProduct(enqID, prodID, bndID, epModel, epQuantity, epRate, epAmount, epDescription) VALUES(" & ll_Won & ", 0, 0, '', 1, 1.5, 1.5, '')")
         Dim lo_Closure = wf_Open(Function() SalesTracker.ObjFrmEnquiryStatus_My, "My", "Closure")
         BehindLicence.ClickRow(lo_Closure.grdOpenEnquiry, "enqID", ll_Won)
-        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
+        BehindLicence.UnderDecimalComma(Sub()
             BehindLicence.AnswerDialog(Of SalesTracker.frmUpdateEnquiry)(Sub(d)
                                                                           BehindLicence.Pick(d.cboStatus, "Won")
                                                                           d.txtIncentive.Text = "2,5"
                                                                       End Sub, Function(d) d.btnSave)
             lo_Closure.btnUpdateEnquiry.PerformClick()
             BehindLicence.OnDialog = Nothing
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
-        End Try
+        End Sub)
         lo_Closure.Close()
         Assert.Equal("1", wf_Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = " & ll_Won))
         Assert.Equal({2.5D, 1.5D, 1.5D}, {CDec(wf_Value("SELECT enqIncentive FROM Enquiry WHERE enqID = " & ll_Won)), CDec(wf_Value("SELECT enqBookedAmount FROM Enquiry WHERE enqID = " & ll_Won)), CDec(wf_Value("SELECT opRate FROM OrderProduct WHERE enqID = " & ll_Won))})

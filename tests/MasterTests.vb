@@ -187,12 +187,9 @@ Public Class MasterTests
         lo_Sheet.Columns.Add("Name") : lo_Sheet.Columns.Add("Code") : lo_Sheet.Columns.Add("Description") : lo_Sheet.Columns.Add("Price", GetType(Double))
         lo_Sheet.Rows.Add("rd Uploaded Price", "RU1", "rd", 12.5)
         Dim lo_Form As SalesTracker.lblWarining = wf_UploadProduct(lo_Sheet)
-        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Try
-            wp_SaveUpload(lo_Form)
+            BehindLicence.UnderDecimalComma(Sub() wp_SaveUpload(lo_Form))
         Finally
-            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
             lo_Form.Close()
         End Try
         Try
@@ -307,17 +304,6 @@ Public Class MasterTests
         Assert.False(wf_Shows(lo_Form.grdTerms, "rd Terms"))
     End Sub
 
-    ''' <summary>Clicks Save where the decimal separator is a comma.</summary>
-    Private Shared Sub wp_SaveInGerman(ByVal Save As ToolStripButton)
-        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
-            Save.PerformClick()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
-        End Try
-    End Sub
-
     <Fact>
     Public Sub EmployeeWithAdhocEmployeeAddEditDelete()
         wp_Menu("Master", "Employee (Users)")
@@ -347,7 +333,7 @@ Public Class MasterTests
         Assert.False(lb_Listed)
         SalesTracker.clsDataStore.Access.FillStatement_Param("DELETE FROM Team WHERE tName = @p0", "rd Inactive Team")
         BehindLicence.OnDialog = Nothing
-        wp_SaveInGerman(lo_Form.btnSave)
+        BehindLicence.UnderDecimalComma(AddressOf lo_Form.btnSave.PerformClick)
         Dim ll_ID As Long = wf_Value("SELECT empID FROM Employee WHERE empLoginID = @p0", "rdemp")
         Assert.Equal(2.5, CDbl(wf_Value("SELECT empMonthlyTarget FROM Employee WHERE empID = @p0", ll_ID)))
         Assert.Equal(1L, CLng(wf_Value("SELECT empID FROM AdhocEmployee WHERE ateReportingTo_EmpID = @p0", ll_ID)))
@@ -362,7 +348,7 @@ Public Class MasterTests
         lo_Form.txtMonthlyTarget.Text = "1,5"
         wp_SelectFirstRow(lo_Form.grdAdhocEmployee)
         lo_Form.tsmiAdhocEmpDelete.PerformClick()
-        wp_SaveInGerman(lo_Form.btnSave)
+        BehindLicence.UnderDecimalComma(AddressOf lo_Form.btnSave.PerformClick)
         Assert.Equal("rd Employee 2", wf_Value("SELECT empName FROM Employee WHERE empID = @p0", ll_ID))
         Assert.Equal(1.5, CDbl(wf_Value("SELECT empMonthlyTarget FROM Employee WHERE empID = @p0", ll_ID)))
         Assert.Null(wf_Value("SELECT empID FROM AdhocEmployee WHERE ateReportingTo_EmpID = @p0", ll_ID))

@@ -121,20 +121,19 @@ Public Class QuotationTests
         wf_Insert("Product", "prodID", "INSERT INTO Product(prodName,prodCode,prodPrice,prodUnit,prodIsActive) VALUES(@p0,@p0,10,'Nos',1)", ws_Tag & " Widget")
         wf_Insert("Tax", "taxID", "INSERT INTO Tax(taxName,taxPercentage,taxIsActive) VALUES(@p0,18,1)", ws_Tag & " VAT")
         Dim ll_Lead As Long = wf_Lead(ws_Tag & " Comma Lead", gl_EmpID)
-        Dim lo_Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Dim lo_Quot As frmQuotation = Nothing
         Try
-            lo_Quot = wf_NewForLead(ll_Lead, "1")
-            wp_Dialog(Of frmQuotTax)(AddressOf lo_Quot.tsmiTaxAdd.PerformClick, Sub(t)
-                BehindLicence.Pick(t.cboTax, ws_Tag & " VAT")
-                t.btnOk.PerformClick()
+            BehindLicence.UnderDecimalComma(Sub()
+                lo_Quot = wf_NewForLead(ll_Lead, "1")
+                wp_Dialog(Of frmQuotTax)(AddressOf lo_Quot.tsmiTaxAdd.PerformClick, Sub(t)
+                    BehindLicence.Pick(t.cboTax, ws_Tag & " VAT")
+                    t.btnOk.PerformClick()
             End Sub)
-            lo_Quot.btnSave.PerformClick()
-            BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
-            lo_Quot.btnSave.PerformClick()
+                lo_Quot.btnSave.PerformClick()
+                BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
+                lo_Quot.btnSave.PerformClick()
+                                            End Sub)
         Finally
-            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
             If lo_Quot IsNot Nothing Then lo_Quot.Close()
         End Try
         Assert.Equal({"Quotation Saved."}, BehindLicence.Messages.Where(Function(m) Not m.StartsWith("New Quotation no.")).ToArray())
@@ -229,37 +228,20 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
-    Public Sub ALinesDiscountAmountStaysWhenTheSavedQuotationIsEdited()
+    Public Sub ALinesDiscountAmountAndModelStayWhenTheSavedQuotationIsEdited()
         wf_Product()
         Dim ll_Lead As Long = wf_Lead(ws_Tag & " Discount Lead", gl_EmpID)
         Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "2")
         For Each ls_Step In {"discount", "again"}
             lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
             wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
-                If ls_Step = "discount" Then p.chkDiscount.Checked = True : p.txtDiscountAmt.Text = "5"
+                If ls_Step = "discount" Then p.chkDiscount.Checked = True : p.txtDiscountAmt.Text = "5" : p.txtModel.Text = "2'6"
                 p.btnOk.PerformClick()
             End Sub)
             lo_Quot.btnSave.PerformClick()
             BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
         Next
         Assert.Equal(20.0, CDbl(clsDataStore.Access.GetSingleValue("SELECT qd.qdAmount FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
-        lo_Quot.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ALinesModelStaysAsTypedWhenTheSavedQuotationIsEdited()
-        wf_Product()
-        Dim ll_Lead As Long = wf_Lead(ws_Tag & " Model Lead", gl_EmpID)
-        Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "1")
-        For Each ls_Step In {"model", "again"}
-            lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-            wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
-                If ls_Step = "model" Then p.txtModel.Text = "2'6"
-                p.btnOk.PerformClick()
-            End Sub)
-            lo_Quot.btnSave.PerformClick()
-            BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
-        Next
         Assert.Equal("2'6", CStr(clsDataStore.Access.GetSingleValue("SELECT qd.qdModel FROM QuotationDetails qd JOIN QuotationHeader qh ON qh.qhID=qd.qhID WHERE qh.enqID=" & ll_Lead)))
         lo_Quot.Close()
     End Sub
