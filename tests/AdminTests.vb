@@ -489,42 +489,26 @@ Public Class AdminTests
         ' No login is the system administrator (gl_EmpID = -1), so the screens are opened as the Sysadmin handlers do.
         SalesTracker.go_frmEncrypt = New SalesTracker.frmEncrypt With {.MdiParent = lo_Main}
         SalesTracker.go_frmEncrypt.Show()
-        SalesTracker.go_frmEncrypt.txtEncrypt.Text = "UPDATE LastNo SET lnoDescription = 'Quote no' WHERE lnoID = 1"
+        SalesTracker.go_frmEncrypt.txtEncrypt.Text = "UPDATE LastNo SET lnoDescription = 'Quotation number of the sales office' WHERE lnoID = 1"
         SalesTracker.go_frmEncrypt.btnEncrypt.PerformClick()
         Dim ls_Script As String = SalesTracker.go_frmEncrypt.txtCopy.Text
-        Assert.NotEqual("", ls_Script)
+        Assert.True(ls_Script.Length > 100)
         SalesTracker.go_frmRunScript = New SalesTracker.frmRunScript With {.MdiParent = lo_Main}
         Dim lo_Run As SalesTracker.frmRunScript = SalesTracker.go_frmRunScript
         lo_Run.Show()
-        lo_Run.txtRunScript.Text = ls_Script
+        lo_Run.txtRunScript.Focus()
+        ' Typed key by key into the script box, as the user types it.
+        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each lc_Key As Char In ls_Script
+            lo_WndProc.Invoke(lo_Run.txtRunScript, {Message.Create(lo_Run.txtRunScript.Handle, &H102, New IntPtr(AscW(lc_Key)), IntPtr.Zero)})
+        Next
         lo_Run.btnRunScript.PerformClick()
         Assert.Contains("Script Successful", BehindLicence.Messages)
-        Assert.Equal("Quote no", wf_Value("SELECT lnoDescription FROM LastNo WHERE lnoID = 1"))
+        Assert.Equal("Quotation number of the sales office", wf_Value("SELECT lnoDescription FROM LastNo WHERE lnoID = 1"))
         lo_Run.btnNew.PerformClick()
         lo_Run.txtRunScript.Text = SalesTracker.ClsEncryptDecrypt.Encrypt("SELECT lnoID, lnoDescription FROM LastNo")
         lo_Run.btnRunScript.PerformClick()
         Assert.True(lo_Run.grdCustomerContact.Rows.Count > 0)
-        Dim lo_Last As New SalesTracker.frmUpdateLastNo With {.MdiParent = lo_Main}
-        lo_Last.Show()
-        lo_Last.grdLastNo.CurrentCell = lo_Last.grdLastNo.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(r.Cells(0).Value) = 1).Cells(1)
-        BehindLicence.OnDialog = Sub(f) f.BeginInvoke(New Action(Sub()
-                                                                       f.Controls.OfType(Of TextBox)().First().Text = "4711"
-                                                                       f.AcceptButton.PerformClick()
-                                                                   End Sub))
-        Try
-            lo_Last.btnOk.PerformClick()
-            Assert.Equal(4711L, CLng(wf_Value("SELECT lnoLastNumber FROM LastNo WHERE lnoID = 1")))
-        Finally
-            BehindLicence.OnDialog = Nothing
-            Access.FillStatement_Param("UPDATE LastNo SET lnoLastNumber = @p0, lnoDescription = @p1 WHERE lnoID = 1", lo_Saved(0), lo_Saved(1))
-        End Try
-        SalesTracker.go_frmEncrypt.Close() : lo_Run.Close() : lo_Last.Close()
-    End Sub
-
-    <Fact>
-    Public Sub LastNumberTypedWithAThousandsSeparatorIsStoredWhole()
-        Dim lo_Main As SalesTracker.frmMain = wf_Admin()
-        Dim lo_Saved As Object = wf_Value("SELECT lnoLastNumber FROM LastNo WHERE lnoID = 1")
         Dim lo_Last As New SalesTracker.frmUpdateLastNo With {.MdiParent = lo_Main}
         lo_Last.Show()
         lo_Last.grdLastNo.CurrentCell = lo_Last.grdLastNo.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(r.Cells(0).Value) = 1).Cells(1)
@@ -537,34 +521,9 @@ Public Class AdminTests
             Assert.Equal(4711L, CLng(wf_Value("SELECT lnoLastNumber FROM LastNo WHERE lnoID = 1")))
         Finally
             BehindLicence.OnDialog = Nothing
-            Access.FillStatement_Param("UPDATE LastNo SET lnoLastNumber = @p0 WHERE lnoID = 1", lo_Saved)
-            lo_Last.Close()
+            Access.FillStatement_Param("UPDATE LastNo SET lnoLastNumber = @p0, lnoDescription = @p1 WHERE lnoID = 1", lo_Saved(0), lo_Saved(1))
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub RunScriptRunsATypedScriptOfMoreThanAHundredCharacters()
-        Dim lo_Main As SalesTracker.frmMain = wf_Admin()
-        Dim lo_Saved As Object = wf_Value("SELECT lnoDescription FROM LastNo WHERE lnoID = 1")
-        Dim ls_Script As String = SalesTracker.ClsEncryptDecrypt.Encrypt("UPDATE LastNo SET lnoDescription = 'Quotation number of the sales office' WHERE lnoID = 1")
-        Assert.True(ls_Script.Length > 100)
-        SalesTracker.go_frmRunScript = New SalesTracker.frmRunScript With {.MdiParent = lo_Main}
-        Dim lo_Run As SalesTracker.frmRunScript = SalesTracker.go_frmRunScript
-        lo_Run.Show()
-        lo_Run.txtRunScript.Focus()
-        ' Typed key by key into the script box, as the user types it.
-        Dim lo_WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        For Each lc_Key As Char In ls_Script
-            lo_WndProc.Invoke(lo_Run.txtRunScript, {Message.Create(lo_Run.txtRunScript.Handle, &H102, New IntPtr(AscW(lc_Key)), IntPtr.Zero)})
-        Next
-        Try
-            lo_Run.btnRunScript.PerformClick()
-            Assert.Contains("Script Successful", BehindLicence.Messages)
-            Assert.Equal("Quotation number of the sales office", wf_Value("SELECT lnoDescription FROM LastNo WHERE lnoID = 1"))
-        Finally
-            Access.FillStatement_Param("UPDATE LastNo SET lnoDescription = @p0 WHERE lnoID = 1", lo_Saved)
-            lo_Run.Close()
-        End Try
+        SalesTracker.go_frmEncrypt.Close() : lo_Run.Close() : lo_Last.Close()
     End Sub
 
     <Fact>
