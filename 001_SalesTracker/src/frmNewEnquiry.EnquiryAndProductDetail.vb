@@ -341,7 +341,7 @@ Partial Public Class frmNewEnquiry
             Select Case number
                 Case 1
                     Try
-                        ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 1 & "" _
+                        ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.CustomerType & "" _
                         & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                         & " ORDER BY usrcName ASC"
                         cboCustType.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -355,7 +355,7 @@ Partial Public Class frmNewEnquiry
                     End Try
 
                 Case 2
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 8 & "" _
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.Region & "" _
                     & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                     & " ORDER BY usrcName ASC"
                     cboRegion.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -363,7 +363,7 @@ Partial Public Class frmNewEnquiry
                     cboRegion.ValueMember = "usrcID"
                     If cboRegion.Items.Count > 0 Then cboRegion.SelectedIndex = -1
                 Case 3
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 2 & "" _
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.Source & "" _
                     & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                     & " ORDER BY usrcName ASC"
                     cboSource.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -372,7 +372,7 @@ Partial Public Class frmNewEnquiry
 
                     If cboSource.Items.Count > 0 Then cboSource.SelectedIndex = -1
                 Case 4
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 3 & "" _
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.Priority & "" _
                     & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                     & " ORDER BY usrcName ASC"
                     cboPriority.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -381,7 +381,7 @@ Partial Public Class frmNewEnquiry
                     If cboPriority.Items.Count > 0 Then cboPriority.SelectedIndex = -1
 
                 Case 5
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 16 & "" _
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.LeadStage & "" _
                      & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                     & " ORDER BY usrcName ASC"
                     cboEnqStage.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -390,7 +390,7 @@ Partial Public Class frmNewEnquiry
                     If cboEnqStage.Items.Count > 0 Then cboEnqStage.SelectedIndex = -1
 
                 Case 6
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 14 & "" _
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.LeadType & "" _
                      & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                      & " ORDER BY usrcName ASC"
                     cboEnqType.DataSource = clsDataStore.Access.FillStatement(ls_SQL)

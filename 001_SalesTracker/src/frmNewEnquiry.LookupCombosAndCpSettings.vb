@@ -112,7 +112,7 @@ Partial Public Class frmNewEnquiry
             ' The list takes only active rows of this usrpID, sorted by name. The other lookup
             ' fills follow the same pattern, each with its own usrpID.
             ls_SQLSELECT = _
-            "select usrcID, usrcName from usrChild Where usrpID = " & 8 & _
+            "select usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.Region & _
                  "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                  & " ORDER BY usrcName ASC"
             Me.cboRegion.DataSource = clsDataStore.Access.FillStatement(ls_SQLSELECT)
@@ -138,7 +138,7 @@ Partial Public Class frmNewEnquiry
         Dim ls_SQLSELECT As String
         Try
             ls_SQLSELECT = _
-            "SELECT usrcID, usrcName from usrChild Where usrpID = " & 1 & _
+            "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.CustomerType & _
                  "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                    & " ORDER BY usrcName ASC"
             Me.cboCustType.DataSource = clsDataStore.Access.FillStatement(ls_SQLSELECT)
@@ -159,7 +159,7 @@ Partial Public Class frmNewEnquiry
         Dim ls_SQLSELECT As String
         Try
             ls_SQLSELECT = _
-            "SELECT usrcID, usrcName from usrChild Where usrpID = " & 2 & _
+            "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.Source & _
                  "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                    & " ORDER BY usrcName ASC"
             Me.cboSource.DataSource = clsDataStore.Access.FillStatement(ls_SQLSELECT)
@@ -181,7 +181,7 @@ Partial Public Class frmNewEnquiry
         Dim ls_SQLSELECT As String
         Try
             ls_SQLSELECT = _
-            "SELECT usrcID, usrcName from usrChild Where usrpID = " & 3 & _
+            "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.Priority & _
                  "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                 & " ORDER BY usrcName ASC"
             Me.cboPriority.DataSource = clsDataStore.Access.FillStatement(ls_SQLSELECT)
@@ -203,7 +203,7 @@ Partial Public Class frmNewEnquiry
         Dim ls_SQLSELECT As String
         Try
             ls_SQLSELECT = _
-            "SELECT usrcID, usrcName from usrChild Where usrpID = " & 16 & _
+            "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.LeadStage & _
                  "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                  & " ORDER BY usrcName ASC"
             Me.cboEnqStage.DataSource = clsDataStore.Access.FillStatement(ls_SQLSELECT)
@@ -224,7 +224,7 @@ Partial Public Class frmNewEnquiry
         Dim ls_SQLSELECT As String
         Try
             ls_SQLSELECT = _
-            "SELECT usrcID, usrcName from usrChild Where usrpID = " & 14 & _
+            "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.LeadType & _
                  "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                   & " ORDER BY usrcName ASC"
             Me.cboEnqType.DataSource = clsDataStore.Access.FillStatement(ls_SQLSELECT)

@@ -8,9 +8,9 @@ Partial Public Class frmNewEnquiry
     Private Sub wp_FillSearch_Source()
         Me.Cursor = Cursors.WaitCursor
         Try
-            ' The usrpID literal picks which parameter list fills the shared search combo. The
-            ' first three wp_FillSearch_ methods differ only in that number.
-            Dim ls_Sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 2 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ' The eUsrParent value picks which parameter list fills the shared search combo. The
+            ' first three wp_FillSearch_ methods differ only in that value.
+            Dim ls_Sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Source & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             ' Assigning a new DataSource replaces whatever list the search combo showed before.
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
             cboSearchValue.ValueMember = "usrcID"
@@ -28,7 +28,7 @@ Partial Public Class frmNewEnquiry
     Private Sub wp_FillSearch_Priority()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_Sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 3 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            Dim ls_Sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Priority & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
@@ -41,7 +41,7 @@ Partial Public Class frmNewEnquiry
     Private Sub wp_FillSearch_LeadStage()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_Sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 16 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            Dim ls_Sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadStage & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
