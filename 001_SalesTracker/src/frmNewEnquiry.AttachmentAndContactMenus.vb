@@ -16,7 +16,7 @@ Partial Public Class frmNewEnquiry
         Try
             If lg_Edition = 5 Then
 
-                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & 9
+                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & clsApp.eSettings.EmployeeMail
                 ws_hide = clsDataStore.Access.GetSingleValue(ws_SqlQuery)
 
                 ' A DBNull sscText5 becomes an empty string, so a signature field is never DBNull.
@@ -28,7 +28,7 @@ Partial Public Class frmNewEnquiry
                 ' Cleared so a failed next lookup cannot leave the previous signature in ws_hide.
                 ws_hide = Nothing
 
-                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & 7
+                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & clsApp.eSettings.EmployeeSms
                 ws_hide = clsDataStore.Access.GetSingleValue(ws_SqlQuery)
 
                 If IsDBNull(ws_hide) Then
@@ -38,7 +38,7 @@ Partial Public Class frmNewEnquiry
                 End If
                 ws_hide = Nothing
 
-                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & 8
+                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & clsApp.eSettings.CustomerMail
                 ws_hide = clsDataStore.Access.GetSingleValue(ws_SqlQuery)
 
                 If IsDBNull(ws_hide) Then
@@ -48,7 +48,7 @@ Partial Public Class frmNewEnquiry
                 End If
                 ws_hide = Nothing
 
-                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & 6
+                ws_SqlQuery = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & clsApp.eSettings.CustomerSMS
                 ws_hide = clsDataStore.Access.GetSingleValue(ws_SqlQuery)
 
                 If IsDBNull(ws_hide) Then

@@ -460,7 +460,7 @@ Partial Public Class frmNewEnquiry
             ' become name, address, contact and tax number.
             lp_Sql = "SELECT sscText1, sscText2, sscText3, sscText4 " _
                    & "FROM SystemSettingsChild " _
-                   & "WHERE sscID = " & 11
+                   & "WHERE sscID = " & clsApp.eSettings.ReportTitle
 
             lp_dt = clsDataStore.Access.FillStatement(lp_Sql)
 
