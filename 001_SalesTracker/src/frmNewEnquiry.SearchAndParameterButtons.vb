@@ -167,31 +167,31 @@ Partial Public Class frmNewEnquiry
                             ' Codes 1 to 9 pick the enquiry column to search with Contains. Any
                             ' other value adds no text condition even when text was entered.
                             Select Case cboSearchText.SelectedValue
-                                Case 1
+                                Case eEnqSearchFields.ContactPerson
                                     l_ConBuilder.Add("Enquiry.enqContactPerson", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 2
+                                Case eEnqSearchFields.Address
                                     l_ConBuilder.Add("Enquiry.enqAddress", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 3
+                                Case eEnqSearchFields.Telephone
                                     l_ConBuilder.Add("Enquiry.enqTelephone", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 4
+                                Case eEnqSearchFields.Mobile
                                     l_ConBuilder.Add("Enquiry.enqMoblie", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 5
+                                Case eEnqSearchFields.EmailID
                                     l_ConBuilder.Add("Enquiry.enqEmail", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 6
+                                Case eEnqSearchFields.WebsiteURL
                                     l_ConBuilder.Add("Enquiry.enqWebsite", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 7
+                                Case eEnqSearchFields.RefferedBy
                                     l_ConBuilder.Add("Enquiry.enqRefferredBy", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 8
+                                Case eEnqSearchFields.Notes
                                     l_ConBuilder.Add("Enquiry.enqRemarks", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
-                                Case 9
+                                Case eEnqSearchFields.AttendedBy
                                     l_ConBuilder.Add("Enquiry.enqAttendedBy", ClsConditionBuilder.ComparisionOperator.Contains, _
                                                      ClsConditionBuilder.datatype.StringType, txtSearchValue.Text.Replace("'", "''"))
                             End Select
@@ -203,31 +203,31 @@ Partial Public Class frmNewEnquiry
                     ' nothing.
                     If Not IsNothing(cboSearchValue.SelectedValue) Then
                         Select Case cboSearchCombo.SelectedValue
-                            Case 1
+                            Case eEnqSearchCombo.Customer
                                 l_ConBuilder.Add("Enquiry.cusID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 2
+                            Case eEnqSearchCombo.CustomerType
                                 l_ConBuilder.Add("Enquiry.enqCustType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 3
+                            Case eEnqSearchCombo.CustomerRegion
                                 l_ConBuilder.Add("Enquiry.enqRegion_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 4
+                            Case eEnqSearchCombo.LeadType
                                 l_ConBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 5
+                            Case eEnqSearchCombo.LeadSource
                                 l_ConBuilder.Add("Enquiry.enqSource_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 6
+                            Case eEnqSearchCombo.LeadPriority
                                 l_ConBuilder.Add("Enquiry.enqPriority_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                  ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 7
+                            Case eEnqSearchCombo.LeadStage
                                 l_ConBuilder.Add("Enquiry.enqStage_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                                ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 8
+                            Case eEnqSearchCombo.AssignedTo
                                 l_ConBuilder.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                               ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
-                            Case 9
+                            Case eEnqSearchCombo.LeadClosure
                                 l_ConBuilder.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, _
                                              ClsConditionBuilder.datatype.NumericType, cboSearchValue.SelectedValue)
                         End Select
