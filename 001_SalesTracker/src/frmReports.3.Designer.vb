@@ -1,4 +1,0 @@
-Partial Class frmReports
-    Inherits System.Windows.Forms.Form
-
-End Class
