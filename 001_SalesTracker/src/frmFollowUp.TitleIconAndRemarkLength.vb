@@ -13,7 +13,7 @@ Partial Public Class frmFollowUp
             ' An empty grid has no current row to read.
             If grdEnquiry.RowCount = 0 Then Exit Sub
             ' Other keys leave the stored lead unchanged.
-            If CBool(e.KeyValue = Keys.Up) Or CBool(e.KeyValue = Keys.Down) Then
+            If e.KeyValue = Keys.Up Or e.KeyValue = Keys.Down Then
                 ' CurrentRow is read on KeyUp, so it is already the row the arrow moved to. CInt
                 ' needs the "Lead No" value to fit in an Integer even though the field is Long. A
                 ' larger value, or a missing column, raises an error that is shown in the message
