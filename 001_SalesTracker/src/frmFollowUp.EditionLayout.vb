@@ -600,7 +600,7 @@ Partial Public Class frmFollowUp
                     Me.lblProEnquiryFor.Visible = False
                     Me.lstProdEnquiry.Visible = False
 
-                    ' small change in Followuptab layout -development plan sl no[5.10]
+                    ' small change in Followuptab layout
 
                     Me.lblNextFollowupDetails.Location = New System.Drawing.Point(603, 210)
                     Me.Label9.Location = New System.Drawing.Point(602, 240)
