@@ -7,14 +7,12 @@ Partial Public Class frmReports
     Private Function wf_Query_100602() As String
 
         Me.Cursor = Cursors.WaitCursor
-        Dim lp_str As String
         Try
             ' Left joins from TeamEmployee keep every membership row even when its team or
             ' employee row is missing; those names come back empty. No order is set.
-            lp_str = "SELECT Team.tName AS [Team],Employee.empName AS [Employee]" _
+            Return "SELECT Team.tName AS [Team],Employee.empName AS [Employee]" _
                     & " FROM (TeamEmployee LEFT JOIN Team ON Team.tID = TeamEmployee.tID)" _
                     & " LEFT JOIN Employee ON Employee.empID = TeamEmployee.empID"
-            Return lp_str
         Catch ex As Exception
             ' On error the message is shown and the function ends without Return, so the caller
             ' gets Nothing.
@@ -24,15 +22,13 @@ Partial Public Class frmReports
     End Function
     Private Function wf_Query_1008() As String
         Me.Cursor = Cursors.WaitCursor
-        Dim lv_strsql As String
         Try
             ' Inactive brands are included, with IsActive shown as a column.
-            lv_strsql = " SELECT bndName AS [Name], bndContactPerson AS [Contact Person]," _
+            Return " SELECT bndName AS [Name], bndContactPerson AS [Contact Person]," _
                         & "bndAddress AS Address,  bndTelephone AS [Telephone No]," _
                         & "bndMobileNo AS [Mobile No],bndFaxNo As [Fax No], bndEmail AS [Email]," _
                         & " bndWebsite AS Website,bndNotes As Notes,bndIsActive AS IsActive" _
                         & " FROM Brand ORDER BY bndName "
-            Return lv_strsql
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -41,11 +37,9 @@ Partial Public Class frmReports
     Private Function wf_Query_100701() As String
 
         Me.Cursor = Cursors.WaitCursor
-        Dim lp_str As String
         Try
             ' Lists all terms, active or not, in no set order.
-            lp_str = " SELECT tcName AS [Name], tcIsActive AS [IsActive] From Terms "
-            Return lp_str
+            Return " SELECT tcName AS [Name], tcIsActive AS [IsActive] From Terms "
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -54,12 +48,10 @@ Partial Public Class frmReports
     Private Function wf_Query_100702() As String
 
         Me.Cursor = Cursors.WaitCursor
-        Dim lp_str As String
         Try
             ' Detail rows without a matching Terms row appear with an empty name.
-            lp_str = " SELECT tcName AS [Name], tdTerm AS [Terms]" _
+            Return " SELECT tcName AS [Name], tdTerm AS [Terms]" _
                      & " FROM TermsDetails LEFT JOIN Terms ON Terms.tcID=TermsDetails.tcID "
-            Return lp_str
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try

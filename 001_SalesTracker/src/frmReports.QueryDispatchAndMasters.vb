@@ -336,16 +336,13 @@ Partial Public Class frmReports
         Dim lstrSQL As String
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Try
-            Dim lstrColumnList As String
-
             ' The nested parentheses group the chained joins pairwise, so a new join needs another
             ' pair around the ones before it. The left joins keep employees who have no profile or
             ' designation, with those columns empty.
-            lstrColumnList = "SELECT Employee.empName AS Name, Employee.empAddress AS Address, " & _
+            Return "SELECT Employee.empName AS Name, Employee.empAddress AS Address, " & _
                             " Employee.empTelNo AS Telephone,Employee.empMobileNo AS [Mobile No], Employee.empEmail AS Email, ucDesignation.usrcName AS [Designation], EmployeeCO.empName AS [Coordinator],  " & _
                             " Employee.empMonthlyTarget AS [Monthly Target], " & _
                             " Employee.empJoinDate AS [Joining Date], Employee.empLeaveDate AS [Leaving Date], Employee.empLoginID as [Login Name], Profile.profName AS Profile,Employee.empRemarks AS [Notes], Employee.empIsActive AS [IsActive] FROM ((Employee LEFT JOIN Profile ON Employee.profID = Profile.profID) LEFT JOIN usrChild AS ucDesignation ON Employee.empDesignation_usrcID= ucDesignation.usrcID) LEFT JOIN Employee AS EmployeeCO ON Employee.empCoordinator_empID = EmployeeCO.empID ORDER BY Employee.empName"
-            Return lstrColumnList
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -358,15 +355,12 @@ Partial Public Class frmReports
         Dim lstrSQL As String
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Try
-            Dim lstrColumnList As String
             ' usrChild is joined twice, under the aliases Region and CustomerType, so each foreign
             ' key gets its own lookup.
-            lstrColumnList = "SELECT Customer.cusName AS [Name],Customer.cusContactPerson as [Contact Person], " & _
+            Return "SELECT Customer.cusName AS [Name],Customer.cusContactPerson as [Contact Person], " & _
             " Customer.cusAddress AS [Address], Customer.cusTelNo AS [Telephone No], Customer.cusMobileNo AS [Mobile No], " & _
             " Customer.cusFaxNo AS [Fax No], Customer.cusEmail AS [Email], Customer.cusWebsite AS [Website], Customer.cusTax AS [Tax No], CustomerType.usrcName as [Customer Type], Region.usrcName as [Region], Customer.cusRemarks AS [Notes],cusIsActive AS IsActive FROM (Customer LEFT JOIN usrChild AS Region ON Customer.cusRegion_usrcID = Region.usrcID) " & _
             " LEFT JOIN usrChild AS CustomerType ON Customer.cusType_usrcID = CustomerType.usrcID ORDER BY Customer.cusName"
-
-            Return lstrColumnList
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -379,13 +373,11 @@ Partial Public Class frmReports
         Dim lstrSQL As String
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Try
-            Dim lstrColumnList As String
             ' prodNotes has no table prefix. It resolves only while no joined table has a column
             ' of that name.
-            lstrColumnList = " SELECT prod.prodName as [Name], uc.usrcName AS [Type], prod.prodCode as [Code], prod.prodHSNCode AS [HSN Code], prod.prodUnit AS [Unit], " & _
+            Return " SELECT prod.prodName as [Name], uc.usrcName AS [Type], prod.prodCode as [Code], prod.prodHSNCode AS [HSN Code], prod.prodUnit AS [Unit], " & _
                             " prod.prodPrice as [Price], prod.prodDescription as [Description],prodNotes AS [Notes], prod.prodIsActive AS [IsActive] FROM Product prod LEFT JOIN usrChild uc ON uc.usrcID = prod.prodType_usrcID " & _
                             " ORDER BY prod.prodName "
-            Return lstrColumnList
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -445,11 +437,8 @@ Partial Public Class frmReports
         Dim lstrSQL As String
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Try
-            Dim lstrColumnList As String
             ' There is no ORDER BY, so rows come in whatever order the database returns them.
-            lstrColumnList = "SELECT taxName AS [Tax Name],taxPercentage AS [Percentage (%)],TaxAmount AS [Amount], taxAddDeduct AS [Add/Deduct], taxIsActive AS [IsActive] FROM Tax"
-
-            Return lstrColumnList
+            Return "SELECT taxName AS [Tax Name],taxPercentage AS [Percentage (%)],TaxAmount AS [Amount], taxAddDeduct AS [Add/Deduct], taxIsActive AS [IsActive] FROM Tax"
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -461,13 +450,11 @@ Partial Public Class frmReports
         Dim lstrSQL As String
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         Try
-            Dim lstrColumnList As String
             ' Owner comes from Team.empID. A team with no matching employee still appears, with
             ' Owner empty.
-            lstrColumnList = " SELECT Team.tName As [Team Name], ucType.usrcName AS [Type], Team.tCreatedDate As [Created On], Employee.empName As Owner, tRemarks AS [Notes],tIsActive AS [IsActive] FROM (Team LEFT JOIN Employee ON Team.empID = Employee.empID) " & _
+            Return " SELECT Team.tName As [Team Name], ucType.usrcName AS [Type], Team.tCreatedDate As [Created On], Employee.empName As Owner, tRemarks AS [Notes],tIsActive AS [IsActive] FROM (Team LEFT JOIN Employee ON Team.empID = Employee.empID) " & _
             " LEFT JOIN usrChild AS ucType ON ucType.usrcID= Team.tType_usrcID " & _
             " ORDER BY Team.tName "
-            Return lstrColumnList
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
