@@ -314,13 +314,13 @@ Partial Public Class frmFollowUp
                 Case "My"
                     ' Each mode reads rights from its own module number. The three flags tested
                     ' below come only from this call.
-                    Call wf_CheckModuleRights(38, bw_Add, bw_Modify, bw_Delete)
+                    Call wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_FOLLOWUP, bw_Add, bw_Modify, bw_Delete)
                 Case "Coordinator"
-                    Call wf_CheckModuleRights(72, bw_Add, bw_Modify, bw_Delete)
+                    Call wf_CheckModuleRights(g_enmModule.COORDINATORFOLLOWUP, bw_Add, bw_Modify, bw_Delete)
                 Case "Team"
-                    Call wf_CheckModuleRights(76, bw_Add, bw_Modify, bw_Delete)
+                    Call wf_CheckModuleRights(g_enmModule.TEAMLEAD_FOLLOWUP, bw_Add, bw_Modify, bw_Delete)
                 Case "Organization"
-                    Call wf_CheckModuleRights(10, bw_Add, bw_Modify, bw_Delete)
+                    Call wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_FOLLOWUP, bw_Add, bw_Modify, bw_Delete)
             End Select
             ' Add rights also govern attaching files and the context menu entries, so every entry
             ' point for adding is switched together.
