@@ -37,7 +37,7 @@ Partial Public Class frmReports
     Private Sub wp_CheckRightsOnLoad()
         Try
             If gl_ProfileID = -1 Then Exit Sub
-            Dim lb_Export As Boolean = gf_GetModuleRights(If(CallingFrm = "My", 26, 25)).canExportExcel
+            Dim lb_Export As Boolean = gf_GetModuleRights(If(CallingFrm = "My", g_enmModule.MYENQUIRYLEADREPORT, g_enmModule.ORGENQUIRYLEADREPORT)).canExportExcel
             tsbExportToExcel.Enabled = lb_Export
             btnExportToExcel.Enabled = lb_Export
         Catch ex As Exception
