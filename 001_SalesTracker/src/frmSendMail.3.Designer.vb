@@ -1,4 +1,0 @@
-Partial Public Class frmSendMail
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmSendMail
-    Inherits System.Windows.Forms.Form
-
-End Class
