@@ -608,8 +608,7 @@ Partial Public Class frmSendMail
             ' Cleared first so that a failed read leaves the box empty instead of showing the
             ' previous file.
             txtMsgText.Text = ""
-            Dim HTML_FileData As String = System.IO.File.ReadAllText(FileName)
-            txtMsgText.Text = HTML_FileData
+            txtMsgText.Text = System.IO.File.ReadAllText(FileName)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
