@@ -163,13 +163,13 @@ Partial Public Class frmSendMail
             ' WHERE yet, so the status filter opens one. Any other module ID leaves the query
             ' empty.
             Select Case wl_ModID
-                Case 44
+                Case g_enmModule.MYENQUIRYLEAD_EMAIL
                     ws_qry = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqEmail As [E-MailID]" & _
                             " FROM Enquiry" & _
                           " left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid" & _
                             " WHERE empID = " & gl_empID & ""
 
-                Case 36
+                Case g_enmModule.ORGENQUIRYLED_EMAIL
                     ws_qry = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqEmail As [E-MailID]" & _
                               " FROM Enquiry" & _
                               " left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid "
@@ -183,9 +183,9 @@ Partial Public Class frmSendMail
             If ws_CustTypeSelection <> "" Or ws_EnquiryTypeSelection <> "" Or ws_ProductSelection <> "" Or ws_RegionSelection <> "" Or ws_SourceSelection <> "" Then
 
                 Select Case wl_ModID
-                    Case 44
+                    Case g_enmModule.MYENQUIRYLEAD_EMAIL
                         ws_qry = ws_qry + " AND enqStatus_syscID=0 "
-                    Case 36
+                    Case g_enmModule.ORGENQUIRYLED_EMAIL
                         ws_qry = ws_qry + " WHERE enqStatus_syscID=0 "
                 End Select
                 objConditionBuilder.BaseQuery = ws_qry
@@ -251,9 +251,9 @@ Partial Public Class frmSendMail
                     objConditionBuilder = New ClsConditionBuilder
 
                     Select Case wl_ModID
-                        Case 44
+                        Case g_enmModule.MYENQUIRYLEAD_EMAIL
                             ws_qry = ws_qry + " AND enqStatus_syscID=0 "
-                        Case 36
+                        Case g_enmModule.ORGENQUIRYLED_EMAIL
                             ws_qry = ws_qry + " WHERE enqStatus_syscID=0 "
                     End Select
                     objConditionBuilder.BaseQuery = ws_qry
@@ -274,9 +274,9 @@ Partial Public Class frmSendMail
                     objConditionBuilder = New ClsConditionBuilder
 
                     Select Case wl_ModID
-                        Case 44
+                        Case g_enmModule.MYENQUIRYLEAD_EMAIL
                             ws_qry = ws_qry + " AND enqStatus_syscID=0 "
-                        Case 36
+                        Case g_enmModule.ORGENQUIRYLED_EMAIL
                             ws_qry = ws_qry + " WHERE enqStatus_syscID=0 "
                     End Select
                     objConditionBuilder.BaseQuery = ws_qry
@@ -298,9 +298,9 @@ Partial Public Class frmSendMail
 
                     objConditionBuilder = New ClsConditionBuilder
                     Select Case wl_ModID
-                        Case 44
+                        Case g_enmModule.MYENQUIRYLEAD_EMAIL
                             ws_qry = ws_qry + " AND enqStatus_syscID=0 "
-                        Case 36
+                        Case g_enmModule.ORGENQUIRYLED_EMAIL
                             ws_qry = ws_qry + " WHERE enqStatus_syscID=0 "
                     End Select
 
@@ -326,14 +326,14 @@ Partial Public Class frmSendMail
 
                 ws_qry = String.Empty
                 Select Case wl_ModID
-                    Case 44
+                    Case g_enmModule.MYENQUIRYLEAD_EMAIL
                         ws_qry = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqEmail As [E-MailID]" & _
                             " FROM Enquiry" & _
                              " left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid" & _
                         " WHERE enqStatus_syscID=0" & _
                         " AND empID = " & gl_empID & ""
 
-                    Case 36
+                    Case g_enmModule.ORGENQUIRYLED_EMAIL
                         ws_qry = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqEmail As [E-MailID]" & _
                               " FROM Enquiry" & _
                                " left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid" & _
