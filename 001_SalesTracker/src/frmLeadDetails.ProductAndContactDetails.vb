@@ -85,16 +85,16 @@ Partial Public Class frmLeadDetails
             ' delete disabled.
             Select Case pCallingFrm
                 Case "My"
-                    modLogin.wf_CheckModuleRights(38, bw_Add, bw_Modify, bw_Delete) ' Followup Module
+                    modLogin.wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_FOLLOWUP, bw_Add, bw_Modify, bw_Delete) ' Followup Module
 
                 Case "Coordinator"
-                    modLogin.wf_CheckModuleRights(72, bw_Add, bw_Modify, bw_Delete) ' Coordinator Followup
+                    modLogin.wf_CheckModuleRights(g_enmModule.COORDINATORFOLLOWUP, bw_Add, bw_Modify, bw_Delete) ' Coordinator Followup
 
                 Case "Team"
-                    modLogin.wf_CheckModuleRights(76, bw_Add, bw_Modify, bw_Delete) ' Team Followup
+                    modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_FOLLOWUP, bw_Add, bw_Modify, bw_Delete) ' Team Followup
 
                 Case "Organization"
-                    modLogin.wf_CheckModuleRights(10, bw_Add, bw_Modify, bw_Delete) ' Organization Followup
+                    modLogin.wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_FOLLOWUP, bw_Add, bw_Modify, bw_Delete) ' Organization Followup
 
             End Select
 
