@@ -1,4 +1,0 @@
-Partial Class frmTeam
-    Inherits System.Windows.Forms.Form
-
-End Class
