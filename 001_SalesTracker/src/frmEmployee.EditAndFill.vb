@@ -38,11 +38,11 @@ Partial Public Class frmEmployee
 
             End If
 
-            ws_JoinDate = "'" & Format(CDate(dtpJoiningDate.Value.Date), "yyyy-MM-dd") & "'"
+            ws_JoinDate = "'" & Format(dtpJoiningDate.Value.Date, "yyyy-MM-dd") & "'"
             If dtpLeavingDate.Checked = False Then
                 ws_LeaveDate = "Null"
             Else
-                ws_LeaveDate = "'" & Format(CDate(dtpLeavingDate.Value.Date), "yyyy-MM-dd") & "'"
+                ws_LeaveDate = "'" & Format(dtpLeavingDate.Value.Date, "yyyy-MM-dd") & "'"
             End If
 
             'Notes
