@@ -320,7 +320,6 @@ Partial Public Class frmDash_Team
 
         Try
 
-            'Ticket#2012111217000177
             'Changed queries to find based on enqstatus instead of joining with enquiryAction. This is a quick fix. wp_Fill_lead
             'is based on assumption that Open leads are those with no closed statuses in the queues assigned to the lead. To get the correct count
             'as shown in grid we use now this logic based on enqstatus
