@@ -543,7 +543,6 @@ Partial Public Class frmMain
     ''' error it returns 0, so wp_ShowReminder re-arms its timer instead.
     ''' </summary>
     Private Function wp_FollowupCount() As Long
-        Dim l_Count As Long = 0
         Dim obj_ClsConditionBuilder As New ClsConditionBuilder
         Try
 
@@ -574,8 +573,7 @@ Partial Public Class frmMain
 
             Dim strSql As String = sqlExp & l_expToday & ") OR (" & l_exppast & ")"
 
-            l_Count = clsDataStore.Access.GetSingleValue(strSql)
-            wp_FollowupCount = l_Count
+            wp_FollowupCount = clsDataStore.Access.GetSingleValue(strSql)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
