@@ -67,7 +67,7 @@ Partial Public Class frmDash_Team
         Try
             Dim lb_CanView As Boolean = False
             'CHECK VIEW RIGHTS OF USERS.
-            modLogin.wf_CheckModuleRights(62, lb_CanView)
+            modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_DASHBOARD, lb_CanView)
             ' The export flag takes whatever the rights check returns. If the check throws, the
             ' flag keeps its earlier value.
             wb_CanExportToExcel = lb_CanView
