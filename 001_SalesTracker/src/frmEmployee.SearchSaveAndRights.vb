@@ -518,9 +518,9 @@ StandardPart:
 
             If Not ObjectForm.gl_ProfileID = -1 Then
 
-                ' Rights are read for module 2 into the three form-level flags that later handlers
-                ' reuse.
-                modLogin.wf_CheckModuleRights(2, bw_Add, bw_Modify, bw_Delete)
+                ' Rights are read for the Employee module into the three form-level flags that
+                ' later handlers reuse.
+                modLogin.wf_CheckModuleRights(g_enmModule.EMPLOYEE, bw_Add, bw_Modify, bw_Delete)
                 'Record action rights......
                 If bw_Add = False Then
                     btnNew.Enabled = False
@@ -547,8 +547,8 @@ StandardPart:
                 End If
 
 
-                ' The profile button is enabled only when this profile may view module 24.
-                ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & 24 & " AND profID = " & ObjectForm.gl_ProfileID
+                ' The profile button is enabled only when this profile may view the Profile module.
+                ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PROFILE & " AND profID = " & ObjectForm.gl_ProfileID
                 lb_BooleanRights = clsDataStore.Access.GetSingleValue(ls_SQL)
                 If lb_BooleanRights = True Then
                     btnAddProfile.Enabled = True
