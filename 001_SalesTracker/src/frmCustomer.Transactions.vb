@@ -389,8 +389,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(0)
-            _Row.Item("SearchByText") = CStr("(none)")
+            _Row.Item("ID") = 0
+            _Row.Item("SearchByText") = "(none)"
 
             _Tbl.Rows.Add(_Row)
 
@@ -399,8 +399,8 @@ Partial Public Class frmCustomer
 
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(1)
-            _Row.Item("SearchByText") = CStr("Contact Person")
+            _Row.Item("ID") = 1
+            _Row.Item("SearchByText") = "Contact Person"
 
             _Tbl.Rows.Add(_Row)
 
@@ -409,8 +409,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(2)
-            _Row.Item("SearchByText") = CStr("Address")
+            _Row.Item("ID") = 2
+            _Row.Item("SearchByText") = "Address"
 
             _Tbl.Rows.Add(_Row)
 
@@ -419,8 +419,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(3)
-            _Row.Item("SearchByText") = CStr("Telephone")
+            _Row.Item("ID") = 3
+            _Row.Item("SearchByText") = "Telephone"
 
             _Tbl.Rows.Add(_Row)
 
@@ -429,8 +429,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(4)
-            _Row.Item("SearchByText") = CStr("Mobile")
+            _Row.Item("ID") = 4
+            _Row.Item("SearchByText") = "Mobile"
 
             _Tbl.Rows.Add(_Row)
 
@@ -439,8 +439,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(5)
-            _Row.Item("SearchByText") = CStr("Fax")
+            _Row.Item("ID") = 5
+            _Row.Item("SearchByText") = "Fax"
 
             _Tbl.Rows.Add(_Row)
 
@@ -449,8 +449,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(6)
-            _Row.Item("SearchByText") = CStr("Email")
+            _Row.Item("ID") = 6
+            _Row.Item("SearchByText") = "Email"
 
             _Tbl.Rows.Add(_Row)
 
@@ -459,8 +459,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(7)
-            _Row.Item("SearchByText") = CStr("Website")
+            _Row.Item("ID") = 7
+            _Row.Item("SearchByText") = "Website"
 
             _Tbl.Rows.Add(_Row)
 
@@ -469,8 +469,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(8)
-            _Row.Item("SearchByText") = CStr("Tax No.")
+            _Row.Item("ID") = 8
+            _Row.Item("SearchByText") = "Tax No."
 
             _Tbl.Rows.Add(_Row)
 
@@ -479,8 +479,8 @@ Partial Public Class frmCustomer
             '------------------------------
             _Row = _Tbl.NewRow()
 
-            _Row.Item("ID") = CInt(9)
-            _Row.Item("SearchByText") = CStr("Notes")
+            _Row.Item("ID") = 9
+            _Row.Item("SearchByText") = "Notes"
 
             _Tbl.Rows.Add(_Row)
 
