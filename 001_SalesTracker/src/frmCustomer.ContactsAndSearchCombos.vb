@@ -52,7 +52,7 @@ Partial Public Class frmCustomer
                         ' Parent ID 1 feeds the customer type list here and in
                         ' wp_FillSearch_CustomerType_Combo. Keep both queries on the same parent
                         ' ID and the same active filter.
-                        ls_sql = "SELECT usrcID, usrcName from usrChild Where usrpID =" & 1 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+                        ls_sql = "SELECT usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.CustomerType & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
                         Me.cboCustomerType.DataSource = clsDataStore.Access.FillStatement(ls_sql)
                         Me.cboCustomerType.DisplayMember = "usrcName"
                         Me.cboCustomerType.ValueMember = "usrcID"
@@ -66,7 +66,7 @@ Partial Public Class frmCustomer
                 Case 2
                     ' Parent ID 8 feeds the region list here and in wp_FillSearch_Region_Combo.
                     ' Keep the two queries in step.
-                    ls_sql = "SELECT usrcID, usrcName from usrChild Where usrpID =" & 8 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+                    ls_sql = "SELECT usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.Region & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
                     Me.cboRegion.DataSource = clsDataStore.Access.FillStatement(ls_sql)
                     Me.cboRegion.DisplayMember = "usrcName"
                     Me.cboRegion.ValueMember = "usrcID"
@@ -489,7 +489,7 @@ Partial Public Class frmCustomer
         Me.Cursor = Cursors.WaitCursor
         Try
             ls_sql = "SELECT usrcID,usrcName FROM usrChild " & _
-                     "WHERE usrpID= " & 1 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+                     "WHERE usrpID= " & eUsrParent.CustomerType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             Me.cboSearchValue.ValueMember = "usrcID"
             Me.cboSearchValue.DisplayMember = "usrcName"
@@ -504,7 +504,7 @@ Partial Public Class frmCustomer
         Dim ls_sql As String
         Me.Cursor = Cursors.WaitCursor
         Try
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 8 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Region & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             Me.cboSearchValue.ValueMember = "usrcID"
             Me.cboSearchValue.DisplayMember = "usrcName"
