@@ -482,7 +482,7 @@ Partial Public Class frmProduct
         Try
             ' This query matches the one in wp_fillSearch_Type. Both lists show only active
             ' entries, sorted by name. Keep the two in step.
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 18 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.ProductType & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboProductType.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboProductType.ValueMember = "usrcID"
@@ -519,7 +519,7 @@ Partial Public Class frmProduct
     Private Sub wp_fillSearch_Type()
         Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 18 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.ProductType & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
