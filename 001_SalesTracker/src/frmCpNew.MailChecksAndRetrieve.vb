@@ -173,7 +173,7 @@ Partial Public Class frmCpNew
             Dim sql As String
             Dim dtb As New DataTable
 
-            sql = "SELECT sscNumber1,sscNumber2,sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & 10
+            sql = "SELECT sscNumber1,sscNumber2,sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & clsApp.eSettings.FinancialYear
             dtb = clsDataStore.Access.FillStatement(sql)
             If IsDBNull(dtb.Rows(0)("sscYesNo1")) = True Then
                 chkFinYear.CheckState = CheckState.Unchecked
@@ -282,7 +282,7 @@ Partial Public Class frmCpNew
             Dim sql As String
             Dim dtb As New DataTable
 
-            sql = "SELECT sscText1, sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & 5
+            sql = "SELECT sscText1, sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsChild.Backup
             dtb = clsDataStore.Access.FillStatement(sql)
             If IsDBNull(dtb.Rows(0)("sscText1")) = True Then
                 txtBupPath.Text = ""
@@ -328,7 +328,7 @@ Partial Public Class frmCpNew
             Dim l_long_DiskQuota As Long
             Dim l_long_fileSize As Long
             Dim l_db_DiskUsed As Double
-            sql = "SELECT sscText1,sscYesNo1, sscNumber1, sscNumber2, sscNumber3 FROM SystemSettingsChild WHERE sscID = " & 2
+            sql = "SELECT sscText1,sscYesNo1, sscNumber1, sscNumber2, sscNumber3 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsChild.Attachment
             dtb = clsDataStore.Access.FillStatement(sql)
             If IsDBNull(dtb.Rows(0)("sscText1")) = True Then
                 txtDMSpath.Text = ""
