@@ -358,7 +358,7 @@ Partial Public Class frmDash_Org
             clsApp.DatePeriod.Current.Month(wd_DateStart, wd_DateEnd)
             ' The status id and the enqStatusDate range must stay identical in both queries, or
             ' the count and the amount would describe different sets of leads.
-            ws_SQL = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3
+            ws_SQL = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
             wobjCondBuilder.BaseQuery = ws_SQL
             wobjCondBuilder.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, wd_DateStart, wd_DateEnd, True)
             ws_SQL = wobjCondBuilder.GetQuery
@@ -369,7 +369,7 @@ Partial Public Class frmDash_Org
             wobjCondBuilder = New ClsConditionBuilder
             ' SUM gives null when no lead matches, and CLng cannot convert a database null.
             ' FieldIsNull is given 0 as the fallback so an empty month reads as 0.
-            ws_SQL = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3
+            ws_SQL = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & eSysChild.Cancel
             wobjCondBuilder.BaseQuery = ws_SQL
             wobjCondBuilder.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, wd_DateStart, wd_DateEnd, True)
             ws_SQL = wobjCondBuilder.GetQuery

@@ -675,7 +675,7 @@ Partial Public Class frmDash_Org
             ls_SQL = "SELECT usrChild.usrcName AS [Won Reason]," & _
                         "Count(Enquiry.enqID) AS [Count], 0.01 AS [%] " & _
                          "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                         " WHERE Enquiry.enqStatus_syscID=" & 1
+                         " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Won
 
 
             lo_CC.BaseQuery = ls_SQL

@@ -38,7 +38,7 @@ Partial Public Class frmDash_Org
                         "Count(Enquiry.enqID) AS [Count]," & _
                         " 0.01 AS [%] " & _
                         " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                        " WHERE Enquiry.enqStatus_syscID=" & 2
+                        " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Lost
 
             lc_cond.BaseQuery = ls_query
             ' Lost enquiries are counted by the date their status was set, within the current
@@ -105,7 +105,7 @@ Partial Public Class frmDash_Org
                         "Count(Enquiry.enqID) AS [Count]," & _
                         " 0.01 AS [%] " & _
                         " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                        " WHERE Enquiry.enqStatus_syscID=" & 3
+                        " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Cancel
 
             lc_cond.BaseQuery = ls_query
             lc_cond.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_StartDate, ld_EndDate, True)
