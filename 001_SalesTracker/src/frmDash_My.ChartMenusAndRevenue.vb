@@ -459,7 +459,7 @@ Partial Public Class frmDash_My
 
         Try
             clsApp.DatePeriod.Current.Month(_dtBegin, _dtEnd)
-            _Sql_Cancel = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3
+            _Sql_Cancel = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
 
             c.BaseQuery = _Sql_Cancel
             c.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _dtBegin, _dtEnd, True)
@@ -472,7 +472,7 @@ Partial Public Class frmDash_My
             ' into the amount query.
             c = New ClsConditionBuilder
 
-            _Sql_Cancel = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3
+            _Sql_Cancel = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & eSysChild.Cancel
             c.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
             c.BaseQuery = _Sql_Cancel
             c.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _dtBegin, _dtEnd, True)

@@ -380,7 +380,7 @@ Partial Public Class frmDash_My
             Dim ls_Query As String = "SELECT usrChild.usrcName AS [Won Reason]," & _
                 "Count(Enquiry.enqID) AS [Count], 0.01 AS [%] FROM Enquiry " & _
                 "LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                " WHERE Enquiry.enqStatus_syscID=" & 1 & _
+                " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Won & _
                 " AND Enquiry.empID=" & ObjectForm.gl_EmpID & " "
             lo_cb.BaseQuery = ls_Query
             ' Like the status chart, this filters on enqStatusDate, so the three reason charts and
@@ -421,7 +421,7 @@ Partial Public Class frmDash_My
             Dim ls_Query As String = "SELECT usrChild.usrcName AS [Lost Reason]," & _
                 "Count(Enquiry.enqID) AS [Count], 0.01 AS [%] FROM Enquiry " & _
                 "LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                " WHERE Enquiry.enqStatus_syscID=" & 2 & _
+                " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Lost & _
                 " AND Enquiry.empID=" & ObjectForm.gl_EmpID & " "
             lo_cb.BaseQuery = ls_Query
             lo_cb.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_fromDate, ld_toDate, True)
@@ -457,7 +457,7 @@ Partial Public Class frmDash_My
             Dim ls_Query As String = "SELECT usrChild.usrcName AS [Cancel Reason]," & _
                 "Count(Enquiry.enqID) AS [Count], 0.01 AS [%] FROM Enquiry " & _
                 "LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                " WHERE Enquiry.enqStatus_syscID=" & 3 & _
+                " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Cancel & _
                 " AND Enquiry.empID=" & ObjectForm.gl_EmpID & " "
             lo_cb.BaseQuery = ls_Query
             lo_cb.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_fromDate, ld_toDate, True)
