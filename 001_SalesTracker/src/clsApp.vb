@@ -1899,8 +1899,7 @@ Partial Public Class clsApp
                 If wf_CheckDirectoryOnFTP(Url & "/ST_DMS") Then
                     wp_CreateDirectory_FTP("C:\temp\ST_DMS")
                     wp_MkNotePadFile_FTP()
-                    Dim Path As String = System.IO.Path.GetFileName("C:\temp\ST_DMS\SalesTracker.txt")
-                    wp_Upload_File_On_FTP(Path)
+                    wp_Upload_File_On_FTP(System.IO.Path.GetFileName("C:\temp\ST_DMS\SalesTracker.txt"))
                     wp_DwnldFileFrmFTP("ST.txt")
                     wp_DeleteFileFrom_FTP("ST.txt")
                     ' The test file is deleted before its folder, so the folder is empty when RMD
@@ -2193,7 +2192,7 @@ Partial Public Class clsApp
     ''' </summary>
     Public Class OTP
         Public Function GetOTP_Number(ByVal Length As Long) As Long
-            Dim OTP_No, OTP_Result As Long
+            Dim OTP_Result As Long
             Try
                 ' Digits are joined as text and converted back to Long on each pass. The first
                 ' digit comes from 1 to 4 and is never 0, so the result has exactly Length digits.
@@ -2209,8 +2208,7 @@ Partial Public Class clsApp
                         OTP_Result = OTP_Result & wf_SecureNext(0, 9)
                     End If
                 Next
-                OTP_No = OTP_Result
-                Return OTP_No
+                Return OTP_Result
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
             End Try
