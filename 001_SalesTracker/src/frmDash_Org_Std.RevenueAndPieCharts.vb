@@ -32,7 +32,7 @@ Partial Public Class frmDash_Org_Std
 
             ' The window runs from the first day of the month twelve months back up to today,
             ' giving thirteen calendar months including the current one.
-            Dim ld_FirstDateOfMonth As DateTime = (CDate(Today).AddMonths(-12))
+            Dim ld_FirstDateOfMonth As DateTime = (Today.AddMonths(-12))
             Dim li_Month As Integer = ld_FirstDateOfMonth.Month
             Dim li_Year As Integer = ld_FirstDateOfMonth.Year
             Dim lg_date As Long = ld_FirstDateOfMonth.Date.Day
