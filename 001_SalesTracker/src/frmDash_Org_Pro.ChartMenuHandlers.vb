@@ -259,8 +259,7 @@ Partial Public Class frmDash_Org_Pro
                          "FROM (EnquiryProduct as ep  LEFT JOIN Product as prod ON ep.prodID = prod.prodID) " & _
                          " LEFT JOIN Enquiry as enq ON enq.enqID=ep.enqID "
             lConditionBuilder.BaseQuery = lCmdString
-            ' The range limits are boxed to Object because the builder takes untyped values.
-            lConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, CType(lDtFrom, Object), CType(lDtTo, Object), True)
+            lConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, lDtFrom, lDtTo, True)
             lCmdString = lConditionBuilder.GetQuery
             ' GROUP BY must come after the date condition that GetQuery adds, so it is appended
             ' only after the builder has produced its text.
