@@ -58,10 +58,10 @@ Partial Public Class frmDash_CancelEnquiry
                     ' Sunday is counted as 7 here, so this is the most recent Sunday before
                     ' today. The range is the Monday six days earlier through that
                     ' Sunday. On a Wednesday it ends three days back.
-                    Dim monday As DateTime = (Now.Date.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek))))
-                    Dim sunday As DateTime = monday.AddDays(-6)
-                    dtpFromDate.Value = sunday
-                    dtpToDate.Value = monday
+                    Dim ld_LastSunday As DateTime = (Now.Date.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek))))
+                    Dim ld_WeekMonday As DateTime = ld_LastSunday.AddDays(-6)
+                    dtpFromDate.Value = ld_WeekMonday
+                    dtpToDate.Value = ld_LastSunday
                 Case "This Month"
                     wl_SingleMonth = Now.Month
                     ' The 1st of the month is built from its parts, whatever the culture's date order.
