@@ -63,7 +63,7 @@ Public Class clsControlPanel
                 Dim ldt_Attachment As New DataTable
                 Dim ls_sql As String
 
-                ls_sql = "Select sscText1,sscYesNo1, sscNumber1, sscNumber2, sscNumber3 FROM SystemSettingsChild WHERE sscID=" & 2 'ATTACHMENT
+                ls_sql = "Select sscText1,sscYesNo1, sscNumber1, sscNumber2, sscNumber3 FROM SystemSettingsChild WHERE sscID=" & clsApp.eSettings.Attachment
                 ldt_Attachment = clsDataStore.Access.FillStatement(ls_sql)
 
                 If ldt_Attachment.Rows.Count > 0 Then
@@ -141,7 +141,7 @@ Public Class clsControlPanel
                 ' This writes the column the constructor reads into pDiskUsed, but wd_DiskUsed on
                 ' this instance is not refreshed. A new instance is needed to see the stored
                 ' value.
-                ls_Sql = "Update SystemSettingsChild SET sscNumber3= " & ldb_DiskUsed & " WHERE sscID= " & 2
+                ls_Sql = "Update SystemSettingsChild SET sscNumber3= " & ldb_DiskUsed & " WHERE sscID= " & clsApp.eSettings.Attachment
                 clsDataStore.Access.UpdateStatement(ls_Sql)
 
 
@@ -475,7 +475,7 @@ Public Class clsControlPanel
                 Dim ldt_Attachment As New DataTable
                 Dim ls_sql As String
 
-                ls_sql = "Select sscText1, sscText2, sscText3, sscYesNo1, sscNumber1, sscNumber2, sscNumber3 FROM SystemSettingsChild WHERE sscID=" & 3 'ATTACHMENTS
+                ls_sql = "Select sscText1, sscText2, sscText3, sscYesNo1, sscNumber1, sscNumber2, sscNumber3 FROM SystemSettingsChild WHERE sscID=" & clsApp.eSettings.Attachment_S
                 ldt_Attachment = clsDataStore.Access.FillStatement(ls_sql)
 
                 If ldt_Attachment.Rows.Count > 0 Then
@@ -564,7 +564,7 @@ Public Class clsControlPanel
 
                 ' This writes row 3's sscNumber3, but wd_DiskUsed on this instance keeps the value
                 ' read at construction.
-                ls_Sql = "Update SystemSettingsChild SET sscNumber3= " & ldb_DiskUsed & " WHERE sscID= " & 3
+                ls_Sql = "Update SystemSettingsChild SET sscNumber3= " & ldb_DiskUsed & " WHERE sscID= " & clsApp.eSettings.Attachment_S
                 clsDataStore.Access.UpdateStatement(ls_Sql)
 
 
