@@ -7,7 +7,7 @@ Partial Public Class frmSendSMS
 
             Dim ls_SQL As String
 
-            ls_SQL = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & 8 & ""
+            ls_SQL = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & eUsrParent.Region & ""
             ls_SQL = ls_SQL & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
             ls_SQL = ls_SQL & " ORDER BY usrcName"
 
@@ -26,7 +26,7 @@ Partial Public Class frmSendSMS
 
             ' The condition 1 <> 1 is never true. It yields an empty table with the same columns,
             ' so the chosen-region list starts empty but can take rows from the main table.
-            ls_SQL = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & 8 & " AND 1 <> 1 ORDER BY usrcName"
+            ls_SQL = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & eUsrParent.Region & " AND 1 <> 1 ORDER BY usrcName"
             clsDataStore.Access.FillStatement(ls_SQL, dt_CustomerRegionSelect)
 
             lstboxRegionTo.DataSource = dt_CustomerRegionSelect
