@@ -73,7 +73,7 @@ Partial Public Class frmDash_My_Pro
     Private Sub wp_CheckViewRights()
         Try
             Dim lb_Ok As Boolean = False
-            modLogin.wf_CheckModuleRights(42L, lb_Ok)
+            modLogin.wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_DASHBOARD, lb_Ok)
             wb_CanExportToExcel = lb_Ok
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
@@ -167,15 +167,15 @@ Partial Public Class frmDash_My_Pro
     End Sub
 
     Private Sub wp_Fill_Piechart_Won()
-        wp_Fill_Piechart_Reason("Won", 1)
+        wp_Fill_Piechart_Reason("Won", eSysChild.Won)
     End Sub
 
     Private Sub wp_Fill_Piechart_Lost()
-        wp_Fill_Piechart_Reason("Lost", 2)
+        wp_Fill_Piechart_Reason("Lost", eSysChild.Lost)
     End Sub
 
     Private Sub wp_Fill_Piechart_Cancel()
-        wp_Fill_Piechart_Reason("Cancel", 3)
+        wp_Fill_Piechart_Reason("Cancel", eSysChild.Cancel)
     End Sub
 
     ''' <summary>

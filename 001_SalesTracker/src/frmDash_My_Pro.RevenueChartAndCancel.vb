@@ -177,7 +177,7 @@ Partial Public Class frmDash_My_Pro
 
             Dim strQuery As String
 
-            strQuery = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3
+            strQuery = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
             objCondition.BaseQuery = strQuery
             objCondition.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtStartDate, dtEndDate, True)
             objCondition.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
@@ -191,7 +191,7 @@ Partial Public Class frmDash_My_Pro
             ' gets a number.
             strQuery = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & _
                              " FROM Enquiry" & _
-                             " WHERE enqStatus_syscID =  " & 3
+                             " WHERE enqStatus_syscID =  " & eSysChild.Cancel
 
             objCondition.Add("empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
             objCondition.BaseQuery = strQuery
