@@ -40,7 +40,7 @@ Partial Public Class frmDash_Org_Pro
             ' lb_RightGranted starts False and is filled by reference, so export is allowed only
             ' when this call sets it True. If the call throws, wb_CanExportToExcel keeps its
             ' earlier value.
-            wf_CheckModuleRights(66, lb_RightGranted)
+            wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_REPORTDASHBOARD, lb_RightGranted)
             wb_CanExportToExcel = lb_RightGranted
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
@@ -310,7 +310,7 @@ Partial Public Class frmDash_Org_Pro
 
             ' Both cancel figures use rows with status 3 whose enqStatusDate falls in the current
             ' month.
-            ls_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3
+            ls_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
             lo_CB.BaseQuery = ls_Query
 
             lo_CB.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ldt_currentStartDate, ldt_CurrentEndDate, True)
@@ -324,7 +324,7 @@ Partial Public Class frmDash_Org_Pro
 
             ' FieldIsNull turns the SUM into 0 when no rows match, so the Long receives a number
             ' rather than null.
-            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & eSysChild.Cancel
 
             lo_CB.BaseQuery = ls_Query
 
