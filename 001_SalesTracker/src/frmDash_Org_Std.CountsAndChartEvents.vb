@@ -353,7 +353,7 @@ Partial Public Class frmDash_Org_Std
             clsApp.DatePeriod.Current.Month(datStart, datEnd)
 
             Dim Sql As String
-            Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3
+            Sql = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
             cons.BaseQuery = Sql
             cons.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, datStart, datEnd, True)
             Sql = cons.GetQuery
@@ -363,7 +363,7 @@ Partial Public Class frmDash_Org_Std
             ' A new builder is used so the sum query starts from its own base text and its own
             ' date condition only.
             cons = New ClsConditionBuilder
-            Sql = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3
+            Sql = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & eSysChild.Cancel
             cons.BaseQuery = Sql
             cons.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, datStart, datEnd, True)
             Sql = cons.GetQuery

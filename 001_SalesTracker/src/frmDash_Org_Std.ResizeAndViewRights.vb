@@ -53,7 +53,7 @@ Partial Public Class frmDash_Org_Std
 
             'check if user has rights to export to excel
             lb_CheckRights = False
-            wf_CheckModuleRights(66, lb_CheckRights)
+            wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_REPORTDASHBOARD, lb_CheckRights)
             ' If the rights check throws, this assignment is skipped and wb_CanExportToExcel keeps
             ' whatever value it held before.
             wb_CanExportToExcel = lb_CheckRights
