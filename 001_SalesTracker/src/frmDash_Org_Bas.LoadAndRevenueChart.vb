@@ -34,7 +34,7 @@ Partial Public Class frmDash_Org_Bas
             Dim lb_HaveRights As Boolean
 
             lb_HaveRights = False
-            Call wf_CheckModuleRights(66, lb_HaveRights)
+            Call wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_REPORTDASHBOARD, lb_HaveRights)
 
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             '   Set variables
