@@ -242,7 +242,7 @@ Public Class ReportTests
         Assert.Equal(CStr(wf_Count("enqDate", "tID=" & wl_TeamID)), lo_Team.lblNewLeads.Text)
         Assert.Equal(wf_Amount(3, "tID=" & wl_TeamID), lo_Team.lblCancelAmount.Text)
         Try
-            ' The others run on SQL Server as licence type 3 (PLAN.md), each from the menu as at login.
+            ' The others run on SQL Server as licence type 3, each from the menu as at login.
             SalesTracker.lg_LicenseType = SalesTracker.eLicenseType.Online
             For Each lo_Edition In {New With {.Edition = 4, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Pro, Func(Of Form))},
                                     New With {.Edition = 7, .Screen = CType(Function() SalesTracker.go_frmDash_Org_Pro, Func(Of Form))},

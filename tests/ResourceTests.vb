@@ -1,4 +1,4 @@
-''' <summary>Issue 15: My.Resources and the screens whose designers read their own .resx.</summary>
+''' <summary>My.Resources and the screens whose designers read their own .resx.</summary>
 <Collection("Program")>
 Public Class ResourceTests
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' From the login to the main window behind the licence check (S-05…S-12), and frmMain's own
-''' actions (M-01, M-09): the gates, the terms, the timers, the title, the user menu, exit, backup.
+''' From the login to the main window behind the licence check, and frmMain's own
+''' actions: the gates, the terms, the timers, the title, the user menu, exit, backup.
 ''' </summary>
 <Collection("Program")>
 Public Class StartTests
@@ -17,7 +17,7 @@ Public Class StartTests
 
 
     ''' <summary>
-    ''' S-01: frmWelcome's own start, in a domain of its own where the program, not the test runner,
+    ''' frmWelcome's own start, in a domain of its own where the program, not the test runner,
     ''' gives Application.ProductVersion: the licence's message, then frmLogin.
     ''' </summary>
     <Fact>
