@@ -464,7 +464,7 @@ Public Class frmEnquiryStatus
             ' ends the statement.
             ls_SQL += " AND Enquiry.empID > 0 ORDER BY Enquiry.EnqId DESC"
 
-            ldt_Enquiry = (clsDataStore.Access.FillStatement(CStr(ls_SQL)))
+            ldt_Enquiry = (clsDataStore.Access.FillStatement(ls_SQL))
             grdOpenEnquiry.DataSource = ldt_Enquiry
             grdOpenEnquiry.ClearSelection()
         Catch ex As Exception
@@ -784,7 +784,7 @@ Public Class frmEnquiryStatus
             End Select
 
             Dim ldt_Enqdtl As DataTable
-            ldt_Enqdtl = (clsDataStore.Access.FillStatement(CStr(ls_SQL)))
+            ldt_Enqdtl = (clsDataStore.Access.FillStatement(ls_SQL))
             grdOpenEnquiry.DataSource = ldt_Enqdtl
             grdOpenEnquiry.ClearSelection()
             wl_enqID = 0
@@ -1443,7 +1443,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT cusID,cusName FROM Customer WHERE cusIsActive=" & ClsValueParser.BooleanValue(True) & " ORDER BY cusName"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "cusID"
             cboSearchValue.DisplayMember = "cusName"
             ' Nothing is preselected, so no value condition applies until the user picks one.
@@ -1458,7 +1458,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.CustomerType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
             cboSearchValue.SelectedIndex = -1
@@ -1472,7 +1472,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Region & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
             cboSearchValue.SelectedIndex = -1
@@ -1486,7 +1486,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Source & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
             cboSearchValue.SelectedIndex = -1
@@ -1500,7 +1500,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Priority & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
             cboSearchValue.SelectedIndex = -1
@@ -1515,7 +1515,7 @@ Cm_End:
         Try
             ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & eUsrParent.LeadType & _
                     "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.DisplayMember = "usrcName"
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.SelectedIndex = -1
@@ -1530,7 +1530,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadStage & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
             cboSearchValue.DisplayMember = "usrcName"
             cboSearchValue.SelectedIndex = -1
@@ -1544,7 +1544,7 @@ Cm_End:
         Dim ls_SQL As String
         Try
             ls_SQL = "SELECT empID,empName from Employee WHERE empIsActive =" & ClsValueParser.BooleanValue(True) & " ORDER BY Employee.empName "
-            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
+            cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "empID"
             cboSearchValue.DisplayMember = "empName"
             cboSearchValue.SelectedIndex = -1
