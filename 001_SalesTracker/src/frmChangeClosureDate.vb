@@ -151,7 +151,7 @@ Public Class frmChangeClosureDate
             End If
 
             Dim ls_Date As String
-            ls_Date = CStr(Format(dtpClosureDate.Value.Date, "yyyy/MM/dd"))
+            ls_Date = Format(dtpClosureDate.Value.Date, "yyyy/MM/dd")
 
             'Update Lead Closure Date
             clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET enqClosureDate='" & ls_Date & "' WHERE Enqid =" & CStr(ll_EnqID))
