@@ -197,7 +197,7 @@ Public Class frmReminder
             ' Despite the name, this holds seconds, not minutes. Both values hold only a time of
             ' day, so if it is 14:10 and the next reminder is at 14:40, the result is 1800
             ' seconds.
-            wl_MinutesFrom = DateDiff(DateInterval.Second, CDate(wdt_FindEndTime), CDate(wdt_ReminderOn))
+            wl_MinutesFrom = DateDiff(DateInterval.Second, wdt_FindEndTime, wdt_ReminderOn)
 
             If wl_MinutesFrom <= 0 Then
                 ' 120 * 60 * 1000 = 7,200,000 ms, which is two hours. This applies when no later
