@@ -117,38 +117,38 @@ Public Class ClsFieldParser
                 Select Case dateformat
                     ' Convert styles used here are 103 dd/mm/yyyy, 3 dd/mm/yy, 11 yy/mm/dd, 111
                     ' yyyy/mm/dd, 6 dd mon yy and 106 dd mon yyyy.
-                    Case 1
+                    Case ClsFieldParser.dateformat.ddMMyyyy
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",103),'/','" & seperator & "')"
-                    Case 2
+                    Case ClsFieldParser.dateformat.ddMMyy
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",3),'/','" & seperator & "')"
-                    Case 4
+                    Case ClsFieldParser.dateformat.yyMMdd
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",11),'/','" & seperator & "')"
-                    Case 3
+                    Case ClsFieldParser.dateformat.yyyyMMdd
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",111),'/','" & seperator & "')"
-                    Case 5
+                    Case ClsFieldParser.dateformat.ddMMMyy
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",6),' ','" & seperator & "')"
-                    Case 6
+                    Case ClsFieldParser.dateformat.ddMMMyyyy
                         strDateFormat = "Replace(Convert(varchar," & Fieldname & ",106),' ','" & seperator & "')"
-                    Case 7
+                    Case ClsFieldParser.dateformat.MMM
                         ' Style 100 begins with the three-letter month name, so varchar(3) keeps
                         ' only that, for example Jan.
                         strDateFormat = "Convert(varchar(3), " & Fieldname & ", 100)"
                 End Select
             Else
                 Select Case dateformat
-                    Case 1
+                    Case ClsFieldParser.dateformat.ddMMyyyy
                         strDateFormat = "Format(" & Fieldname & ",'dd" & seperator & "MM" & seperator & "yyyy')"
-                    Case 2
+                    Case ClsFieldParser.dateformat.ddMMyy
                         strDateFormat = "Format(" & Fieldname & ",'dd" & seperator & "MM" & seperator & "yy')"
-                    Case 4
+                    Case ClsFieldParser.dateformat.yyMMdd
                         strDateFormat = "Format(" & Fieldname & ",'yy" & seperator & "MM" & seperator & "dd')"
-                    Case 3
+                    Case ClsFieldParser.dateformat.yyyyMMdd
                         strDateFormat = "Format(" & Fieldname & ",'yyyy" & seperator & "MM" & seperator & "dd')"
-                    Case 5
+                    Case ClsFieldParser.dateformat.ddMMMyy
                         strDateFormat = "Format(" & Fieldname & ",'dd" & seperator & "MMM" & seperator & "yy')"
-                    Case 6
+                    Case ClsFieldParser.dateformat.ddMMMyyyy
                         strDateFormat = "Format(" & Fieldname & ",'dd" & seperator & "MMM" & seperator & "yyyy')"
-                    Case 7
+                    Case ClsFieldParser.dateformat.MMM
                         strDateFormat = "Format(" & Fieldname & ", 'MMM')"
                 End Select
             End If
@@ -179,18 +179,18 @@ Public Class ClsFieldParser
         Try
             If lg_LicenseType = 3 Or lg_Edition = 5 Or lg_Edition = 7 Then
                 Select Case timeformat
-                    Case 1
+                    Case ClsFieldParser.TimeFormat.hhmmss
                         ' Style 108 is hh:mi:ss in 24-hour time. The varchar(5) in the next case
                         ' cuts it to hh:mi.
                         strTimeFormat = "Replace(Convert(varchar," & Fieldname & ",108),':','" & seperator & "')"
-                    Case 2
+                    Case ClsFieldParser.TimeFormat.hhmm
                         strTimeFormat = "Replace(Convert(varchar(5)," & Fieldname & ",108),':','" & seperator & "')"
                 End Select
             Else
                 Select Case timeformat
-                    Case 1
+                    Case ClsFieldParser.TimeFormat.hhmmss
                         strTimeFormat = "Format(" & Fieldname & ",'hh" & seperator & "mm" & seperator & "ss')"
-                    Case 2
+                    Case ClsFieldParser.TimeFormat.hhmm
                         strTimeFormat = "Format(" & Fieldname & ",'hh" & seperator & "mm')"
                 End Select
             End If
@@ -286,7 +286,7 @@ Public Class ClsFieldParser
                 ' SQL Server bit columns compare with 1 and 0, while Access compares with the
                 ' words True and False. For example, Active, True, Equals gives Active = 1 or
                 ' Active = True.
-                If comparisionoperator = 1 Then
+                If comparisionoperator = ClsFieldParser.ComparisionOperator.Equals Then
                     If Condition Then
                         strBoolean = Fieldname + " = " + CStr(1)
                     Else
@@ -300,7 +300,7 @@ Public Class ClsFieldParser
                     End If
                 End If
             Else
-                If comparisionoperator = 1 Then
+                If comparisionoperator = ClsFieldParser.ComparisionOperator.Equals Then
                     strBoolean = Fieldname + " = " + CStr(Condition)
                 Else
                     strBoolean = Fieldname + " <> " + CStr(Condition)
