@@ -181,7 +181,7 @@ Public Class frmQuotTax
 
             ' A new entry starts on All Items with the product list disabled.
             If wl_TstaticID = 0 Then
-                Me.cboTaxOn.SelectedIndex = 0
+                Me.cboTaxOn.SelectedIndex = eTaxOn.AllItems
                 Me.lblProducts.Enabled = False
                 Me.chklstboxProduct.Enabled = False
             Else
