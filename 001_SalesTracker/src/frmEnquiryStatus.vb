@@ -556,7 +556,7 @@ Public Class frmEnquiryStatus
             ' front and floats over the grid when shown.
             uegbEC.BringToFront()
             wp_set_Title_onLoad()
-            wl_ModID = If(CallingFrm = "My", 39, If(CallingFrm = "Team", 46, If(CallingFrm = "Organization", 11, 0)))
+            wl_ModID = If(CallingFrm = "My", g_enmModule.MYENQUIRYLEAD_CLOSURE, If(CallingFrm = "Team", g_enmModule.TEAMLEAD_CLOSURE, If(CallingFrm = "Organization", g_enmModule.ORGENQUIRYLEAD_CLOSURE, 0)))
             wp_SetIcon()
 
             wp_CheckRightsOnLoad()
@@ -654,7 +654,7 @@ Public Class frmEnquiryStatus
             Me.Cursor = Cursors.WaitCursor
 
             Select Case wl_ModID
-                Case 39
+                Case g_enmModule.MYENQUIRYLEAD_CLOSURE
                     ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqDate," _
                              & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") _
                              & ",Enquiry.enqName, " _
@@ -663,7 +663,7 @@ Public Class frmEnquiryStatus
                              & " LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID)" _
                              & " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                              & " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.Empid=" & gl_EmpID
-                Case 11
+                Case g_enmModule.ORGENQUIRYLEAD_CLOSURE
                     ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqDate," _
                              & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") _
                              & ",Enquiry.enqName,Employee.empName, " _
@@ -672,7 +672,7 @@ Public Class frmEnquiryStatus
                              & " LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID)" _
                              & " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                              & " WHERE Enquiry.enqStatus_syscID = 0 "
-                Case 46
+                Case g_enmModule.TEAMLEAD_CLOSURE
                     ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqDate," _
                              & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") _
                              & ", Enquiry.enqName, " _
@@ -751,7 +751,7 @@ Public Class frmEnquiryStatus
         Try
             Me.Cursor = Cursors.WaitCursor
             Select Case wl_ModID
-                Case 39
+                Case g_enmModule.MYENQUIRYLEAD_CLOSURE
                     ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqDate," _
                              & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") _
                              & ", Enquiry.enqName, " _
@@ -760,7 +760,7 @@ Public Class frmEnquiryStatus
                              & " LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID)" _
                              & " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                              & " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.Empid = " & gl_EmpID & " ORDER BY Enquiry.enqID DESC"
-                Case 11
+                Case g_enmModule.ORGENQUIRYLEAD_CLOSURE
                     ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqDate," _
                              & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") _
                              & ", Enquiry.enqName, " _
@@ -769,7 +769,7 @@ Public Class frmEnquiryStatus
                              & " LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID)" _
                              & " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " _
                              & " WHERE Enquiry.enqStatus_syscID = 0  ORDER BY Enquiry.enqID DESC"
-                Case 46
+                Case g_enmModule.TEAMLEAD_CLOSURE
                     ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqDate," _
                              & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") _
                              & ", Enquiry.enqName, " _
