@@ -203,8 +203,7 @@ Public Class ClsDataStore2
                 End If
                 oCommand.CommandText = sqlQuery
                 oCommand.Connection = oConnection
-                Dim iRowsChanged As Integer = oCommand.ExecuteNonQuery()
-                Return iRowsChanged
+                Return oCommand.ExecuteNonQuery()
             Catch ex As Exception
                 Throw ex
             Finally
