@@ -8,10 +8,8 @@ Module modSQLDataVersion
     ''' </summary>
     Private Function wf_GetConstrainName(OSQLTrans As clsDataStore.Access.Transaction, TableName As String, ColumnName As String) As String
         Try
-            Dim ConstraintName As String
             Dim Sql As String = "SELECT df.name 'Constraint Name' , t.name 'Table Name', c.NAME 'Column Name' FROM sys.default_constraints  df INNER JOIN sys.tables t ON df.parent_object_id = t.object_id   INNER JOIN sys.columns c ON df.parent_object_id = c.object_id AND df.parent_column_id = c.column_id   WHERE  t.name= '" & TableName & "' and c.NAME='" & ColumnName & "'"
-            ConstraintName = OSQLTrans.GetSingleValue(Sql)
-            Return ConstraintName
+            Return OSQLTrans.GetSingleValue(Sql)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "SalesTracker")
         End Try
