@@ -192,8 +192,7 @@ Public Class frmTeamDashboard
             qry3 = cndB.GetQuery
 
             ' Concatenation order must match the trailing UNION ALL on qry and qry2.
-            Dim qry4 As String = qry + qry2 + qry3
-            grdRecentDocuments.DataSource = clsDataStore.Access.FillStatement(qry4)
+            grdRecentDocuments.DataSource = clsDataStore.Access.FillStatement(qry + qry2 + qry3)
 
             With grdRecentDocuments
                 .Columns(0).Width = 80
