@@ -119,12 +119,10 @@ Public Class frmActivateEmployee
     Private Sub frmActivateEmployee_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim lnResult As Long
         Try
-            ' 27 is the Escape key code. KeyPreview is set in the designer, so the form sees
-            ' Escape before the list does.
-            If e.KeyValue = 27 Then
+            ' KeyPreview is set in the designer, so the form sees Escape before the list does.
+            If e.KeyValue = Keys.Escape Then
                 lnResult = MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SalesTracker")
-                ' 6 is the Yes result of MsgBox.
-                If lnResult = 6 Then
+                If lnResult = MsgBoxResult.Yes Then
                     wp_Close()
                 End If
             End If
