@@ -138,7 +138,7 @@ Public Class frmAdhocTeam
         Try
 
             ' Escape asks before closing.
-            If e.KeyValue = 27 Then
+            If e.KeyValue = Keys.Escape Then
 
                 Dim ll_Reply As Long = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
                 If ll_Reply = MsgBoxResult.Yes Then
