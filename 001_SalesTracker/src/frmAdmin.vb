@@ -34,9 +34,9 @@ Public Class frmAdmin
     Private Sub frmAdmin_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim ll_ReturnVal As Long
         Try
-            ' 27 is the Escape key code; KeyPreview is set in the designer so the form sees the
-            ' key before the focused control does.
-            If e.KeyValue = 27 Then
+            ' KeyPreview is set in the designer so the form sees the key before the focused
+            ' control does.
+            If e.KeyValue = Keys.Escape Then
                 ll_ReturnVal = MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SalesTracker")
                 If ll_ReturnVal = MsgBoxResult.Yes Then
                     wp_Close()
