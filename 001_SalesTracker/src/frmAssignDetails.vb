@@ -130,8 +130,7 @@ Public Class frmAssignDetails
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim lg_Msg As Long
-            ' 27 is the Escape key code.
-            If e.KeyValue = 27 Then
+            If e.KeyValue = Keys.Escape Then
                 lg_Msg = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
                 If lg_Msg = vbYes Then
                     wp_Close()
