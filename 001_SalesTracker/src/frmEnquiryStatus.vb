@@ -513,8 +513,8 @@ Public Class frmEnquiryStatus
     Private Sub frmEnquiryStatus_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim ll_msg As Long
         Try
-            ' 27 is the Escape key code. Closing asks for confirmation first.
-            If e.KeyValue = 27 Then
+            ' Closing asks for confirmation first.
+            If e.KeyValue = Keys.Escape Then
                 ll_msg = MsgBox("Do you wish to close the window ?", CInt(MsgBoxStyle.Question + MsgBoxStyle.YesNo), "SalesTracker")
                 If ll_msg = vbYes Then
                     wp_Close()
