@@ -85,9 +85,9 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
     Private Sub frmFollowUpProductDetail_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             Dim ll_Response As Long
-            If e.KeyValue = 27 Then
+            If e.KeyValue = Keys.Escape Then
                 ll_Response = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
-                If ll_Response = 6 Then
+                If ll_Response = MsgBoxResult.Yes Then
                     Call wp_Close()
                 End If
             End If
