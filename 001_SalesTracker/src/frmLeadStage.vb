@@ -52,7 +52,7 @@ Public Class frmLeadStage
         Try
             ' This is the Escape key. KeyPreview is on, so the form sees it even when a control
             ' has focus.
-            If e.KeyValue = 27 Then
+            If e.KeyValue = Keys.Escape Then
                 _YesNo = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
                 If _YesNo = MsgBoxResult.Yes Then
                     wp_Close()
