@@ -399,7 +399,7 @@ Public Class frmParameter
         Dim ll_Message As Long
 
         Try
-            If e.KeyValue = 27 Then
+            If e.KeyValue = Keys.Escape Then
                 ll_Message = MsgBox("Do you wish to close the window ?", _
                                     MsgBoxStyle.Question + MsgBoxStyle.YesNo, _
                                     "SalesTracker")
