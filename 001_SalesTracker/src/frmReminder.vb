@@ -103,8 +103,7 @@ Public Class frmReminder
             ' focus.
             If e.KeyValue = Keys.Escape Then
                 wl_Response = MsgBox("Do you wish to close the window ?", CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo, MsgBoxStyle), "SalesTracker")
-                ' 6 is the Yes result of a Yes/No message box.
-                If wl_Response = 6 Then
+                If wl_Response = MsgBoxResult.Yes Then
                     wp_Close()
                 End If
             End If
