@@ -125,8 +125,8 @@ Partial Public Class frmSQLSettings
                 Dim MsgResult As Long
 
                 MsgResult = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
-                ' 6 is the value of MsgBoxResult.Yes; any other answer leaves the window open.
-                If MsgResult = 6 Then
+                ' Any other answer leaves the window open.
+                If MsgResult = MsgBoxResult.Yes Then
                     wp_Close()
                 End If
             End If
