@@ -67,8 +67,7 @@ Public Class frmSetTitleAdhoc
             Dim result As Long
             If e.KeyValue = Keys.Escape Then
                 result = MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SalesTracker")
-                ' 6 is the value MsgBox returns for Yes.
-                If result = 6 Then
+                If result = MsgBoxResult.Yes Then
                     wp_Close()
                 End If
             End If
