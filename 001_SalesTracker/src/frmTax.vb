@@ -40,8 +40,8 @@ Public Class frmTax
         Dim ll_Ans As Long
 
         Try
-            ' 27 is Escape. The form sees keys before its controls because KeyPreview is on.
-            If e.KeyValue = 27 Then
+            ' The form sees keys before its controls because KeyPreview is on.
+            If e.KeyValue = Keys.Escape Then
                 ll_Ans = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
 
                 If ll_Ans = MsgBoxResult.Yes Then
