@@ -37,12 +37,10 @@ Public Class frmTeamProducts
 
             Dim ll_Answer As Long
             Dim lKey As Keys
-            ' Key value 27 is Esc. KeyPreview is on, so the form sees the key before the focused
-            ' control does.
-            If e.KeyValue = 27 Then
+            ' KeyPreview is on, so the form sees the key before the focused control does.
+            If e.KeyValue = Keys.Escape Then
                 ll_Answer = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
-                ' 6 is the Yes answer of a Yes/No message box.
-                If ll_Answer = 6 Then
+                If ll_Answer = MsgBoxResult.Yes Then
                     wp_Close()
                 End If
             End If
