@@ -53,9 +53,8 @@ Public Class frmUploadLeadDetails
         Me.Cursor = Cursors.WaitCursor
         Try
 
-            ' 27 is Escape. It reaches the form from any control because KeyPreview is set in the
-            ' designer.
-            If e.KeyValue = 27 Then
+            ' Escape reaches the form from any control because KeyPreview is set in the designer.
+            If e.KeyValue = Keys.Escape Then
                 Dim lo As Long
                 lo = MsgBox("Do you wish to close the window ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "SalesTracker")
                 If lo = vbYes Then
