@@ -54,10 +54,9 @@ Public Class frmZoomDetails
     Private Sub frmZoomDetails_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim lo_MsgBox As Long
         Try
-            ' 27 is the Escape key code. The form has KeyPreview on, so keys reach it before the
-            ' grid. Esc closes only after Yes, while the toolbar close button closes without
-            ' asking.
-            If e.KeyValue = 27 Then
+            ' The form has KeyPreview on, so keys reach it before the grid. Esc closes only after
+            ' Yes, while the toolbar close button closes without asking.
+            If e.KeyValue = Keys.Escape Then
                 lo_MsgBox = MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SalesTracker")
                 If lo_MsgBox = MsgBoxResult.Yes Then wp_Close()
             End If
