@@ -626,7 +626,7 @@ Public Class lblWarining
         Try
             If e.KeyValue = Keys.Escape Then
                 Dim msgResult As Long = MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "SalesTracker")
-                If msgResult = 6 Then
+                If msgResult = MsgBoxResult.Yes Then
                     wp_Close()
                 End If
             End If
