@@ -1,4 +1,0 @@
-Partial Public Class frmEnquiryHistory
-    Inherits System.Windows.Forms.Form
-
-End Class
