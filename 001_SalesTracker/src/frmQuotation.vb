@@ -96,18 +96,18 @@ Partial Public Class frmQuotation
     Private ws_rtContact As String
     Private ws_rtTaxNo As String
 
-    Private wl_teamID As Long                                                                     'PTS ID Nov-028 
+    Private wl_teamID As Long
     ''' <summary>
     ''' Like the other DataTable fields, this is Nothing until a table is assigned.
     ''' </summary>
-    Private wodt_ReportTitle_Team As DataTable                                                     'PTS ID Nov-028
+    Private wodt_ReportTitle_Team As DataTable
 
-    Private wl_Title_empID As Long                                                             'pts id nov-028
-    Private ws_Title_empName As String                                                         'pts id nov-028
-    Private wb_Title_Employee_ShowNoTeam As Boolean                                            'pts id nov-028
-    Private wl_ShowCustomer As Long                                                            'pts id nov-028
-    Private wl_Title_TeamID As Long                                                            'pts id nov-028
-    Private ws_Title_TeamName As String                                                        'pts id nov-028
+    Private wl_Title_empID As Long
+    Private ws_Title_empName As String
+    Private wb_Title_Employee_ShowNoTeam As Boolean
+    Private wl_ShowCustomer As Long
+    Private wl_Title_TeamID As Long
+    Private ws_Title_TeamName As String
     ''' <summary>
     ''' Both fields are Nothing until an instance is assigned, so their members cannot be read
     ''' before that without a NullReferenceException.
