@@ -412,7 +412,7 @@ Partial Public Class frmQuotation
     Private Sub txtHeaderNote_TextChanged(sender As Object, e As System.EventArgs) Handles txtHeaderNote.TextChanged
         Try
             ' Shows the note length against its limit, for example "12/250" when MaxLength is 250.
-            lblNotesCountHeader.Text = CInt(txtHeaderNote.Text.Length) & "/" & CInt(txtHeaderNote.MaxLength)
+            lblNotesCountHeader.Text = txtHeaderNote.Text.Length & "/" & txtHeaderNote.MaxLength
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "SalesTracker")
         End Try
@@ -420,7 +420,7 @@ Partial Public Class frmQuotation
 
     Private Sub txtThankYouNote_TextChanged(sender As Object, e As System.EventArgs) Handles txtThankYouNote.TextChanged
         Try
-            lblNotesCountThankYou.Text = CInt(txtThankYouNote.Text.Length) & "/" & CInt(txtThankYouNote.MaxLength)
+            lblNotesCountThankYou.Text = txtThankYouNote.Text.Length & "/" & txtThankYouNote.MaxLength
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "SalesTracker")
         End Try
