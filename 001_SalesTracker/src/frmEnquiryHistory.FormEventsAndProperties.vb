@@ -109,7 +109,7 @@ Partial Public Class frmEnquiryHistory
                     ' Both the numeric-keypad plus and the main-keyboard plus open the file menu
                     ' for the active tab.
                     Case Keys.Control + Keys.Add, Keys.Control + Keys.Oemplus
-                        Select Case CStr(utcEnquiryHistory.SelectedTab.Key)
+                        Select Case utcEnquiryHistory.SelectedTab.Key
                             Case "EQAttachment"
                                 If btnmnuAttachViewfile.Enabled = True And btnmnuAttachViewfile.Visible = True Then
                                     ' The menu appears 10,15 pixels inside the button it belongs
