@@ -215,7 +215,7 @@ Partial Public Class frmQuotation
 
         Try
             ws_SQL = "UPDATE LastNo SET lnoLastNumber=" & wl_QuotationNumber & " " & _
-                                       "WHERE lnoType_lstID=" & 1
+                                       "WHERE lnoType_lstID=" & ListType.Quotation
 
             clsDataStore.Access.UpdateStatement(ws_SQL)
         Catch ex As Exception

@@ -41,15 +41,15 @@ Partial Public Class frmQuotation
 
             ' Status 1, 2 and 3 are Won, Lost and Cancel, as the messages below show. Any other
             ' status lets the copy go ahead.
-            If ll_EnquiryStatus = 1 Or ll_EnquiryStatus = 2 Or ll_EnquiryStatus = 3 Then
+            If ll_EnquiryStatus = Constants.eLEADSTATUS.Won Or ll_EnquiryStatus = Constants.eLEADSTATUS.Lost Or ll_EnquiryStatus = Constants.eLEADSTATUS.Cancel Then
                 Dim ls_TextMessage As String = "You can not create copy of lead." & vbCrLf
 
                 Select Case ll_EnquiryStatus
-                    Case 1
+                    Case Constants.eLEADSTATUS.Won
                         ls_TextMessage = ls_TextMessage & "Lead is marked as Won."
-                    Case 2
+                    Case Constants.eLEADSTATUS.Lost
                         ls_TextMessage = ls_TextMessage & "Lead is marked as Lost."
-                    Case 3
+                    Case Constants.eLEADSTATUS.Cancel
 
                         ls_TextMessage = ls_TextMessage & "Lead is marked as Cancel."
                 End Select

@@ -249,7 +249,7 @@ Partial Public Class frmQuotation
         Try
             Dim ws_SQL As String
 
-            ws_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & 17 & "" & _
+            ws_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & eUsrParent.QuotationType & "" & _
             "AND usrcIsActive =" & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName"
 
             cboQuotType.DataSource = (clsDataStore.Access.FillStatement(ws_SQL))

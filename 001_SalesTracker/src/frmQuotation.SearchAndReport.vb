@@ -399,7 +399,7 @@ Partial Public Class frmQuotation
             ' missing, Rows(0) throws, the message is shown and the pRt fields keep their old
             ' values.
             ls_SQL = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild " & _
-            "WHERE sscID = " & 11
+            "WHERE sscID = " & eSystemSettingsChild.Report_Title
             ds_table = clsDataStore.Access.FillStatement(ls_SQL)
 
             If IsDBNull(ds_table.Rows(0)("sscText1")) Then pRtName = "" _
