@@ -442,7 +442,7 @@ Partial Public Class frmEnquiryHistory
             ' Company details come from the settings row with sscID 11. If that row is missing,
             ' Rows(0) throws, the Catch shows the message, and the four properties keep their
             ' earlier values.
-            Dim strSql As String = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild WHERE sscID = " & 11
+            Dim strSql As String = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild WHERE sscID = " & eSystemSettingsChild.Report_Title
             dtCoInfo = clsDataStore.Access.FillStatement(strSql)
 
             ' A DBNull column becomes an empty string so report text never receives DBNull.
