@@ -519,10 +519,8 @@ Partial Public Class frmQuotation
     Private Sub wp_FillSearchData(ByVal ls_SQL As Object)
         Try
 
-            Dim ldt_data As DataTable
             ' ls_SQL is passed through as given.
-            ldt_data = clsDataStore.Access.FillStatement(ls_SQL)
-            grdQuotation.DataSource = ldt_data
+            grdQuotation.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             ' Binding can leave a row selected, so the selection is cleared and no quotation
             ' appears picked.
             grdQuotation.ClearSelection()

@@ -250,8 +250,7 @@ Partial Public Class frmQuotation
     Private Sub btnContract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContract.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim minirptr As String = "This Quotation is link to Lead No: " & btnContract.Tag
-            MsgBox(minirptr, MsgBoxStyle.Information, "SalesTracker")
+            MsgBox("This Quotation is link to Lead No: " & btnContract.Tag, MsgBoxStyle.Information, "SalesTracker")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
@@ -326,8 +325,7 @@ Partial Public Class frmQuotation
     Private Sub btnCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim minirptr As String = "This Quotation is link to Customer: " & btnCustomer.Tag
-            MsgBox(minirptr, MsgBoxStyle.Information, "SalesTracker")
+            MsgBox("This Quotation is link to Customer: " & btnCustomer.Tag, MsgBoxStyle.Information, "SalesTracker")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
