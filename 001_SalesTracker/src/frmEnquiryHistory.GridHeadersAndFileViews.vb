@@ -367,10 +367,8 @@ Exit_wp:
     ''' result replaces the grid's DataSource.
     ''' </summary>
     Private Sub wp_FillSearchData(ByVal ls_SQL)
-        Dim ldt_search As DataTable
         Try
-            ldt_search = clsDataStore.Access.FillStatement(CStr(ls_SQL))
-            grdEnquiry.DataSource = ldt_search
+            grdEnquiry.DataSource = clsDataStore.Access.FillStatement(CStr(ls_SQL))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
         End Try
