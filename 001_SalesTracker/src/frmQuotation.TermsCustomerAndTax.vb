@@ -215,7 +215,7 @@ Partial Public Class frmQuotation
 
 #Region " Add Lead "
 
-    Private Sub btnContractOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeadOpen.Click
+    Private Sub btnLeadOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeadOpen.Click
         Me.Cursor = Cursors.WaitCursor
         Try
             ' A nonzero wl_qhID means the quotation already exists, so its lead is locked. Exit
