@@ -90,14 +90,14 @@ Partial Public Class frmSendSMS
         Dim ClsSeached As New ClsConditionBuilder
         Try
 
-            ' Mode 43 already has a WHERE on empID, so later clauses join with AND. Mode 35 has no
-            ' WHERE, so the status clause below must open one. Only these two values produce a
-            ' base query.
+            ' MYENQUIRYLEAD_SMSDISPATCH already has a WHERE on empID, so later clauses join with AND.
+            ' ORGENQUIRYLED_SMSDISPATCH has no WHERE, so the status clause below must open one. Only
+            ' these two values produce a base query.
             Select Case wl_ModID
-                Case 43
+                Case g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                     ls_sql = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqMoblie As [Mobile No] FROM Enquiry left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid WHERE empID = " & ObjectForm.gl_EmpID & ""
 
-                Case 35
+                Case g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                     ls_sql = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqMoblie As [Mobile No] FROM Enquiry left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid "
             End Select
 
@@ -106,9 +106,9 @@ Partial Public Class frmSendSMS
             ' cover dates alone, and the block at the end covers neither.
             If ws_CustTypeSelection <> "" Or ws_EnquiryTypeSelection <> "" Or ws_ProductSelection <> "" Or ws_RegionSelection <> "" Or ws_SourceSelection <> "" Then
                 Select Case wl_ModID
-                    Case 43
+                    Case g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                         ls_sql = ls_sql + " AND enqStatus_syscID=0"
-                    Case 35
+                    Case g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                         ls_sql = ls_sql + " WHERE enqStatus_syscID=0"
                 End Select
                 ' The base query must already contain a WHERE at this point, because every filter
@@ -174,9 +174,9 @@ Partial Public Class frmSendSMS
 
                 ClsSeached = New ClsConditionBuilder
                 Select Case wl_ModID
-                    Case 43
+                    Case g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                         ls_sql = ls_sql + " AND enqStatus_syscID=0"
-                    Case 35
+                    Case g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                         ls_sql = ls_sql + " WHERE enqStatus_syscID=0"
                 End Select
 
@@ -200,9 +200,9 @@ Partial Public Class frmSendSMS
 
                 ClsSeached = New ClsConditionBuilder
                 Select Case wl_ModID
-                    Case 43
+                    Case g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                         ls_sql = ls_sql + " AND enqStatus_syscID=0"
-                    Case 35
+                    Case g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                         ls_sql = ls_sql + " WHERE enqStatus_syscID=0"
                 End Select
 
@@ -228,9 +228,9 @@ Partial Public Class frmSendSMS
 
                 ClsSeached = New ClsConditionBuilder
                 Select Case wl_ModID
-                    Case 43
+                    Case g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                         ls_sql = ls_sql + " AND enqStatus_syscID=0"
-                    Case 35
+                    Case g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                         ls_sql = ls_sql + " WHERE enqStatus_syscID=0"
                 End Select
 
@@ -259,10 +259,10 @@ Partial Public Class frmSendSMS
                 ClsSeached = New ClsConditionBuilder
                 ls_sql = String.Empty
                 Select Case wl_ModID
-                    Case 43
+                    Case g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                         ls_sql = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqMoblie As [Mobile No] FROM Enquiry left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid WHERE enqStatus_syscID=0 AND empID = " & ObjectForm.gl_EmpID & ""
 
-                    Case 35
+                    Case g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                         ls_sql = "SELECT distinct enqName as [Name], enqContactPerson AS [Contact Person], enqMoblie As [Mobile No] FROM Enquiry left outer join enquiryproduct ON enquiryproduct.enqid = enquiry.enqid WHERE enqStatus_syscID=0"
                 End Select
 
