@@ -268,12 +268,12 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
-                ' The same form is opened with 35 from the organization SMS menu. Each click sets
-                ' the mode of the menu used, on reuse too.
-                ObjectForm.ObjFrmSendSms.LoadSMS = 43
+                ' The organization SMS menu opens this same form with ORGENQUIRYLED_SMSDISPATCH. Each
+                ' click sets the mode of the menu used, on reuse too.
+                ObjectForm.ObjFrmSendSms.LoadSMS = g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                 ObjectForm.ObjFrmSendSms.Show()
             Else
-                ObjectForm.ObjFrmSendSms.LoadSMS = 43
+                ObjectForm.ObjFrmSendSms.LoadSMS = g_enmModule.MYENQUIRYLEAD_SMSDISPATCH
                 ObjectForm.ObjFrmSendSms.Focus()
                 ' The SMS and e-mail screens are restored to Normal on reuse, where most other
                 ' screens are maximized.
@@ -288,12 +288,12 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' The organization e-mail menu opens this same form with 36. Each click sets the
-                ' mode of the menu used, on reuse too.
-                ObjectForm.ObjFrmSendMail.LoadMail = 44
+                ' The organization e-mail menu opens this same form with ORGENQUIRYLED_EMAIL. Each click
+                ' sets the mode of the menu used, on reuse too.
+                ObjectForm.ObjFrmSendMail.LoadMail = g_enmModule.MYENQUIRYLEAD_EMAIL
                 ObjectForm.ObjFrmSendMail.Show()
             Else
-                ObjectForm.ObjFrmSendMail.LoadMail = 44
+                ObjectForm.ObjFrmSendMail.LoadMail = g_enmModule.MYENQUIRYLEAD_EMAIL
                 ObjectForm.ObjFrmSendMail.Focus()
                 ObjectForm.ObjFrmSendMail.WindowState = FormWindowState.Normal
             End If
@@ -385,11 +385,12 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
-                ' This shares ObjFrmSendSms with the personal SMS menu, which passes 43.
-                ObjectForm.ObjFrmSendSms.LoadSMS = 35
+                ' This shares ObjFrmSendSms with the personal SMS menu, which passes
+                ' MYENQUIRYLEAD_SMSDISPATCH.
+                ObjectForm.ObjFrmSendSms.LoadSMS = g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                 ObjectForm.ObjFrmSendSms.Show()
             Else
-                ObjectForm.ObjFrmSendSms.LoadSMS = 35
+                ObjectForm.ObjFrmSendSms.LoadSMS = g_enmModule.ORGENQUIRYLED_SMSDISPATCH
                 ObjectForm.ObjFrmSendSms.Focus()
                 ObjectForm.ObjFrmSendSms.WindowState = FormWindowState.Normal
             End If
@@ -402,11 +403,12 @@ Partial Public Class frmMain
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' This shares ObjFrmSendMail with the personal e-mail menu, which passes 44.
-                ObjectForm.ObjFrmSendMail.LoadMail = 36
+                ' This shares ObjFrmSendMail with the personal e-mail menu, which passes
+                ' MYENQUIRYLEAD_EMAIL.
+                ObjectForm.ObjFrmSendMail.LoadMail = g_enmModule.ORGENQUIRYLED_EMAIL
                 ObjectForm.ObjFrmSendMail.Show()
             Else
-                ObjectForm.ObjFrmSendMail.LoadMail = 36
+                ObjectForm.ObjFrmSendMail.LoadMail = g_enmModule.ORGENQUIRYLED_EMAIL
                 ObjectForm.ObjFrmSendMail.Focus()
                 ObjectForm.ObjFrmSendMail.WindowState = FormWindowState.Normal
             End If
