@@ -129,18 +129,17 @@ Public Class frmEnquiryStatus
             ' With gl_ProfileID = -1 no rights are checked, and the toolbar button keeps its
             ' designer state (enabled).
             If gl_ProfileID <> -1 Then
-                ' Each calling context checks rights against its own module number: My 39, Team
-                ' 46, Coordinator 73, Organization 11. Any other CallingFrm leaves the rights
-                ' flags untouched.
+                ' Each calling context checks rights against its own closure module. Any other
+                ' CallingFrm leaves the rights flags untouched.
                 Select Case CallingFrm
                     Case "My"
-                        wf_CheckModuleRights(39, bw_Add, bw_Modify, bw_Delete)
+                        wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_CLOSURE, bw_Add, bw_Modify, bw_Delete)
                     Case "Team"
-                        wf_CheckModuleRights(46, bw_Add, bw_Modify, bw_Delete)
+                        wf_CheckModuleRights(g_enmModule.TEAMLEAD_CLOSURE, bw_Add, bw_Modify, bw_Delete)
                     Case "Coordinator"
-                        wf_CheckModuleRights(73, bw_Add, bw_Modify, bw_Delete)
+                        wf_CheckModuleRights(g_enmModule.COORDINATORCCLOSURE, bw_Add, bw_Modify, bw_Delete)
                     Case "Organization"
-                        wf_CheckModuleRights(11, bw_Add, bw_Modify, bw_Delete)
+                        wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_CLOSURE, bw_Add, bw_Modify, bw_Delete)
                 End Select
 
                 ' The net result is Enabled = bw_Add. The second If only repeats what the first
@@ -644,8 +643,9 @@ Public Class frmEnquiryStatus
     End Sub
 
     ''' <summary>
-    ''' This serves the older SearchBox panel. wl_ModID picks the base query: 39 gives own leads, 11
-    ''' gives all leads, and 46 gives leads of teams the user leads, UNION ALL the user's own leads.
+    ''' This serves the older SearchBox panel. wl_ModID picks the base query: MYENQUIRYLEAD_CLOSURE
+    ''' gives own leads, ORGENQUIRYLEAD_CLOSURE gives all leads, and TEAMLEAD_CLOSURE gives leads of
+    ''' teams the user leads, UNION ALL the user's own leads.
     ''' </summary>
     Private Sub btnSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Dim ls_SQL As String = ""
