@@ -455,17 +455,17 @@ Partial Public Class frmQuotation
             'For Rights Checks
             If gl_ProfileID <> -1 Then
 
-                ' Each calling menu checks its own module ID (15, 78, 79 or 64). Any other menu
-                ' value skips the call and leaves the bw_ flags as they already were.
+                ' Each calling menu checks its own quotation module. Any other menu value skips the
+                ' call and leaves the bw_ flags as they already were.
                 Select Case CallingMenu
                     Case CallingMenuList.Quotation
-                        Call wf_CheckModuleRights(15, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.MYQUOTATION, bw_Add, bw_Modify, bw_Print, bw_Delete)
                     Case CallingMenuList.SalesOrders
-                        Call wf_CheckModuleRights(78, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.COORDINATOR_QUOTATION, bw_Add, bw_Modify, bw_Print, bw_Delete)
                     Case CallingMenuList.WorkOrder
-                        Call wf_CheckModuleRights(79, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.TEAMLEAD_QUOTATION, bw_Add, bw_Modify, bw_Print, bw_Delete)
                     Case CallingMenuList.SOProformaINV
-                        Call wf_CheckModuleRights(64, bw_Add, bw_Modify, bw_Print, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_QUOTATION, bw_Add, bw_Modify, bw_Print, bw_Delete)
                 End Select
 
                 If bw_Add = False Then
