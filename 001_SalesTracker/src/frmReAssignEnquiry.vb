@@ -222,11 +222,11 @@ Public Class frmReAssignEnquiry
             If ObjectForm.gl_ProfileID <> -1 Then
                 Select Case CallingFrm
                     Case "My"
-                        Call wf_CheckModuleRights(83, bw_Add, bw_Modify, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.MYUTILITY_REASSIGN, bw_Add, bw_Modify, bw_Delete)
                     Case "Team"
-                        Call wf_CheckModuleRights(48, bw_Add, bw_Modify, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.TEAMLEAD_REASSIGNENQUIRY, bw_Add, bw_Modify, bw_Delete)
                     Case "Organization"
-                        Call wf_CheckModuleRights(12, bw_Add, bw_Modify, bw_Delete)
+                        Call wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_REASSIGN, bw_Add, bw_Modify, bw_Delete)
                 End Select
 
                 ' Together with the next block, btnSave ends enabled exactly when bw_Add is True.
@@ -246,8 +246,8 @@ Public Class frmReAssignEnquiry
                 Dim ls_sql As String
                 Dim lb_CanView As Boolean
 
-                ' The Add-employee buttons follow the view right of module 2 for this profile.
-                ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & 2 & " AND profID = " & ObjectForm.gl_ProfileID
+                ' The Add-employee buttons follow the view right of the Employee module for this profile.
+                ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.EMPLOYEE & " AND profID = " & ObjectForm.gl_ProfileID
                 lb_CanView = CType(clsDataStore.Access.GetSingleValue(ls_sql), Boolean)
 
 
