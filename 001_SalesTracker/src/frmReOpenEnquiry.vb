@@ -456,13 +456,13 @@ Public Class frmReOpenEnquiry
                 Select Case CallingFrm
                     Case "My"
                         'check for rights on the enquiry 
-                        Call modLogin.wf_CheckModuleRights(84, bw_Add, bw_Modify, bw_Delete)
+                        Call modLogin.wf_CheckModuleRights(g_enmModule.MYUTILITY_REOPEN, bw_Add, bw_Modify, bw_Delete)
 
                     Case "Team"
-                        Call modLogin.wf_CheckModuleRights(49, bw_Add, bw_Modify, bw_Delete)
+                        Call modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_REOPENENQUIRY, bw_Add, bw_Modify, bw_Delete)
 
                     Case "Organization"
-                        Call modLogin.wf_CheckModuleRights(13, bw_Add, bw_Modify, bw_Delete)
+                        Call modLogin.wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_REOPEN, bw_Add, bw_Modify, bw_Delete)
 
                 End Select
                 ' Refresh and Re-Open follow the add right.
