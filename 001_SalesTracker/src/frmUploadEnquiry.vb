@@ -175,11 +175,11 @@ Public Class frmUploadEnquiry
             If ObjectForm.gl_ProfileID <> -1 Then
                 Select Case CallingFrm
                     Case "My"
-                        Call modLogin.wf_CheckModuleRights(58, bw_Add, bw_Modify, bw_Delete) 'For My Enquiry
+                        Call modLogin.wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_UPLOADENQUIRY, bw_Add, bw_Modify, bw_Delete) 'For My Enquiry
                     Case "Team"
-                        Call modLogin.wf_CheckModuleRights(81, bw_Add, bw_Modify, bw_Delete) 'for Team Enquiry
+                        Call modLogin.wf_CheckModuleRights(g_enmModule.TEAMLEAD_LEADSUPLOAD, bw_Add, bw_Modify, bw_Delete) 'for Team Enquiry
                     Case "Organization"
-                        Call modLogin.wf_CheckModuleRights(20, bw_Add, bw_Modify, bw_Delete) 'for Organization Enquiry
+                        Call modLogin.wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_UPLOADENQUIRY, bw_Add, bw_Modify, bw_Delete) 'for Organization Enquiry
                 End Select
                 If bw_Add = False Then
                     btnNew.Enabled = False
