@@ -794,11 +794,11 @@ Public Class frmMonthlyReport
             End If
             Select Case CallingFrm
                 Case "My"
-                    Call wf_CheckModuleRights(59, wb_Export)
+                    Call wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_UTILITY_MONTHLYREPORT, wb_Export)
                 Case "Team"
-                    Call wf_CheckModuleRights(60, wb_Export)
+                    Call wf_CheckModuleRights(g_enmModule.TEAMLEADREPORT_MONTHLYREPORT, wb_Export)
                 Case "Organization"
-                    Call wf_CheckModuleRights(61, wb_Export)
+                    Call wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEADREPORT_MONTHLYREPORT, wb_Export)
             End Select
 
 
