@@ -22,13 +22,13 @@ Partial Public Class frmEnquiryHistory
     End Sub
 
     ''' <summary>
-    ''' Printing follows the print right of My History (41) or History (34).
+    ''' Printing follows the print right of My History or History.
     ''' </summary>
     Private Sub wp_CheckRightsOnLoad()
         Try
             If gl_ProfileID = -1 Then Exit Sub
             Dim lb_Print As Boolean
-            wf_CheckModuleRights(If(CallingFrm = "My", 41, 34), bw_Add, bw_Modify, lb_Print, bw_Delete)
+            wf_CheckModuleRights(If(CallingFrm = "My", g_enmModule.MYENQUIRYLEAD_ENQUIRYHISTORY, g_enmModule.ORGENQUIRYLED_ENQUIRYHISTORY), bw_Add, bw_Modify, lb_Print, bw_Delete)
             tsddbPrint.Enabled = lb_Print
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "SalesTracker")
