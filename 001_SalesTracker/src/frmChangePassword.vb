@@ -162,7 +162,7 @@ Public Class frmChangePassword
         Try
             If ObjectForm.gl_ProfileID <> -1 Then
                 'check rights
-                modLogin.wf_CheckModuleRights(29, bw_Add, bw_Modify, bw_Delete)
+                modLogin.wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_CHANGEPASSWORD, bw_Add, bw_Modify, bw_Delete)
 
                 If bw_Add = False Then
                     btnSave.Enabled = False
