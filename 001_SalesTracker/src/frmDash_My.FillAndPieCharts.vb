@@ -26,13 +26,13 @@ Partial Public Class frmDash_My
     End Sub
 
     ''' <summary>
-    ''' Export rights come from module right 42. The flag is only assigned after the check returns,
+    ''' Export rights come from the My dashboard module. The flag is only assigned after the check returns,
     ''' so if the check throws, wb_CanExportToExcel keeps its previous value.
     ''' </summary>
     Private Sub wp_CheckViewRights()
         Try
             Dim lb_Ok As Boolean = False
-            modLogin.wf_CheckModuleRights(42L, lb_Ok)
+            modLogin.wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_DASHBOARD, lb_Ok)
             wb_CanExportToExcel = lb_Ok
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "SalesTracker")
