@@ -38,8 +38,8 @@ Partial Public Class frmDash_Org
             ' Starts as False, so export stays denied if the rights check throws before assigning
             ' it.
             Dim lb_CanEdit As Boolean = False
-            ' The edit right on module 66 is what grants Excel export on this screen.
-            wf_CheckModuleRights(66, lb_CanEdit)
+            ' The edit right on the report dashboard module is what grants Excel export on this screen.
+            wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_REPORTDASHBOARD, lb_CanEdit)
             wb_CanExportToExcel = lb_CanEdit
 
         Catch ex As Exception
