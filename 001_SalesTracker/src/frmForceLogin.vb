@@ -130,7 +130,7 @@ Public Class frmForceLogin
             ' A profile ID of -1 skips the rights check, and tsbSave keeps its designer state of
             ' enabled.
             If ObjectForm.gl_ProfileID <> -1 Then
-                wf_CheckModuleRights(63, bw_Add, bw_Modify, bw_Delete)
+                wf_CheckModuleRights(g_enmModule.ADMIN_FORCELOGOUT, bw_Add, bw_Modify, bw_Delete)
                 ' Logout is allowed only when the add right is granted.
                 tsbSave.Enabled = bw_Add
             End If
