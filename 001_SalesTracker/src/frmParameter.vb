@@ -308,7 +308,7 @@ Public Class frmParameter
     Private Sub wp_CheckRightsOnLoad()
         Try
             If ObjectForm.gl_ProfileID <> -1 Then
-                wf_CheckModuleRights(1, bw_Add, bw_Modify, bw_Delete)
+                wf_CheckModuleRights(g_enmModule.PARAMETER, bw_Add, bw_Modify, bw_Delete)
                 'Add
                 If Not bw_Add Then
                     btnNew.Enabled = False
