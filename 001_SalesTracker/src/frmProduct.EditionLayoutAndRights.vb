@@ -221,8 +221,8 @@ Partial Public Class frmProduct
             ' A profile ID of -1 skips every rights check, and the buttons keep their designer
             ' state.
             If ObjectForm.gl_ProfileID <> -1 Then
-                ' The three bw_ flags read below come from this call, made with module ID 4.
-                wf_CheckModuleRights(4, bw_Add, bw_Modify, bw_Delete)
+                ' The three bw_ flags read below come from this call, made for the Product module.
+                wf_CheckModuleRights(g_enmModule.PRODUCT, bw_Add, bw_Modify, bw_Delete)
 
                 If bw_Add = False Then
                     btnNew.Enabled = False
