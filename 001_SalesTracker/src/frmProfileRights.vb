@@ -551,7 +551,7 @@ Public Class frmProfileRights
     Private Sub wp_CheckRightsOnLoad()
         Try
             If Not ObjectForm.gl_ProfileID = -1 Then
-                modLogin.wf_CheckModuleRights(24, bw_Add, bw_Modify, _
+                modLogin.wf_CheckModuleRights(g_enmModule.PROFILE, bw_Add, bw_Modify, _
                 bw_Delete)
                 If bw_Add = False Then
                     btnNew.Enabled = False
