@@ -149,10 +149,10 @@ Public Class frmRegisterTo
         Try
             If ObjectForm.gl_ProfileID <> -1 Then
 
-                ' Rights for module 30. Save stays enabled only if bw_Add comes back True. When
+                ' Rights for the Registered To module. Save stays enabled only if bw_Add comes back True. When
                 ' gl_ProfileID is -1 this check is skipped and the toolbar keeps its designer
                 ' state.
-                wf_CheckModuleRights(30, bw_Add, bw_Modify)
+                wf_CheckModuleRights(g_enmModule.MYENQUIRYLEAD_REGISTEREDTO, bw_Add, bw_Modify)
 
                 If bw_Add = False Then
                     ' Items(0) is btnSave and Items(1) is the hidden ToolStripSeparator4, by the
