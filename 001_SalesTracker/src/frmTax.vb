@@ -638,7 +638,7 @@ Public Class frmTax
             ' When gl_ProfileID is -1 no rights are read, and the buttons keep whatever state they
             ' already have.
             If gl_ProfileID <> -1 Then
-                wf_CheckModuleRights(6, bw_Add, bw_Modify, bw_Delete)
+                wf_CheckModuleRights(g_enmModule.TAX, bw_Add, bw_Modify, bw_Delete)
                 If Not bw_Add Then
                     btnNew.Enabled = False
                     btnSave.Enabled = False
