@@ -13,7 +13,7 @@ Public Class frmUploadCustomer
     Private Sub wp_CheckRightsOnLoad()
         Try
             If gl_ProfileID <> -1 Then
-                modLogin.wf_CheckModuleRights(19, bw_Add, bw_Modify, bw_Delete)
+                modLogin.wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_UPLOADCUSTOMER, bw_Add, bw_Modify, bw_Delete)
                 If bw_Add = False Then
                     btnNew.Enabled = False
                     btnImport.Enabled = False
