@@ -238,7 +238,7 @@ Public Class frmUploadParameter
     Private Sub wp_CheckRightsOnLoad()
         Try
             If ObjectForm.gl_ProfileID <> -1 Then
-                wf_CheckModuleRights(33, bw_Add, bw_Modify, bw_Delete)
+                wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_UPLOADPARAMETER, bw_Add, bw_Modify, bw_Delete)
                 If bw_Add = False Then
                     btnNew.Enabled = False
                     btnImport.Enabled = False
