@@ -16,7 +16,7 @@ Public Class lblWarining
         'description	:	Check rights on load
         Try
             If gl_ProfileID <> -1 Then
-                wf_CheckModuleRights(18, bw_Add, bw_Modify, bw_Delete)
+                wf_CheckModuleRights(g_enmModule.ORGENQUIRYLEAD_UPLOADPRODUCT, bw_Add, bw_Modify, bw_Delete)
                 If bw_Add = False Then
                     Me.btnNew.Enabled = False
                     Me.btnImport.Enabled = False
