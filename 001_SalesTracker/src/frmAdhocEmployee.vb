@@ -275,7 +275,7 @@ Public Class frmAdhocEmployee
         Try
             ls_sql = "SELECT prCanView " & _
                             "FROM ProfileRights " & _
-                            "WHERE modID = " & 2 & " " & _
+                            "WHERE modID = " & g_enmModule.EMPLOYEE & " " & _
                             "AND profID = " & gl_ProfileID
             lb_canAdd = CType(clsDataStore.Access.GetSingleValue(ls_sql), Boolean)
 
