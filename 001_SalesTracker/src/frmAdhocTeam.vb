@@ -265,7 +265,7 @@ Public Class frmAdhocTeam
     Private Sub wp_CheckRightsOnLoad()
         Try
             Dim ls_QueryString As String = _
-            "SELECT prCanView FROM ProfileRights WHERE modID = " & 3 & " AND profID = " & ObjectForm.gl_ProfileID
+            "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.TEAM & " AND profID = " & ObjectForm.gl_ProfileID
             ' prCanView for the current profile enables or disables the add-team button.
             Dim lb_Rights As Boolean = clsDataStore.Access.GetSingleValue(ls_QueryString)
 
