@@ -82,7 +82,7 @@ Public Class frmChangeEnquiryType
         Cursor = Cursors.WaitCursor
         Try
             'check User Rights 
-            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & 1 & " AND profID = " & ObjectForm.gl_ProfileID
+            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER & " AND profID = " & ObjectForm.gl_ProfileID
             lb_CanAdd = clsDataStore.Access.GetSingleValue(ls_sql)
             If lb_CanAdd = True Then
                 btnAddEnquiryType.Enabled = True
