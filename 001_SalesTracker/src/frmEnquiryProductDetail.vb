@@ -868,7 +868,7 @@ Public Class frmEnquiryProductDetail
 
             ' Each right is read once at load. Any failure falls into the empty catch and leaves
             ' both buttons as the designer set them, which is enabled.
-            ls_Sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & 4 & _
+            ls_Sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PRODUCT & _
             " AND profID = " & gl_ProfileID
 
             lb_ChkRights = clsDataStore.Access.GetSingleValue(ls_Sql)
@@ -879,7 +879,7 @@ Public Class frmEnquiryProductDetail
                 Me.btnAddProduct.Enabled = False
             End If
 
-            ls_Sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & 68 & _
+            ls_Sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.BRAND & _
             " AND profID = " & gl_ProfileID
 
             lb_ChkRights = clsDataStore.Access.GetSingleValue(ls_Sql)
