@@ -453,7 +453,7 @@ Public Class frmFollowupDetails : Implements ITransaction
         'Check Rights on Loading Form
 
         Try
-            Dim qry As String = "SELECT prCanView FROM ProfileRights WHERE modID = " & 1 & " AND profID = " & ObjectForm.gl_ProfileID
+            Dim qry As String = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER & " AND profID = " & ObjectForm.gl_ProfileID
             Dim lb_CanView As Boolean = CType(clsDataStore.Access.GetSingleValue(qry), Boolean)
             If lb_CanView = True Then
                 btnAddFollowupType.Enabled = True
