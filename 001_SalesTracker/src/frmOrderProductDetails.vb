@@ -838,14 +838,14 @@ Public Class frmOrderProductDetails
         Dim ls_SQL As String
         Dim lb_CanView As Boolean
         Try
-            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & 4 & " AND profID = " & gl_ProfileID
+            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PRODUCT & " AND profID = " & gl_ProfileID
             lb_CanView = clsDataStore.Access.GetSingleValue(ls_SQL)
             If lb_CanView Then
                 Me.btnAddProduct.Enabled = True
             Else
                 Me.btnAddProduct.Enabled = False
             End If
-            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & 68 & " AND profID = " & gl_ProfileID
+            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.BRAND & " AND profID = " & gl_ProfileID
             lb_CanView = clsDataStore.Access.GetSingleValue(ls_SQL)
             If lb_CanView Then
                 Me.btnAddBrand.Enabled = True
