@@ -150,7 +150,7 @@ Public Class frmPriority
             Dim ls_GetProfileRights As String
             Dim lb_AccessRight As Boolean
 
-            ls_GetProfileRights = "SELECT prCanView FROM ProfileRights WHERE modID = " & 1 _
+            ls_GetProfileRights = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER _
                                                 & " AND profID = " & ObjectForm.gl_ProfileID
             ' When this query or the CBool conversion throws, the error is not shown.
             ' btnAddPriority then keeps its designer state.
