@@ -993,7 +993,7 @@ Public Class frmQuotTax
             Dim lb_CanView As Boolean
             Dim ls_SQL As String
 
-            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & 6 & " AND profID = " & gl_ProfileID
+            ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.TAX & " AND profID = " & gl_ProfileID
             lb_CanView = clsDataStore.Access.GetSingleValue(ls_SQL)
 
             ' Only the view right decides whether the Add Tax button is enabled.
