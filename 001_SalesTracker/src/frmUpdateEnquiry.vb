@@ -417,7 +417,7 @@ Public Class frmUpdateEnquiry
 
     Private Sub wp_CheckRightsOnLoad()
         Try
-            Dim ProfileRights As String = "SELECT prCanView FROM ProfileRights WHERE modID = " & 1 & " AND profID = " & ObjectForm.gl_ProfileID
+            Dim ProfileRights As String = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER & " AND profID = " & ObjectForm.gl_ProfileID
             CanView = CType(clsDataStore.Access.GetSingleValue(ProfileRights), Boolean)
             If CanView = True Then
                 btnAddReason.Enabled = True
