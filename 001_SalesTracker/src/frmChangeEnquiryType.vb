@@ -60,7 +60,7 @@ Public Class frmChangeEnquiryType
         Dim ls_SQL As String
         Try
             'First Time Fill
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & 14 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & eUsrParent.EnquiryType & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
             clsDataStore.Access.FillStatement(ls_SQL, ds_EnquiryType)
             cboEnquiryType.DataSource = ds_EnquiryType
             cboEnquiryType.DisplayMember = "usrcName"
@@ -228,7 +228,7 @@ Public Class frmChangeEnquiryType
         Dim ls_SQL As String
         Dim ds_EnquiryType As DataTable = New DataTable
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & 14 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & eUsrParent.EnquiryType & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
             clsDataStore.Access.FillStatement(ls_SQL, ds_EnquiryType)
             ' Each refresh binds a new table and clears the selection again, so any earlier pick
             ' is lost.

@@ -574,7 +574,7 @@ StandardPart:
 
         Try
             ls_Sql = "SELECT usrcID,usrcName FROM usrChild" & _
-                     " WHERE usrpID=" & 20 & _
+                     " WHERE usrpID=" & eUsrParent.Designation & _
                      "" & _
                      " AND usrcIsActive =" & ClsValueParser.BooleanValue(True) & _
                       " ORDER BY usrcName"

@@ -178,7 +178,7 @@ Public Class frmEnqAttachment
             Dim strsql As String
             ' The SELECT returns only active entries, sorted by name, to fill the document type
             ' list.
-            strsql = " SELECT usrcID,usrcName FROM usrChild  WHERE usrpID =" & 13 & ""
+            strsql = " SELECT usrcID,usrcName FROM usrChild  WHERE usrpID =" & eUsrParent.AttachmentType & ""
             strsql = strsql & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True)
             strsql = strsql & " ORDER BY usrcName"
             cboAttachmentType.DataSource = clsDataStore.Access.FillStatement(strsql)

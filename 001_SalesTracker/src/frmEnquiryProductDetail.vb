@@ -1082,7 +1082,7 @@ Public Class frmEnquiryProductDetail
 
         Try
 
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 18 & _
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.ProductType & _
                     " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                     "  ORDER BY usrcName"
 

@@ -793,7 +793,7 @@ Public Class frmFollowUpProductDetail : Implements ITransaction
         Dim ls_sql As String
         Me.Cursor = Cursors.WaitCursor
         Try
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 18 _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.ProductType _
             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
             & "  ORDER BY usrcName"
 

@@ -348,7 +348,7 @@ Public Class frmFollowupDetails : Implements ITransaction
         'Used Table usrChild With Parent As FollowUp Type and Active.
         Try
             Dim ls_FUPTypeQuery As String
-            ls_FUPTypeQuery = "SELECT usrcID, usrcName from usrChild Where usrpID =" & 4 _
+            ls_FUPTypeQuery = "SELECT usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.FollowupType _
                               & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
             cboFupType.DataSource = clsDataStore.Access.FillStatement(ls_FUPTypeQuery)
             cboFupType.DisplayMember = "usrcName"
@@ -750,7 +750,7 @@ Public Class frmFollowupDetails : Implements ITransaction
         Try
             Dim ls_FUPTypeQuery As String
 
-            ls_FUPTypeQuery = "SELECT usrcID, usrcName FROM usrChild WHERE usrpID = " & 4 _
+            ls_FUPTypeQuery = "SELECT usrcID, usrcName FROM usrChild WHERE usrpID = " & eUsrParent.FollowupType _
                             & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
             cboFupType.DataSource = clsDataStore.Access.FillStatement(ls_FUPTypeQuery)
             cboFupType.DisplayMember = "usrcName"

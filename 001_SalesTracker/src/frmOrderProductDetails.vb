@@ -1101,7 +1101,7 @@ Public Class frmOrderProductDetails
         Dim ls_SQL As String
         Me.Cursor = Cursors.WaitCursor
         Try
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 18 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.ProductType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                      "  ORDER BY usrcName"
             cboType.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboType.ValueMember = "usrcID"

@@ -56,7 +56,7 @@ Public Class frmPriority
         Try
             ' Only active rows under parent id 3 are listed. btnRefreshPriority_Click builds the
             ' same query, so a change here must be made there as well.
-            ls_GetDetailList = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & 3 _
+            ls_GetDetailList = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & modLogin.eUsrParent.Priority _
                                & "" _
                                & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                                & ""
@@ -259,7 +259,7 @@ Public Class frmPriority
         Dim lsb_Sql As String
         Dim dtb_Priority As New DataTable
         Try
-            lsb_Sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & 3 _
+            lsb_Sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & modLogin.eUsrParent.Priority _
                               & "" _
                               & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) _
                               & ""

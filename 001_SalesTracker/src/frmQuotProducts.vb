@@ -729,7 +729,7 @@ Public Class frmQuotProducts
         Me.Cursor = Cursors.WaitCursor
         Try
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild" & " WHERE usrpID= " & 18 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild" & " WHERE usrpID= " & eUsrParent.ProductType & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             cboType.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             cboType.ValueMember = "usrcID"
             cboType.DisplayMember = "usrcName"

@@ -1344,7 +1344,7 @@ Public Class frmReAssignEnquiry
     Private Sub wp_FillSearch_LeadType()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 14 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadType & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                                    "  ORDER BY usrcName"
 
@@ -1375,7 +1375,7 @@ Public Class frmReAssignEnquiry
     Private Sub wp_FillSearch_CustomerType()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 1 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.CustomerType & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                                    "  ORDER BY usrcName"
 
@@ -1391,7 +1391,7 @@ Public Class frmReAssignEnquiry
     Private Sub wp_FillSearch_Region()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 8 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Region & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                                    "  ORDER BY usrcName"
 
@@ -1407,7 +1407,7 @@ Public Class frmReAssignEnquiry
     Private Sub wp_FillSearch_Source()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 2 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Source & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                                    "  ORDER BY usrcName"
 
@@ -1423,7 +1423,7 @@ Public Class frmReAssignEnquiry
     Private Sub wp_FillSearch_Priority()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 3 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.Priority & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                                    "  ORDER BY usrcName"
 
@@ -1439,7 +1439,7 @@ Public Class frmReAssignEnquiry
     Private Sub wp_FillSearch_LeadStage()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 16 & _
+            Dim ls_SQL As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & eUsrParent.LeadStage & _
                                    " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                                    "  ORDER BY usrcName"
 

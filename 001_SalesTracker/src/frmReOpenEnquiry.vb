@@ -1251,7 +1251,7 @@ Public Class frmReOpenEnquiry
             ' The usrpID picks one list in usrChild. The chosen usrcID is matched against the
             ' usrcID column named for this choice in wp_Search.
             ls_custypename = "SELECT usrcID,usrcName " & _
-               "FROM usrChild WHERE usrpID= " & 1 & _
+               "FROM usrChild WHERE usrpID= " & eUsrParent.CustomerType & _
                " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & _
                " ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_custypename)
@@ -1268,7 +1268,7 @@ Public Class frmReOpenEnquiry
         Try
             Dim ls_Reg As String
             ls_Reg = "SELECT usrcID,usrcName " & _
-               "FROM usrChild WHERE usrpID= " & 8 & _
+               "FROM usrChild WHERE usrpID= " & eUsrParent.Region & _
                " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & _
                " ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_Reg)
@@ -1285,7 +1285,7 @@ Public Class frmReOpenEnquiry
         Try
             Dim ls_Source As String
             ls_Source = "SELECT usrcID,usrcName " & _
-               "FROM usrChild WHERE usrpID= " & 2 & _
+               "FROM usrChild WHERE usrpID= " & eUsrParent.Source & _
                " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & _
                " ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_Source)
@@ -1303,7 +1303,7 @@ Public Class frmReOpenEnquiry
         Try
             Dim ls_Priority As String
             ls_Priority = "SELECT usrcID,usrcName " & _
-               "FROM usrChild WHERE usrpID= " & 3 & _
+               "FROM usrChild WHERE usrpID= " & eUsrParent.Priority & _
                " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & _
                " ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_Priority)
@@ -1321,7 +1321,7 @@ Public Class frmReOpenEnquiry
         Try
             Dim ls_LeadStage As String
             ls_LeadStage = "SELECT usrcID,usrcName " & _
-               "FROM usrChild WHERE usrpID= " & 16 & _
+               "FROM usrChild WHERE usrpID= " & eUsrParent.LeadStage & _
                " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " " & _
                " ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_LeadStage)
@@ -1338,7 +1338,7 @@ Public Class frmReOpenEnquiry
         Try
             Dim ls_LeadTypeName As String
             ls_LeadTypeName = "SELECT usrcID, usrcName from usrChild " & _
-                              "Where usrpID = " & 14 & "" & _
+                              "Where usrpID = " & eUsrParent.LeadType & "" & _
                               " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                               " ORDER BY usrcName ASC"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_LeadTypeName)

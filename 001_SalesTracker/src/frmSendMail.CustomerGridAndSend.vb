@@ -16,7 +16,7 @@ Partial Public Class frmSendMail
 
             Dim ws_query As String
             ws_query = "SELECT usrcID, usrcName from usrChild" & _
-                        " Where usrpID =" & 1 & "" & _
+                        " Where usrpID =" & eUsrParent.CustomerType & "" & _
                         " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                         " ORDER BY usrcName ASC"
             clsDataStore.Access.FillStatement(ws_query, dt_CustomerTypeMain)
@@ -37,7 +37,7 @@ Partial Public Class frmSendMail
             ' "1 <> 1" returns no rows but the same columns, so the selected list starts empty
             ' with the same schema as the main list.
             ws_query = "select usrcID, usrcName from usrChild" & _
-                           " Where usrpID =" & 1 & _
+                           " Where usrpID =" & eUsrParent.CustomerType & _
                            " AND 1 <> 1" & _
                            " ORDER BY usrcName ASC"
             clsDataStore.Access.FillStatement(ws_query, dt_CustomerTypeSelect)
@@ -57,7 +57,7 @@ Partial Public Class frmSendMail
     Private Sub wp_FillCustomerRegion()
         Try
             Dim ws_query As String
-            ws_query = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & 8 & "" & _
+            ws_query = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & eUsrParent.Region & "" & _
                         " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                         " ORDER BY usrcName"
             clsDataStore.Access.FillStatement(ws_query, dt_CustomerRegionMain)
@@ -74,7 +74,7 @@ Partial Public Class frmSendMail
             lstboxRegionFrom.DisplayMember = "usrcName"
             lstboxRegionFrom.ValueMember = "usrcID"
 
-            ws_query = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & 8 & "" & _
+            ws_query = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & eUsrParent.Region & "" & _
                        " AND 1 <> 1" & _
                        " ORDER BY usrcName"
             clsDataStore.Access.FillStatement(ws_query, dt_CustomerRegionSelect)

@@ -426,7 +426,7 @@ Partial Public Class frmSendMail
         Try
             Dim strSQLstring As String
             ' Loads the active usrChild entries with parent id 14 into the available list.
-            strSQLstring = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & 14 & ""
+            strSQLstring = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID = " & eUsrParent.EnquiryType & ""
             strSQLstring = strSQLstring & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
             clsDataStore.Access.FillStatement(strSQLstring, dt_EnquiryTypeMain)
             ' The list is bound before the extra row is added. The binding still picks up rows
@@ -443,7 +443,7 @@ Partial Public Class frmSendMail
 
             ' "1 <> 1" returns no rows but fills the schema, so the chosen-list table starts empty
             ' with the same columns.
-            strSQLstring = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & 14 & " AND 1 <> 1"
+            strSQLstring = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID=" & eUsrParent.EnquiryType & " AND 1 <> 1"
             clsDataStore.Access.FillStatement(strSQLstring, dt_EnquiryTypeSelect)
             lstboxTypeTo.DataSource = dt_EnquiryTypeSelect
             lstboxTypeTo.DisplayMember = "usrcName"
@@ -457,7 +457,7 @@ Partial Public Class frmSendMail
         Try
             Dim strSQLstring As String
             ' Same pattern as the enquiry types, for parent id 2.
-            strSQLstring = "SELECT usrcID, usrcName from usrChild Where usrpID =" & 2 & ""
+            strSQLstring = "SELECT usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.Source & ""
             ' Names are sorted, and the "*Not Defined*" row added below still ends up last.
             strSQLstring = strSQLstring & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
             clsDataStore.Access.FillStatement(strSQLstring, dt_SourceMain)
@@ -471,7 +471,7 @@ Partial Public Class frmSendMail
 
             ' ORDER BY has no effect on this always-empty query. The query only supplies the
             ' columns.
-            strSQLstring = "select usrcID, usrcName from usrChild Where usrpID =" & 2 & " AND 1 <> 1 ORDER BY usrcName ASC"
+            strSQLstring = "select usrcID, usrcName from usrChild Where usrpID =" & eUsrParent.Source & " AND 1 <> 1 ORDER BY usrcName ASC"
             clsDataStore.Access.FillStatement(strSQLstring, dt_SourceSelect)
             lstboxSourceTo.DataSource = dt_SourceSelect
             lstboxSourceTo.DisplayMember = "usrcName"

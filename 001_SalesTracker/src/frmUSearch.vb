@@ -130,7 +130,7 @@ Public Class frmUSearch
         Try
             Dim sqlstr As String = " SELECT usrcID,usrcName " & _
                                    " FROM usrChild " & _
-                                   " WHERE usrpID= " & 8 & _
+                                   " WHERE usrpID= " & eUsrParent.Region & _
                                    " ORDER BY usrcName"
             cboRegion.DataSource = clsDataStore.Access.FillStatement(sqlstr)
             ' ValueMember must name usrcID, because SelectedValue is passed to the searches as a

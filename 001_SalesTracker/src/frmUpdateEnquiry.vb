@@ -547,7 +547,7 @@ Public Class frmUpdateEnquiry
             End If
 
 
-            ls_SQL = "SELECT usrcID, usrcName from usrChild" & " Where usrpID = " & 15 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+            ls_SQL = "SELECT usrcID, usrcName from usrChild" & " Where usrpID = " & modLogin.eUsrParent.PaymentType & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
 
             cboPaymentType.DataSource = Access.FillStatement(ls_SQL)
 
@@ -667,7 +667,7 @@ Public Class frmUpdateEnquiry
             End If
 
             If cboStatus.SelectedValue = 1 Then
-                ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & 5 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+                ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Booked & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                 cboReason.DataSource = Access.FillStatement(ls_SQL)
 
@@ -680,7 +680,7 @@ Public Class frmUpdateEnquiry
             End If
 
             If cboStatus.SelectedValue = 2 Then
-                ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & 6 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+                ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Lost & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
 
                 cboReason.DataSource = Access.FillStatement(ls_SQL)
@@ -694,7 +694,7 @@ Public Class frmUpdateEnquiry
             End If
 
             If cboStatus.SelectedValue = 3 Then
-                ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & 7 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+                ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Cancel & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                 cboReason.DataSource = Access.FillStatement(ls_SQL)
 
@@ -844,7 +844,7 @@ Public Class frmUpdateEnquiry
         Try
             If Not IsNothing(cboStatus.SelectedValue) Then
                 If cboStatus.SelectedValue = 1 Then
-                    ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & 5 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+                    ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Booked & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                     cboReason.DataSource = Access.FillStatement(ls_SQL)
 
@@ -854,7 +854,7 @@ Public Class frmUpdateEnquiry
 
                 End If
                 If cboStatus.SelectedValue = 2 Then
-                    ls_SQL = "select usrcID,usrcName from usrChild" & " where usrpID = " & 6 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+                    ls_SQL = "select usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Lost & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                     cboReason.DataSource = Access.FillStatement(ls_SQL)
 
@@ -864,7 +864,7 @@ Public Class frmUpdateEnquiry
 
                 End If
                 If cboStatus.SelectedValue = 3 Then
-                    ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & 7 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
+                    ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Cancel & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                     cboReason.DataSource = Access.FillStatement(ls_SQL)
 
@@ -912,7 +912,7 @@ Public Class frmUpdateEnquiry
         Dim ls_SQL As String
         Try
 
-            ls_SQL = "select usrcID, usrcName from usrChild" & " Where usrpID = " & 15 & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+            ls_SQL = "select usrcID, usrcName from usrChild" & " Where usrpID = " & modLogin.eUsrParent.PaymentType & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
 
             cboPaymentType.DataSource = Access.FillStatement(ls_SQL)
             cboPaymentType.DisplayMember = "usrcName"
