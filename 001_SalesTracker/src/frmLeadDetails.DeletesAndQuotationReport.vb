@@ -425,7 +425,7 @@ Partial Public Class frmLeadDetails
         Dim odt_letterHead As New DataTable
 
         Try
-            ls_SQL = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild WHERE sscID = " & 11
+            ls_SQL = "SELECT sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild WHERE sscID = " & clsApp.eSettings.ReportTitle
 
 
             odt_letterHead = clsDataStore.Access.FillStatement(ls_SQL)

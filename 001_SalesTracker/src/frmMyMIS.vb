@@ -92,7 +92,7 @@ Partial Public Class frmMyMIS
                 Dim Query As String
                 Dim llb_EnableAttachment As Boolean
 
-                Query = "SELECT sscText1,sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & 2
+                Query = "SELECT sscText1,sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & clsApp.eSettings.Attachment
                 ldtb_Setting = clsDataStore.Access.FillStatement(Query)
 
                 ' A null sscYesNo1 counts as off. If the query returns no rows, Rows(0) throws,
@@ -126,7 +126,7 @@ Partial Public Class frmMyMIS
                 Dim Query As String
                 Dim llb_EnableAttachmentS As Boolean
 
-                Query = "SELECT sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & 3
+                Query = "SELECT sscYesNo1 FROM SystemSettingsChild WHERE sscID = " & clsApp.eSettings.Attachment_S
                 ldtb_Setting = clsDataStore.Access.FillStatement(Query)
 
                 ' A null counts as off. An empty result throws and leaves wb_EnableAttachmentS

@@ -1875,7 +1875,7 @@ Public Class frmReAssignEnquiry
         Dim result As Object
         Try
             If lg_Edition = 5 Then
-                ls_sql = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & 9
+                ls_sql = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & clsApp.eSettings.EmployeeMail
                 result = clsDataStore.Access.GetSingleValue(ls_sql)
                 If IsDBNull(result) Then
                     ws_CP_MailSignature_Employee = ""
@@ -1885,7 +1885,7 @@ Public Class frmReAssignEnquiry
                 End If
                 result = Nothing
 
-                ls_sql = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & 7
+                ls_sql = "Select sscText5 FROM SystemSettingsChild WHERE sscID= " & clsApp.eSettings.EmployeeSms
                 result = clsDataStore.Access.GetSingleValue(ls_sql)
 
                 If IsDBNull(result) Then
