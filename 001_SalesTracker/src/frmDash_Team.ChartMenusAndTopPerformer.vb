@@ -469,7 +469,7 @@ Partial Public Class frmDash_Team
 
             Call clsApp.DatePeriod.Current.Month(ldt_StartDate, ldt_EndDate)
 
-            ls_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3
+            ls_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Cancel
 
             lo_Condition.BaseQuery = ls_Query
 
@@ -489,7 +489,7 @@ Partial Public Class frmDash_Team
 
             ' FieldIsNull wraps the SUM so that a month with no cancelled leads yields 0 rather
             ' than null.
-            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & eSysChild.Cancel
             lo_Condition.Add("tID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, wl_Title_TeamID, , True)
             lo_Condition.BaseQuery = ls_Query
 

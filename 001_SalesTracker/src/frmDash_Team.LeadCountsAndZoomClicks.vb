@@ -43,7 +43,7 @@ Partial Public Class frmDash_Team
                 & "Count(Enquiry.enqID) AS [Count]," _
                 & " 0.01 AS [%]" _
                 & " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " _
-                & " WHERE Enquiry.enqStatus_syscID=" & 2
+                & " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Lost
 
 
             'Condition
@@ -132,7 +132,7 @@ Partial Public Class frmDash_Team
                 & "Count(Enquiry.enqID) AS [Count]," _
                 & " 0.01 AS [%]" _
                 & " FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " _
-                & " WHERE Enquiry.enqStatus_syscID=" & 3
+                & " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Cancel
 
             'Condition
             wobj_Cmd.BaseQuery = ws_Query
@@ -404,7 +404,7 @@ Partial Public Class frmDash_Team
             'Load Date Period
             clsApp.DatePeriod.Current.Month(wdt_FromDate, wdt_ToDate)
 
-            ws_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 1
+            ws_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Won
 
             'Add
             wobj_Cmd.BaseQuery = ws_Query
@@ -431,7 +431,7 @@ Partial Public Class frmDash_Team
 
             ' Won leads are totalled on enqBookedAmount, while new, open and lost leads are
             ' totalled on enqAmount.
-            ws_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqBookedAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID = " & 1
+            ws_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqBookedAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Won
 
             'Add
             wobj_Cmd.BaseQuery = ws_Query
@@ -487,7 +487,7 @@ Partial Public Class frmDash_Team
             'Load Date Period
             clsApp.DatePeriod.Current.Month(wdt_FromDate, wdt_ToDate)
 
-            ws_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 2
+            ws_Query = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Lost
 
             'Add
             wobj_Cmd.BaseQuery = ws_Query
@@ -512,7 +512,7 @@ Partial Public Class frmDash_Team
 
             wobj_Cmd = New ClsConditionBuilder
 
-            ws_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID = " & 2
+            ws_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID = " & eSysChild.Lost
 
             'Add
             wobj_Cmd.BaseQuery = ws_Query

@@ -706,7 +706,7 @@ Partial Public Class frmDash_Team
             ' enqReason_usrcID.
             ls_Sql = "SELECT usrChild.usrcName AS [Won Reason],Count(Enquiry.enqID) AS [Count], 0.01 AS [%] " & _
             "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID  " & _
-            "WHERE Enquiry.enqStatus_syscID=" & 1
+            "WHERE Enquiry.enqStatus_syscID=" & eSysChild.Won
 
             lo_ConditionBuilder.BaseQuery = ls_Sql
 

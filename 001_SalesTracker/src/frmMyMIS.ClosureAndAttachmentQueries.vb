@@ -30,7 +30,7 @@ Partial Public Class frmMyMIS
             wl_enq_query = "SELECT usrChild.usrcName AS [Lost]," & _
                                 "Count(Enquiry.enqID) AS [Count], 0.01 AS [%] " & _
                         "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                        " WHERE Enquiry.enqStatus_syscID=" & 2
+                        " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Lost
 
             ' Only edition 5 filters by calling view. Every other edition filters by employee
             ' alone, and only when the employee ID is above 0; the team is never used there.
@@ -167,7 +167,7 @@ Partial Public Class frmMyMIS
             wl_enq_query = "SELECT usrChild.usrcName AS [Cancel]," & _
                                 "Count(Enquiry.enqID) AS [Count], 0.01 AS [%] " & _
                         "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                        " WHERE Enquiry.enqStatus_syscID=" & 3
+                        " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Cancel
 
             If lg_Edition = 5 Then
 

@@ -429,7 +429,7 @@ Partial Public Class frmMyMIS
                        "FROM Enquiry " & _
                        "LEFT JOIN usrChild ON " & _
                        "Enquiry.enqReason_usrcID= usrChild.usrcID " & _
-                       " WHERE Enquiry.enqStatus_syscID=" & 1
+                       " WHERE Enquiry.enqStatus_syscID=" & eSysChild.Won
             ' Same branch rules as wf_Query_1201, with the AND form.
             If lg_Edition = 5 Then
                 Select Case CallingFrm
