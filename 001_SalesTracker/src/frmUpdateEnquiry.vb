@@ -64,7 +64,7 @@ Public Class frmUpdateEnquiry
             Dim ldb_bookedamount As Double
             Dim ld_PaymentDate As String
 
-            If cboStatus.SelectedValue = 2 Or cboStatus.SelectedValue = 3 Then
+            If cboStatus.SelectedValue = modLogin.eSysChild.Lost Or cboStatus.SelectedValue = modLogin.eSysChild.Cancel Then
                 ldb_bookedamount = 0.0
                 ld_PaymentDate = "NULL"
             Else
@@ -90,7 +90,7 @@ Public Class frmUpdateEnquiry
             End If
 
 
-            If cboStatus.SelectedValue = 1 Then
+            If cboStatus.SelectedValue = modLogin.eSysChild.Won Then
                 If Trim(txtIncentive.Text) = "" Or IsNumeric(Trim(txtIncentive.Text)) = True Then
                     ErrEnquiryStatus.SetError(txtIncentive, "")
                     If Trim(txtIncentive.Text) = "" Then
@@ -666,7 +666,7 @@ Public Class frmUpdateEnquiry
                 Exit Sub
             End If
 
-            If cboStatus.SelectedValue = 1 Then
+            If cboStatus.SelectedValue = modLogin.eSysChild.Won Then
                 ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Booked & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                 cboReason.DataSource = Access.FillStatement(ls_SQL)
@@ -679,7 +679,7 @@ Public Class frmUpdateEnquiry
                 End If
             End If
 
-            If cboStatus.SelectedValue = 2 Then
+            If cboStatus.SelectedValue = modLogin.eSysChild.Lost Then
                 ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Lost & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
 
@@ -693,7 +693,7 @@ Public Class frmUpdateEnquiry
                 End If
             End If
 
-            If cboStatus.SelectedValue = 3 Then
+            If cboStatus.SelectedValue = modLogin.eSysChild.Cancel Then
                 ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Cancel & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                 cboReason.DataSource = Access.FillStatement(ls_SQL)
@@ -818,15 +818,15 @@ Public Class frmUpdateEnquiry
                     ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                     ObjectForm.ObjFrmParameter.Show()
 
-                    If cboStatus.SelectedValue = 1 Then
+                    If cboStatus.SelectedValue = modLogin.eSysChild.Won Then
                         ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Status_Reason_Booked)
                         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                     End If
-                    If cboStatus.SelectedValue = 2 Then
+                    If cboStatus.SelectedValue = modLogin.eSysChild.Lost Then
                         ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Status_Reason_Lost)
                         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                     End If
-                    If cboStatus.SelectedValue = 3 Then
+                    If cboStatus.SelectedValue = modLogin.eSysChild.Cancel Then
                         ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Status_Reason_Cancel)
                         ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                     End If
@@ -843,7 +843,7 @@ Public Class frmUpdateEnquiry
         Dim ls_SQL As String
         Try
             If Not IsNothing(cboStatus.SelectedValue) Then
-                If cboStatus.SelectedValue = 1 Then
+                If cboStatus.SelectedValue = modLogin.eSysChild.Won Then
                     ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Booked & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                     cboReason.DataSource = Access.FillStatement(ls_SQL)
@@ -853,7 +853,7 @@ Public Class frmUpdateEnquiry
                     cboReason.ValueMember = "usrcID"
 
                 End If
-                If cboStatus.SelectedValue = 2 Then
+                If cboStatus.SelectedValue = modLogin.eSysChild.Lost Then
                     ls_SQL = "select usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Lost & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                     cboReason.DataSource = Access.FillStatement(ls_SQL)
@@ -863,7 +863,7 @@ Public Class frmUpdateEnquiry
                     cboReason.ValueMember = "usrcID"
 
                 End If
-                If cboStatus.SelectedValue = 3 Then
+                If cboStatus.SelectedValue = modLogin.eSysChild.Cancel Then
                     ls_SQL = "SELECT usrcID,usrcName from usrChild" & " where usrpID = " & eUsrParent.Status_Reason_Cancel & "" & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
                     cboReason.DataSource = Access.FillStatement(ls_SQL)
