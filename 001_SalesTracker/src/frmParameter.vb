@@ -552,137 +552,137 @@ Public Class frmParameter
             Select Case lg_Edition
                 Case 2
                     Select Case usrpID
-                        Case 2
+                        Case eUsrParent.Source
                             ls_Msg = " - Lead"
                             Exit Select
-                        Case 4
+                        Case eUsrParent.FollowupType
                             ls_Msg = " - FollowUp "
                             Exit Select
                     End Select
 
                 Case 3
                     Select Case usrpID
-                        Case 2
+                        Case eUsrParent.Source
                             ls_Msg = " - Lead"
                             Exit Select
-                        Case 4
+                        Case eUsrParent.FollowupType
                             ls_Msg = " - FollowUp "
                             Exit Select
                     End Select
                 Case 4
                     Select Case usrpID
-                        Case 1
+                        Case eUsrParent.CustomerType
                             ls_Msg = " - Lead " & vbCrLf & " - Customer"
                             Exit Select
-                        Case 2
+                        Case eUsrParent.Source
                             ls_Msg = " - Lead"
                             Exit Select
-                        Case 3
+                        Case eUsrParent.Priority
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp "
                             Exit Select
-                        Case 4
+                        Case eUsrParent.FollowupType
                             ls_Msg = " - FollowUp "
                             Exit Select
-                        Case 5
+                        Case eUsrParent.Status_Reason_Booked
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 6
+                        Case eUsrParent.Status_Reason_Lost
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 7
+                        Case eUsrParent.Status_Reason_Cancel
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 8
+                        Case eUsrParent.Region
                             ls_Msg = " - Lead " & vbCrLf & " - Customer"
                             Exit Select
-                        Case 15
+                        Case eUsrParent.PaymentType
                             ls_Msg = " - Closure "
                             Exit Select
-                        Case 16
+                        Case eUsrParent.LeadStage
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp"
                             Exit Select
                     End Select
                 Case 7
                     Select Case usrpID
-                        Case 1
+                        Case eUsrParent.CustomerType
                             ls_Msg = " - Lead " & vbCrLf & " - Customer"
                             Exit Select
-                        Case 2
+                        Case eUsrParent.Source
                             ls_Msg = " - Lead"
                             Exit Select
-                        Case 3
+                        Case eUsrParent.Priority
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp "
                             Exit Select
-                        Case 4
+                        Case eUsrParent.FollowupType
                             ls_Msg = " - FollowUp "
                             Exit Select
-                        Case 5
+                        Case eUsrParent.Status_Reason_Booked
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 6
+                        Case eUsrParent.Status_Reason_Lost
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 7
+                        Case eUsrParent.Status_Reason_Cancel
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 8
+                        Case eUsrParent.Region
                             ls_Msg = " - Lead " & vbCrLf & " - Customer"
                             Exit Select
-                        Case 15
+                        Case eUsrParent.PaymentType
                             ls_Msg = " - Closure "
                             Exit Select
-                        Case 16
+                        Case eUsrParent.LeadStage
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp"
                             Exit Select
                     End Select
                 Case 5
                     Select Case usrpID
-                        Case 1
+                        Case eUsrParent.CustomerType
                             ls_Msg = " - Lead " & vbCrLf & " - Customer"
                             Exit Select
-                        Case 2
+                        Case eUsrParent.Source
                             ls_Msg = " - Lead"
                             Exit Select
-                        Case 3
+                        Case eUsrParent.Priority
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp "
                             Exit Select
-                        Case 4
+                        Case eUsrParent.FollowupType
                             ls_Msg = " - FollowUp "
                             Exit Select
-                        Case 5
+                        Case eUsrParent.Status_Reason_Booked
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 6
+                        Case eUsrParent.Status_Reason_Lost
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 7
+                        Case eUsrParent.Status_Reason_Cancel
                             ls_Msg = " - Closure"
                             Exit Select
-                        Case 8
+                        Case eUsrParent.Region
                             ls_Msg = " - Lead " & vbCrLf & " - Customer"
                             Exit Select
-                        Case 13
+                        Case eUsrParent.AttachmentType
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp"
                             Exit Select
-                        Case 14
+                        Case eUsrParent.EnquiryType
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp"
                             Exit Select
-                        Case 15
+                        Case eUsrParent.PaymentType
                             ls_Msg = " - Closure "
                             Exit Select
-                        Case 16
+                        Case eUsrParent.LeadStage
                             ls_Msg = " - Lead" & vbCrLf & " - FollowUp"
                             Exit Select
-                        Case 18
+                        Case eUsrParent.ProductType
                             ls_Msg = " - Product "
                             Exit Select
-                        Case 17
+                        Case eUsrParent.QuotationType
                             ls_Msg = " - Quotation "
                             Exit Select
                         Case 19
                             ls_Msg = " - Team "
                             Exit Select
-                        Case 20
+                        Case eUsrParent.Designation
                             ls_Msg = " - Employee "
                             Exit Select
                     End Select
