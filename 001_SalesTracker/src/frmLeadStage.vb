@@ -117,7 +117,7 @@ Public Class frmLeadStage
             Dim ls_sql As String
             'Prepare the sql for the stage combo
             ls_sql = "SELECT usrcID,usrcName FROM usrChild" & _
-                        " WHERE usrpID=" & CType(modLogin.eUsrParent.LeadStage, String) & ""
+                        " WHERE usrpID=" & modLogin.eUsrParent.LeadStage & ""
             ' Only active stages can be picked. The current stage text has no such filter, so an
             ' inactive current stage still shows there.
             ls_sql += " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
@@ -145,7 +145,7 @@ Public Class frmLeadStage
         Try
             Dim ls_sql As String
             Dim lb_RetValue As Boolean
-            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & CInt(g_enmModule.PARAMETER) & " AND profID = " & gl_ProfileID
+            ls_sql = "SELECT prCanView FROM ProfileRights WHERE modID = " & g_enmModule.PARAMETER & " AND profID = " & gl_ProfileID
             ' The add button depends only on view rights for the lead stages module.
             lb_RetValue = CBool(clsDataStore.Access.GetSingleValue(ls_sql))
 
@@ -232,7 +232,7 @@ Public Class frmLeadStage
         Try
             'Prepare the sql for the stage combo
             ls_sql = "SELECT usrcID,usrcName FROM usrChild" & _
-                        " WHERE usrpID = " & CType(modLogin.eUsrParent.LeadStage, String) & ""
+                        " WHERE usrpID = " & modLogin.eUsrParent.LeadStage & ""
             ls_sql += " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & ""
 
             clsDataStore.Access.FillStatement(ls_sql, _dt)
