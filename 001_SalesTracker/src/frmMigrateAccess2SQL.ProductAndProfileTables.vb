@@ -269,10 +269,10 @@ Partial Public Class frmMigrateAccess2SQL
                     vl_prodUnit = vl_prodUnit.Replace("'", "''")
 
                     ''Insert Records
-                    vl_Chrstr = "INSERT INTO Product(prodID,prodName,prodCode,prodDescription,prodUnit, prodPrice,AuditUserID,AuditCreatedDate,AuditModifiedDte, prodIsActive,prodHSNCode,prodType_usrcID) VALUES(" _
+                    vl_Chrstr = "INSERT INTO Product(prodID,prodName,prodCode,prodDescription,prodUnit, prodPrice,AuditUserID,AuditCreatedDate,AuditModifiedDte, prodIsActive,prodHSNCode,prodType_usrcID,prodNotes) VALUES(" _
                      & vl_Temp & ",'" & vl_prodName & "','" & vl_prodCode & "','" & vl_prodDescription & "','" & vl_prodUnit & "', " & vl_prodPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & vl_AuditUserID & "'," _
                      & vl_AuditCreatedDate & "," & vl_AuditModifiedDte & ", " & vl_prodIsActive & ",'" _
-                     & vl_prodHSNCode & "'," & vl_prodType_usrcID & ")"
+                     & vl_prodHSNCode & "'," & vl_prodType_usrcID & ",'" & vl_prodNotes & "')"
 
                     ow_SQL.UpdateStatement(vl_Chrstr)
                 Next
