@@ -344,10 +344,11 @@ Partial Public Class frmDash_OpenEnquiryDetail
 
 
             End If
-            ' The grid is rebound only when rows come back.
+            ' The grid is rebound on every fill, so a node with no open enquiries empties it; the
+            ' columns are styled only when rows come back.
+            Me.grdEnquiry.DataSource = odtRet
             If odtRet.Rows.Count > 0 Then
 
-                Me.grdEnquiry.DataSource = odtRet
 
                 ' The column indices assume the SELECT order Enquiry No, Customer, date, time,
                 ' remarks. CellClick also relies on column 0 holding the enquiry ID.
