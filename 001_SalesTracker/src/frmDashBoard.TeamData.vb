@@ -51,8 +51,9 @@ Partial Public Class frmDashBoard
             ' date condition is added.
             cf = New clsConditionBuilder
             ' The date is formatted as text, day, month name and year joined by "-", and the outer
-            ' GROUP BY works on that formatted text rather than on the raw date.
-            query2 = "select sum( CountOfenqID) as EnqID," + ClsFieldParser.FormatDateField("enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [Date] FROM( SELECT Count(Enquiry.enqID) AS CountOfenqID," + ClsFieldParser.FormatDateField("Enquiry.enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [enqDate] FROM Enquiry"
+            ' GROUP BY works on that formatted text rather than on the raw date. Each inner select
+            ' also gives the raw date (enqDay), by which the outer select orders the days.
+            query2 = "select sum( CountOfenqID) as EnqID," + ClsFieldParser.FormatDateField("enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [Date] FROM( SELECT Count(Enquiry.enqID) AS CountOfenqID," + ClsFieldParser.FormatDateField("Enquiry.enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [enqDate], Enquiry.enqDate AS [enqDay] FROM Enquiry"
             cf.BaseQuery = query2
             cf.Add("Enquiry.enqDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query2 = cf.GetQuery()
@@ -64,12 +65,12 @@ Partial Public Class frmDashBoard
             query2 = query2 + " AND  Enquiry.empid IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID UNION ALL "
 
             cf = New clsConditionBuilder
-            query3 = " SELECT Count(Enquiry.enqID) AS CountOfenqID," + ClsFieldParser.FormatDateField("Enquiry.enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [enqDate]  FROM Enquiry"
+            query3 = " SELECT Count(Enquiry.enqID) AS CountOfenqID," + ClsFieldParser.FormatDateField("Enquiry.enqDate", ClsFieldParser.dateformat.ddMMMyyyy, "-") + " AS [enqDate], Enquiry.enqDate AS [enqDay]  FROM Enquiry"
             cf.BaseQuery = query3
             cf.Add("Enquiry.enqDate", clsConditionBuilder.ComparisionOperator.Between, clsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value, Me.dtpToDate.Value, True)
             query3 = cf.GetQuery()
 
-            query3 = query3 + " AND Enquiry.empid IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS A GROUP BY enqDate"
+            query3 = query3 + " AND Enquiry.empid IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS A GROUP BY enqDate ORDER BY MIN(enqDay)"
 
             Query = query2 + query3
 
