@@ -146,6 +146,34 @@ Public Class FollowUpTests
         Assert.Equal("10 Min.", ls_Shown)
     End Sub
 
+    <Fact>
+    Public Sub RemarksWithAnApostropheStayAsTyped()
+        Dim ll_ID = wo_App.NewLead("FuTestsApostrophe")
+        Dim lo_FollowUp = wo_App.Open(Function() SalesTracker.ObjFrmFollowUp_My, "My", "Follow Up")
+        lo_FollowUp.ChkShowAll.Checked = True
+        Assert.True(wf_Pick(lo_FollowUp, ll_ID))
+        Dim lf_Stored = Function() SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT fupRemarks, fupNextRemarks FROM Followup WHERE enqID = @p0", ll_ID).Rows(0).ItemArray.Cast(Of String)().ToArray()
+        Try
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d)
+                                                                 d.dtpNextFupDate.Value = Today
+                                                                 d.txtFupRemarks.Text = "Client's offer"
+                                                                 d.txtNextFupRemarks.Text = "Ann's call"
+                                                             End Sub, Function(d) d.btnSave)
+            lo_FollowUp.tsmAddFollowupDetail.PerformClick()
+            Dim lo_Row As DataGridViewRow = lo_FollowUp.grdFollowUp.Rows(0)
+            Assert.Equal({"Client's offer", "Ann's call"}, {CStr(lo_Row.Cells("fupRemarks").Value), CStr(lo_Row.Cells("fupNextRemarks").Value)})
+            Assert.Equal("Client's offer", CStr(lo_FollowUp.grdEnquiry.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(r.Cells("Lead No").Value) = ll_ID).Cells("Followup Details").Value))
+            Assert.Equal({"Client's offer", "Ann's call"}, lf_Stored())
+            ' Saved again unchanged, the remarks stay as typed.
+            BehindLicence.ClickRow(lo_FollowUp.grdFollowUp, lo_Row)
+            BehindLicence.AnswerDialog(Of SalesTracker.frmFollowupDetails)(Sub(d) d.dtpNextFupDate.Value = Today, Function(d) d.btnSave)
+            lo_FollowUp.tsmEditFollowupDetail.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+        End Try
+        Assert.Equal({"Client's offer", "Ann's call"}, lf_Stored())
+    End Sub
+
     ''' <summary>The lead's reminder as stored: Remind me, Remind Before and Remind On (Nothing when NULL).</summary>
     Private Shared Function wf_Reminder(ByVal ID As Long) As Object()
         Dim lo_Row As DataRow = SalesTracker.clsDataStore.Access.FillStatement_Param("SELECT enqIsReminderNeeded, enqRemindBefore_syscID, enqRemindOn FROM Enquiry WHERE enqID = @p0", ID).Rows(0)

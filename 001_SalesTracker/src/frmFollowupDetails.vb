@@ -133,10 +133,10 @@ Public Class frmFollowupDetails : Implements ITransaction
             ldr_Followup("fupTime") = FormatDateTime(CDate(dtpFupTime.Value.ToShortTimeString), DateFormat.ShortTime)
             ldr_Followup("fupType_usrcID") = IIf(IsNothing(cboFupType.SelectedValue), 0, cboFupType.SelectedValue)
             ldr_Followup("fupType_name") = cboFupType.Text
-            ldr_Followup("fupRemarks") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+            ldr_Followup("fupRemarks") = Trim(txtFupRemarks.Text)
             ldr_Followup("fupNextDate") = Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd")
             ldr_Followup("fupNextTime") = FormatDateTime(CDate(dtpNextFupTime.Value.ToShortTimeString), DateFormat.ShortTime)
-            ldr_Followup("fupNextRemarks") = Trim(txtNextFupRemarks.Text.Replace("'", "''"))
+            ldr_Followup("fupNextRemarks") = Trim(txtNextFupRemarks.Text)
             ObjectForm.gs_nextfupdate = CDate(Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd"))
             ldr_Followup("enqIsReminderNeeded") = chkRemindme.Checked
 
@@ -165,9 +165,9 @@ Public Class frmFollowupDetails : Implements ITransaction
                      "VALUES(" & wl_EnquiryID & "," & ObjectForm.gl_EmpID & ",'" & Format(ldr_Followup("fupDate"), "yyyy/MM/dd") & "','" & _
                      FormatDateTime(CDate(tdt_fupcurrenttime.ToShortTimeString), DateFormat.ShortTime) & "'," & _
                             IIf(IsDBNull(ldr_Followup("fupType_usrcID")), 0, ldr_Followup("fupType_usrcID") & ",'" & _
-                             ldr_Followup("fupRemarks") & "','" & Format(ldr_Followup("fupNextDate"), "yyyy/MM/dd") & "','" & _
+                             ldr_Followup("fupRemarks").ToString.Replace("'", "''") & "','" & Format(ldr_Followup("fupNextDate"), "yyyy/MM/dd") & "','" & _
                             FormatDateTime(CDate(tdt_fupnextrtime.ToShortTimeString), DateFormat.ShortTime) & "','" & _
-                             ldr_Followup("fupNextRemarks") & "')"))
+                             ldr_Followup("fupNextRemarks").ToString.Replace("'", "''") & "')"))
 
             ldr_Followup("fupID") = tl_EnquiryID 'Set Enquiry in Followup Datarow.
             ldr_Followup("enqID") = wl_EnquiryID 'Comes from frmEnquiry Class
@@ -203,7 +203,7 @@ Public Class frmFollowupDetails : Implements ITransaction
                         .Rows(CInt(RowIndex)).Item("Lead No") = wl_EnquiryID
                         .Rows(CInt(RowIndex)).Item("Followup Due Date") = dtpNextFupDate.Value.Date
                         .Rows(CInt(RowIndex)).Item("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString()
-                        .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                        .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text)
                     End With
                 End If
             End If
@@ -265,10 +265,10 @@ Public Class frmFollowupDetails : Implements ITransaction
                     dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("fuptype_name") = cboFupType.Text
                 End If
 
-                dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("fupRemarks") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("fupRemarks") = Trim(txtFupRemarks.Text)
                 .Rows(CInt(RowIndex)).Item("fupNextDate") = Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd")
                 .Rows(CInt(RowIndex)).Item("fupNextTime") = FormatDateTime(CDate(dtpNextFupTime.Value.ToShortTimeString), DateFormat.ShortTime)
-                dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("fupNextRemarks") = Trim(txtNextFupRemarks.Text.Replace("'", "''"))
+                dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("fupNextRemarks") = Trim(txtNextFupRemarks.Text)
                 ObjectForm.gs_nextfupdate = CDate(Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd"))
                 dt_FollowUpDeatil.Rows(CInt(RowIndex)).Item("enqIsReminderNeeded") = chkRemindme.Checked
 
@@ -297,9 +297,9 @@ Public Class frmFollowupDetails : Implements ITransaction
                     "enqid=" & ldr_Followup("enqid") & ",fupdate='" & Format(ldr_Followup("fupDate"), "yyyy-MM-dd") & "',fuptime='" & _
                       FormatDateTime(CDate(td_currentfuptime.ToShortTimeString), DateFormat.ShortTime) & "',fuptype_usrcid=" & _
                       IIf(IsDBNull(ldr_Followup("fupType_usrcID")), 0, ldr_Followup("fupType_usrcID")) & ",fupRemarks='" & _
-                            ldr_Followup("fupRemarks") & "'" & ",fupNextDate='" & Format(ldr_Followup("fupNextDate"), "yyyy/MM/dd") & "',fupNextTime='" & _
+                            ldr_Followup("fupRemarks").ToString.Replace("'", "''") & "'" & ",fupNextDate='" & Format(ldr_Followup("fupNextDate"), "yyyy/MM/dd") & "',fupNextTime='" & _
                             FormatDateTime(CDate(td_Nextfuptime.ToShortTimeString), DateFormat.ShortTime) & "',fupNextRemarks='" & _
-                            ldr_Followup("fupNextRemarks") & "' WHERE fupid=" & ldr_Followup("fupid"))
+                            ldr_Followup("fupNextRemarks").ToString.Replace("'", "''") & "' WHERE fupid=" & ldr_Followup("fupid"))
 
 
                 tl_LatestFollowupid = CType(tobjTransaction.GetSingleValue("SELECT MAX(fupID) From FollowUp WHERE enqID=" & ldr_Followup("enqid")), Long)
@@ -307,7 +307,7 @@ Public Class frmFollowupDetails : Implements ITransaction
                 If tl_LatestFollowupid = ldr_Followup("fupID") Then
                     tobjTransaction.UpdateStatement("UPDATE Enquiry SET enqNextFupDate='" & IIf(IsDBNull(ldr_Followup("fupnextdate")), "", Format(ldr_Followup("fupNextDate"), "yyyy/MM/dd")) & "'" & ",enqNextFupTime='" & _
                             FormatDateTime(CDate(td_Nextfuptime.ToShortTimeString), DateFormat.ShortTime) & "'" & ",enqNextFupRemarks='" & _
-                            ldr_Followup("fupRemarks") & "'" & " WHERE enqID=" & ldr_Followup("enqid"))
+                            ldr_Followup("fupRemarks").ToString.Replace("'", "''") & "'" & " WHERE enqID=" & ldr_Followup("enqid"))
                     'The lead's reminder, as wp_Add stores it; wp_Save then resets the reminder timer.
                     tobjTransaction.UpdateStatement_Param("UPDATE Enquiry SET enqIsReminderNeeded=@p0, enqRemindBefore_syscID=@p1, enqRemindOn=@p2 WHERE enqID=@p3", _
                             ldr_Followup("enqIsReminderNeeded"), ldr_Followup("enqRemindBefore_syscID"), ldr_Followup("enqRemindOn"), ldr_Followup("enqid"))
@@ -327,7 +327,7 @@ Public Class frmFollowupDetails : Implements ITransaction
                             .Rows(CInt(RowIndex)).Item("Lead No") = wl_EnquiryID
                             .Rows(CInt(RowIndex)).Item("Followup Due Date") = dtpNextFupDate.Value.Date
                             .Rows(CInt(RowIndex)).Item("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString()
-                            .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                            .Rows(CInt(RowIndex)).Item("Followup Details") = Trim(txtFupRemarks.Text)
                         End With
                     End If
                 End If
