@@ -92,6 +92,11 @@ Public Class MessagingTests
                 Assert.Contains("9100000001", ls_Mobiles)
                 Assert.Contains("9100000002", ls_Mobiles)
                 Assert.DoesNotContain("9100000009", ls_Mobiles)
+                ' Sorted by mobile, descending, the grid lists the rows out of table order: Remove drops the row selected.
+                lo_Form.grdCustomerList.Sort(lo_Form.grdCustomerList.Columns("Mobile No"), System.ComponentModel.ListSortDirection.Descending)
+                lo_Form.grdCustomerList.CurrentCell = lo_Form.grdCustomerList.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("Mobile No").Value) = "9100000002").Cells("Name")
+                lo_Form.btnRemove.PerformClick()
+                Assert.Equal(ls_Mobiles.Where(Function(m) m <> "9100000002"), wf_Rows(lo_Form.grdCustomerList, "Mobile No"))
                 ' A free trial sends nothing; a bought licence sends.
                 BehindLicence.Messages.Clear()
                 lo_Form.btnSMSFinish.PerformClick()
@@ -108,7 +113,7 @@ Public Class MessagingTests
                 lo_Form.Close()
                 wp_Off(SalesTracker.clsApp.eSettings.CustomerSMS)
             End Try
-            Assert.Equal({"9100000001", "9100000002"}.Select(Function(m) "/send?user=rfuser&password=rfpass&sender=RFSEND&to=" & m & "&text=Rf offer & more").ToArray(), _
+            Assert.Equal({"9100000001"}.Select(Function(m) "/send?user=rfuser&password=rfpass&sender=RFSEND&to=" & m & "&text=Rf offer & more").ToArray(), _
                          wf_Sms(lo_Messaging).Where(Function(u) u.Contains("&to=91000000")).OrderBy(Function(u) u).ToArray())
         End Using
     End Sub

@@ -287,7 +287,7 @@ Partial Public Class frmSendSMS
                 ' Delete followed by AcceptChanges removes the row from dt_CustomerGrid outright.
                 ' Without AcceptChanges the row would stay in Rows in the Deleted state, and
                 ' reading its fields in wp_SendSMS would throw.
-                dt_CustomerGrid.Rows(grdCustomerList.CurrentRow.Index).Delete()
+                CType(grdCustomerList.CurrentRow.DataBoundItem, DataRowView).Row.Delete()
                 dt_CustomerGrid.AcceptChanges()
             End If
         Catch ex As Exception
