@@ -142,6 +142,11 @@ Public Class MessagingTests
                 Assert.Contains("a@rf.example", ls_Mails)
                 Assert.Contains("b@rf.example", ls_Mails)
                 Assert.DoesNotContain("old@rf.example", ls_Mails)
+                ' Sorted by address, descending, the grid lists the rows out of table order: Remove drops the row selected.
+                lo_Form.grdCustomerList.Sort(lo_Form.grdCustomerList.Columns("E-MailID"), System.ComponentModel.ListSortDirection.Descending)
+                lo_Form.grdCustomerList.CurrentCell = lo_Form.grdCustomerList.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("E-MailID").Value) = "b@rf.example").Cells("Name")
+                lo_Form.btnRemove.PerformClick()
+                Assert.Equal(ls_Mails.Where(Function(m) m <> "b@rf.example"), wf_Rows(lo_Form.grdCustomerList, "E-MailID"))
                 lo_Form.btnMailFinish.PerformClick()
                 Assert.Equal(1, BehindLicence.Messages.Count)
                 Assert.Contains("not avaliable in Trial", BehindLicence.Messages(0))
@@ -157,8 +162,8 @@ Public Class MessagingTests
                 wp_Off(SalesTracker.clsApp.eSettings.CustomerMail)
             End Try
             Dim lo_Sent = wf_Mails(lo_Messaging).Where(Function(m) m.Contains("<a@rf.example>") OrElse m.Contains("<b@rf.example>")).ToList()
-            Assert.Equal(2, lo_Sent.Count)
-            Assert.All(lo_Sent, Sub(m) Assert.True(m.Contains("Subject: Rf news") AndAlso m.Contains("Rf offer ends soon") AndAlso m.Contains("From: sales@rf.example"), m))
+            Assert.Equal(1, lo_Sent.Count)
+            Assert.All(lo_Sent, Sub(m) Assert.True(m.Contains("<a@rf.example>") AndAlso m.Contains("Subject: Rf news") AndAlso m.Contains("Rf offer ends soon") AndAlso m.Contains("From: sales@rf.example"), m))
         End Using
     End Sub
 

@@ -362,11 +362,11 @@ Partial Public Class frmSendMail
         Try
             If grdCustomerList.Rows.Count > 0 Then
 
-                ' The grid's current row index is used directly as the table row index, so this
-                ' relies on the grid listing the rows in table order. AcceptChanges removes the
-                ' deleted row outright. Left in the Deleted state it would stay in Rows, and
-                ' reading its fields in wp_SendMail would throw.
-                dt_CustomerGrid.Rows(grdCustomerList.CurrentRow.Index).Delete()
+                ' The row behind the grid's current row is deleted, so a sorted grid removes the
+                ' customer it shows. AcceptChanges removes the deleted row outright. Left in the
+                ' Deleted state it would stay in Rows, and reading its fields in wp_SendMail would
+                ' throw.
+                CType(grdCustomerList.CurrentRow.DataBoundItem, DataRowView).Row.Delete()
                 dt_CustomerGrid.AcceptChanges()
             End If
         Catch ex As Exception
