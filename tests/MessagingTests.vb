@@ -314,8 +314,11 @@ Public Class MessagingTests
                                                                               CType(f, SalesTracker.frmEnqAttachment).txtFileName.Text = ls_File
                                                                               CType(f, SalesTracker.frmEnqAttachment).btnOK.PerformClick()
                                                                           End Sub))
-                lo_Leads.tsmiAddFile.PerformClick()
-                lo_Leads.btnSave.PerformClick()
+                ' The file is held open for reading by another program (here the test) while the lead is saved.
+                Using lo_Held As New FileStream(ls_File, FileMode.Open, FileAccess.Read, FileShare.Read)
+                    lo_Leads.tsmiAddFile.PerformClick()
+                    lo_Leads.btnSave.PerformClick()
+                End Using
             Finally
                 BehindLicence.OnDialog = Nothing
                 lo_Leads.Close()

@@ -1711,7 +1711,7 @@ Partial Public Class clsApp
                 outRequest.Proxy = Nothing
                 inStream = outRequest.GetRequestStream()
                 file1 = FileFullName
-                outStream = IO.File.Open(file1, IO.FileMode.Open)
+                outStream = IO.File.Open(file1, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 ' A VB array declared with upper bound 1024 holds 1025 bytes. Read may return
                 ' fewer, and only BytesRead bytes are written each pass.
                 Dim Buffer(1024) As [Byte]

@@ -751,10 +751,9 @@ Public Class clsControlPanel
                 istream = ftp.GetRequestStream()
                 ls_SourceFilePath = (FileFullName)
 
-                ' File.Open with only a mode asks for read-write access and no sharing. A
-                ' read-only source, or one held open by another program, therefore raises an
-                ' IOException here.
-                fstream = System.IO.File.Open(ls_SourceFilePath, System.IO.FileMode.Open)
+                ' The source is opened for reading only, sharing read and write, so a read-only
+                ' file, or one held open by another program, can still be uploaded.
+                fstream = System.IO.File.Open(ls_SourceFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
 
                 ' The buffer holds 1025 bytes. Only the count actually read is sent, and a zero
                 ' read ends the loop.
