@@ -284,6 +284,29 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
+    Public Sub QuotationCustomerPickerListsCustomersInThePremiumEdition()
+        Dim ll_Cus As Long = wf_Insert("Customer", "cusID", "INSERT INTO Customer(cusName,cusAddress,cusContactPerson,cusIsActive) VALUES(@p0,'Nagpur','Meera',1)", ws_Tag & " Premium Cust")
+        wp_Click("My", "Quotation")
+        Dim lo_Quot As frmQuotation = ObjfrmMy_Quotation
+        lo_Quot.btnNew.PerformClick()
+        Dim ls_Listed() As String = Nothing
+        ' The picker reads the edition as it loads; the quotation screen is the Enterprise one.
+        lg_Edition = enumEdition.Premium
+        Try
+            BehindLicence.AnswerDialog(Of frmQuotationCustomer)(Sub(c)
+                ls_Listed = c.grdCustomer.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("cusID").Value)).ToArray()
+            End Sub, Function(c) c.btnOk)
+            lo_Quot.btnAddCustomer.PerformClick()
+        Finally
+            BehindLicence.OnDialog = Nothing
+            lg_Edition = enumEdition.Enterprise
+            lo_Quot.Close()
+        End Try
+        Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())
+        Assert.Contains(CStr(ll_Cus), ls_Listed)
+    End Sub
+
+    <Fact>
     Public Sub OrganizationQuotationOfATeamIsOpenedAgainAndSaved()
         wf_TeamQuotation().Close()
         wp_Click("Organization", "Quotation")

@@ -315,7 +315,7 @@ Public Class frmQuotationCustomer
         Me.Cursor = Cursors.WaitCursor
         Try
             Select Case lg_Edition
-                Case Is = enumEdition.Standard, enumEdition.Professional
+                Case Is = enumEdition.Standard, enumEdition.Professional, enumEdition.Premium
                     ' The column order here is a contract. wp_CustomerTableStyles styles columns 0
                     ' to 7 by position, and wp_Ok reads the "cusID" column by name. Any added,
                     ' removed or reordered column must be changed in every query and in the
