@@ -284,17 +284,22 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
-    Public Sub QuotationCustomerPickerListsCustomersInThePremiumEdition()
+    Public Sub QuotationCustomerPickerListsAndFindsCustomersInThePremiumEdition()
         Dim ll_Cus As Long = wf_Insert("Customer", "cusID", "INSERT INTO Customer(cusName,cusAddress,cusContactPerson,cusIsActive) VALUES(@p0,'Nagpur','Meera',1)", ws_Tag & " Premium Cust")
+        wf_Insert("Customer", "cusID", "INSERT INTO Customer(cusName,cusIsActive) VALUES(@p0,1)", ws_Tag & " Other Cust")
         wp_Click("My", "Quotation")
         Dim lo_Quot As frmQuotation = ObjfrmMy_Quotation
         lo_Quot.btnNew.PerformClick()
-        Dim ls_Listed() As String = Nothing
+        Dim ls_Listed() As String = Nothing, ls_Found() As String = Nothing
         ' The picker reads the edition as it loads; the quotation screen is the Enterprise one.
         lg_Edition = enumEdition.Premium
         Try
             BehindLicence.AnswerDialog(Of frmQuotationCustomer)(Sub(c)
                 ls_Listed = c.grdCustomer.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("cusID").Value)).ToArray()
+                c.btnShowSearch.PerformClick()
+                c.txtSearchCustomer.Text = ws_Tag & " Premium"
+                c.btnCustomerSearch.PerformClick()
+                ls_Found = c.grdCustomer.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("cusID").Value)).ToArray()
             End Sub, Function(c) c.btnOk)
             lo_Quot.btnAddCustomer.PerformClick()
         Finally
@@ -304,6 +309,7 @@ Public Class QuotationTests
         End Try
         Assert.Equal(New String() {}, BehindLicence.Messages.ToArray())
         Assert.Contains(CStr(ll_Cus), ls_Listed)
+        Assert.Equal({CStr(ll_Cus)}, ls_Found)
     End Sub
 
     <Fact>

@@ -557,7 +557,7 @@ Public Class frmQuotationCustomer
 
         Try
             Select Case lg_Edition
-                Case Is = enumEdition.Standard, enumEdition.Professional
+                Case Is = enumEdition.Standard, enumEdition.Professional, enumEdition.Premium
                     ' The base query has no ORDER BY, so the condition builder can add filters to
                     ' it. The sort is appended only after GetQuery.
                     ls_SQL = " SELECT cus.cusID, cus.cusName, cus.cusContactPerson, Region.usrcName as [Region],cus.cusAddress,cus.cusTelNo, " & _
