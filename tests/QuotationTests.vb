@@ -232,12 +232,14 @@ Public Class QuotationTests
         wf_Product()
         Dim ll_Lead As Long = wf_Lead(ws_Tag & " Discount Lead", gl_EmpID)
         Dim lo_Quot As frmQuotation = wf_NewForLead(ll_Lead, "2")
-        For Each ls_Step In {"discount", "again"}
+        ' "again" leaves the line held with a percentage of 0; "reopened" opens it so before the save.
+        For Each ls_Step In {"discount", "again", "reopened"}
             lo_Quot.grdProducts.CurrentCell = lo_Quot.grdProducts.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
             wp_Dialog(Of frmQuotProducts)(AddressOf lo_Quot.tsmProductsEdit.PerformClick, Sub(p)
                 If ls_Step = "discount" Then p.chkDiscount.Checked = True : p.txtDiscountAmt.Text = "5" : p.txtModel.Text = "2'6"
                 p.btnOk.PerformClick()
             End Sub)
+            If ls_Step = "again" Then Continue For
             lo_Quot.btnSave.PerformClick()
             BehindLicence.ClickRow(lo_Quot.grdQuotation, wf_Row(lo_Quot.grdQuotation, "enqID", ll_Lead))
         Next

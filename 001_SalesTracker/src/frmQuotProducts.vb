@@ -373,7 +373,7 @@ Public Class frmQuotProducts
             Else
                 txtAmount.Text = ldr_row("qdAmount")
             End If
-            If ldr_row.IsNull("qdDiscountPercentage") Then
+            If ldr_row.IsNull("qdDiscountPercentage") OrElse ldr_row("qdDiscountPercentage") = 0 Then
                 txtDiscountPercent.Text = ""
             Else
                 txtDiscountPercent.Text = ldr_row("qdDiscountPercentage")
@@ -389,7 +389,8 @@ Public Class frmQuotProducts
                 txtDescription.Text = ldr_row("qdDescription")
             End If
             ' A stored zero comes back as the text "0". Blanking it lets the next check treat a
-            ' line with no discount as unchecked.
+            ' line with no discount as unchecked. A zero percentage is already blank from above:
+            ' blanking it here would fire its handler and clear the discount amount just set.
             If txtDiscountPercent.Text = "0" Then
                 txtDiscountPercent.Text = ""
             End If
