@@ -388,12 +388,9 @@ Public Class frmQuotProducts
             Else
                 txtDescription.Text = ldr_row("qdDescription")
             End If
-            ' A stored zero comes back as the text "0". Blanking it lets the next check treat a
-            ' line with no discount as unchecked. A zero percentage is already blank from above:
-            ' blanking it here would fire its handler and clear the discount amount just set.
-            If txtDiscountPercent.Text = "0" Then
-                txtDiscountPercent.Text = ""
-            End If
+            ' A stored zero amount comes back as the text "0". Blanking it lets the next check treat
+            ' a line with no discount as unchecked. A zero percentage is read as blank above, as
+            ' blanking it after the amount is set would fire its handler and clear that amount.
             If txtDiscountAmt.Text = "0" Then
                 txtDiscountAmt.Text = ""
             End If
