@@ -349,7 +349,6 @@ Partial Public Class frmDash_OpenEnquiryDetail
             Me.grdEnquiry.DataSource = odtRet
             If odtRet.Rows.Count > 0 Then
 
-
                 ' The column indices assume the SELECT order Enquiry No, Customer, date, time,
                 ' remarks. CellClick also relies on column 0 holding the enquiry ID.
                 With Me.grdEnquiry
